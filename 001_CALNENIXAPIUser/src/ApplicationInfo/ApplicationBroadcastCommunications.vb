@@ -1,0 +1,77 @@
+Namespace ApplicationInfo
+''' <summary>
+''' Serializable is not inherited, so this list needs its own attribute to stay serializable.
+''' </summary>
+<Serializable()> _
+Public Class ApplicationBroadcastCommunications
+    Inherits CALNENIX.API.Generated.ApplicationInfo.ApplicationBroadcastCommunications
+
+#Region " Constructors "
+
+    Public Sub New()
+        MyBase.New()
+    End Sub
+
+    Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+        MyBase.New(OrgId, OrgUnitId)
+    End Sub
+
+    Public Sub New(ByVal Name As String, ByVal ParentObject As CALNENIX.API.Core.IBusinessObject)
+        MyBase.New(Name, ParentObject)
+    End Sub
+
+    Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+        MyBase.New(info, context)
+    End Sub
+
+#End Region
+
+#Region " Schema Initializer "
+
+    Protected Overrides Sub InitializeSchema()
+        ' The base setup runs first so that the view setting below is the value left in place.
+        MyBase.InitializeSchema()
+        With Me.Schema
+            ' Reads go to a database view whatever object type the base schema chose.
+            .DatabaseObjectType = API.Core.DatabaseObjectTypeEnum.View
+        End With
+    End Sub
+
+#End Region
+
+End Class
+
+<Serializable()> _
+Public Class ApplicationBroadcastCommunication
+    Inherits CALNENIX.API.Generated.ApplicationInfo.ApplicationBroadcastCommunication
+
+#Region " Constructors "
+
+    Public Sub New()
+        MyBase.New()
+    End Sub
+
+    Public Sub New(ByVal Container As CALNENIX.API.Core.IBusinessObjectCollection)
+        MyBase.New(Container)
+    End Sub
+
+    Public Sub New(ByVal Container As CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As DataRow)
+        MyBase.New(Container, Row)
+    End Sub
+
+    Public Sub New(ByVal Schema As CALNENIX.API.Core.ISchema)
+        MyBase.New(Schema)
+    End Sub
+
+    ''' <summary>
+    ''' Constructors are not inherited; deserialization needs this signature declared on this type
+    ''' itself.
+    ''' </summary>
+    Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+        MyBase.New(info, context)
+    End Sub
+
+#End Region
+
+End Class
+End Namespace

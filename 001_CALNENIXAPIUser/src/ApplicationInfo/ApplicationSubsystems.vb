@@ -1,0 +1,65 @@
+Imports Microsoft.VisualBasic
+Imports System
+Imports System.Data
+Imports System.Runtime.Serialization
+Imports CALNENIX.API.Core
+
+Namespace ApplicationInfo
+    ''' <summary>
+    ''' Serializable is restated because the attribute is not inherited by derived types.
+    ''' </summary>
+    <Serializable()> _
+    Public Class ApplicationSubsystems
+        Inherits CALNENIX.API.Generated.ApplicationInfo.ApplicationSubsystems
+
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        ''' <summary>
+        ''' Constructors are not inherited, so this exact deserialization signature must be declared
+        ''' here.
+        ''' </summary>
+        Public Sub New(ByVal info As SerializationInfo, ByVal context As StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Protected Overrides Sub InitializeSchema()
+            ' The base runs first, so its setup cannot overwrite the setting below.
+            MyBase.InitializeSchema()
+            With Me.Schema
+                .DatabaseObjectType = DatabaseObjectTypeEnum.None
+            End With
+        End Sub
+
+    End Class
+
+    <Serializable()> _
+    Public Class ApplicationSubsystem
+        Inherits CALNENIX.API.Generated.ApplicationInfo.ApplicationSubsystem
+
+        ''' <summary>
+        ''' Item type. It forwards constructors and makes no schema change.
+        ''' </summary>
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As IBusinessObjectCollection, ByVal Row As DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As SerializationInfo, ByVal context As StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+
+    End Class
+End Namespace

@@ -1,0 +1,100 @@
+Imports System.Data
+Imports System.Runtime.Serialization
+Imports CALNENIX.API.Generated
+Imports CALNENIX.API.Core
+
+Namespace MembershipInfo
+''' <summary>
+''' Collection of MembershipDirSetupDetailSection records. SerializableAttribute is not inherited,
+''' so this subclass must declare it to be serialized.
+''' </summary>
+<Serializable()> _
+Public Class MembershipDirSetupDetailSections
+	Inherits CALNENIX.API.Generated.MembershipInfo.MembershipDirSetupDetailSections
+
+
+#Region " Constructor "
+
+	''' <summary>
+	''' Default constructor
+	''' </summary>
+	''' <remarks></remarks>
+	Public Sub New()
+		MyBase.New()
+	End Sub
+
+	''' <summary>
+	''' Read constructor that takes orgid and orgunitid
+	''' </summary>
+	''' <param name="OrgId"></param>
+	''' <param name="OrgUnitId"></param>
+	''' <remarks></remarks>
+    Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+        MyBase.New(OrgId, OrgUnitId)
+
+	End Sub
+
+	''' <summary>
+	''' Read constructor that groups MembershipDirSetupDetailSections on name, and sets the ParentObject
+	''' </summary>
+	''' <param name="Name"></param>
+	''' <param name="ParentObject"></param>
+	''' <remarks></remarks>
+    Public Sub New(ByVal Name As String, ByVal ParentObject As CALNENIX.API.Core.IBusinessObject)
+        MyBase.New(Name, ParentObject)
+	End Sub
+
+#End Region
+
+#Region " Serialization "
+
+    ''' <summary>
+    ''' VB does not inherit constructors. This forwards the (info, context) constructor that
+    ''' ISerializable deserialization expects to find on the concrete type.
+    ''' </summary>
+    Public Sub New(ByVal info As SerializationInfo, ByVal context As StreamingContext)
+        MyBase.New(info, context)
+    End Sub
+
+#End Region
+
+    Protected Overrides Sub InitializeSchema()
+        MyBase.InitializeSchema()
+        ' Comes after MyBase.InitializeSchema, so Table is the value left in place once base
+        ' schema setup finishes.
+        Me.Schema.DatabaseObjectType = DatabaseObjectTypeEnum.Table
+    End Sub
+
+
+End Class
+
+<Serializable()> _
+Public Class MembershipDirSetupDetailSection
+	Inherits CALNENIX.API.Generated.MembershipInfo.MembershipDirSetupDetailSection
+
+#Region " Constructors "
+	Public Sub New()
+		MyBase.New()
+	End Sub
+
+	Public Sub New(ByVal Container As CALNENIX.API.Core.IBusinessObjectCollection)
+		MyBase.New(Container)
+	End Sub
+
+	Public Sub New(ByVal Container As CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As DataRow)
+		MyBase.New(Container, Row)
+	End Sub
+
+	Public Sub New(ByVal Schema As CALNENIX.API.Core.ISchema)
+		MyBase.New(Schema)
+	End Sub
+
+    Public Sub New(ByVal info As SerializationInfo, ByVal context As StreamingContext)
+        MyBase.New(info, context)
+    End Sub
+
+#End Region
+
+End Class
+
+End Namespace

@@ -1,0 +1,674 @@
+Namespace UserDefinedInfo
+''' <summary>
+''' Collection of IUserDefinedOppTaskView items backed by the USR_OPP_TASK_VW view. Fill loads the
+''' rows for one customer and one opportunity.
+''' </summary>
+<Serializable()> _
+Public Class UserDefinedOppTaskViewList
+	Inherits Core.BusinessObjectCollection
+  Implements IUserDefinedOppTaskViewList
+
+  Public Sub New()
+    MyBase.New()
+  End Sub
+
+  Public Sub New(OrgId As String, OrgUnitId As String)
+    MyBase.New(OrgId, OrgUnitId)
+  End Sub
+
+	Public Sub New(ByVal Name As String, ByVal ParentObject As Core.IBusinessObject)
+		MyBase.New(Name, ParentObject)
+	End Sub
+
+	''' <summary>
+	''' Deserialization constructor required by the Serializable attribute. It passes everything to
+	''' the base class.
+	''' </summary>
+	Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+		MyBase.New(info, context)
+	End Sub
+
+	Protected Overrides Sub InitializeClass()
+    ' Only a blank Name is replaced, so a name passed to the (Name, ParentObject) constructor is
+    ' kept.
+    If Name.Length = 0 Then Name = "UserDefinedOppTaskViewList"
+		CALNENIXNamespace = CALNENIX.Enumerations.NamespaceEnum.ConMgrOpportunity
+    ' The list and item types are looked up from their interfaces at run time. The concrete
+    ' classes therefore come from App's mapping for each interface, not from this file.
+    Me._ListInterface = GetType(Global.CALNENIX.API.User.UserDefinedInfo.IUserDefinedOppTaskViewList)
+		Me._ListType = CALNENIX.[Global].App.GetAPITypeForInterface(Me._ListInterface)
+    Me._ItemInterface = GetType(Global.CALNENIX.API.User.UserDefinedInfo.IUserDefinedOppTaskView)
+		Me._ItemType = CALNENIX.[Global].App.GetAPITypeForInterface(Me._ItemInterface)
+	End Sub
+
+    Default Public Overloads ReadOnly Property Item(ByVal nIndex As Integer) As Global.CALNENIX.API.User.UserDefinedInfo.IUserDefinedOppTaskView Implements IUserDefinedOppTaskViewList.Item
+        Get
+            ' An index below zero, or at or past Count, yields Nothing rather than an exception,
+            ' so callers must check the result before use. On an empty list every index returns
+            ' Nothing.
+            If nIndex >= 0 And nIndex < Me.Items.Count Then
+                Return CType(MyBase.Item(nIndex), Global.CALNENIX.API.User.UserDefinedInfo.IUserDefinedOppTaskView)
+            Else
+                Return Nothing
+            End If
+        End Get
+    End Property
+
+    Public Overridable Overloads Sub Fill(MasterCustomerId As String, SubcustomerId As Integer, OpportunityId As Long, OpportunityCode As String) Implements IUserDefinedOppTaskViewList.Fill
+        ' Clears conditions left from an earlier Fill or from direct Filter edits, so they cannot
+        ' carry into this query and narrow the rows returned.
+        Me.Filter.Reset()
+
+        ' The filter keys match the .Name values in InitializeSchema, not the column names:
+        ' MasterCustomerId here, not MASTER_CUSTOMER_ID. Renaming a property there means changing
+        ' the key here too.
+        Me.Filter.Add("MasterCustomerId", MasterCustomerId)
+        ' The numeric ids are passed as text. CStr on an Integer or Long gives plain digits with
+        ' no group separators, so 42 becomes "42" and 1234567 becomes "1234567".
+        Me.Filter.Add("SubcustomerId", CStr(SubcustomerId))
+        Me.Filter.Add("OpportunityId", CStr(OpportunityId))
+        Me.Filter.Add("OpportunityCode", OpportunityCode)
+
+        Me.Fill()
+    End Sub
+
+    ''' <summary>
+    ''' The item must implement Core.IBusinessObject, or the CType throws InvalidCastException. The
+    ''' returned index is the last position in the list.
+    ''' </summary>
+    Public Overridable Overloads Function Add(Item As Global.CALNENIX.API.User.UserDefinedInfo.IUserDefinedOppTaskView) As Integer Implements IUserDefinedOppTaskViewList.Add
+        MyBase.Add(CType(Item, Core.IBusinessObject))
+        Return MyBase.Count - 1
+    End Function
+
+    Public Overridable Overloads Function AddNew() As Global.CALNENIX.API.User.UserDefinedInfo.IUserDefinedOppTaskView Implements IUserDefinedOppTaskViewList.AddNew
+        ' Relies on Add reporting Count - 1 as the new item's index, which is right only while
+        ' MyBase.Add appends to the end. If nothing was stored and the list is empty, the index is
+        ' -1 and Item returns Nothing instead of throwing.
+        Return Me.Item(Me.Add(Me.CreateNew()))
+    End Function
+
+    ''' <summary>
+    ''' Shadows hides the base CreateNew only for calls made through this class or the interface. A
+    ''' call through a base-class reference reaches the base method. This method does not add the
+    ''' item to the list; AddNew does.
+    ''' </summary>
+    Public Shadows Function CreateNew() As Global.CALNENIX.API.User.UserDefinedInfo.IUserDefinedOppTaskView Implements IUserDefinedOppTaskViewList.CreateNew
+        Return CType(MyBase.BaseCreateNew(), Global.CALNENIX.API.User.UserDefinedInfo.IUserDefinedOppTaskView)
+    End Function
+
+    Public Overridable Overloads Sub Remove(Item As Global.CALNENIX.API.User.UserDefinedInfo.IUserDefinedOppTaskView) Implements IUserDefinedOppTaskViewList.Remove
+        MyBase.Remove(CType(Item, Core.IBusinessObject))
+    End Sub
+
+	''' <summary>
+	''' Builds the single schema for this list. It describes each column of USR_OPP_TASK_VW with its
+	''' property name, type, key position and limits, then registers the schema in Schemas.
+	''' </summary>
+	Protected Overloads Overrides Sub InitializeSchema()
+    Dim oSchema = New Core.Schema
+    ' Reads _ListInterface, which InitializeClass assigns. The schema must not be built before
+    ' that has run, or FullName is read from Nothing.
+    oSchema.Name = Me._ListInterface.FullName
+    oSchema.ItemCaption = "USR_OPP_TASK_VW"
+    oSchema.TableName = "USR_OPP_TASK_VW"
+    ' The table name refers to a database view, not a base table.
+    oSchema.DatabaseObjectType = Core.DatabaseObjectTypeEnum.View
+
+        Dim pi9 As New Core.StringValuePropertyInfo
+                With pi9
+                    .Name = "MasterCustomerId"
+                    .ColumnName = "MASTER_CUSTOMER_ID"
+                    .Type = GetType(String)
+                    .PropertyType = CALNENIX.Enumerations.PropertyTypeEnum.Value
+                    .Caption = "Master Customer Id"
+                    .Description = "Master Customer Id"
+                    .IsValueType = True
+                    .IsRequired = True
+                    ' Unicode is False on every property, string ones included.
+                    .Unicode = False
+                    ' Only four properties carry a nonzero KeyPosition: 1, 2, 5 and 7, with gaps
+                    ' between them. These are the same four that Fill filters on.
+                    .KeyPosition = 1
+                    ' Every property in this schema is MustSetDuringCreate, the optional ones
+                    ' included.
+                    .AccessModifier = CALNENIX.Enumerations.AccessModifiers.MustSetDuringCreate
+                    .MaxLength = 12
+                    
+                End With
+                oSchema.Add(pi9)
+        Dim pi14 As New Core.IntegerValuePropertyInfo
+                With pi14
+                    .Name = "SubcustomerId"
+                    .ColumnName = "SUB_CUSTOMER_ID"
+                    .Type = GetType(Integer)
+                    .PropertyType = CALNENIX.Enumerations.PropertyTypeEnum.Value
+                    .Caption = "Sub Customer Id"
+                    .Description = "Sub Customer Id"
+                    .IsValueType = True
+                    .IsRequired = True
+                    .Unicode = False
+                    .KeyPosition = 2
+                    .AccessModifier = CALNENIX.Enumerations.AccessModifiers.MustSetDuringCreate
+                    ' Defaults to 0 and is limited to 0 through 999, three digits at most.
+                    ' ContactSid and ReferredBySid use the same range.
+                    .DefaultValue = 0
+                    .MinValue = 0
+                    .MaxValue = 999
+                    
+                End With
+                oSchema.Add(pi14)
+        Dim pi711 As New Core.StringValuePropertyInfo
+                With pi711
+                    .Name = "ContactMid"
+                    .ColumnName = "CONTACT_MID"
+                    .Type = GetType(String)
+                    .PropertyType = CALNENIX.Enumerations.PropertyTypeEnum.Value
+                    .Caption = "Contact Mid"
+                    .Description = "Contact Mid"
+                    .IsValueType = True
+                    .IsRequired = False
+                    .Unicode = False
+                    .KeyPosition = 0
+                    .AccessModifier = CALNENIX.Enumerations.AccessModifiers.MustSetDuringCreate
+                    .MaxLength = 12
+                    
+                End With
+                oSchema.Add(pi711)
+        Dim pi685 As New Core.IntegerValuePropertyInfo
+                With pi685
+                    .Name = "ContactSid"
+                    .ColumnName = "CONTACT_SID"
+                    .Type = GetType(Integer)
+                    .PropertyType = CALNENIX.Enumerations.PropertyTypeEnum.Value
+                    .Caption = "Contact Sid"
+                    .Description = "Contact Sid"
+                    .IsValueType = True
+                    .IsRequired = False
+                    .Unicode = False
+                    .KeyPosition = 0
+                    .AccessModifier = CALNENIX.Enumerations.AccessModifiers.MustSetDuringCreate
+                    .DefaultValue = 0
+                    .MinValue = 0
+                    .MaxValue = 999
+                    
+                End With
+                oSchema.Add(pi685)
+        Dim pi423 As New Core.LongValuePropertyInfo
+                With pi423
+                    .Name = "OpportunityId"
+                    .ColumnName = "OPPORTUNITY_ID"
+                    .Type = GetType(Long)
+                    .PropertyType = CALNENIX.Enumerations.PropertyTypeEnum.Value
+                    .Caption = "Opportunity Id"
+                    .Description = "Opportunity Id"
+                    .IsValueType = True
+                    .IsRequired = True
+                    .Unicode = False
+                    .KeyPosition = 5
+                    .AccessModifier = CALNENIX.Enumerations.AccessModifiers.MustSetDuringCreate
+                    .DefaultValue = 0
+                    .MinValue = 0
+                    ' 999999999999 is twelve nines, above Integer's limit of 2147483647, so this
+                    ' bound only fits a Long property. CustomerActivityId uses the same bound.
+                    .MaxValue = 999999999999
+                    
+                End With
+                oSchema.Add(pi423)
+        Dim pi664 As New Core.StringValuePropertyInfo
+                With pi664
+                    .Name = "OpportunityType"
+                    .ColumnName = "OPPORTUNITY_TYPE"
+                    .Type = GetType(String)
+                    .PropertyType = CALNENIX.Enumerations.PropertyTypeEnum.Value
+                    .Caption = "Opportunity Type"
+                    .Description = "Opportunity Type"
+                    .IsValueType = True
+                    .IsRequired = False
+                    .Unicode = False
+                    .KeyPosition = 0
+                    .AccessModifier = CALNENIX.Enumerations.AccessModifiers.MustSetDuringCreate
+                    .MaxLength = 24
+                    
+                End With
+                oSchema.Add(pi664)
+        Dim pi487 As New Core.StringValuePropertyInfo
+                With pi487
+                    .Name = "OpportunityCode"
+                    .ColumnName = "OPPORTUNITY_CODE"
+                    .Type = GetType(String)
+                    .PropertyType = CALNENIX.Enumerations.PropertyTypeEnum.Value
+                    .Caption = "Opportunity Code"
+                    .Description = "Opportunity Code"
+                    .IsValueType = True
+                    .IsRequired = True
+                    .Unicode = False
+                    .KeyPosition = 7
+                    .AccessModifier = CALNENIX.Enumerations.AccessModifiers.MustSetDuringCreate
+                    .MaxLength = 8000
+                    
+                End With
+                oSchema.Add(pi487)
+        Dim pi581 As New Core.StringValuePropertyInfo
+                With pi581
+                    .Name = "OpportunityStatus"
+                    .ColumnName = "OPPORTUNITY_STATUS"
+                    .Type = GetType(String)
+                    .PropertyType = CALNENIX.Enumerations.PropertyTypeEnum.Value
+                    .Caption = "Opportunity Status"
+                    .Description = "Opportunity Status"
+                    .IsValueType = True
+                    .IsRequired = False
+                    .Unicode = False
+                    .KeyPosition = 0
+                    .AccessModifier = CALNENIX.Enumerations.AccessModifiers.MustSetDuringCreate
+                    .MaxLength = 24
+                    
+                End With
+                oSchema.Add(pi581)
+        Dim pi61 As New Core.StringValuePropertyInfo
+                With pi61
+                    .Name = "Description"
+                    .ColumnName = "DESCRIPTION"
+                    .Type = GetType(String)
+                    .PropertyType = CALNENIX.Enumerations.PropertyTypeEnum.Value
+                    .Caption = "Description"
+                    .Description = "Description"
+                    .IsValueType = True
+                    .IsRequired = False
+                    .Unicode = False
+                    .KeyPosition = 0
+                    .AccessModifier = CALNENIX.Enumerations.AccessModifiers.MustSetDuringCreate
+                    .MaxLength = 8000
+                    
+                End With
+                oSchema.Add(pi61)
+        Dim pi16 As New Core.DateValuePropertyInfo
+                With pi16
+                    .Name = "DateAdded"
+                    .ColumnName = "DATE_ADDED"
+                    ' No date property sets a DefaultValue, unlike the integer, long and Boolean
+                    ' properties.
+                    .Type = GetType(Date)
+                    .PropertyType = CALNENIX.Enumerations.PropertyTypeEnum.Value
+                    .Caption = "Date Added"
+                    .Description = "Date Added"
+                    .IsValueType = True
+                    .IsRequired = False
+                    .Unicode = False
+                    .KeyPosition = 0
+                    .AccessModifier = CALNENIX.Enumerations.AccessModifiers.MustSetDuringCreate
+                    
+                End With
+                oSchema.Add(pi16)
+        Dim pi418 As New Core.StringValuePropertyInfo
+                With pi418
+                    .Name = "LeadSource"
+                    .ColumnName = "LEAD_SOURCE"
+                    .Type = GetType(String)
+                    .PropertyType = CALNENIX.Enumerations.PropertyTypeEnum.Value
+                    .Caption = "Lead Source"
+                    .Description = "Lead Source"
+                    .IsValueType = True
+                    .IsRequired = False
+                    .Unicode = False
+                    .KeyPosition = 0
+                    .AccessModifier = CALNENIX.Enumerations.AccessModifiers.MustSetDuringCreate
+                    .MaxLength = 24
+                    
+                End With
+                oSchema.Add(pi418)
+        Dim pi489 As New Core.DateValuePropertyInfo
+                With pi489
+                    .Name = "OpportunityDate"
+                    .ColumnName = "OPPORTUNITY_DATE"
+                    .Type = GetType(Date)
+                    .PropertyType = CALNENIX.Enumerations.PropertyTypeEnum.Value
+                    .Caption = "Opportunity Date"
+                    .Description = "Opportunity Date"
+                    .IsValueType = True
+                    .IsRequired = False
+                    .Unicode = False
+                    .KeyPosition = 0
+                    .AccessModifier = CALNENIX.Enumerations.AccessModifiers.MustSetDuringCreate
+                    
+                End With
+                oSchema.Add(pi489)
+        Dim pi488 As New Core.DateValuePropertyInfo
+                With pi488
+                    .Name = "CloseDate"
+                    .ColumnName = "CLOSE_DATE"
+                    .Type = GetType(Date)
+                    .PropertyType = CALNENIX.Enumerations.PropertyTypeEnum.Value
+                    .Caption = "Close Date"
+                    .Description = "Close Date"
+                    .IsValueType = True
+                    .IsRequired = False
+                    .Unicode = False
+                    .KeyPosition = 0
+                    .AccessModifier = CALNENIX.Enumerations.AccessModifiers.MustSetDuringCreate
+                    
+                End With
+                oSchema.Add(pi488)
+        Dim pi92 As New Core.StringValuePropertyInfo
+                With pi92
+                    .Name = "Probability"
+                    .ColumnName = "PROBABILITY"
+                    ' Probability is typed as String with up to 24 characters, not as a numeric
+                    ' type.
+                    .Type = GetType(String)
+                    .PropertyType = CALNENIX.Enumerations.PropertyTypeEnum.Value
+                    .Caption = "Probability"
+                    .Description = "Probability"
+                    .IsValueType = True
+                    .IsRequired = False
+                    .Unicode = False
+                    .KeyPosition = 0
+                    .AccessModifier = CALNENIX.Enumerations.AccessModifiers.MustSetDuringCreate
+                    .MaxLength = 24
+                    
+                End With
+                oSchema.Add(pi92)
+        Dim pi519 As New Core.StringValuePropertyInfo
+                With pi519
+                    .Name = "ProjectBudget"
+                    .ColumnName = "PROJECT_BUDGET"
+                    .Type = GetType(String)
+                    .PropertyType = CALNENIX.Enumerations.PropertyTypeEnum.Value
+                    .Caption = "Project Budget"
+                    .Description = "Project Budget"
+                    .IsValueType = True
+                    .IsRequired = False
+                    .Unicode = False
+                    .KeyPosition = 0
+                    .AccessModifier = CALNENIX.Enumerations.AccessModifiers.MustSetDuringCreate
+                    ' The budget is stored as a string of at most 6 characters, not as a number,
+                    ' so arithmetic on it needs a conversion first.
+                    .MaxLength = 6
+                    
+                End With
+                oSchema.Add(pi519)
+        Dim pi156 As New Core.StringValuePropertyInfo
+                With pi156
+                    .Name = "ReferredByName"
+                    .ColumnName = "REFERRED_BY_NAME"
+                    .Type = GetType(String)
+                    .PropertyType = CALNENIX.Enumerations.PropertyTypeEnum.Value
+                    .Caption = "Referred By Name"
+                    .Description = "Referred By Name"
+                    .IsValueType = True
+                    .IsRequired = False
+                    .Unicode = False
+                    .KeyPosition = 0
+                    .AccessModifier = CALNENIX.Enumerations.AccessModifiers.MustSetDuringCreate
+                    .MaxLength = 8000
+                    
+                End With
+                oSchema.Add(pi156)
+        Dim pi435 As New Core.StringValuePropertyInfo
+                With pi435
+                    .Name = "ReferredByMid"
+                    .ColumnName = "REFERRED_BY_MID"
+                    .Type = GetType(String)
+                    .PropertyType = CALNENIX.Enumerations.PropertyTypeEnum.Value
+                    .Caption = "Referred By Mid"
+                    .Description = "Referred By Mid"
+                    .IsValueType = True
+                    .IsRequired = False
+                    .Unicode = False
+                    .KeyPosition = 0
+                    .AccessModifier = CALNENIX.Enumerations.AccessModifiers.MustSetDuringCreate
+                    .MaxLength = 12
+                    
+                End With
+                oSchema.Add(pi435)
+        Dim pi463 As New Core.IntegerValuePropertyInfo
+                With pi463
+                    .Name = "ReferredBySid"
+                    .ColumnName = "REFERRED_BY_SID"
+                    .Type = GetType(Integer)
+                    .PropertyType = CALNENIX.Enumerations.PropertyTypeEnum.Value
+                    .Caption = "Referred By Sid"
+                    .Description = "Referred By Sid"
+                    .IsValueType = True
+                    .IsRequired = False
+                    .Unicode = False
+                    .KeyPosition = 0
+                    .AccessModifier = CALNENIX.Enumerations.AccessModifiers.MustSetDuringCreate
+                    .DefaultValue = 0
+                    .MinValue = 0
+                    .MaxValue = 999
+                    
+                End With
+                oSchema.Add(pi463)
+        Dim pi453 As New Core.StringValuePropertyInfo
+                With pi453
+                    .Name = "NextStep"
+                    .ColumnName = "NEXT_STEP"
+                    .Type = GetType(String)
+                    .PropertyType = CALNENIX.Enumerations.PropertyTypeEnum.Value
+                    .Caption = "Next Step"
+                    .Description = "Next Step"
+                    .IsValueType = True
+                    .IsRequired = False
+                    .Unicode = False
+                    .KeyPosition = 0
+                    .AccessModifier = CALNENIX.Enumerations.AccessModifiers.MustSetDuringCreate
+                    .MaxLength = 24
+                    
+                End With
+                oSchema.Add(pi453)
+        Dim pi454 As New Core.DateValuePropertyInfo
+                With pi454
+                    .Name = "NextStepUpdateDate"
+                    .ColumnName = "NEXT_STEP_UPDATE_DATE"
+                    .Type = GetType(Date)
+                    .PropertyType = CALNENIX.Enumerations.PropertyTypeEnum.Value
+                    .Caption = "Next Step Update Date"
+                    .Description = "Next Step Update Date"
+                    .IsValueType = True
+                    .IsRequired = False
+                    .Unicode = False
+                    .KeyPosition = 0
+                    .AccessModifier = CALNENIX.Enumerations.AccessModifiers.MustSetDuringCreate
+                    
+                End With
+                oSchema.Add(pi454)
+        Dim pi569 As New Core.StringValuePropertyInfo
+                With pi569
+                    .Name = "StaffUserId"
+                    .ColumnName = "STAFF_USER_ID"
+                    .Type = GetType(String)
+                    .PropertyType = CALNENIX.Enumerations.PropertyTypeEnum.Value
+                    .Caption = "Staff User Id"
+                    .Description = "Staff User Id"
+                    .IsValueType = True
+                    .IsRequired = False
+                    .Unicode = False
+                    .KeyPosition = 0
+                    .AccessModifier = CALNENIX.Enumerations.AccessModifiers.MustSetDuringCreate
+                    .MaxLength = 80
+                    
+                End With
+                oSchema.Add(pi569)
+        Dim pi144 As New Core.LongValuePropertyInfo
+                With pi144
+                    .Name = "CustomerActivityId"
+                    ' The property name CustomerActivityId differs from the column name
+                    ' CUS_ACTIVITY_ID. Filters and lookups by name must use the property name.
+                    .ColumnName = "CUS_ACTIVITY_ID"
+                    .Type = GetType(Long)
+                    .PropertyType = CALNENIX.Enumerations.PropertyTypeEnum.Value
+                    .Caption = "Cus Activity Id"
+                    .Description = "Cus Activity Id"
+                    .IsValueType = True
+                    ' Required, yet KeyPosition is 0, so this id does not count toward the key
+                    ' that Fill filters on.
+                    .IsRequired = True
+                    .Unicode = False
+                    .KeyPosition = 0
+                    .AccessModifier = CALNENIX.Enumerations.AccessModifiers.MustSetDuringCreate
+                    .DefaultValue = 0
+                    .MinValue = 0
+                    .MaxValue = 999999999999
+                    
+                End With
+                oSchema.Add(pi144)
+        Dim pi518 As New Core.StringValuePropertyInfo
+                With pi518
+                    .Name = "PersonContacted"
+                    .ColumnName = "PERSON_CONTACTED"
+                    .Type = GetType(String)
+                    .PropertyType = CALNENIX.Enumerations.PropertyTypeEnum.Value
+                    .Caption = "Person Contacted"
+                    .Description = "Person Contacted"
+                    .IsValueType = True
+                    .IsRequired = False
+                    .Unicode = False
+                    .KeyPosition = 0
+                    .AccessModifier = CALNENIX.Enumerations.AccessModifiers.MustSetDuringCreate
+                    .MaxLength = 80
+                    
+                End With
+                oSchema.Add(pi518)
+        Dim pi110 As New Core.StringValuePropertyInfo
+                With pi110
+                    .Name = "CallTypeCode"
+                    .ColumnName = "CALL_TYPE_CODE"
+                    .Type = GetType(String)
+                    .PropertyType = CALNENIX.Enumerations.PropertyTypeEnum.Value
+                    .Caption = "Call Type Code"
+                    .Description = "Call Type Code"
+                    .IsValueType = True
+                    .IsRequired = False
+                    .Unicode = False
+                    .KeyPosition = 0
+                    .AccessModifier = CALNENIX.Enumerations.AccessModifiers.MustSetDuringCreate
+                    .MaxLength = 50
+                    
+                End With
+                oSchema.Add(pi110)
+        Dim pi420 As New Core.DateValuePropertyInfo
+                With pi420
+                    .Name = "FollowupDate"
+                    .ColumnName = "FOLLOWUP_DATE"
+                    .Type = GetType(Date)
+                    .PropertyType = CALNENIX.Enumerations.PropertyTypeEnum.Value
+                    .Caption = "Followup Date"
+                    .Description = "Followup Date"
+                    .IsValueType = True
+                    .IsRequired = False
+                    .Unicode = False
+                    .KeyPosition = 0
+                    .AccessModifier = CALNENIX.Enumerations.AccessModifiers.MustSetDuringCreate
+                    
+                End With
+                oSchema.Add(pi420)
+        Dim pi12 As New Core.StringValuePropertyInfo
+                With pi12
+                    .Name = "CallTopicCode"
+                    .ColumnName = "CALL_TOPIC_CODE"
+                    .Type = GetType(String)
+                    .PropertyType = CALNENIX.Enumerations.PropertyTypeEnum.Value
+                    .Caption = "Call Topic Code"
+                    .Description = "Call Topic Code"
+                    .IsValueType = True
+                    .IsRequired = False
+                    .Unicode = False
+                    .KeyPosition = 0
+                    .AccessModifier = CALNENIX.Enumerations.AccessModifiers.MustSetDuringCreate
+                    .MaxLength = 24
+                    
+                End With
+                oSchema.Add(pi12)
+        Dim pi13 As New Core.StringValuePropertyInfo
+                With pi13
+                    .Name = "CallTopicSubcode"
+                    .ColumnName = "CALL_TOPIC_SUBCODE"
+                    .Type = GetType(String)
+                    .PropertyType = CALNENIX.Enumerations.PropertyTypeEnum.Value
+                    .Caption = "Call Topic Subcode"
+                    .Description = "Call Topic Subcode"
+                    .IsValueType = True
+                    .IsRequired = False
+                    .Unicode = False
+                    .KeyPosition = 0
+                    .AccessModifier = CALNENIX.Enumerations.AccessModifiers.MustSetDuringCreate
+                    .MaxLength = 50
+                    
+                End With
+                oSchema.Add(pi13)
+        Dim pi4 As New Core.DateValuePropertyInfo
+                With pi4
+                    .Name = "ActivityDate"
+                    .ColumnName = "ACTIVITY_DATE"
+                    .Type = GetType(Date)
+                    .PropertyType = CALNENIX.Enumerations.PropertyTypeEnum.Value
+                    .Caption = "Activity Date"
+                    .Description = "Activity Date"
+                    .IsValueType = True
+                    .IsRequired = True
+                    .Unicode = False
+                    .KeyPosition = 0
+                    .AccessModifier = CALNENIX.Enumerations.AccessModifiers.MustSetDuringCreate
+                    
+                End With
+                oSchema.Add(pi4)
+        Dim pi5 As New Core.StringValuePropertyInfo
+                With pi5
+                    .Name = "ActivityText"
+                    .ColumnName = "ACTIVITY_TEXT"
+                    .Type = GetType(String)
+                    .PropertyType = CALNENIX.Enumerations.PropertyTypeEnum.Value
+                    .Caption = "Activity Text"
+                    .Description = "Activity Text"
+                    .IsValueType = True
+                    .IsRequired = False
+                    .Unicode = False
+                    .KeyPosition = 0
+                    ' Unlike every other string property in this schema, ActivityText sets no
+                    ' MaxLength.
+                    .AccessModifier = CALNENIX.Enumerations.AccessModifiers.MustSetDuringCreate
+                    
+                End With
+                oSchema.Add(pi5)
+        Dim pi457 As New Core.BooleanValuePropertyInfo
+                With pi457
+                    .Name = "ResolvedFlag"
+                    .ColumnName = "RESOLVED_FLAG"
+                    .Type = GetType(Boolean)
+                    .PropertyType = CALNENIX.Enumerations.PropertyTypeEnum.Value
+                    .Caption = "Resolved Flag"
+                    .Description = "Resolved Flag"
+                    .IsValueType = True
+                    .IsRequired = False
+                    .Unicode = False
+                    .KeyPosition = 0
+                    .AccessModifier = CALNENIX.Enumerations.AccessModifiers.MustSetDuringCreate
+                    ' An unset ResolvedFlag defaults to False.
+                    .DefaultValue = False
+                    
+                End With
+                oSchema.Add(pi457)
+    Me.Schemas.Add(oSchema)
+	End Sub
+
+  Public Shared Function PropertyDescriptors() As System.ComponentModel.PropertyDescriptorCollection
+    ' The item type is resolved from the interface the same way InitializeClass resolves
+    ' _ItemType, so both paths describe the same concrete class.
+    Dim t As Type = CALNENIX.[Global].App.GetAPITypeForInterface(GetType(Global.CALNENIX.API.User.UserDefinedInfo.IUserDefinedOppTaskView))
+    ' FlattenHierarchy also finds a public Shared PropertyDescriptors declared on a base class of
+    ' the item type. If more than one public Shared overload has that name, GetMethod throws
+    ' AmbiguousMatchException.
+    Dim mi As System.Reflection.MethodInfo = t.GetMethod("PropertyDescriptors", System.Reflection.BindingFlags.Static Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.FlattenHierarchy)
+    If mi Is Nothing Then
+      ' With no such method, descriptors come from TypeDescriptor for the item type, not for this
+      ' list type.
+      Return System.ComponentModel.TypeDescriptor.GetProperties(t)
+    End If
+    ' The method is invoked with no target and no arguments, so it must be Shared and take no
+    ' parameters. A match that takes parameters makes Invoke throw TargetParameterCountException.
+    Return CType(mi.Invoke(Nothing, Nothing), System.ComponentModel.PropertyDescriptorCollection)
+  End Function
+End Class
+End Namespace

@@ -1,0 +1,48 @@
+Imports System.Runtime.Serialization
+Imports CALNENIX.API.Core
+
+Namespace UserDefinedInfo
+
+	''' <summary>
+	''' One item of the USR_SIR_COMMITTEE_APPOINTEES_UPDATE_TABLE collection. It has no members of
+	''' its own beyond BusinessObject.
+	''' </summary>
+	<Serializable()>
+	Public Class UserDefinedSirCommitteeAppointeesUpdateTable
+		Inherits BusinessObject
+		Implements IUserDefinedSirCommitteeAppointeesUpdateTable
+
+#Region "Constructors"
+
+		Public Sub New()
+			MyBase.New()
+		End Sub
+
+		Public Sub New(ByVal Container As IBusinessObjectCollection)
+			' Passes Nothing for the row, so the item has no DataRow at first.
+			MyBase.New(Container, Nothing)
+		End Sub
+
+		Public Sub New(ByVal Container As IBusinessObjectCollection,
+			   ByVal Row As DataRow)
+			MyBase.New(Container, Row)
+		End Sub
+
+		Public Sub New(ByVal Schema As ISchema)
+			MyBase.New(Schema)
+		End Sub
+
+		' Constructors - For Serialization
+		Public Sub New(ByVal info As SerializationInfo,
+			   ByVal context As StreamingContext)
+			MyBase.New(info, context)
+		End Sub
+#End Region
+
+#Region "Persistence-Specific Code"
+
+#End Region
+
+	End Class
+
+End Namespace

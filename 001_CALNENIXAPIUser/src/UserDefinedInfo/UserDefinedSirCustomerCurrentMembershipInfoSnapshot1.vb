@@ -1,0 +1,48 @@
+Imports System.Runtime.Serialization
+Imports CALNENIX.API.Core
+
+Namespace UserDefinedInfo
+
+    ''' <summary>
+    ''' One item of the USR_SIR_CUS_CURRENT_MEMBERSHIP_INFO_SNAPSHOT_1 collection. All state and
+    ''' persistence are inherited from BusinessObject.
+    ''' </summary>
+    <Serializable()>
+    Public Class UserDefinedSirCustomerCurrentMembershipInfoSnapshot1
+        Inherits BusinessObject
+        Implements IUserDefinedSirCustomerCurrentMembershipInfoSnapshot1
+
+#Region "Constructors"
+
+        Public Sub New()
+            MyBase.New()
+        End Sub
+
+        Public Sub New(ByVal Container As IBusinessObjectCollection)
+            ' Passes Nothing as the row, so the item starts without a DataRow.
+            MyBase.New(Container, Nothing)
+        End Sub
+
+        Public Sub New(ByVal Container As IBusinessObjectCollection,
+                ByVal Row As DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+
+        Public Sub New(ByVal Schema As ISchema)
+            MyBase.New(Schema)
+        End Sub
+
+        ' Constructors - For Serialization
+        Public Sub New(ByVal info As SerializationInfo,
+                ByVal context As StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+#End Region
+
+#Region "Persistence-Specific Code"
+
+#End Region
+
+    End Class
+
+End Namespace

@@ -1,0 +1,32 @@
+using CALNENIX.SqlObjects;
+using Milerel.DataServices.Business.Base.Helpers;
+using Milerel.DataServices.Common.Interfaces;
+using Milerel.DataServices.EF.Model.Base.DataModel;
+using Milerel.Persistence;
+
+namespace Milerel.DataServices.Business.Base.ServiceOperations
+{
+    /// <summary>
+    /// Business class for GetFeaturedCategory WebServiceOperation
+    /// </summary>
+    class GetFeaturedCategory : IServiceOperationManager
+    {
+        public BusinessEntity DoProcess(IBocStateProvider StateMgr, BusinessEntity o)
+        {
+            ProductMarketingOutput oOutput;
+            GetFeaturedCategoryInput input = (GetFeaturedCategoryInput)o;
+            string spName = "OLS_GET_FEATURED_CATEGORY";
+            string masterCustomerId = input.MasterCustomerID;
+            IStoredProcedureRequest req = ProductHelpers.GetDefaultProductMarketingSPRequest(spName,
+                masterCustomerId, input.SubCustomerID, input.TopCount);
+            req.InvocationParameters.Add(new StoredProcedureParameterItem("CATEGORY", input.Category, System.Data.ParameterDirection.Input));
+            req.InvocationParameters.Add(new StoredProcedureParameterItem("SUB_CATEGORY", input.SubCategory, System.Data.ParameterDirection.Input));
+            string rateStructure = string.IsNullOrEmpty(input.RateStructures) ?
+                ProductHelpers.DefaultRateStructures : input.RateStructures;
+            string currencyCode = string.IsNullOrEmpty(input.CurrencyCode) ?
+                ProductHelpers.BaseCurrency : input.CurrencyCode;
+            oOutput = ProductHelpers.GenerateProductMarketing(new QueryRequest(req), currencyCode, rateStructure, false);
+            return oOutput;
+        }
+    }
+}

@@ -1,0 +1,9 @@
+using Milerel.DataServices.Common.Interfaces;
+
+
+namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
+{
+    public partial class DeleteCusImageOutput : BusinessEntity
+    {
+    }
+}

@@ -1,0 +1,7 @@
+namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
+{
+    public partial class ProductOptionSetup
+    {
+
+    }
+}
