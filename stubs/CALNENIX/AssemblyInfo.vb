@@ -1,0 +1,2 @@
+' Stand-in assembly: see the README (stubs/).
+<Assembly: System.Reflection.AssemblyTitle("CALNENIX")>

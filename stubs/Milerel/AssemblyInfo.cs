@@ -1,0 +1,2 @@
+// Stand-in assembly: see the README (stubs/).
+[assembly: System.Reflection.AssemblyTitle("Milerel")]
