@@ -1,0 +1,5 @@
+' Start of the API user layer: to come.
+Module Program
+    Sub Main()
+    End Sub
+End Module

@@ -1,0 +1,5 @@
+' Start of the CDQP server: to come.
+Module Program
+    Sub Main()
+    End Sub
+End Module

@@ -1,0 +1,5 @@
+// Start of the data services: to come.
+internal static class Program
+{
+    private static void Main() { }
+}
