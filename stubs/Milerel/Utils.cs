@@ -1,0 +1,48 @@
+// Stand-in for the platform's helpers (Milerel.DataServices.Common.Helpers.Utils): the signed-in
+// user's organisation, the operator name, the upload path and other settings come from the host's
+// appSettings; with a web request, the user comes from it.
+using System;
+using System.Configuration;
+using System.Web;
+using Milerel.Logging;
+
+namespace Milerel.DataServices.Common.Helpers
+{
+    public static class Utils
+    {
+        static readonly Logger _logger = LogManager.GetCurrentClassLogger();
+        static string Setting(string key) { return ConfigurationManager.AppSettings[key] ?? string.Empty; }
+
+        public static string CurrentOrgIdOfAuthnUser { get { return Setting("OrganizationId"); } }
+        public static string CurrentOrgUnitIdOfAuthnUser { get { return Setting("OrganizationUnitId"); } }
+
+        public static string CurrentAuthenticatedUserFromHttpRequest
+        {
+            get
+            {
+                var user = HttpContext.Current == null ? null : HttpContext.Current.User;
+                return user != null && user.Identity.IsAuthenticated ? user.Identity.Name : Setting("AuthenticatedUser");
+            }
+        }
+
+        public static string CurrentAuthenticatedDataFromHttpRequest { get { return Setting("AuthenticatedUserData"); } }
+
+        public static string ComputedAddModOperFromHttpRequest
+        {
+            get
+            {
+                string user = CurrentAuthenticatedUserFromHttpRequest;
+                return string.IsNullOrEmpty(user) ? Setting("AddModOper") : user.ToUpperInvariant();
+            }
+        }
+
+        public static string GetDataServicesFileUploadPath() { return Setting("DataServicesFileUploadPath"); }
+
+        public static string GetMilerelConfigValue(string section, string key, string attribute)
+        {
+            return Setting(section + "." + key + "." + attribute);
+        }
+
+        public static void WriteToLog(string message, Exception ex = null) { _logger.ErrorException(message, ex); }
+    }
+}
