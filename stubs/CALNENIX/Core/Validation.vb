@@ -1,0 +1,73 @@
+' Stand-in: the platform's validation (CALNENIX.API.Core.Validation). On save every new or changed
+' item is checked against the rules its schema's property infos set: required, max length, range.
+Imports CALNENIX.Enumerations
+
+Namespace CALNENIX.API.Core.Validation
+
+    Public Interface IIssue
+        ReadOnly Property Key As String
+        ReadOnly Property Message As String
+        ReadOnly Property Severity As IssueSeverityEnum
+    End Interface
+
+    <Serializable()> Public Class Issue
+        Implements IIssue
+        Public Sub New(ByVal key As String, ByVal message As String, ByVal severity As IssueSeverityEnum)
+            Me.Key = key : Me.Message = message : Me.Severity = severity
+        End Sub
+        Public ReadOnly Property Key As String Implements IIssue.Key
+        Public ReadOnly Property Message As String Implements IIssue.Message
+        Public ReadOnly Property Severity As IssueSeverityEnum Implements IIssue.Severity
+        Public Overrides Function ToString() As String
+            Return Message
+        End Function
+    End Class
+
+    <Serializable()> Partial Public Class IssuesCollection
+        Inherits System.Collections.ObjectModel.Collection(Of IIssue)
+
+        Public ReadOnly Property ErrorCount As Integer
+            Get
+                Return Me.Where(Function(i) i.Severity = IssueSeverityEnum.Error OrElse i.Severity = IssueSeverityEnum.Critical OrElse i.Severity = IssueSeverityEnum.Stop).Count()
+            End Get
+        End Property
+    End Class
+
+End Namespace
+
+Namespace CALNENIX.API.Core
+
+    Friend NotInheritable Class Validator
+        Private Sub New()
+        End Sub
+
+        Public Shared Sub Check(ByVal item As BusinessObject, ByVal issues As Validation.IssuesCollection)
+            For Each p As IPropertyInfo In item.Schema.PropertyInfoList
+                If TypeOf p Is ListPropertyInfo Then Continue For
+                Dim v As Object = item.ColumnValue(item.ColumnFor(p.Name))
+                Dim empty As Boolean = v Is Nothing OrElse (TypeOf v Is String AndAlso CStr(v).Trim() = "")
+                If empty Then
+                    If p.IsRequired AndAlso Not p.IsAutoNumbered Then Add(issues, p, p.Name & " is required.")
+                    Continue For
+                End If
+                If p.MaxLength > 0 AndAlso TypeOf v Is String AndAlso CStr(v).Length > p.MaxLength Then
+                    Add(issues, p, p.Name & " is longer than " & p.MaxLength & " characters.")
+                End If
+                If (p.MinValue IsNot Nothing AndAlso Compare(v, p.MinValue) < 0) OrElse (p.MaxValue IsNot Nothing AndAlso Compare(v, p.MaxValue) > 0) Then
+                    Add(issues, p, p.Name & " is outside " & Convert.ToString(p.MinValue) & " .. " & Convert.ToString(p.MaxValue) & ".")
+                End If
+            Next
+        End Sub
+
+        Private Shared Function Compare(ByVal v As Object, ByVal bound As Object) As Integer
+            If TypeOf v Is Date OrElse TypeOf bound Is Date Then Return Date.Compare(Convert.ToDateTime(v), Convert.ToDateTime(bound))
+            If TypeOf v Is String Then Return 0
+            Return Decimal.Compare(Convert.ToDecimal(v), Convert.ToDecimal(bound))
+        End Function
+
+        Private Shared Sub Add(ByVal issues As Validation.IssuesCollection, ByVal p As IPropertyInfo, ByVal message As String)
+            issues.Add(New Validation.Issue(p.Name, message, IssueSeverityEnum.Error))
+        End Sub
+    End Class
+
+End Namespace

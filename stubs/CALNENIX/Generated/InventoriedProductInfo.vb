@@ -1,0 +1,265 @@
+' Stand-in: the platform's generated business classes of InventoriedProductInfo that the user layer inherits
+' (constructors only here; other members in Partial files).
+
+Namespace CALNENIX.API.Generated.InventoriedProductInfo
+
+    <Serializable()>
+    Partial Public Class INV610MappingDetail
+        Inherits CALNENIX.API.Core.BusinessObject
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class INV610MappingDetails
+        Inherits CALNENIX.API.Core.BusinessObjectCollection
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class INV610MappingMaster
+        Inherits CALNENIX.API.Core.BusinessObject
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class INV610MappingMasters
+        Inherits CALNENIX.API.Core.BusinessObjectCollection
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class INV610ShipviaMapping
+        Inherits CALNENIX.API.Core.BusinessObject
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class INV610ShipviaMappings
+        Inherits CALNENIX.API.Core.BusinessObjectCollection
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class INV610Upload
+        Inherits CALNENIX.API.Core.BusinessObject
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class INV610Uploads
+        Inherits CALNENIX.API.Core.BusinessObjectCollection
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class InventoryProduct
+        Inherits CALNENIX.API.Core.BusinessObject
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class InventoryProductDetail
+        Inherits CALNENIX.API.Core.BusinessObject
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class InventoryProductDetails
+        Inherits CALNENIX.API.Core.BusinessObjectCollection
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class InventoryProducts
+        Inherits CALNENIX.API.Core.BusinessObjectCollection
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class InventoryTransaction
+        Inherits CALNENIX.API.Core.BusinessObject
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class InventoryTransactions
+        Inherits CALNENIX.API.Core.BusinessObjectCollection
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+End Namespace
