@@ -1,0 +1,469 @@
+' Stand-in (generated from what the data services call): the interfaces of CALNENIX.API.AwardInfo that the data services use, and the classes that implement them on the stand-in database.
+
+Imports S = CALNENIX.StandIn.ObjectSupport
+
+Namespace CALNENIX.API.AwardInfo
+
+    Public Interface IAwardNomineeDocument
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
+    End Interface
+
+    Public Interface IAwardNomineeDocuments
+        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.AwardInfo.IAwardNomineeDocument
+        Sub Remove(ByVal p0 As Global.CALNENIX.API.AwardInfo.IAwardNomineeDocument)
+    End Interface
+
+    Public Interface IAwardNomineeNomination
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
+        Property Documents As Global.CALNENIX.API.AwardInfo.IAwardNomineeDocuments
+    End Interface
+
+    Public Interface IAwardNomineeNominations
+        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.AwardInfo.IAwardNomineeNomination
+        Overloads Sub Fill(ByVal ParamArray keys As Object())
+        Sub Remove(ByVal p0 As Object)
+        Overloads Function Save() As Boolean
+    End Interface
+
+    Public Interface IAwardNominees
+        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IAwardNominee
+        Overloads Sub Fill(ByVal ParamArray keys As Object())
+        Sub Remove(ByVal p0 As Object)
+    End Interface
+
+    Public Interface IAwardProgramCondition
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
+    End Interface
+
+    Public Interface IAwardProgramConditions
+        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.AwardInfo.IAwardProgramCondition
+    End Interface
+
+    Public Interface IAwardProgramFile
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
+    End Interface
+
+    Public Interface IAwardProgramFiles
+        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.AwardInfo.IAwardProgramFile
+        Overloads Sub Fill(ByVal ParamArray keys As Object())
+    End Interface
+
+    Public Interface IAwardProgramLink
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
+    End Interface
+
+    Public Interface IAwardProgramLinks
+        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.AwardInfo.IAwardProgramLink
+        Overloads Sub Fill(ByVal ParamArray keys As Object())
+    End Interface
+
+    Public Interface IAwardProgramSponsor
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
+        Property AwardId As String
+    End Interface
+
+    Public Interface IAwardProgramSponsors
+        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.AwardInfo.IAwardProgramSponsor
+    End Interface
+
+    Public Interface IOrderDetailAwardNomination
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
+        Property AwardNomineeNominationId As String
+        Property IsNewObjectFlag As Boolean
+        Property OrderLineNumber As Integer
+        Property OrderNumber As String
+    End Interface
+
+    Public Interface IOrderDetailAwardNominations
+        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.AwardInfo.IOrderDetailAwardNomination
+        Function AddNew() As Global.CALNENIX.API.AwardInfo.IOrderDetailAwardNomination
+    End Interface
+
+End Namespace
+
+Namespace CALNENIX.API.Generated.AwardInfo
+
+    <Serializable()>
+    Partial Public Class AwardNomineeDocument
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.AwardInfo.IAwardNomineeDocument
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class AwardNomineeDocuments
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
+        Implements Global.CALNENIX.API.AwardInfo.IAwardNomineeDocuments
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private ReadOnly Property IAwardNomineeDocuments_Item(ByVal index As Integer) As Global.CALNENIX.API.AwardInfo.IAwardNomineeDocument Implements Global.CALNENIX.API.AwardInfo.IAwardNomineeDocuments.Item
+            Get
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.AwardInfo.IAwardNomineeDocument)
+            End Get
+        End Property
+        Private Sub IAwardNomineeDocuments_Remove(ByVal p0 As Global.CALNENIX.API.AwardInfo.IAwardNomineeDocument) Implements Global.CALNENIX.API.AwardInfo.IAwardNomineeDocuments.Remove
+            S.Remove(Me, p0)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class AwardNomineeNomination
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.AwardInfo.IAwardNomineeNomination
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private Property IAwardNomineeNomination_Documents As Global.CALNENIX.API.AwardInfo.IAwardNomineeDocuments Implements Global.CALNENIX.API.AwardInfo.IAwardNomineeNomination.Documents
+            Get
+                Return CType(S.Children(Me, "Documents", GetType(Global.CALNENIX.API.AwardInfo.IAwardNomineeDocuments)), Global.CALNENIX.API.AwardInfo.IAwardNomineeDocuments)
+            End Get
+            Set(ByVal value As Global.CALNENIX.API.AwardInfo.IAwardNomineeDocuments)
+                S.SetRelated(Me, "Documents", value)
+            End Set
+        End Property
+    End Class
+
+    <Serializable()>
+    Partial Public Class AwardNomineeNominations
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
+        Implements Global.CALNENIX.API.AwardInfo.IAwardNomineeNominations
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private ReadOnly Property IAwardNomineeNominations_Item(ByVal index As Integer) As Global.CALNENIX.API.AwardInfo.IAwardNomineeNomination Implements Global.CALNENIX.API.AwardInfo.IAwardNomineeNominations.Item
+            Get
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.AwardInfo.IAwardNomineeNomination)
+            End Get
+        End Property
+        Private Sub IAwardNomineeNominations_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.AwardInfo.IAwardNomineeNominations.Fill
+            S.FillByKeys(Me, keys)
+        End Sub
+        Private Sub IAwardNomineeNominations_Remove(ByVal p0 As Object) Implements Global.CALNENIX.API.AwardInfo.IAwardNomineeNominations.Remove
+            S.Remove(Me, p0)
+        End Sub
+        Private Function IAwardNomineeNominations_Save() As Boolean Implements Global.CALNENIX.API.AwardInfo.IAwardNomineeNominations.Save
+            Return S.Save(Me)
+        End Function
+    End Class
+
+    <Serializable()>
+    Partial Public Class AwardNominees
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
+        Implements Global.CALNENIX.API.AwardInfo.IAwardNominees
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private ReadOnly Property IAwardNominees_Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IAwardNominee Implements Global.CALNENIX.API.AwardInfo.IAwardNominees.Item
+            Get
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.OrderInfo.IAwardNominee)
+            End Get
+        End Property
+        Private Sub IAwardNominees_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.AwardInfo.IAwardNominees.Fill
+            S.FillByKeys(Me, keys)
+        End Sub
+        Private Sub IAwardNominees_Remove(ByVal p0 As Object) Implements Global.CALNENIX.API.AwardInfo.IAwardNominees.Remove
+            S.Remove(Me, p0)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class AwardProgramCondition
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.AwardInfo.IAwardProgramCondition
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class AwardProgramConditions
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
+        Implements Global.CALNENIX.API.AwardInfo.IAwardProgramConditions
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private ReadOnly Property IAwardProgramConditions_Item(ByVal index As Integer) As Global.CALNENIX.API.AwardInfo.IAwardProgramCondition Implements Global.CALNENIX.API.AwardInfo.IAwardProgramConditions.Item
+            Get
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.AwardInfo.IAwardProgramCondition)
+            End Get
+        End Property
+    End Class
+
+    <Serializable()>
+    Partial Public Class AwardProgramFile
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.AwardInfo.IAwardProgramFile
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class AwardProgramFiles
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
+        Implements Global.CALNENIX.API.AwardInfo.IAwardProgramFiles
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private ReadOnly Property IAwardProgramFiles_Item(ByVal index As Integer) As Global.CALNENIX.API.AwardInfo.IAwardProgramFile Implements Global.CALNENIX.API.AwardInfo.IAwardProgramFiles.Item
+            Get
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.AwardInfo.IAwardProgramFile)
+            End Get
+        End Property
+        Private Sub IAwardProgramFiles_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.AwardInfo.IAwardProgramFiles.Fill
+            S.FillByKeys(Me, keys)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class AwardProgramLink
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.AwardInfo.IAwardProgramLink
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class AwardProgramLinks
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
+        Implements Global.CALNENIX.API.AwardInfo.IAwardProgramLinks
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private ReadOnly Property IAwardProgramLinks_Item(ByVal index As Integer) As Global.CALNENIX.API.AwardInfo.IAwardProgramLink Implements Global.CALNENIX.API.AwardInfo.IAwardProgramLinks.Item
+            Get
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.AwardInfo.IAwardProgramLink)
+            End Get
+        End Property
+        Private Sub IAwardProgramLinks_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.AwardInfo.IAwardProgramLinks.Fill
+            S.FillByKeys(Me, keys)
+        End Sub
+    End Class
+
+    Partial Public Class AwardProgramSponsor
+        Implements Global.CALNENIX.API.AwardInfo.IAwardProgramSponsor
+        Private Property IAwardProgramSponsor_AwardId As String Implements Global.CALNENIX.API.AwardInfo.IAwardProgramSponsor.AwardId
+            Get
+                Return S.Value(Of String)(Me, "AwardId")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "AwardId", value)
+            End Set
+        End Property
+    End Class
+
+    Partial Public Class AwardProgramSponsors
+        Implements Global.CALNENIX.API.AwardInfo.IAwardProgramSponsors
+        Private ReadOnly Property IAwardProgramSponsors_Item(ByVal index As Integer) As Global.CALNENIX.API.AwardInfo.IAwardProgramSponsor Implements Global.CALNENIX.API.AwardInfo.IAwardProgramSponsors.Item
+            Get
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.AwardInfo.IAwardProgramSponsor)
+            End Get
+        End Property
+    End Class
+
+    <Serializable()>
+    Partial Public Class OrderDetailAwardNomination
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.AwardInfo.IOrderDetailAwardNomination
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private Property IOrderDetailAwardNomination_AwardNomineeNominationId As String Implements Global.CALNENIX.API.AwardInfo.IOrderDetailAwardNomination.AwardNomineeNominationId
+            Get
+                Return S.Value(Of String)(Me, "AwardNomineeNominationId")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "AwardNomineeNominationId", value)
+            End Set
+        End Property
+        Private Property IOrderDetailAwardNomination_IsNewObjectFlag As Boolean Implements Global.CALNENIX.API.AwardInfo.IOrderDetailAwardNomination.IsNewObjectFlag
+            Get
+                Return S.IsNew(Me)
+            End Get
+            Set(ByVal value As Boolean)
+                S.SetValue(Me, "IsNewObjectFlag", value)
+            End Set
+        End Property
+        Private Property IOrderDetailAwardNomination_OrderLineNumber As Integer Implements Global.CALNENIX.API.AwardInfo.IOrderDetailAwardNomination.OrderLineNumber
+            Get
+                Return S.Value(Of Integer)(Me, "OrderLineNumber")
+            End Get
+            Set(ByVal value As Integer)
+                S.SetValue(Me, "OrderLineNumber", value)
+            End Set
+        End Property
+        Private Property IOrderDetailAwardNomination_OrderNumber As String Implements Global.CALNENIX.API.AwardInfo.IOrderDetailAwardNomination.OrderNumber
+            Get
+                Return S.Value(Of String)(Me, "OrderNumber")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "OrderNumber", value)
+            End Set
+        End Property
+    End Class
+
+    <Serializable()>
+    Partial Public Class OrderDetailAwardNominations
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
+        Implements Global.CALNENIX.API.AwardInfo.IOrderDetailAwardNominations
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private ReadOnly Property IOrderDetailAwardNominations_Item(ByVal index As Integer) As Global.CALNENIX.API.AwardInfo.IOrderDetailAwardNomination Implements Global.CALNENIX.API.AwardInfo.IOrderDetailAwardNominations.Item
+            Get
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.AwardInfo.IOrderDetailAwardNomination)
+            End Get
+        End Property
+        Private Function IOrderDetailAwardNominations_AddNew() As Global.CALNENIX.API.AwardInfo.IOrderDetailAwardNomination Implements Global.CALNENIX.API.AwardInfo.IOrderDetailAwardNominations.AddNew
+            Return CType(S.AddNew(Me), Global.CALNENIX.API.AwardInfo.IOrderDetailAwardNomination)
+        End Function
+    End Class
+
+End Namespace

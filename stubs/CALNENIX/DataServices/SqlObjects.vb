@@ -1,0 +1,331 @@
+' Stand-in: the platform's SQL request objects (CALNENIX.SqlObjects, CALNENIX.DataAccess, CALNENIX.Interfaces).
+' No database server: a stored-procedure request is answered from the table of the stand-in database
+' named like the procedure (further result sets: tables "<name>_2", "<name>_3", ...), keeping the rows
+' whose columns equal the values of the parameters that name them ('@'/'p' prefixes ignored). A
+' SimpleRequest keeps its SQL text as given and is answered from the table named like the request.
+' Insert and update requests write their table.
+Imports System.Data
+
+Namespace CALNENIX.SqlObjects
+
+    Public Enum StoredProcedureParameterDirection
+        Input = 1
+        Output = 2
+        InputOutput = 3
+        ReturnValue = 6
+    End Enum
+
+    <Serializable()> Public Class StoredProcedureParameterItem
+        Public Property Name As String
+        Public Property Value As Object
+        Public Property Direction As ParameterDirection = ParameterDirection.Input
+        Public Property DbType As DbType = DbType.String
+        Public Sub New()
+        End Sub
+        Public Sub New(ByVal name As String, ByVal value As Object)
+            Me.Name = name : Me.Value = value
+        End Sub
+        Public Sub New(ByVal name As String, ByVal value As Object, ByVal direction As ParameterDirection)
+            Me.Name = name : Me.Value = value : Me.Direction = direction
+        End Sub
+        Public Sub New(ByVal name As String, ByVal value As Object, ByVal direction As StoredProcedureParameterDirection)
+            Me.New(name, value, CType(CInt(direction), ParameterDirection))
+        End Sub
+    End Class
+
+    <Serializable()> Public Class StoredProcedureParameterItemCollection
+        Inherits System.Collections.ObjectModel.Collection(Of StoredProcedureParameterItem)
+        Public Overloads Sub Add(ByVal name As String, ByVal value As Object)
+            Add(New StoredProcedureParameterItem(name, value))
+        End Sub
+        Default Public Overloads ReadOnly Property Item(ByVal name As String) As StoredProcedureParameterItem
+            Get
+                Return Me.FirstOrDefault(Function(p) String.Equals(p.Name, name, StringComparison.OrdinalIgnoreCase))
+            End Get
+        End Property
+    End Class
+
+    Public Interface IBaseRequest
+        Property RequestName As String
+    End Interface
+
+    Public Interface IStoredProcedureRequest
+        Inherits IBaseRequest
+        Property StoredProcedureName As String
+        ReadOnly Property InvocationParameters As StoredProcedureParameterItemCollection
+    End Interface
+
+    <Serializable()> Public Class StoredProcedureRequest
+        Implements IStoredProcedureRequest
+        Public Sub New()
+        End Sub
+        Public Sub New(ByVal storedProcedureName As String)
+            Me.StoredProcedureName = storedProcedureName
+        End Sub
+        Public Property StoredProcedureName As String Implements IStoredProcedureRequest.StoredProcedureName
+        Public Property RequestName As String Implements IBaseRequest.RequestName
+            Get
+                Return StoredProcedureName
+            End Get
+            Set(value As String)
+                StoredProcedureName = value
+            End Set
+        End Property
+        Public ReadOnly Property InvocationParameters As New StoredProcedureParameterItemCollection Implements IStoredProcedureRequest.InvocationParameters
+    End Class
+
+    ''' <summary>A column value of an insert or update request: table, column, parameter name, value.</summary>
+    <Serializable()> Public Class QueryParameter
+        Public Property TableName As String
+        Public Property ColumnName As String
+        Public Property ParameterName As String
+        Public Property Value As Object
+    End Class
+
+    <Serializable()> Public Class QueryParameterCollection
+        Inherits System.Collections.ObjectModel.Collection(Of QueryParameter)
+        Public Overloads Sub Add(ByVal tableName As String, ByVal columnName As String, ByVal parameterName As String, ByVal value As Object)
+            Add(New QueryParameter With {.TableName = tableName, .ColumnName = columnName, .ParameterName = parameterName, .Value = value})
+        End Sub
+    End Class
+
+    <Serializable()> Public Class InsertRequest
+        Implements IBaseRequest
+        Public Sub New(ByVal tableName As String)
+            Me.TableName = tableName
+        End Sub
+        Public Property TableName As String
+        Public Property RequestName As String Implements IBaseRequest.RequestName
+        ''' <summary>The column values of the new row.</summary>
+        Public ReadOnly Property QueryParameters As New QueryParameterCollection
+    End Class
+
+    <Serializable()> Public Class UpdateRequest
+        Implements IBaseRequest
+        Public Sub New(ByVal tableName As String)
+            Me.TableName = tableName
+        End Sub
+        Public Property TableName As String
+        Public Property RequestName As String Implements IBaseRequest.RequestName
+        ''' <summary>The new column values.</summary>
+        Public ReadOnly Property UpdateParameters As New QueryParameterCollection
+        ''' <summary>The columns that select the rows to change.</summary>
+        Public ReadOnly Property QueryParameters As New QueryParameterCollection
+    End Class
+
+    Public Interface IQueryRequest
+        ReadOnly Property Request As IBaseRequest
+    End Interface
+
+    <Serializable()> Public Class QueryRequest
+        Implements IQueryRequest
+        Public Sub New(ByVal request As IBaseRequest)
+            Me.Request = request
+        End Sub
+        Public Sub New(ByVal request As IBaseRequest, ByVal transaction As Object)
+            Me.Request = request
+        End Sub
+        Public ReadOnly Property Request As IBaseRequest Implements IQueryRequest.Request
+    End Class
+
+    <Serializable()> Public Class QueryRequestCollection
+        Inherits System.Collections.ObjectModel.Collection(Of IQueryRequest)
+    End Class
+
+    Public Interface IQueryResult
+        ReadOnly Property Success As Boolean
+        ReadOnly Property DataSet As DataSet
+        ReadOnly Property ValidationMessages As List(Of String)
+        ReadOnly Property UserFriendErrorMessage As String
+        ReadOnly Property OutputParameters As StoredProcedureParameterItemCollection
+    End Interface
+
+    <Serializable()> Public Class QueryResult
+        Implements IQueryResult
+        Public Property Success As Boolean Implements IQueryResult.Success
+        Public Property DataSet As DataSet Implements IQueryResult.DataSet
+        Public ReadOnly Property ValidationMessages As New List(Of String) Implements IQueryResult.ValidationMessages
+        Public ReadOnly Property UserFriendErrorMessage As String Implements IQueryResult.UserFriendErrorMessage
+            Get
+                Return String.Join(" ", ValidationMessages)
+            End Get
+        End Property
+        Public ReadOnly Property OutputParameters As New StoredProcedureParameterItemCollection Implements IQueryResult.OutputParameters
+    End Class
+
+End Namespace
+
+Namespace CALNENIX.Interfaces
+
+    Public Interface IResultSet
+        Function Unpack() As DataSet
+    End Interface
+
+End Namespace
+
+Namespace CALNENIX.DataAccess
+
+    ''' <summary>A named request with its SQL text (kept as given) and parameters.</summary>
+    <Serializable()> Public Class SimpleRequest
+        Implements SqlObjects.IBaseRequest
+        Public Sub New(ByVal name As String, ByVal sql As String)
+            Me.New(name, sql, Nothing)
+        End Sub
+        Public Sub New(ByVal name As String, ByVal sql As String, ByVal parameters As Object)
+            RequestName = name : Me.Sql = sql : Me.Parameters = parameters
+        End Sub
+        Public Property RequestName As String Implements SqlObjects.IBaseRequest.RequestName
+        Public Property Sql As String
+        Public Property Parameters As Object
+    End Class
+
+    <Serializable()> Public Class RequestSet
+        Inherits System.Collections.ObjectModel.Collection(Of SimpleRequest)
+    End Class
+
+    <Serializable()> Public Class ResultSet
+        Implements Interfaces.IResultSet
+        Private ReadOnly _data As DataSet
+        Public Sub New(ByVal data As DataSet)
+            _data = data
+        End Sub
+        Public Function Unpack() As DataSet Implements Interfaces.IResultSet.Unpack
+            Return _data
+        End Function
+    End Class
+
+End Namespace
+
+Namespace CALNENIX.StandIn
+
+    ''' <summary>Answers requests from the stand-in database.</summary>
+    Friend NotInheritable Class RequestAnswer
+        Private Sub New()
+        End Sub
+
+        Private Shared Function Bare(ByVal name As String) As String
+            name = If(name, "").TrimStart("@"c, ":"c)
+            Return name
+        End Function
+
+        Private Shared Function Column(ByVal t As DataTable, ByVal parameter As String) As DataColumn
+            Dim n As String = Bare(parameter)
+            If t.Columns.Contains(n) Then Return t.Columns(n)
+            If n.Length > 1 AndAlso (n(0) = "p"c OrElse n(0) = "P"c) AndAlso t.Columns.Contains(n.Substring(1)) Then Return t.Columns(n.Substring(1))
+            Return Nothing
+        End Function
+
+        Private Shared Function Same(ByVal stored As Object, ByVal value As Object) As Boolean
+            If stored Is DBNull.Value Then Return value Is Nothing OrElse value Is DBNull.Value
+            If TypeOf stored Is Date AndAlso Not TypeOf value Is Date Then
+                Dim d As Date
+                Return Date.TryParse(Convert.ToString(value), d) AndAlso d = CDate(stored)
+            End If
+            Return String.Equals(Convert.ToString(stored, Globalization.CultureInfo.InvariantCulture),
+                                 Convert.ToString(value, Globalization.CultureInfo.InvariantCulture), StringComparison.OrdinalIgnoreCase)
+        End Function
+
+        ''' <summary>The tables named like the request (and its further result sets), each with the rows the
+        ''' given input values select.</summary>
+        Public Shared Function Answer(ByVal name As String, ByVal inputs As IEnumerable(Of KeyValuePair(Of String, Object))) As DataSet
+            Dim result As New DataSet(name)
+            Dim db As DataSet = Database.Data
+            Dim names As New List(Of String) From {name}
+            Dim i As Integer = 2
+            Do While db.Tables.Contains(name & "_" & i)
+                names.Add(name & "_" & i) : i += 1
+            Loop
+            For Each n As String In names
+                Dim t As DataTable = db.Tables(n)
+                If t Is Nothing Then Continue For
+                Dim copy As DataTable = t.Clone()
+                copy.TableName = If(n = name, "Table", "Table" & (result.Tables.Count))
+                For Each r As DataRow In t.Rows
+                    If r.RowState = DataRowState.Deleted Then Continue For
+                    Dim ok As Boolean = True
+                    For Each p As KeyValuePair(Of String, Object) In inputs
+                        Dim c As DataColumn = Column(t, p.Key)
+                        If c Is Nothing OrElse p.Value Is Nothing OrElse p.Value Is DBNull.Value Then Continue For
+                        If Not Same(r(c), p.Value) Then ok = False : Exit For
+                    Next
+                    If ok Then copy.ImportRow(r)
+                Next
+                result.Tables.Add(copy)
+            Next
+            Return result
+        End Function
+
+        Public Shared Function Execute(ByVal request As SqlObjects.IBaseRequest) As SqlObjects.QueryResult
+            Dim res As New SqlObjects.QueryResult
+            Select Case True
+                Case TypeOf request Is SqlObjects.IStoredProcedureRequest
+                    Dim sp As SqlObjects.IStoredProcedureRequest = CType(request, SqlObjects.IStoredProcedureRequest)
+                    Dim inputs = sp.InvocationParameters.Where(Function(p) p.Direction = ParameterDirection.Input OrElse p.Direction = ParameterDirection.InputOutput).
+                        Select(Function(p) New KeyValuePair(Of String, Object)(p.Name, p.Value))
+                    res.DataSet = Answer(sp.StoredProcedureName, inputs)
+                    If Not Database.Data.Tables.Contains(sp.StoredProcedureName) Then res.ValidationMessages.Add("No data for procedure " & sp.StoredProcedureName & ".")
+                    ' output parameters take the column of the same name of the first row
+                    For Each p As SqlObjects.StoredProcedureParameterItem In sp.InvocationParameters
+                        If p.Direction = ParameterDirection.Input Then Continue For
+                        Dim t As DataTable = If(res.DataSet.Tables.Count > 0, res.DataSet.Tables(0), Nothing)
+                        If t IsNot Nothing AndAlso t.Rows.Count > 0 AndAlso Column(t, p.Name) IsNot Nothing Then p.Value = t.Rows(0)(Column(t, p.Name))
+                        res.OutputParameters.Add(p)
+                    Next
+                Case TypeOf request Is DataAccess.SimpleRequest
+                    Dim s As DataAccess.SimpleRequest = CType(request, DataAccess.SimpleRequest)
+                    res.DataSet = Answer(s.RequestName, Pairs(s.Parameters))
+                Case TypeOf request Is SqlObjects.InsertRequest
+                    Dim ins As SqlObjects.InsertRequest = CType(request, SqlObjects.InsertRequest)
+                    Dim t As DataTable = Table(ins.TableName, ins.QueryParameters)
+                    Dim r As DataRow = t.NewRow()
+                    For Each p As SqlObjects.QueryParameter In ins.QueryParameters
+                        r(p.ColumnName) = If(p.Value, DBNull.Value)
+                    Next
+                    t.Rows.Add(r)
+                    Database.Save()
+                    res.DataSet = New DataSet
+                Case TypeOf request Is SqlObjects.UpdateRequest
+                    Dim upd As SqlObjects.UpdateRequest = CType(request, SqlObjects.UpdateRequest)
+                    Dim t As DataTable = Table(upd.TableName, upd.UpdateParameters.Concat(upd.QueryParameters))
+                    For Each r As DataRow In t.Rows
+                        If r.RowState = DataRowState.Deleted Then Continue For
+                        If Not upd.QueryParameters.All(Function(q) Same(r(q.ColumnName), q.Value)) Then Continue For
+                        For Each p As SqlObjects.QueryParameter In upd.UpdateParameters
+                            r(p.ColumnName) = If(p.Value, DBNull.Value)
+                        Next
+                    Next
+                    Database.Save()
+                    res.DataSet = New DataSet
+                Case Else
+                    res.DataSet = New DataSet
+                    res.ValidationMessages.Add("Unknown request.")
+            End Select
+            res.Success = res.ValidationMessages.Count = 0
+            Return res
+        End Function
+
+        Private Shared Function Table(ByVal name As String, ByVal columns As IEnumerable(Of SqlObjects.QueryParameter)) As DataTable
+            Dim t As DataTable = Database.Data.Tables(name)
+            If t Is Nothing Then t = Database.Data.Tables.Add(name)
+            For Each p As SqlObjects.QueryParameter In columns
+                If Not t.Columns.Contains(p.ColumnName) Then t.Columns.Add(p.ColumnName, If(p.Value Is Nothing, GetType(String), p.Value.GetType()))
+            Next
+            Return t
+        End Function
+
+        Private Shared Function Pairs(ByVal parameters As Object) As IEnumerable(Of KeyValuePair(Of String, Object))
+            Dim list As New List(Of KeyValuePair(Of String, Object))
+            If TypeOf parameters Is IDictionary Then
+                For Each e As DictionaryEntry In CType(parameters, IDictionary)
+                    list.Add(New KeyValuePair(Of String, Object)(Convert.ToString(e.Key), e.Value))
+                Next
+            ElseIf TypeOf parameters Is IEnumerable(Of SqlObjects.StoredProcedureParameterItem) Then
+                For Each p As SqlObjects.StoredProcedureParameterItem In CType(parameters, IEnumerable(Of SqlObjects.StoredProcedureParameterItem))
+                    list.Add(New KeyValuePair(Of String, Object)(p.Name, p.Value))
+                Next
+            End If
+            Return list
+        End Function
+    End Class
+
+End Namespace
