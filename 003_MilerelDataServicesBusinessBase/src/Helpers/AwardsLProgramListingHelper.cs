@@ -7,7 +7,7 @@ using System.Data.Objects.DataClasses;
 using System.Linq;
 using CALNENIX.API;
 using CALNENIX.API.WebInfo;
-using CALNENIX.Global;
+using static CALNENIX.Global;
 using CALNENIX.SqlObjects;
 
 namespace Milerel.DataServices.Business.Base.Helpers

@@ -1,7 +1,7 @@
 using System;
 using Milerel.DataServices.Business.Base.Helpers;
 using Milerel.SingleSignOn;
-using CALNENIX.Global;
+using static CALNENIX.Global;
 using CALNENIX.DataAccess;
 using Milerel.Logging;
 using System.Net;

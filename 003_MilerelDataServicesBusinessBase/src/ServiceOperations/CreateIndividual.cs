@@ -6,7 +6,7 @@ using System;
 using CALNENIX.API.ApplicationInfo;
 using CALNENIX.API.Core;
 using CALNENIX.API.CustomerInfo;
-using CALNENIX.Global;
+using static CALNENIX.Global;
 
 namespace Milerel.DataServices.Business.Base.ServiceOperations
 {

@@ -1,6 +1,6 @@
 using Milerel.DataServices.Business.Base.Helpers;
 using Milerel.Logging;
-using CALNENIX.Global;
+using static CALNENIX.Global;
 using CALNENIX.SqlObjects;
 
 namespace Milerel.DataServices.Business.Base.ServiceOperations

@@ -8,7 +8,7 @@ using Milerel.DataServices.EF.Model.Base.DataModel;
 using CALNENIX.API.CustomerInfo;
 using CALNENIX.API.ProductInfo;
 using CALNENIX.DataAccess;
-using CALNENIX.Global;
+using static CALNENIX.Global;
 using System.Data;
 using Milerel.DataServices.Business.Base.Helpers;
 using Milerel.Logging;

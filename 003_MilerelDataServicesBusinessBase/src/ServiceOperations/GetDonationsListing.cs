@@ -3,7 +3,7 @@ using System.Linq;
 using System.Text;
 using System.Data.Objects.DataClasses;
 using System.Data;
-using CALNENIX.Global;
+using static CALNENIX.Global;
 
 using Milerel.DataServices.Common.Interfaces;
 using Milerel.Persistence;

@@ -4,7 +4,7 @@ using Milerel.Persistence;
 using System;
 using System.Data.Objects.DataClasses;
 using System.Linq;
-using CALNENIX.Global;
+using static CALNENIX.Global;
 using CALNENIX.SqlObjects;
 using Milerel.DataServices.Business.Base.Helpers;
 using System.Collections.Generic;

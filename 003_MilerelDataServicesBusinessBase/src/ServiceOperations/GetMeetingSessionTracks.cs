@@ -4,7 +4,7 @@ using Milerel.DataServices.EF.Model.Base.DataModel;
 using Milerel.Persistence;
 using System.Data;
 using System.Data.Objects.DataClasses;
-using CALNENIX.Global;
+using static CALNENIX.Global;
 using CALNENIX.SqlObjects;
 
 

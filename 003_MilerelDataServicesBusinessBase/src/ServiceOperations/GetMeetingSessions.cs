@@ -7,7 +7,7 @@ using System;
 using System.Data;
 using System.Data.Objects.DataClasses;
 using System.Linq;
-using CALNENIX.Global;
+using static CALNENIX.Global;
 using CALNENIX.SqlObjects;
 
 namespace Milerel.DataServices.Business.Base.ServiceOperations

@@ -2,7 +2,7 @@ using System;
 using Milerel.DataServices.Common.Interfaces;
 using Milerel.Persistence;
 using Milerel.DataServices.EF.Model.Base.DataModel;
-using CALNENIX.Global;
+using static CALNENIX.Global;
 using Milerel.DataServices.Business.Base.Helpers;
 using CALNENIX.Common;
 using Milerel.Logging;

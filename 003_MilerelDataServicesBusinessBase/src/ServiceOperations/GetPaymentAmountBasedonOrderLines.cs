@@ -4,7 +4,7 @@ using Milerel.Persistence;
 using Milerel.DataServices.EF.Model.Base.DataModel;
 using CALNENIX.API.AccountingInfo;
 using Milerel.DataServices.Business.Base.Helpers;
-using CALNENIX.Global;
+using static CALNENIX.Global;
 using Milerel.Logging;
 
 namespace Milerel.DataServices.Business.Base.ServiceOperations

@@ -5,7 +5,7 @@ using Milerel.DataServices.Business.Base.Helpers;
 using System.Data;
 using Milerel.DataServices.EF.Model.Base;
 using Milerel.Persistence;
-using CALNENIX.Global;
+using static CALNENIX.Global;
 using System;
 using Milerel.DataServices.EF.Model.Base.DataModel;
 

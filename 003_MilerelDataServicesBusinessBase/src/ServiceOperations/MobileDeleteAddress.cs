@@ -5,7 +5,7 @@ using System.Text;
 using System.Collections.Specialized;
 using CALNENIX.Enumerations;
 using CALNENIX.Shared;
-using CALNENIX.Global;
+using static CALNENIX.Global;
 using CALNENIX.SqlObjects;
 using Milerel.DataServices.Common.Interfaces;
 using Milerel.DataServices.EF.Model.Base.DataModel;

@@ -8,7 +8,7 @@ using Milerel.DataServices.EF.Model.Base.DataModel;
 using Milerel.DataServices.Business.Base.Helpers;
 using CALNENIX;
 using CALNENIX.API.Core;
-using CALNENIX.Global;
+using static CALNENIX.Global;
 using CALNENIX.SqlObjects;
 using Milerel.DataServices.Serialization;
 using Milerel.Logging;

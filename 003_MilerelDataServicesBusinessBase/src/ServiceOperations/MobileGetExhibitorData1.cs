@@ -11,7 +11,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
     using Milerel.DataServices.Business.Base.Helpers;
     using Milerel.DataServices.Common.Interfaces;
     using Milerel.DataServices.EF.Model.Base.DataModel;
-    using CALNENIX.Global;
+    using static CALNENIX.Global;
     using CALNENIX.SqlObjects;
     using Milerel.Persistence;
     using Milerel.Logging;

@@ -11,7 +11,7 @@ using Milerel.Persistence;
 using CALNENIX.API.ApplicationInfo;
 using CALNENIX.API.Core;
 using CALNENIX.API.WebInfo;
-using CALNENIX.Global;
+using static CALNENIX.Global;
 using SQLObjects = CALNENIX.SqlObjects;
 using Milerel.DataServices.Business.Base.DTOs;
 using Milerel.DataServices.Business.Base.Helpers;

@@ -15,7 +15,7 @@ using Milerel.DataServices.Common.Exceptions;
 using CALNENIX.API.InventoryInfo;
 using CALNENIX.API.OrderInfo;
 using CALNENIX.Enumerations;
-using CALNENIX.Global;
+using static CALNENIX.Global;
 
 using CALNENIX.SqlObjects;
 using CALNENIX.API.WebInfo;

@@ -9,7 +9,7 @@ using Milerel.DataServices.EF.Model.Base.DataModel;
 using Milerel.DataServices.Serialization;
 using Milerel.Logging;
 using Milerel.Persistence;
-using CALNENIX.Global;
+using static CALNENIX.Global;
 using CALNENIX.SqlObjects;
 
 namespace Milerel.DataServices.Business.Base.ServiceOperations

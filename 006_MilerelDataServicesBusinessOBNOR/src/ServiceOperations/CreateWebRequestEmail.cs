@@ -16,7 +16,7 @@ using Milerel.DataServices.DataObjectGeneric;
 using Milerel.Persistence;
 
 // CALNENIX 
-using CALNENIX.Global;   //refers to the global  instance of the of the CALNENIX core application
+using static CALNENIX.Global;   //refers to the global  instance of the of the CALNENIX core application
 using CALNENIX.SqlObjects;
 
 namespace Milerel.DataServices.Business.OBNORA.ServiceOperations

@@ -8,7 +8,7 @@ using CALNENIX.API.OrderInfo;
 using CALNENIX.API.ProductInfo;
 using CALNENIX.Common;
 using CALNENIX.DataAccess;
-using CALNENIX.Global;
+using static CALNENIX.Global;
 using CALNENIX.Interfaces;
 
 

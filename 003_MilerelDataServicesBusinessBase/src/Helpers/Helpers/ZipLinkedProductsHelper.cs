@@ -4,7 +4,7 @@ using Milerel.DataServices.EF.Model.Base.DataModel;
 using System.Data.SqlClient;
 using CALNENIX.Common;
 using CALNENIX.DataAccess;
-using CALNENIX.Global;
+using static CALNENIX.Global;
 using CALNENIX.Interfaces;
 using System.Data.Objects.DataClasses;
 

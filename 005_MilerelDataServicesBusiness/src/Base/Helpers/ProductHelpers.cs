@@ -20,7 +20,7 @@ using CALNENIX.API.WebInfo;
 using CALNENIX.DataAccess;
 using CALNENIX.Enumerations;
 using CALNENIX.Exceptions;
-using CALNENIX.Global;
+using static CALNENIX.Global;
 using CALNENIX.Interfaces;
 using CALNENIX.SqlObjects;
 using Milerel.DataServices.Common;

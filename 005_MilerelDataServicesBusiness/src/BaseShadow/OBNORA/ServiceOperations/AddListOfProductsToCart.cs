@@ -14,7 +14,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
     using CALNENIX.API.WebInfo;
     using CALNENIX.DataAccess;
     using CALNENIX.Enumerations;
-    using CALNENIX.Global;
+    using static CALNENIX.Global;
     using CALNENIX.Interfaces;
 
     /// <summary>

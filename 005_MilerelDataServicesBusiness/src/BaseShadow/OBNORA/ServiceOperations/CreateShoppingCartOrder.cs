@@ -7,7 +7,7 @@ using Milerel.Persistence;
 using System.Linq;
 using CALNENIX.API.Core;
 using CALNENIX.API.OrderInfo;
-using CALNENIX.Global;
+using static CALNENIX.Global;
 using System;
 
 namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations

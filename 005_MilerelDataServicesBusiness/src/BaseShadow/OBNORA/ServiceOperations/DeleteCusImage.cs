@@ -4,7 +4,7 @@ using Milerel.DataServices.EF.Model.OBNORA.DataModel;
 using Milerel.Persistence;
 using System;
 using CALNENIX.ApplicationFramework.Infrastructure.ApplicationConfiguration;
-using CALNENIX.Global;
+using static CALNENIX.Global;
 using Milerel.DataServices.Common.Exceptions;
 using CALNENIX.API.Core;
 using CALNENIX.API.CustomerInfo;

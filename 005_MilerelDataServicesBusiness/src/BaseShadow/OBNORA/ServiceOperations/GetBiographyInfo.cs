@@ -2,7 +2,7 @@ using System;
 using System.Data;
 using Milerel.Logging;
 using Milerel.Persistence;
-using CALNENIX.Global;
+using static CALNENIX.Global;
 using CALNENIX.SqlObjects;
 using Milerel.DataServices.Common;
 using Milerel.DataServices.Common.Interfaces;

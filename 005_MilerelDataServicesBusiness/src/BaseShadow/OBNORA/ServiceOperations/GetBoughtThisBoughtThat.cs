@@ -1,7 +1,7 @@
 using System;
 using CALNENIX.Enumerations;
 using CALNENIX.SqlObjects;
-using CALNENIX.Global;
+using static CALNENIX.Global;
 using System.Data;
 using Milerel.DataServices.Business.Base.Helpers;
 using Milerel.DataServices.Common.Interfaces;

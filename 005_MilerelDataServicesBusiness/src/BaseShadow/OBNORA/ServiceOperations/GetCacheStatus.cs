@@ -5,7 +5,7 @@ using System;
 using System.Reflection;
 using CALNENIX.API.Core;
 using CALNENIX;
-using CALNENIX.Global;
+using static CALNENIX.Global;
 using Milerel.Logging;
 using Milerel.Persistence;
 

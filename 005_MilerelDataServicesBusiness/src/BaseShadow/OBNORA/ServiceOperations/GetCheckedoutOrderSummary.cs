@@ -4,7 +4,7 @@ using CALNENIX.API.BusinessComponent;
 using CALNENIX.API.Core;
 using CALNENIX.API.OrderInfo;
 using CALNENIX.Enumerations;
-using CALNENIX.Global;
+using static CALNENIX.Global;
 using Milerel.DataServices.Common;
 using Milerel.DataServices.Common.Interfaces;
 using Milerel.DataServices.EF.Model.OBNORA.DataModel;

@@ -6,7 +6,7 @@ using Milerel.Persistence;
 using System;
 using System.Data;
 using System.Data.Services;
-using CALNENIX.Global;
+using static CALNENIX.Global;
 using CALNENIX.SqlObjects;
 
 namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations

@@ -9,7 +9,7 @@ using System.Data.Objects.DataClasses;
 using System.Data.Services;
 using CALNENIX.API.CustomerInfo;
 using CALNENIX.Enumerations;
-using CALNENIX.Global;
+using static CALNENIX.Global;
 using CALNENIX.SqlObjects;
 
 namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations

@@ -13,7 +13,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
     using Milerel.DataServices.Business.Base.Helpers;
     using CALNENIX.API.WebInfo;
     using CALNENIX.API.CachedApplicationData;		
-	using CALNENIX.Global;
+	using static CALNENIX.Global;
 	using System.Linq.Dynamic;
 	using System.Collections.Generic;
     using System.Data;

@@ -7,7 +7,7 @@ using Milerel.Logging;
 using Milerel.Persistence;
 using Milerel.Persistence.Util;
 using CALNENIX.Common.SearchSpec;
-using CALNENIX.Global;
+using static CALNENIX.Global;
 using CALNENIX.Interfaces;
 using CALNENIX.Shared;
 using CALNENIX.SqlObjects;

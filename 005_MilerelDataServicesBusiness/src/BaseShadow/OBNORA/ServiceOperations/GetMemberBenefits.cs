@@ -12,7 +12,7 @@ using Milerel.Persistence.Util;
 using Milerel.SqlObjects.Generic;
 using CALNENIX.Common;
 using CALNENIX.SqlObjects;
-using CALNENIX.Global;
+using static CALNENIX.Global;
 
 namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
 {

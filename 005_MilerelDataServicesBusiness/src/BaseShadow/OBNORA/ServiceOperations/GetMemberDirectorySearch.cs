@@ -9,7 +9,7 @@ using Milerel.DataServices.Business.Base.Helpers;
 using Milerel.DataServices.Common.Interfaces;
 using Milerel.DataServices.EF.Model.OBNORA.DataModel;
 using Milerel.Logging;
-using CALNENIX.Global;
+using static CALNENIX.Global;
 using System.Data.Objects.DataClasses;
 using CALNENIX.SqlObjects;
 using System.Data.OleDb;

@@ -15,7 +15,7 @@ using Milerel.Logging;
 using Milerel.DataServices.Serialization;
 using CALNENIX.API.ApplicationInfo;
 using CALNENIX.API.Core;
-using CALNENIX.Global;
+using static CALNENIX.Global;
 using System.Text;
 using CALNENIX.Enumerations;
 

@@ -7,7 +7,7 @@ using Milerel.Persistence;
 using System;
 using System.Data;
 using System.Linq;
-using CALNENIX.Global;
+using static CALNENIX.Global;
 using CALNENIX.Shared;
 using CALNENIX.SqlObjects;
 

@@ -1,7 +1,7 @@
 using System;
 using System.Collections.Generic;
 using System.Linq;
-using CALNENIX.Global;
+using static CALNENIX.Global;
 using System.Data.Objects.DataClasses;
 using CALNENIX.SqlObjects;
 using CALNENIX.API.Core;

@@ -16,7 +16,7 @@ using CALNENIX.API.CachedApplicationData;
 using CALNENIX.API.Core;
 using CALNENIX.API.Interfaces;
 using CALNENIX.API.WebInfo;
-using CALNENIX.Global;
+using static CALNENIX.Global;
 using CALNENIX.SqlObjects;
 
 namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations

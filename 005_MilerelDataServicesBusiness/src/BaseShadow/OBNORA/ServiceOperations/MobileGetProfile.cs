@@ -17,7 +17,7 @@ using CALNENIX.API.ApplicationInfo;
 using CALNENIX.API;
 using CALNENIX.SqlObjects;
 using CALNENIX.Shared;
-using CALNENIX.Global;
+using static CALNENIX.Global;
 using CALNENIX.DALFactory;
 using CALNENIX.API.CachedApplicationData;
 using CALNENIX.Data.DALS.API;

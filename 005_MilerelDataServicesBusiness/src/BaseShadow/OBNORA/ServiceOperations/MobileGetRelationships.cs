@@ -10,7 +10,7 @@ using Milerel.DataServices.Serialization;
 using Milerel.Logging;
 using Milerel.Persistence;
 
-using CALNENIX.Global;
+using static CALNENIX.Global;
 using CALNENIX.SqlObjects;
 
 namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations

@@ -14,7 +14,7 @@ using Milerel.Persistence;
 
 using CALNENIX.API.CachedApplicationData;
 using CALNENIX.API.WebInfo;
-using CALNENIX.Global;
+using static CALNENIX.Global;
 using CALNENIX.SqlObjects;
 
 namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations

@@ -7,7 +7,7 @@ using System.Collections.Generic;
 using System.Data;
 using System.Data.Objects.DataClasses;
 using System.Linq;
-using CALNENIX.Global;
+using static CALNENIX.Global;
 using CALNENIX.Interfaces;
 using Milerel.DataServices.Business.Base.Helpers.Helpers;
 using Milerel.Logging;
