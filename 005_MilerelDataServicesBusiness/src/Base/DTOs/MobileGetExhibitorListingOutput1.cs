@@ -1,0 +1,44 @@
+using System;
+using System.Collections.Generic;
+using System.ServiceModel;
+using Milerel.DataServices.Common.Interfaces;
+using System.Runtime.Serialization;
+using System.Xml.Serialization;
+
+// Second version of MobileGetExhibitorListingOutput: the same members, its lists holding the second versions.
+namespace Milerel.DataServices.Business.Base.DTOs
+{
+    /// <summary>
+    /// Response wrapper for the exhibitor listing. It has the same shape as the detail output, but
+    /// its flag is spelled NodataFound, and that spelling is the member name on the wire.
+    /// </summary>
+    [Serializable]
+    [DataContract(IsReference = true)]
+    class MobileGetExhibitorListingOutput1 : BusinessEntity
+    {
+        [DataMember]
+        public Nullable<DateTime> AccessDateTime { get; set; }
+        /// <summary>
+        /// The XML element names come from these attributes. The list itself is excluded from
+        /// SOAP-encoded mappings.
+        /// </summary>
+        [XmlArray("ExhibitorList")]
+        [XmlArrayItem(ElementName = "MobileExhibitorListing", Type = typeof(MobileGetExhibitorDataClass1))]
+        [DataMember]
+        [SoapIgnore]
+        public List<MobileExhibitorListing1> ExhibitorList { get; set; }
+
+        [DataMember]
+        public string InternalKey { get; set; }
+
+        [DataMember]
+        public string NavigationKey { get; set; }
+
+        [DataMember]
+        public Nullable<bool> NodataFound { get; set; }
+
+
+        [DataMember]
+        public Nullable<bool> operationResult { get; set; }
+    }
+}

@@ -1,0 +1,37 @@
+using System;
+using System.Collections.Generic;
+using System.Runtime.Serialization;
+using Milerel.DataServices.Common.Interfaces;
+
+namespace Milerel.DataServices.Business.Base.DTOs
+{
+    /// <summary>Second version of MobileMeetingTopic (the model entity), its lists holding the second versions.</summary>
+    [Serializable]
+    [DataContract(IsReference = true)]
+    public class MobileMeetingTopic1 : BusinessEntity
+    {
+        [DataMember]
+        public string InternalKey { get; set; }
+
+        [DataMember]
+        public string NavigationKey { get; set; }
+
+        [DataMember]
+        public string Code { get; set; }
+
+        [DataMember]
+        public string Description { get; set; }
+
+        [DataMember]
+        public Nullable<System.Int32> Count { get; set; }
+
+        [DataMember]
+        public Milerel.DataServices.EF.Model.Base.DataModel.MobileICalendar TopicListCount { get; set; }
+
+        [DataMember]
+        public Milerel.DataServices.EF.Model.Base.DataModel.MobileIEvents TopicList { get; set; }
+
+        [DataMember]
+        public EntityCollection<Milerel.DataServices.EF.Model.Base.DataModel.MobileMeetingSubtopic> SubcodeList { get; set; }
+    }
+}
