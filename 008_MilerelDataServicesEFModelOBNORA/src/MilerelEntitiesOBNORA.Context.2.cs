@@ -34,11 +34,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _GetMemberDirectorySearchParams;
             }
         }
-        /// <summary>
-        /// The backing field is created lazily by the getter above, and its value lives as long as
-        /// this context instance.
-        /// </summary>
-        private ObjectSet<GetMemberDirectorySearchParam> _GetMemberDirectorySearchParams;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -56,7 +51,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _GetMemberDirectorySearchResults;
             }
         }
-        private ObjectSet<GetMemberDirectorySearchResult> _GetMemberDirectorySearchResults;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -72,7 +66,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _GetMemberDirectorySearchRows;
             }
         }
-        private ObjectSet<GetMemberDirectorySearchRow> _GetMemberDirectorySearchRows;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -88,7 +81,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _GetMemberDirectoryStructureFields;
             }
         }
-        private ObjectSet<GetMemberDirectoryStructureField> _GetMemberDirectoryStructureFields;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -104,7 +96,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _GetMemberDirectoryStructureInputs;
             }
         }
-        private ObjectSet<GetMemberDirectoryStructureInput> _GetMemberDirectoryStructureInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -120,7 +111,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _GetMemberDirectoryStructureOptions;
             }
         }
-        private ObjectSet<GetMemberDirectoryStructureOption> _GetMemberDirectoryStructureOptions;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -136,7 +126,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _GetMemberDirectoryStructureOutputs;
             }
         }
-        private ObjectSet<GetMemberDirectoryStructureOutput> _GetMemberDirectoryStructureOutputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -154,7 +143,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _GetMembershipOrderPreviewInputs;
             }
         }
-        private ObjectSet<GetMembershipOrderPreviewInput> _GetMembershipOrderPreviewInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -170,7 +158,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _GetMembershipOrderPreviewOutputs;
             }
         }
-        private ObjectSet<GetMembershipOrderPreviewOutput> _GetMembershipOrderPreviewOutputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -186,7 +173,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _GetMembershipOrderPreviewSubInputs;
             }
         }
-        private ObjectSet<GetMembershipOrderPreviewSubInput> _GetMembershipOrderPreviewSubInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -202,7 +188,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _GetMemberSubProductsInputs;
             }
         }
-        private ObjectSet<GetMemberSubProductsInput> _GetMemberSubProductsInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -218,7 +203,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _GetMemberSubProductsOutputs;
             }
         }
-        private ObjectSet<GetMemberSubProductsOutput> _GetMemberSubProductsOutputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -236,7 +220,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _GetMemberSubProductsOutputLists;
             }
         }
-        private ObjectSet<GetMemberSubProductsOutputList> _GetMemberSubProductsOutputLists;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -252,7 +235,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _GetOnlineReportGenerateUrlInputs;
             }
         }
-        private ObjectSet<GetOnlineReportGenerateUrlInput> _GetOnlineReportGenerateUrlInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -268,7 +250,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _GetOnlineReportGenerateUrlOutputs;
             }
         }
-        private ObjectSet<GetOnlineReportGenerateUrlOutput> _GetOnlineReportGenerateUrlOutputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -284,7 +265,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _GetOnlineReportGenerateUrlParams;
             }
         }
-        private ObjectSet<GetOnlineReportGenerateUrlParam> _GetOnlineReportGenerateUrlParams;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -300,7 +280,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _GetPageContentSuggestedInputs;
             }
         }
-        private ObjectSet<GetPageContentSuggestedInput> _GetPageContentSuggestedInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -316,7 +295,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _GetPaymentAmountOutputs;
             }
         }
-        private ObjectSet<GetPaymentAmountOutput> _GetPaymentAmountOutputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -332,7 +310,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _GetPaymentTypeInputs;
             }
         }
-        private ObjectSet<GetPaymentTypeInput> _GetPaymentTypeInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -348,7 +325,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _GetPaymentTypeOutputs;
             }
         }
-        private ObjectSet<GetPaymentTypeOutput> _GetPaymentTypeOutputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -366,7 +342,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _GetPayPalServerCredentialsInputs;
             }
         }
-        private ObjectSet<GetPayPalServerCredentialsInput> _GetPayPalServerCredentialsInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -382,7 +357,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _GetProductRelatedFilesInputs;
             }
         }
-        private ObjectSet<GetProductRelatedFilesInput> _GetProductRelatedFilesInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -398,7 +372,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _GetProductRelatedFilesOutputs;
             }
         }
-        private ObjectSet<GetProductRelatedFilesOutput> _GetProductRelatedFilesOutputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -414,7 +387,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _GetProductRelatedLinksInputs;
             }
         }
-        private ObjectSet<GetProductRelatedLinksInput> _GetProductRelatedLinksInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -430,7 +402,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _GetProductRelatedLinksOutputs;
             }
         }
-        private ObjectSet<GetProductRelatedLinksOutput> _GetProductRelatedLinksOutputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -446,7 +417,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _GetProductsByIDInputs;
             }
         }
-        private ObjectSet<GetProductsByIDInput> _GetProductsByIDInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -462,7 +432,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _GetProfileSuggestedInputs;
             }
         }
-        private ObjectSet<GetProfileSuggestedInput> _GetProfileSuggestedInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -478,7 +447,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _GetReceiptOrdersSummaryInputs;
             }
         }
-        private ObjectSet<GetReceiptOrdersSummaryInput> _GetReceiptOrdersSummaryInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -494,7 +462,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _GetReceiptOrdersSummaryOutputs;
             }
         }
-        private ObjectSet<GetReceiptOrdersSummaryOutput> _GetReceiptOrdersSummaryOutputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -510,7 +477,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _GetReportURLInputs;
             }
         }
-        private ObjectSet<GetReportURLInput> _GetReportURLInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -526,7 +492,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _GetReportURLOutputs;
             }
         }
-        private ObjectSet<GetReportURLOutput> _GetReportURLOutputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -542,7 +507,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _GetShoppingCartOrderInputs;
             }
         }
-        private ObjectSet<GetShoppingCartOrderInput> _GetShoppingCartOrderInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -558,7 +522,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _GetSSOCustomerByTokenInputs;
             }
         }
-        private ObjectSet<GetSSOCustomerByTokenInput> _GetSSOCustomerByTokenInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -574,7 +537,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _GetSSOCustomerByTokenOutputs;
             }
         }
-        private ObjectSet<GetSSOCustomerByTokenOutput> _GetSSOCustomerByTokenOutputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -590,7 +552,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _GetZipLinkedChaptersInputs;
             }
         }
-        private ObjectSet<GetZipLinkedChaptersInput> _GetZipLinkedChaptersInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -606,7 +567,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _GetZipLinkedChaptersOutputs;
             }
         }
-        private ObjectSet<GetZipLinkedChaptersOutput> _GetZipLinkedChaptersOutputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -622,7 +582,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _GetZipLinkedChaptersOutputLists;
             }
         }
-        private ObjectSet<GetZipLinkedChaptersOutputList> _GetZipLinkedChaptersOutputLists;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -638,7 +597,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _GroupCustomerLists;
             }
         }
-        private ObjectSet<GroupCustomerList> _GroupCustomerLists;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -654,7 +612,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _GroupPurchaseCustomerProductLists;
             }
         }
-        private ObjectSet<GroupPurchaseCustomerProductList> _GroupPurchaseCustomerProductLists;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -670,7 +627,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _ImageItems;
             }
         }
-        private ObjectSet<ImageItem> _ImageItems;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -686,7 +642,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _InvalidateCacheInputs;
             }
         }
-        private ObjectSet<InvalidateCacheInput> _InvalidateCacheInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -702,7 +657,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _InvalidateCacheOutputs;
             }
         }
-        private ObjectSet<InvalidateCacheOutput> _InvalidateCacheOutputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -718,7 +672,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _MarketingLists;
             }
         }
-        private ObjectSet<MarketingList> _MarketingLists;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -734,7 +687,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _MarketingListDetails;
             }
         }
-        private ObjectSet<MarketingListDetail> _MarketingListDetails;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -750,7 +702,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _MeetingProducts;
             }
         }
-        private ObjectSet<MeetingProduct> _MeetingProducts;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -768,7 +719,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _MeetingRatess;
             }
         }
-        private ObjectSet<MeetingRates> _MeetingRatess;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -784,7 +734,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _MeetingRegistrationInputs;
             }
         }
-        private ObjectSet<MeetingRegistrationInput> _MeetingRegistrationInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -800,7 +749,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _MeetingRegistrationOutputs;
             }
         }
-        private ObjectSet<MeetingRegistrationOutput> _MeetingRegistrationOutputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -818,7 +766,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _MeetingSessionDatess;
             }
         }
-        private ObjectSet<MeetingSessionDates> _MeetingSessionDatess;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -834,7 +781,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _MeetingSessionTrackss;
             }
         }
-        private ObjectSet<MeetingSessionTracks> _MeetingSessionTrackss;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -850,7 +796,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _MembershipInfos;
             }
         }
-        private ObjectSet<MembershipInfo> _MembershipInfos;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -866,7 +811,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _MobileAddNewContactRecordOutputs;
             }
         }
-        private ObjectSet<MobileAddNewContactRecordOutput> _MobileAddNewContactRecordOutputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -882,7 +826,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _MobileAddToCartInputs;
             }
         }
-        private ObjectSet<MobileAddToCartInput> _MobileAddToCartInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -898,7 +841,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _MobileAddToCartOutputs;
             }
         }
-        private ObjectSet<MobileAddToCartOutput> _MobileAddToCartOutputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -914,7 +856,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _MobileApplyPaymentAndSaveOrderInputs;
             }
         }
-        private ObjectSet<MobileApplyPaymentAndSaveOrderInput> _MobileApplyPaymentAndSaveOrderInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -930,7 +871,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _MobileApplyPaymentAndSaveOrderOutputs;
             }
         }
-        private ObjectSet<MobileApplyPaymentAndSaveOrderOutput> _MobileApplyPaymentAndSaveOrderOutputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -946,7 +886,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _MobileBaseProfiles;
             }
         }
-        private ObjectSet<MobileBaseProfile> _MobileBaseProfiles;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -962,7 +901,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _MobileCallSubjects;
             }
         }
-        private ObjectSet<MobileCallSubject> _MobileCallSubjects;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -978,7 +916,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _MobileCallTopics;
             }
         }
-        private ObjectSet<MobileCallTopic> _MobileCallTopics;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -994,7 +931,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _MobileCallTypes;
             }
         }
-        private ObjectSet<MobileCallType> _MobileCallTypes;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -1010,7 +946,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _MobileCommittees;
             }
         }
-        private ObjectSet<MobileCommittee> _MobileCommittees;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -1026,7 +961,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _MobileCompanyContacts;
             }
         }
-        private ObjectSet<MobileCompanyContact> _MobileCompanyContacts;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -1044,7 +978,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _MobileContactActivities;
             }
         }
-        private ObjectSet<MobileContactActivity> _MobileContactActivities;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -1060,7 +993,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _MobileContactActivityDetails;
             }
         }
-        private ObjectSet<MobileContactActivityDetail> _MobileContactActivityDetails;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -1078,7 +1010,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _MobileCoordss;
             }
         }
-        private ObjectSet<MobileCoords> _MobileCoordss;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -1094,7 +1025,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _MobileDeleteAddressInputs;
             }
         }
-        private ObjectSet<MobileDeleteAddressInput> _MobileDeleteAddressInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -1110,7 +1040,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _MobileDeleteCommunicationInputs;
             }
         }
-        private ObjectSet<MobileDeleteCommunicationInput> _MobileDeleteCommunicationInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -1127,7 +1056,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _MobileDirectoryResultss;
             }
         }
-        private ObjectSet<MobileDirectoryResults> _MobileDirectoryResultss;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -1143,7 +1071,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _MobileEventFormats;
             }
         }
-        private ObjectSet<MobileEventFormat> _MobileEventFormats;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -1159,7 +1086,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _MobileExhibitorListings;
             }
         }
-        private ObjectSet<MobileExhibitorListing> _MobileExhibitorListings;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -1175,7 +1101,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _MobileFloorPlans;
             }
         }
-        private ObjectSet<MobileFloorPlan> _MobileFloorPlans;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -1191,7 +1116,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _MobileFullProfiles;
             }
         }
-        private ObjectSet<MobileFullProfile> _MobileFullProfiles;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -1207,7 +1131,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _MobileGetAutheBusinessURLInputs;
             }
         }
-        private ObjectSet<MobileGetAutheBusinessURLInput> _MobileGetAutheBusinessURLInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -1223,7 +1146,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _MobileGetAutheBusinessURLOutputs;
             }
         }
-        private ObjectSet<MobileGetAutheBusinessURLOutput> _MobileGetAutheBusinessURLOutputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -1239,7 +1161,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _MobileGetContactItemDetailInputs;
             }
         }
-        private ObjectSet<MobileGetContactItemDetailInput> _MobileGetContactItemDetailInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -1255,7 +1176,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _MobileGetContactItemDetailOutputs;
             }
         }
-        private ObjectSet<MobileGetContactItemDetailOutput> _MobileGetContactItemDetailOutputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -1271,7 +1191,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _MobileGetContactListingInputs;
             }
         }
-        private ObjectSet<MobileGetContactListingInput> _MobileGetContactListingInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -1287,7 +1206,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _MobileGetContactListingOutputs;
             }
         }
-        private ObjectSet<MobileGetContactListingOutput> _MobileGetContactListingOutputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -1303,7 +1221,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _MobileGetCustomerPreferencesInputs;
             }
         }
-        private ObjectSet<MobileGetCustomerPreferencesInput> _MobileGetCustomerPreferencesInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -1319,7 +1236,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _MobileGetCustomerPreferencesOutputs;
             }
         }
-        private ObjectSet<MobileGetCustomerPreferencesOutput> _MobileGetCustomerPreferencesOutputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -1337,7 +1253,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _MobileGetCustomerPreferencesOutputLists;
             }
         }
-        private ObjectSet<MobileGetCustomerPreferencesOutputList> _MobileGetCustomerPreferencesOutputLists;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -1353,7 +1268,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _MobileGetDirectoryListingInputs;
             }
         }
-        private ObjectSet<MobileGetDirectoryListingInput> _MobileGetDirectoryListingInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -1369,7 +1283,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _MobileGetDirectoryListingOutputs;
             }
         }
-        private ObjectSet<MobileGetDirectoryListingOutput> _MobileGetDirectoryListingOutputs;
 
         #endregion
     }

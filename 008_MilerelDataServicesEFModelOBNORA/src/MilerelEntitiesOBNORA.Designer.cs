@@ -26,7 +26,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _SendEmailInputs;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.SendEmailInput> _SendEmailInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -42,7 +41,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _SendEmailOutputs;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.SendEmailOutput> _SendEmailOutputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -58,7 +56,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _SessionDateLists;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.SessionDateList> _SessionDateLists;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -74,7 +71,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _SetOrderDetailLineRenewCCStatusInputs;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.SetOrderDetailLineRenewCCStatusInput> _SetOrderDetailLineRenewCCStatusInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -90,7 +86,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _ShoppingCartOrderComponents;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.ShoppingCartOrderComponent> _ShoppingCartOrderComponents;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -106,7 +101,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _Entity1s;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.ShoppingCartOrderDCDFile> _Entity1s;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -122,7 +116,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _ShoppingCartOrderDetails;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.ShoppingCartOrderDetail> _ShoppingCartOrderDetails;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -138,7 +131,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _ShoppingCartOrderSummaryOutputs;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.ShoppingCartOrderSummaryOutput> _ShoppingCartOrderSummaryOutputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -154,7 +146,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _ShptCheckboxStatuss;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.ShptCheckboxStatus> _ShptCheckboxStatuss;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -170,7 +161,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _ShptCustomerInformations;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.ShptCustomerInformation> _ShptCustomerInformations;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -186,7 +176,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _ShptGetQuickLinkss;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.ShptGetQuickLinks> _ShptGetQuickLinkss;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -202,7 +191,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _ShptMemberSearchInputs;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.ShptMemberSearchInput> _ShptMemberSearchInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -218,7 +206,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _ShptMemberSearchOutputs;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.ShptMemberSearchOutput> _ShptMemberSearchOutputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -234,7 +221,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _ShptMyMembers;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.ShptMyMember> _ShptMyMembers;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -250,7 +236,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _ShptQuickLinkChangeInputs;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.ShptQuickLinkChangeInput> _ShptQuickLinkChangeInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -266,7 +251,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _ShptQuickLinkChangeOutputs;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.ShptQuickLinkChangeOutput> _ShptQuickLinkChangeOutputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -282,7 +266,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _ShptSubDefaultChangeInputs;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.ShptSubDefaultChangeInput> _ShptSubDefaultChangeInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -298,7 +281,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _ShptSubDefaultChangeOutputs;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.ShptSubDefaultChangeOutput> _ShptSubDefaultChangeOutputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -314,7 +296,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _States;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.State> _States;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -330,7 +311,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _StoredProcedureOutputs;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.StoredProcedureOutput> _StoredProcedureOutputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -346,7 +326,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _StoredProcedureParameters;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.StoredProcedureParameter> _StoredProcedureParameters;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -362,7 +341,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _StoredProcedureRequests;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.StoredProcedureRequest> _StoredProcedureRequests;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -378,7 +356,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _SubgroupRosters;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.SubgroupRoster> _SubgroupRosters;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -394,7 +371,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _SubgroupRosterInputs;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.SubgroupRosterInput> _SubgroupRosterInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -410,7 +386,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _SubgroupRosterItems;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.SubgroupRosterItem> _SubgroupRosterItems;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -426,7 +401,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _SubscriptionProducts;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.SubscriptionProduct> _SubscriptionProducts;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -442,7 +416,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _TestNew1s;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.TestNew1> _TestNew1s;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -458,7 +431,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _TransferCartInputs;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.TransferCartInput> _TransferCartInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -474,7 +446,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _TransferCartOutputs;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.TransferCartOutput> _TransferCartOutputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -490,7 +461,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _TransferReceiptInputs;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.TransferReceiptInput> _TransferReceiptInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -506,7 +476,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _TransferReceiptOutputs;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.TransferReceiptOutput> _TransferReceiptOutputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -522,7 +491,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _TributeCardInputs;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.TributeCardInput> _TributeCardInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -538,7 +506,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _UpdateBoothInfoInputs;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.UpdateBoothInfoInput> _UpdateBoothInfoInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -554,7 +521,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _UpdateBoothInfoOutputs;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.UpdateBoothInfoOutput> _UpdateBoothInfoOutputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -570,7 +536,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _UpdateCustomerCreditCardInputs;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.UpdateCustomerCreditCardInput> _UpdateCustomerCreditCardInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -586,7 +551,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _UpdateNameDemographicInputs;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.UpdateNameDemographicInput> _UpdateNameDemographicInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -602,7 +566,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _UpdateOrderInputs;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.UpdateOrderInput> _UpdateOrderInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -618,7 +581,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _UpdateRenewalAdditionalBenefits;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.UpdateRenewalAdditionalBenefit> _UpdateRenewalAdditionalBenefits;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -634,7 +596,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _UpdateRenewalGifts;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.UpdateRenewalGift> _UpdateRenewalGifts;
 
         /// <summary>
         /// No Metadata Documentation available.
@@ -650,7 +611,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _UpdateRenewalNationalMemberships;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.UpdateRenewalNationalMembership> _UpdateRenewalNationalMemberships;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -666,7 +626,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _UpdateRenewalOrderInputs;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.UpdateRenewalOrderInput> _UpdateRenewalOrderInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -682,7 +641,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _UpdateRenewalOrderOutputs;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.UpdateRenewalOrderOutput> _UpdateRenewalOrderOutputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -698,7 +656,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _UpdateShoppingCartOrderInputs;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.UpdateShoppingCartOrderInput> _UpdateShoppingCartOrderInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -714,7 +671,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _UpdateSSOEmailInputs;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.UpdateSSOEmailInput> _UpdateSSOEmailInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -730,7 +686,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _UpdateSSOEmailOutputs;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.UpdateSSOEmailOutput> _UpdateSSOEmailOutputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -746,7 +701,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _UpdateSSOPasswordInputs;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.UpdateSSOPasswordInput> _UpdateSSOPasswordInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -762,7 +716,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _UpdateSSOPasswordOutputs;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.UpdateSSOPasswordOutput> _UpdateSSOPasswordOutputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -778,7 +731,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _UpdateSSOUsernameInputs;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.UpdateSSOUsernameInput> _UpdateSSOUsernameInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -794,7 +746,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _UpdateSSOUsernameOutputs;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.UpdateSSOUsernameOutput> _UpdateSSOUsernameOutputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -810,7 +761,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _UploadCusImageInputs;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.UploadCusImageInput> _UploadCusImageInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -826,7 +776,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _UploadCusImageOutputs;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.UploadCusImageOutput> _UploadCusImageOutputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -842,7 +791,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _UserDefinedObnoraCensusWebCustomerSegmentControlView1s;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.UserDefinedObnoraCensusWebCustomerSegmentControlView1> _UserDefinedObnoraCensusWebCustomerSegmentControlView1s;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -858,7 +806,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _UserDefinedWebRegions;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.UserDefinedWebRegion> _UserDefinedWebRegions;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -874,7 +821,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _UserIdInputs;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.UserIdInput> _UserIdInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -890,7 +836,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _ValidationIssues;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.ValidationIssue> _ValidationIssues;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -906,7 +851,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _ValidationIssueResponses;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.ValidationIssueResponse> _ValidationIssueResponses;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -922,7 +866,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _ValidationIssueResponseOptions;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.ValidationIssueResponseOption> _ValidationIssueResponseOptions;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -938,7 +881,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _WebApplicationContactTypes;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.WebApplicationContactType> _WebApplicationContactTypes;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -954,7 +896,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _WebCatalogCredits;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.WebCatalogCredit> _WebCatalogCredits;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -970,7 +911,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _WebCatalogInstances;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.WebCatalogInstance> _WebCatalogInstances;
 
         /// <summary>
         /// No Metadata Documentation available.
@@ -986,7 +926,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _WebContactUss;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.WebContactUs> _WebContactUss;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -1002,7 +941,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _WebControlParameters;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.WebControlParameter> _WebControlParameters;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -1018,7 +956,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _WebCreateCusRegionInputs;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.WebCreateCusRegionInput> _WebCreateCusRegionInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -1034,7 +971,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _WebCreateCusRegionOutputs;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.WebCreateCusRegionOutput> _WebCreateCusRegionOutputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -1050,7 +986,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _WebCusRegions;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.WebCusRegion> _WebCusRegions;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -1066,7 +1001,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _WebCusSegControlsInputs;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.WebCusSegControlsInput> _WebCusSegControlsInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -1082,7 +1016,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _WebCusSegments;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.WebCusSegment> _WebCusSegments;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -1098,7 +1031,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _WebCusSegmentss;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.WebCusSegments> _WebCusSegmentss;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -1114,7 +1046,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _WebCustomerSegmentControlViews;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.WebCustomerSegmentControlView> _WebCustomerSegmentControlViews;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -1130,7 +1061,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _WebCustomerSegmentEmployeeRosterViewList;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.WebCustomerSegmentEmployeeRosterView> _WebCustomerSegmentEmployeeRosterViewList;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -1146,7 +1076,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _WebDeleteCusRegionInputs;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.WebDeleteCusRegionInput> _WebDeleteCusRegionInputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -1162,7 +1091,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _WebDeleteCusRegionOutputs;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.WebDeleteCusRegionOutput> _WebDeleteCusRegionOutputs;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -1178,7 +1106,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _WebMembershipJoinProducts;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.WebMembershipJoinProduct> _WebMembershipJoinProducts;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -1194,7 +1121,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _WebMembershipRenewalOrderViews;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.WebMembershipRenewalOrderView> _WebMembershipRenewalOrderViews;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -1210,7 +1136,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _WebOrderBalanceViews;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.WebOrderBalanceView> _WebOrderBalanceViews;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -1226,7 +1151,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _WebProductViews;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.WebProductView> _WebProductViews;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -1242,7 +1166,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _WebShoppingCartItems;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.WebShoppingCartItem> _WebShoppingCartItems;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -1258,7 +1181,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _WebShoppingCartItemBadges;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.WebShoppingCartItemBadge> _WebShoppingCartItemBadges;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -1274,7 +1196,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _WebShoppingCartItemQuestionnaires;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.WebShoppingCartItemQuestionnaire> _WebShoppingCartItemQuestionnaires;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -1290,7 +1211,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _WebShoppingCartItemWorkflows;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.WebShoppingCartItemWorkflow> _WebShoppingCartItemWorkflows;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -1306,7 +1226,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _ProductPricingInfos;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.ProductPricingInfo> _ProductPricingInfos;
     
         /// <summary>
         /// No Metadata Documentation available.
@@ -1322,7 +1241,6 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
                 return _ProductYourPriceInfos;
             }
         }
-        private ObjectSet<Model.OBNORA.DataModel.ProductYourPriceInfo> _ProductYourPriceInfos;
 
         #endregion
 

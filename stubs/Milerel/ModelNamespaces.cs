@@ -1,0 +1,42 @@
+// Stand-in: namespaces of the platform that the entity models name only in `using` lines.
+// An empty namespace in a referenced assembly does not satisfy `using` (CS0234), so each holds
+// one internal marker type and nothing else. See the README (stubs/).
+namespace Milerel.DataServices.Common.Application { internal enum ModelUsingMarker { } }
+namespace Milerel.DataServices.Common.Business { internal enum ModelUsingMarker { } }
+namespace Milerel.DataServices.Common.Enums { internal enum ModelUsingMarker { } }
+namespace Milerel.DataServices.Common.Extensions { internal enum ModelUsingMarker { } }
+namespace Milerel.DataServices.Common.Filtering { internal enum ModelUsingMarker { } }
+namespace Milerel.DataServices.Common.Interfaces.Service { internal enum ModelUsingMarker { } }
+namespace Milerel.DataServices.Common.Paging { internal enum ModelUsingMarker { } }
+namespace Milerel.DataServices.Common.Sorting { internal enum ModelUsingMarker { } }
+namespace Milerel.DataServices.Common.Validation { internal enum ModelUsingMarker { } }
+namespace Milerel.DataServices.CommonObject.OBNORA.ResponseMessage.ResponseMemberBeneficts { internal enum ModelUsingMarker { } }
+namespace Milerel.DataServices.CommonObject.OBNORA.ResponseMessage.ResponseMemberDirectoryDetail { internal enum ModelUsingMarker { } }
+namespace Milerel.DataServices.CommonObject.OBNORA.ResponseMessage.ResponseMemberDirectorySearch { internal enum ModelUsingMarker { } }
+namespace Milerel.DataServices.CommonObject.OBNORA.ResponseMessage.ResponseObjectBestRatePrice { internal enum ModelUsingMarker { } }
+namespace Milerel.DataServices.CommonObject.OBNORA.ResponseMessage.ResponseObjectCommittee { internal enum ModelUsingMarker { } }
+namespace Milerel.DataServices.CommonObject.OBNORA.ResponseMessage.ResponseObjectCurrencyCode { internal enum ModelUsingMarker { } }
+namespace Milerel.DataServices.CommonObject.OBNORA.ResponseMessage.ResponseObjectCustomerDonationHistory { internal enum ModelUsingMarker { } }
+namespace Milerel.DataServices.CommonObject.OBNORA.ResponseMessage.ResponseObjectCustomerProductHistory { internal enum ModelUsingMarker { } }
+namespace Milerel.DataServices.CommonObject.OBNORA.ResponseMessage.ResponseObjectDcdFileInfo { internal enum ModelUsingMarker { } }
+namespace Milerel.DataServices.CommonObject.OBNORA.ResponseMessage.ResponseObjectGetCusCertification { internal enum ModelUsingMarker { } }
+namespace Milerel.DataServices.CommonObject.OBNORA.ResponseMessage.ResponseObjectGetCusCommunicationMethodData { internal enum ModelUsingMarker { } }
+namespace Milerel.DataServices.CommonObject.OBNORA.ResponseMessage.ResponseObjectGetCustomerAuditInfo { internal enum ModelUsingMarker { } }
+namespace Milerel.DataServices.CommonObject.OBNORA.ResponseMessage.ResponseObjectGetCustomerInfoFromToken { internal enum ModelUsingMarker { } }
+namespace Milerel.DataServices.CommonObject.OBNORA.ResponseMessage.ResponseObjectGetCustomerNameFromSSO { internal enum ModelUsingMarker { } }
+namespace Milerel.DataServices.CommonObject.OBNORA.ResponseMessage.ResponseObjectGetCustomerNominations { internal enum ModelUsingMarker { } }
+namespace Milerel.DataServices.CommonObject.OBNORA.ResponseMessage.ResponseObjectGetCustomerOrderBalance { internal enum ModelUsingMarker { } }
+namespace Milerel.DataServices.CommonObject.OBNORA.ResponseMessage.ResponseObjectGetCustomerReviews { internal enum ModelUsingMarker { } }
+namespace Milerel.DataServices.CommonObject.OBNORA.ResponseMessage.ResponseObjectGetFeaturedCategory { internal enum ModelUsingMarker { } }
+namespace Milerel.DataServices.CommonObject.OBNORA.ResponseMessage.ResponseObjectGetFeaturedProduct { internal enum ModelUsingMarker { } }
+namespace Milerel.DataServices.CommonObject.OBNORA.ResponseMessage.ResponseObjectLegendIcons { internal enum ModelUsingMarker { } }
+namespace Milerel.DataServices.CommonObject.OBNORA.ResponseMessage.ResponseObjectMeetingCalendar { internal enum ModelUsingMarker { } }
+namespace Milerel.DataServices.CommonObject.OBNORA.ResponseMessage.ResponseObjectMeetingCart { internal enum ModelUsingMarker { } }
+namespace Milerel.DataServices.CommonObject.OBNORA.ResponseMessage.ResponseObjectMeetingExhibitor { internal enum ModelUsingMarker { } }
+namespace Milerel.DataServices.CommonObject.OBNORA.ResponseMessage.ResponseObjectMeetingNavigationBar { internal enum ModelUsingMarker { } }
+namespace Milerel.DataServices.CommonObject.OBNORA.ResponseMessage.ResponseObjectMeetingProductOrderForm { internal enum ModelUsingMarker { } }
+namespace Milerel.DataServices.CommonObject.OBNORA.ResponseMessage.ResponseObjectMeetingQuickInfo { internal enum ModelUsingMarker { } }
+namespace Milerel.DataServices.CommonObject.OBNORA.ResponseMessage.ResponseObjectMeetingSessionDates { internal enum ModelUsingMarker { } }
+namespace Milerel.DataServices.CommonObject.OBNORA.ResponseMessage.ResponseObjectMeetingSessionTracks { internal enum ModelUsingMarker { } }
+namespace Milerel.DataServices.CommonObject.OBNORA.ResponseMessage.ResponseObjectMeetingSessions { internal enum ModelUsingMarker { } }
+namespace Milerel.DataServices.CommonObject.OBNORA.ResponseMessage.ResponseObjectTest { internal enum ModelUsingMarker { } }
