@@ -4,7 +4,6 @@ using System.ServiceModel;
 using Milerel.DataServices.Common.Interfaces;
 using System.Runtime.Serialization;
 using System.Xml.Serialization;
-using Milerel.DataServices.Business.Base.Utilities;
 
 // Second version of MobileGetExhibitorDataClass: the same members, its lists holding the second versions.
 namespace Milerel.DataServices.Business.Base.DTOs

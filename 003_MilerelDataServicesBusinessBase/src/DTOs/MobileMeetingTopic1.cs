@@ -32,6 +32,6 @@ namespace Milerel.DataServices.Business.Base.DTOs
         public Milerel.DataServices.EF.Model.Base.DataModel.MobileIEvents TopicList { get; set; }
 
         [DataMember]
-        public EntityCollection<Milerel.DataServices.EF.Model.Base.DataModel.MobileMeetingSubtopic> SubcodeList { get; set; }
+        public List<MobileMeetingSubtopic1> SubcodeList { get; set; }
     }
 }

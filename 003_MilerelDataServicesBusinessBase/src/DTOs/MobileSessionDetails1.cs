@@ -26,6 +26,6 @@ namespace Milerel.DataServices.Business.Base.DTOs
         public string LongName { get; set; }
 
         [DataMember]
-        public Milerel.DataServices.EF.Model.OBNORA.DataModel.MobileSpeaker SessionList { get; set; }
+        public MobileSpeaker1 SessionList { get; set; }
     }
 }

@@ -53,7 +53,7 @@ namespace Milerel.DataServices.Business.Base.DTOs
         public MobileMeetingSession1 Speakers { get; set; }
 
         [DataMember]
-        public MobileSession SpeakerList { get; set; }
+        public MobileMeetingSession1 SpeakerList { get; set; }
 
         [DataMember]
         public List<MobileSessionDetails1> SessionList { get; set; }
