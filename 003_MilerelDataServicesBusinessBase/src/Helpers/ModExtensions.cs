@@ -9,7 +9,6 @@ using CALNENIX.API.Core;
 using CALNENIX.SqlObjects;
 using CALNENIX.API.WebInfo;
 using Milerel.DataServices.Common;
-using Microsoft.Http;
 using System.Text.RegularExpressions;
 
 namespace Milerel.DataServices.Business.Base.Helpers

@@ -31,7 +31,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
     using Milerel.DataServices.Common.Exceptions;
     using Milerel.DataServices.Common.Resources;
     using Milerel.DataServices.Serialization;
-    using static Milerel.DataServices.EF.Model.Base.DataModel.OrderModel;
+    using Milerel.DataServices.Business.OBNORA.Helpers;
     #endregion
 
     public class ProductHelpers

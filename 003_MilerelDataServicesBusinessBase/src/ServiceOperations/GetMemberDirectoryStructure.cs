@@ -28,7 +28,6 @@
     using CALNENIX.SqlObjects;
     using Milerel.DataServices.Common.Interfaces;
     using Milerel.DataServices.Serialization;
-    using Milerel.DataServices.Business.Base.Data;
     using Milerel.DataServices.Business.Base.Helpers;
     using Milerel.Persistence;
     using Milerel.Logging;

@@ -4,7 +4,6 @@ using System.Data;
 using System.Data.Objects.DataClasses;
 using Milerel.DataServices.Common.Interfaces;
 using Milerel.DataServices.Common.CommonTypes;
-using Milerel.DataServices.EF.Model.Base.CommonTypes;
 using Milerel.DataServices.Business.Base.Helpers;
 using Milerel.DataServices.EF.Model.Base.DataModel;
 using Milerel.Logging;
