@@ -23,7 +23,7 @@ using CALNENIX.API.DigitalContentDeliveryInfo;
 using CALNENIX.API.AwardInfo;
 
 using Milerel.Logging;
-using static CALNENIX.API.CachedApplicationData;
+using CALNENIX.API.CachedApplicationData;
 using static CALNENIX.Global;
 using CALNENIX.API.DataCache;
 
