@@ -14,6 +14,7 @@ using CALNENIX.API.SalesInfo;
 using Milerel.DataServices.Common;
 
 using Milerel.DataServices.Common.Exceptions;
+using ServiceInfoDefinition = Milerel.DataServices.Common.ServiceInfoDefinition;
 using Milerel.DataServices.Common.OBNORAModels;
 using Milerel.DataServices.EF.Model.Base.DataModel;
 
