@@ -5,6 +5,8 @@ using System.Runtime.Serialization;
 
 namespace Milerel.DataServices.EF.Model.Base.DataModel
 {
+    [global::System.Data.Objects.DataClasses.EdmEntityTypeAttribute(NamespaceName="Milerel.DataServices.EF.Model.Base.DataModel", Name="SaveShoppingCartOrderInput")]
+
     [Serializable()]
     [System.Runtime.Serialization.DataContractAttribute(IsReference=true)]
     public partial class SaveShoppingCartOrderInput : Milerel.DataServices.Common.Interfaces.BusinessEntity
