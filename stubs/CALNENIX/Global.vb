@@ -20,6 +20,8 @@ Namespace CALNENIX
     Partial Public Class APIApplication
 
         Private ReadOnly _cache As New Dictionary(Of String, Type)
+
+        Public ReadOnly Property Codes As New AppCodes
         Private _types As List(Of Type)
 
         ''' <summary>Every non-abstract class of the loaded assemblies (loading the user layer when it is there).</summary>

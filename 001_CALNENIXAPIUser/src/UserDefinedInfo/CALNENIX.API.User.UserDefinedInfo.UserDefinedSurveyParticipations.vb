@@ -62,9 +62,9 @@ Namespace UserDefinedInfo
 			' The concrete list and item types are looked up from their interfaces rather than
 			' fixed in this class, so the two interface assignments must come before these
 			' lookups.
-			Me._ListType = Global.App.GetAPITypeForInterface(Me._ListInterface)
+			Me._ListType = [Global].App.GetAPITypeForInterface(Me._ListInterface)
 			Me._ItemInterface = GetType(IUserDefinedSurveyParticipation)
-			Me._ItemType = Global.App.GetAPITypeForInterface(Me._ItemInterface)
+			Me._ItemType = [Global].App.GetAPITypeForInterface(Me._ItemInterface)
 		End Sub
 
 		#End Region
@@ -398,7 +398,7 @@ Namespace UserDefinedInfo
 		Public Shared Overloads Function PropertyDescriptors() As PropertyDescriptorCollection
 			' Descriptors come from the item type, not the collection, so bound lists show the
 			' columns of a record.
-			Dim t As Type = Global.App.GetAPITypeForInterface(GetType(IUserDefinedSurveyParticipation))
+			Dim t As Type = [Global].App.GetAPITypeForInterface(GetType(IUserDefinedSurveyParticipation))
 			' FlattenHierarchy also finds a public static PropertyDescriptors that the item type
 			' inherits. If none exists, the type's own properties are reflected instead.
 			Dim m As System.Reflection.MethodInfo = t.GetMethod("PropertyDescriptors", Reflection.BindingFlags.Static Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.FlattenHierarchy)

@@ -76,7 +76,7 @@ Namespace UserDefinedInfo
             End Get
         End Property
 
-        Public Overridable Sub Fill(ByVal MasterCustomerId As String, ByVal SubcustomerId As Integer, ByVal InactiveStartDate As Date) Implements IUserDefinedPelvinexCustomerActivations.Fill
+        Public Overridable Overloads Sub Fill(ByVal MasterCustomerId As String, ByVal SubcustomerId As Integer, ByVal InactiveStartDate As Date) Implements IUserDefinedPelvinexCustomerActivations.Fill
             ' Clearing first stops criteria from an earlier Fill on this instance being combined
             ' with the new ones.
             Filter.Reset()

@@ -9,7 +9,7 @@ Public Interface IUserDefinedInformzMailing
 #Region " User-Defined Code "
 #End Region	
 'Extension Properties
-  Property MailingInstanceId As [Integer]
+  Property MailingInstanceId As Integer
   Property MailingName As [String]
   Property FromEmailAddress As [String]
   Property FriendlyFrom As [String]

@@ -9,13 +9,13 @@ Public Interface IUserDefinedInformzMailingSocialPost
 #Region " User-Defined Code "
 #End Region	
 'Extension Properties
-  Property MailingInstanceId As [Integer]
+  Property MailingInstanceId As Integer
   Property SocialSiteName As [String]
   Property SocialAccountName As [String]
   ''' <summary>
   ''' Integer, so the click count cannot go past 2,147,483,647.
   ''' </summary>
-  Property NumberOfClicks As [Integer]
+  Property NumberOfClicks As Integer
   Property AddedBy As [String]
   Property AddedOn As [DateTime]
   Property ChangedBy As [String]

@@ -17,7 +17,7 @@ Public Interface IUserDefinedRegCategoryDefinition
   Property OrganizationUnitId As [String]
   Property RegistrationCategory As [String]
   Property CategoryDescription As [String]
-  Property SortOrder As [Integer]
+  Property SortOrder As Integer
   Property AddedBy As [String]
   Property AddedOn As [DateTime]
   Property ChangedBy As [String]

@@ -11,7 +11,7 @@ Public Interface IUserDefinedRegistrationCategory
 'Extension Properties
   Property RegistrationCategoryId As [Int64]
   Property MasterCustomerId As [String]
-  Property SubcustomerId As [Integer]
+  Property SubcustomerId As Integer
   Property RegistrationCategory As [String]
   ''' <summary>
   ''' BeginDate and EndDate are DateTime values; neither can be Nothing, and assigning Nothing

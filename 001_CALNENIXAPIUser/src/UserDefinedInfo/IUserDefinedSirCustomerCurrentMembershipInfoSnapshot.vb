@@ -14,15 +14,15 @@ Public Interface IUserDefinedSirCustomerCurrentMembershipInfoSnapshot
   ''' These three have no setter, unlike SnapshotDate; they cannot be assigned through this
   ''' interface.
   ''' </summary>
-  ReadOnly Property SnapshotYear As [Integer]
-  ReadOnly Property SnapshotMonth As [Integer]
+  ReadOnly Property SnapshotYear As Integer
+  ReadOnly Property SnapshotMonth As Integer
   ReadOnly Property SnapshotMonthDescription As [String]
 	Property MasterCustomerId As [String]
-	Property SubcustomerId As [Integer]
+	Property SubcustomerId As Integer
 	Property OrganizationId As [String]
 	Property OrganizationUnitId As [String]
 	Property BillMasterCustomerId As [String]
-	Property BillSubcustomerId As [Integer]
+	Property BillSubcustomerId As Integer
 	Property LabelName As [String]
 	Property BillLabelName As [String]
 	Property MemberGroup As [String]
@@ -61,9 +61,9 @@ Public Interface IUserDefinedSirCustomerCurrentMembershipInfoSnapshot
   ''' NextTerm are Integers and never Nothing.
   ''' </summary>
   ReadOnly Property SnapshotTerm As [String]
-  ReadOnly Property RelativeTerm As [Integer]
-  ReadOnly Property PreviousTerm As [Integer]
-  ReadOnly Property NextTerm As [Integer]
+  ReadOnly Property RelativeTerm As Integer
+  ReadOnly Property PreviousTerm As Integer
+  ReadOnly Property NextTerm As Integer
   
   ''' <summary>
   ''' The brackets only escape the name; callers write .Status without them.
@@ -72,6 +72,6 @@ Public Interface IUserDefinedSirCustomerCurrentMembershipInfoSnapshot
   ''' <summary>
   ''' Integer, so it orders numerically, unlike the String SnapshotMonthDescription.
   ''' </summary>
-  ReadOnly Property SnapshotMonthSort As [Integer]
+  ReadOnly Property SnapshotMonthSort As Integer
 End Interface
 End Namespace

@@ -15,7 +15,7 @@ Public Interface IUserDefinedSirMemberCountsPre2014
 	''' The brackets only escape the name. The count is an Integer, so it cannot go past
 	''' 2,147,483,647.
 	''' </summary>
-	Property [Count] As [Integer]
+	Property [Count] As Integer
 	Property AddedBy As [String]
 	Property AddedOn As [DateTime]
 	Property ChangedBy As [String]

@@ -14,7 +14,7 @@ Public Interface IUserDefinedSirMembershipTerms
 	''' <summary>
 	''' RelativeTerm is writable here but read-only on the membership snapshot interface.
 	''' </summary>
-	Property RelativeTerm As [Integer]
+	Property RelativeTerm As Integer
 	Property AddedBy As [String]
 	Property AddedOn As [DateTime]
 	Property ChangedBy As [String]

@@ -36,9 +36,9 @@ Public Class UserDefinedSirGalaDonationProductes
 		Me.CALNENIXNamespace = CALNENIX.Enumerations.NamespaceEnum.User_UserDefinedInfo
 		Me._ListInterface = GetType(CALNENIX.API.User.UserDefinedInfo.IUserDefinedSirGalaDonationProductes)
 		' This reads _ListInterface, so the line above must run first.
-		Me._ListType = Global.App.GetAPITypeForInterface(Me._ListInterface)
+		Me._ListType = [Global].App.GetAPITypeForInterface(Me._ListInterface)
 		Me._ItemInterface = GetType(CALNENIX.API.User.UserDefinedInfo.IUserDefinedSirGalaDonationProducts)
-		Me._ItemType = Global.App.GetAPITypeForInterface(Me._ItemInterface)
+		Me._ItemType = [Global].App.GetAPITypeForInterface(Me._ItemInterface)
 	End Sub
 
 #End Region
@@ -281,7 +281,7 @@ Public Class UserDefinedSirGalaDonationProductes
 	''' IUserDefinedSirGalaDonationProducts, not of this collection.
 	''' </summary>
 	Public Shared Function PropertyDescriptors() As System.ComponentModel.PropertyDescriptorCollection
-		Dim class_Type As System.Type = Global.App.GetAPITypeForInterface(GetType(IUserDefinedSirGalaDonationProducts))
+		Dim class_Type As System.Type = [Global].App.GetAPITypeForInterface(GetType(IUserDefinedSirGalaDonationProducts))
 		' FlattenHierarchy also finds a public static PropertyDescriptors declared on a base class
 		' of the registered type.
 		Dim class_PropertyDescriptors As System.Reflection.MethodInfo = class_Type.GetMethod("PropertyDescriptors", System.Reflection.BindingFlags.Static Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.FlattenHierarchy)

@@ -37,10 +37,10 @@ Namespace UserDefinedInfo
       Me._ListInterface = GetType(IUserDefinedObnoraViewCustomerCusactivitiees)
       ' The concrete list and item types come from the interface mapping in App, so they may be
       ' types other than the classes in this file.
-      Me._ListType = Global.App.GetAPITypeForInterface(Me._ListInterface)
+      Me._ListType = [Global].App.GetAPITypeForInterface(Me._ListInterface)
 
       Me._ItemInterface = GetType(IUserDefinedObnoraViewCustomerCusactivities)
-      Me._ItemType = Global.App.GetAPITypeForInterface(Me._ItemInterface)
+      Me._ItemType = [Global].App.GetAPITypeForInterface(Me._ItemInterface)
 
     End Sub
 
@@ -279,7 +279,7 @@ Namespace UserDefinedInfo
 
       ' The item type is resolved through the same interface mapping used by InitializeClass, so
       ' binding uses the concrete type that the collection actually creates.
-      Dim m_ObjectType As Type = Global.App.GetAPITypeForInterface(GetType(CALNENIX.API.User.UserDefinedInfo.IUserDefinedObnoraViewCustomerCusactivities))
+      Dim m_ObjectType As Type = [Global].App.GetAPITypeForInterface(GetType(CALNENIX.API.User.UserDefinedInfo.IUserDefinedObnoraViewCustomerCusactivities))
       ' FlattenHierarchy lets a public static PropertyDescriptors declared on a base class of the
       ' item type be found as well.
       Dim mi As System.Reflection.MethodInfo = m_ObjectType.GetMethod("PropertyDescriptors", System.Reflection.BindingFlags.Static Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.FlattenHierarchy)

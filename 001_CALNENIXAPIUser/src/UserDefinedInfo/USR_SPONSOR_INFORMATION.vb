@@ -40,9 +40,9 @@ Namespace UserDefinedInfo
             _ListInterface = GetType(IUserDefinedSponsorInformations)
             ' The concrete list and item types are looked up from their interfaces at runtime
             ' instead of being fixed to the classes in this file.
-            _ListType = Global.App.GetAPITypeForInterface(_ListInterface)
+            _ListType = [Global].App.GetAPITypeForInterface(_ListInterface)
             _ItemInterface = GetType(IUserDefinedSponsorInformation)
-            _ItemType = Global.App.GetAPITypeForInterface(_ItemInterface)
+            _ItemType = [Global].App.GetAPITypeForInterface(_ItemInterface)
         End Sub
 
         ' Item property
@@ -362,7 +362,7 @@ Namespace UserDefinedInfo
         End Sub
 
         Public Shared Function PropertyDescriptors() As System.ComponentModel.PropertyDescriptorCollection
-            Dim implementingType = Global.App.GetAPITypeForInterface(GetType(IUserDefinedSponsorInformation))
+            Dim implementingType = [Global].App.GetAPITypeForInterface(GetType(IUserDefinedSponsorInformation))
             ' FlattenHierarchy together with Static lets a public shared PropertyDescriptors
             ' declared on a base class of the item type be found as well. GetMethod looks the
             ' method up by name only, so several overloads with that name make it throw an

@@ -8,46 +8,6 @@ Imports CALNENIX.API.User.UserDefinedInfo
 
 Namespace UserDefinedInfo
 #Region "Classes"
-#Region "USR_USP_NOTIFY_OBNORA_MEMBERSHIP_DAILY_NEWCANCELLED_tbl_CHRONICLE Class "
-	''' <summary>
-	''' Item for the daily new and cancelled membership notices. It declares no fields, and each
-	''' constructor only forwards to BusinessObject, so all state and serialization live in the
-	''' base.
-	''' </summary>
-	<Serializable()> _
-	Public Class UserDefinedUspNotifyObnoraMembershipDailynewcancelledtblChronicle 
-		Inherits BusinessObject
-		Implements IUserDefinedUspNotifyObnoraMembershipDailynewcancelledtblChronicle
-
-		#Region "Constructors"
-		Public Sub New() 
-			MyBase.New()
-		End Sub
-
-		Public Sub New(ByVal Container As IBusinessObjectCollection)
-			MyBase.New(Container)
-		End Sub
-
-		Public Sub New(ByVal Container As IBusinessObjectCollection, ByVal Row As DataRow)
-			MyBase.New(Container, Row)
-		End Sub
-
-		Public Sub New(ByVal Schema As ISchema)
-			MyBase.New(Schema)
-		End Sub
-
-		' This function is needed to provide Serialization for this class
-		Public Sub New(ByVal info As SerializationInfo, ByVal context As StreamingContext)
-			' The class holds no fields of its own, so the base restores the whole state.
-			MyBase.New(info, context)
-		End Sub
-
-
-		#End Region
-
-	End Class
-#End Region
-
 #Region "USR_USP_NOTIFY_OBNORA_MEETING_VirtualClassInfo_tbl_CHRONICLE Class "
 	''' <summary>
 	''' Typed collection of virtual-class meeting records. It wraps the base collection and casts

@@ -465,7 +465,7 @@ Namespace UserDefinedInfo
         ''' class get descriptors for the item type.
         ''' </summary>
         Public Shared Shadows Function PropertyDescriptors() As System.ComponentModel.PropertyDescriptorCollection
-            Dim apiInterfaceType As System.Type = Global.App.GetAPITypeForInterface(GetType(IUserDefinedCourseDocument))
+            Dim apiInterfaceType As System.Type = [Global].App.GetAPITypeForInterface(GetType(IUserDefinedCourseDocument))
             ' FlattenHierarchy lets this find a public shared PropertyDescriptors declared on a
             ' base class of the item type, not only on the type itself.
             Dim method As System.Reflection.MethodInfo = apiInterfaceType.GetMethod("PropertyDescriptors", System.Reflection.BindingFlags.Static Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.FlattenHierarchy)

@@ -44,9 +44,9 @@ Namespace UserDefinedInfo
             _ListInterface = GetType(IUserDefinedCourseLongTextList)
             ' The list and item types are resolved from their interfaces at run time, so a type
             ' registered for an interface is used in place of these classes.
-            _ListType = CALNENIX.API.Core.App.GetAPITypeForInterface(_ListInterface)
+            _ListType = [Global].App.GetAPITypeForInterface(_ListInterface)
             _ItemInterface = GetType(IUserDefinedCourseLongText)
-            _ItemType = CALNENIX.API.Core.App.GetAPITypeForInterface(_ItemInterface)
+            _ItemType = [Global].App.GetAPITypeForInterface(_ItemInterface)
 
         End Sub
 

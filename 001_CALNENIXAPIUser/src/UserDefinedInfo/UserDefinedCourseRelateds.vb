@@ -67,7 +67,7 @@ Public Class UserDefinedCourseRelateds
   ''' Selects on all five key columns, so the result is narrowed to the rows matching that exact
   ''' key.
   ''' </summary>
-  Public Overridable Sub Fill(ByVal OrganizationId As String, ByVal OrganizationUnitId As String, ByVal CourseCode As String, ByVal RelatedCategory As String, ByVal RelatedSubCategory As String) Implements IUserDefinedCourseRelateds.Fill
+  Public Overridable Overloads Sub Fill(ByVal OrganizationId As String, ByVal OrganizationUnitId As String, ByVal CourseCode As String, ByVal RelatedCategory As String, ByVal RelatedSubCategory As String) Implements IUserDefinedCourseRelateds.Fill
     ' Reset first so criteria from an earlier fill do not pile up with these.
     Filter.Reset()
     Filter.Add("OrganizationId", OrganizationId)

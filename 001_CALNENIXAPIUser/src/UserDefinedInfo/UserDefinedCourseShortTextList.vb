@@ -63,7 +63,7 @@ Namespace UserDefinedInfo
       End Get
     End Property
 
-    Public Overridable Sub Fill(ByVal OrganizationId As String, _
+    Public Overridable Overloads Sub Fill(ByVal OrganizationId As String, _
                                 ByVal OrganizationUnitId As String, _
                                 ByVal CourseCode As String, _
                                 ByVal Language As String) _

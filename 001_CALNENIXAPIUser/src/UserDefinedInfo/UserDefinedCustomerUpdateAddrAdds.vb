@@ -70,7 +70,7 @@ Namespace UserDefinedInfo
             End Get
         End Property
 
-        Public Overridable Sub Fill(ByVal MasterCustomerId As String, ByVal SubcustomerId As Integer, ByVal ChangeId As Long, ByVal AddrAddId As Long) Implements IUserDefinedCustomerUpdateAddrAdds.Fill
+        Public Overridable Overloads Sub Fill(ByVal MasterCustomerId As String, ByVal SubcustomerId As Integer, ByVal ChangeId As Long, ByVal AddrAddId As Long) Implements IUserDefinedCustomerUpdateAddrAdds.Fill
             ' Reset comes first so that criteria left from an earlier load do not narrow this one.
             Filter.Reset()
             ' These four values are the whole key declared in the schema (key positions 1 to 4),

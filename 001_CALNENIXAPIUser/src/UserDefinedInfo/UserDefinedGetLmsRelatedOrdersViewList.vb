@@ -59,9 +59,9 @@ Namespace UserDefinedInfo
 			_ListInterface = GetType(IUserDefinedGetLmsRelatedOrdersViewList)
 			' The concrete type comes from whatever App maps to the interface. _ListInterface must
 			' be set before this lookup, and _ItemInterface before the item lookup below.
-			_ListType = Global.App.GetAPITypeForInterface(_ListInterface)
+			_ListType = [Global].App.GetAPITypeForInterface(_ListInterface)
 			_ItemInterface = GetType(IUserDefinedGetLmsRelatedOrdersView)
-			_ItemType = Global.App.GetAPITypeForInterface(_ItemInterface)
+			_ItemType = [Global].App.GetAPITypeForInterface(_ItemInterface)
 			
 		End Sub
 		
@@ -404,7 +404,7 @@ Namespace UserDefinedInfo
 		''' </summary>
 		Public Shared Function PropertyDescriptors() As System.ComponentModel.PropertyDescriptorCollection
 			
-			Dim oObjectType As Type = Global.App.GetAPITypeForInterface(GetType(IUserDefinedGetLmsRelatedOrdersView))
+			Dim oObjectType As Type = [Global].App.GetAPITypeForInterface(GetType(IUserDefinedGetLmsRelatedOrdersView))
 			' GetMethod throws AmbiguousMatchException if more than one public static method with
 			' this name is found.
 			Dim oMethodInfo As Reflection.MethodInfo = oObjectType.GetMethod("PropertyDescriptors", Reflection.BindingFlags.FlattenHierarchy Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Static)

@@ -77,13 +77,13 @@ Namespace UserDefinedInfo
             End Set
         End Property
 
-        Public Overridable Property PublishDate() As [Date] Implements IUserDefinedSurveyPublishDate.PublishDate
+        Public Overridable Property PublishDate() As Date Implements IUserDefinedSurveyPublishDate.PublishDate
             Get
                 ' If Getter yields Nothing, CDate returns Date.MinValue rather than failing. The
                 ' same holds for the other date getters in these classes.
                 Return CDate(Getter("PublishDate"))
             End Get
-            Set(ByVal Value As [Date])
+            Set(ByVal Value As Date)
                 Setter("PublishDate", Value)
             End Set
         End Property
@@ -106,11 +106,11 @@ Namespace UserDefinedInfo
             End Set
         End Property
 
-        Public Overridable Property AddedOn() As [Date] Implements IUserDefinedSurveyPublishDate.AddedOn
+        Public Overridable Property AddedOn() As Date Implements IUserDefinedSurveyPublishDate.AddedOn
             Get
                 Return CDate(Getter("AddedOn"))
             End Get
-            Set(ByVal Value As [Date])
+            Set(ByVal Value As Date)
                 Setter("AddedOn", Value)
             End Set
         End Property
@@ -124,11 +124,11 @@ Namespace UserDefinedInfo
             End Set
         End Property
 
-        Public Overridable Property ChangedOn() As [Date] Implements IUserDefinedSurveyPublishDate.ChangedOn
+        Public Overridable Property ChangedOn() As Date Implements IUserDefinedSurveyPublishDate.ChangedOn
             Get
                 Return CDate(Getter("ChangedOn"))
             End Get
-            Set(ByVal Value As [Date])
+            Set(ByVal Value As Date)
                 Setter("ChangedOn", Value)
             End Set
         End Property
@@ -151,20 +151,20 @@ Namespace UserDefinedInfo
             End Set
         End Property
 
-        Public Overridable Property QuestStartDate() As [Date] Implements IUserDefinedSurveyPublishDate.QuestStartDate
+        Public Overridable Property QuestStartDate() As Date Implements IUserDefinedSurveyPublishDate.QuestStartDate
             Get
                 Return CDate(Getter("QuestStartDate"))
             End Get
-            Set(ByVal Value As [Date])
+            Set(ByVal Value As Date)
                 Setter("QuestStartDate", Value)
             End Set
         End Property
 
-        Public Overridable Property QuestEndDate() As [Date] Implements IUserDefinedSurveyPublishDate.QuestEndDate
+        Public Overridable Property QuestEndDate() As Date Implements IUserDefinedSurveyPublishDate.QuestEndDate
             Get
                 Return CDate(Getter("QuestEndDate"))
             End Get
-            Set(ByVal Value As [Date])
+            Set(ByVal Value As Date)
                 Setter("QuestEndDate", Value)
             End Set
         End Property

@@ -48,7 +48,7 @@ Public Class UserDefinedMelsalinProjectWorks
         End Get
     End Property
 
-    Public Overridable Sub Fill(ByVal ProjectId As Long, ByVal Work As String) Implements IUserDefinedMelsalinProjectWorks.Fill
+    Public Overridable Overloads Sub Fill(ByVal ProjectId As Long, ByVal Work As String) Implements IUserDefinedMelsalinProjectWorks.Fill
         ' Clear any earlier filter so conditions from a previous load cannot narrow this one; the
         ' two conditions match the two key columns.
         Me.Filter.Reset()

@@ -69,9 +69,9 @@ Namespace UserDefinedInfo
             ' The list and item types are resolved from their interfaces at run time rather than
             ' named directly here.
             _ListInterface = GetType(UserDefinedInfo.IUserDefinedInformzMailings)
-            _ListType = Global.App.GetAPITypeForInterface(_ListInterface)
+            _ListType = [Global].App.GetAPITypeForInterface(_ListInterface)
             _ItemInterface = GetType(UserDefinedInfo.IUserDefinedInformzMailing)
-            _ItemType = Global.App.GetAPITypeForInterface(_ItemInterface)
+            _ItemType = [Global].App.GetAPITypeForInterface(_ItemInterface)
         End Sub
 
 #End Region
@@ -94,7 +94,7 @@ Namespace UserDefinedInfo
             End Get
         End Property
 
-        Public Overridable Shadows Sub Fill(ByVal MailingInstanceId As Int32) Implements UserDefinedInfo.IUserDefinedInformzMailings.Fill
+        Public Overridable Overloads Sub Fill(ByVal MailingInstanceId As Int32) Implements UserDefinedInfo.IUserDefinedInformzMailings.Fill
 
             ' Earlier criteria are cleared first, so only the mailing id given here limits the
             ' load.
@@ -483,7 +483,7 @@ Namespace UserDefinedInfo
 
         Public Shared Function PropertyDescriptors() As PropertyDescriptorCollection
 
-            Dim ItemType As System.Type = Global.App.GetAPITypeForInterface(GetType(UserDefinedInfo.IUserDefinedInformzMailing))
+            Dim ItemType As System.Type = [Global].App.GetAPITypeForInterface(GetType(UserDefinedInfo.IUserDefinedInformzMailing))
 
             ' FlattenHierarchy lets a public static PropertyDescriptors inherited by the item type
             ' be found, not only one declared on it.

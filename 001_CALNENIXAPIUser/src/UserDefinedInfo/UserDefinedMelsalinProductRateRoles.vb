@@ -73,9 +73,9 @@ Namespace UserDefinedInfo
 			_ListInterface = GetType(IUserDefinedMelsalinProductRateRoles)
 			' The concrete type comes from the type registered for the interface, not from this
 			' class.
-			_ListType = Global.App.GetAPITypeForInterface(_ListInterface)
+			_ListType = [Global].App.GetAPITypeForInterface(_ListInterface)
 			_ItemInterface = GetType(IUserDefinedMelsalinProductRateRole)
-			_ItemType = Global.App.GetAPITypeForInterface(_ItemInterface)
+			_ItemType = [Global].App.GetAPITypeForInterface(_ItemInterface)
 		End Sub
 
 		'''#End Region
@@ -324,7 +324,7 @@ New CALNENIX.API.Core.LongValuePropertyInfo With {.Name = "ConcurrencyId", _
 		''' </summary>
 		Public Shared Function PropertyDescriptors() As System.ComponentModel.PropertyDescriptorCollection
 
-			Dim myType As System.Type = Global.App.GetAPITypeForInterface(GetType(IUserDefinedMelsalinProductRateRole))
+			Dim myType As System.Type = [Global].App.GetAPITypeForInterface(GetType(IUserDefinedMelsalinProductRateRole))
 			Dim myInfo As System.Reflection.MethodInfo = _
 				myType.GetMethod("PropertyDescriptors", System.Reflection.BindingFlags.Static Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.FlattenHierarchy)
 

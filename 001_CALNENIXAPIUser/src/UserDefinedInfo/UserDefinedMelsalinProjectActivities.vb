@@ -53,7 +53,7 @@ Namespace UserDefinedInfo
         ''' The three values match the three key columns in key order (ProjectId, ServiceCode,
         ''' ActivityCode).
         ''' </summary>
-        Public Overridable Sub Fill(ByVal ProjectId As Long, ByVal ServiceCode As String, ByVal ActivityCode As String) Implements IUserDefinedMelsalinProjectActivities.Fill
+        Public Overridable Overloads Sub Fill(ByVal ProjectId As Long, ByVal ServiceCode As String, ByVal ActivityCode As String) Implements IUserDefinedMelsalinProjectActivities.Fill
             ' Clears earlier criteria so they do not combine with this call's three conditions.
             Filter.Reset()
             ' The filter takes strings, so the Long is converted, e.g. 42 becomes "42".

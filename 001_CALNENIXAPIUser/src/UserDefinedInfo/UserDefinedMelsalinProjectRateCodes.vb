@@ -97,12 +97,12 @@ Namespace UserDefinedInfo
 	  ' interface therefore renames the schema as well.
 	  Me._ListInterface = GetType(IUserDefinedMelsalinProjectRateCodes)
 	  ' The concrete list type is whatever App maps to the interface, not necessarily this class.
-	  Me._ListType = Global.App.GetAPITypeForInterface(_ListInterface)
+	  Me._ListType = [Global].App.GetAPITypeForInterface(_ListInterface)
 
 	  Me._ItemInterface = GetType(IUserDefinedMelsalinProjectRateCode)
 	  ' CreateNew and PropertyDescriptors both rely on App resolving the item interface to a
 	  ' concrete type.
-	  Me._ItemType = Global.App.GetAPITypeForInterface(_ItemInterface)
+	  Me._ItemType = [Global].App.GetAPITypeForInterface(_ItemInterface)
 
 
 	End Sub

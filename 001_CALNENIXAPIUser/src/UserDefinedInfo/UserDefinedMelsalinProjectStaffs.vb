@@ -54,7 +54,7 @@ Namespace UserDefinedInfo
             End Get
         End Property
 
-        Public Overridable Sub Fill(ByVal ProjectId As Long, ByVal UserId As String) Implements IUserDefinedMelsalinProjectStaffs.Fill
+        Public Overridable Overloads Sub Fill(ByVal ProjectId As Long, ByVal UserId As String) Implements IUserDefinedMelsalinProjectStaffs.Fill
             ' Reset runs before the two Adds so that only this project and user pair applies to
             ' the load.
             Filter.Reset()

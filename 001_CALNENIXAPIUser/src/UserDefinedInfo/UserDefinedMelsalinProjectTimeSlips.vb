@@ -41,11 +41,11 @@ Namespace UserDefinedInfo
       ' The concrete list and item types are looked up through App from their interfaces, so
       ' whatever types App maps to these interfaces are the ones created and cast, which need not
       ' be this class.
-      _ListType = Global.App.GetAPITypeForInterface(_ListInterface)
+      _ListType = [Global].App.GetAPITypeForInterface(_ListInterface)
 
       ' The item interface set here is what the indexer, Add, CreateNew and Remove work with.
       _ItemInterface = GetType(IUserDefinedMelsalinProjectTimeSlip)
-      _ItemType = Global.App.GetAPITypeForInterface(_ItemInterface)
+      _ItemType = [Global].App.GetAPITypeForInterface(_ItemInterface)
     End Sub
 
     Default Public Overloads ReadOnly Property Item(ByVal nIndex As Integer) As IUserDefinedMelsalinProjectTimeSlip Implements IUserDefinedMelsalinProjectTimeSlips.Item
@@ -955,7 +955,7 @@ Namespace UserDefinedInfo
       ' If the time slip item type has a shared PropertyDescriptors method,
       ' its result is returned from here; otherwise the item type's own properties are returned.
 
-      Dim itemType As System.Type = Global.App.GetAPITypeForInterface(GetType(IUserDefinedMelsalinProjectTimeSlip))
+      Dim itemType As System.Type = [Global].App.GetAPITypeForInterface(GetType(IUserDefinedMelsalinProjectTimeSlip))
       ' FlattenHierarchy lets a public shared PropertyDescriptors declared on a base class of the
       ' item type be found as well. If more than one public shared method of that name exists,
       ' GetMethod throws AmbiguousMatchException instead of choosing one.

@@ -53,9 +53,9 @@ Namespace UserDefinedInfo
 			_ListInterface = GetType(IUserDefinedMelsalinProjectTypes)
 			' Concrete types are looked up from the interfaces rather than named here, so whatever
 			' type App maps to each interface is the one created.
-			_ListType = Global.App.GetAPITypeForInterface(_ListInterface)
+			_ListType = [Global].App.GetAPITypeForInterface(_ListInterface)
 			_ItemInterface = GetType(IUserDefinedMelsalinProjectType)
-			_ItemType = Global.App.GetAPITypeForInterface(_ItemInterface)
+			_ItemType = [Global].App.GetAPITypeForInterface(_ItemInterface)
 		End Sub
 
 		Public Overridable Overloads Sub Fill(ByVal ProjectTypeId As Int64) Implements UserDefinedInfo.IUserDefinedMelsalinProjectTypes.Fill
@@ -376,7 +376,7 @@ Namespace UserDefinedInfo
 		''' otherwise the descriptors found by reflection.
 		''' </summary>
 		Public Shared Function PropertyDescriptors() As System.ComponentModel.PropertyDescriptorCollection
-			Dim pObjectType As Type = Global.App.GetAPITypeForInterface(GetType(CALNENIX.API.User.UserDefinedInfo.IUserDefinedMelsalinProjectType))
+			Dim pObjectType As Type = [Global].App.GetAPITypeForInterface(GetType(CALNENIX.API.User.UserDefinedInfo.IUserDefinedMelsalinProjectType))
 			Dim mi As System.Reflection.MethodInfo
 
 			' FlattenHierarchy lets a public static PropertyDescriptors inherited from a base type

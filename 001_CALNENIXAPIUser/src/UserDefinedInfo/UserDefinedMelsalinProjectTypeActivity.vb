@@ -90,7 +90,7 @@ Namespace UserDefinedInfo
         ''' <summary>
         ''' Fill the collection with rows matching the search criteria provided
         ''' </summary>
-        Public Overridable Sub Fill(ByVal ProjectTypeId As Long, ByVal ServiceCode As String, ByVal ActivityCode As String) Implements IUserDefinedMelsalinProjectTypeActivities.Fill
+        Public Overridable Overloads Sub Fill(ByVal ProjectTypeId As Long, ByVal ServiceCode As String, ByVal ActivityCode As String) Implements IUserDefinedMelsalinProjectTypeActivities.Fill
 
             ' Reset clears the criteria from any earlier Fill. Without it, the new conditions
             ' would be added to the old ones.

@@ -75,12 +75,12 @@ Namespace UserDefinedInfo
             ' The interface must be assigned before the next line, which resolves the concrete
             ' list type from it. InitializeSchema also reads its FullName later.
             Me._ListInterface = GetType(IUserDefinedNotifyObnoraCustomerCustomerinfoupdateItChronicles)
-            Me._ListType = Global.App.GetAPITypeForInterface(Me._ListInterface)
+            Me._ListType = [Global].App.GetAPITypeForInterface(Me._ListInterface)
             ' The item interface is set first and the concrete type is resolved from it.
             ' PropertyDescriptors resolves the same interface on its own, so the two must stay in
             ' step.
             Me._ItemInterface = GetType(IUserDefinedNotifyObnoraCustomerCustomerinfoupdateItChronicle)
-            Me._ItemType = Global.App.GetAPITypeForInterface(Me._ItemInterface)
+            Me._ItemType = [Global].App.GetAPITypeForInterface(Me._ItemInterface)
         End Sub
 
         ''' <summary>
@@ -177,7 +177,7 @@ Namespace UserDefinedInfo
             Dim pi As MethodInfo
             ' The concrete item type is resolved at call time, so this shared method needs no
             ' collection instance.
-            Dim oType As Type = Global.App.GetAPITypeForInterface(GetType(IUserDefinedNotifyObnoraCustomerCustomerinfoupdateItChronicle))
+            Dim oType As Type = [Global].App.GetAPITypeForInterface(GetType(IUserDefinedNotifyObnoraCustomerCustomerinfoupdateItChronicle))
             ' FlattenHierarchy lets a public shared PropertyDescriptors declared on a base class
             ' of the item type be found as well.
             pi = oType.GetMethod("PropertyDescriptors", _

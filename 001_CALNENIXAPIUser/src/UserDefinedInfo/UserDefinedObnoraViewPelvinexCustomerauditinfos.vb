@@ -46,9 +46,9 @@ Public Class UserDefinedObnoraViewPelvinexCustomerauditinfos
 		_ListInterface = GetType(IUserDefinedObnoraViewPelvinexCustomerauditinfos)
 		' Concrete list and item types are resolved at run time from the interfaces, so whatever
 		' implementation the application maps to each interface is used.
-		_ListType = Global.App.GetAPITypeForInterface(_ListInterface)
+		_ListType = [Global].App.GetAPITypeForInterface(_ListInterface)
 		_ItemInterface = GetType(IUserDefinedObnoraViewPelvinexCustomerauditinfo)
-		_ItemType = Global.App.GetAPITypeForInterface(_ItemInterface)
+		_ItemType = [Global].App.GetAPITypeForInterface(_ItemInterface)
 	End Sub
 	' ********************************************************************************
 	' Reflection support.
@@ -177,7 +177,7 @@ Public Class UserDefinedObnoraViewPelvinexCustomerauditinfos
     Public Shared Function PropertyDescriptors() As System.ComponentModel.PropertyDescriptorCollection
         ' Uses the same interface-to-type lookup as InitializeClass, so the descriptors describe
         ' the item type this collection actually creates.
-        Dim ty = Global.App.GetAPITypeForInterface(GetType(IUserDefinedObnoraViewPelvinexCustomerauditinfo))
+        Dim ty = [Global].App.GetAPITypeForInterface(GetType(IUserDefinedObnoraViewPelvinexCustomerauditinfo))
         ' FlattenHierarchy lets a public static PropertyDescriptors inherited from a base class be
         ' found too. The lookup expects at most one public static method of that name, and that
         ' method must take no arguments, since it is invoked with none.

@@ -40,9 +40,9 @@ Public Class UserDefinedObnoraViewPelvinexCustomerplaninfos
         _ListInterface = GetType(IUserDefinedObnoraViewPelvinexCustomerplaninfos)
         ' List and item types are resolved from the interfaces at run time, so the concrete types
         ' may be registered replacements rather than these classes.
-        _ListType = Global.App.GetAPITypeForInterface(_ListInterface)
+        _ListType = [Global].App.GetAPITypeForInterface(_ListInterface)
         _ItemInterface = GetType(IUserDefinedObnoraViewPelvinexCustomerplaninfo)
-        _ItemType = Global.App.GetAPITypeForInterface(_ItemInterface)
+        _ItemType = [Global].App.GetAPITypeForInterface(_ItemInterface)
     End Sub
 
 
@@ -418,7 +418,7 @@ objCustomerPlanInfosSchema.PropertyInfos.Add(NoEmails)
     ''' that type.
     ''' </summary>
     Public Shared Function PropertyDescriptors() As System.ComponentModel.PropertyDescriptorCollection
-        Dim t As [Type] = Global.App.GetAPITypeForInterface(GetType(IUserDefinedObnoraViewPelvinexCustomerplaninfo))
+        Dim t As [Type] = [Global].App.GetAPITypeForInterface(GetType(IUserDefinedObnoraViewPelvinexCustomerplaninfo))
         ' GetMethod with only a name throws AmbiguousMatchException if several overloads of
         ' PropertyDescriptors are visible.
         Dim pi As System.Reflection.MethodInfo = t.GetMethod("PropertyDescriptors", Reflection.BindingFlags.Static Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.FlattenHierarchy)

@@ -3,7 +3,6 @@ Imports System.Runtime.Serialization
 Imports System.ComponentModel
 Imports System.Data
 Imports CALNENIX.API.Core
-Imports CALNENIX = CALNENIX.API.Core
 
 Namespace UserDefinedInfo
 ''' <summary>

@@ -60,7 +60,7 @@ Namespace UserDefinedInfo
         ''' left from an earlier Fill cannot narrow this query. AuditId and PlanId are passed as
         ''' text. A zero is sent as "0" and filters on zero instead of being left out.
         ''' </summary>
-        Public Overridable Sub Fill(ByVal AuditStaffId As String, ByVal AuditId As Long, ByVal PlanId As Long) Implements IUserDefinedObnoraViewPelvinexStaffauditinfos.Fill
+        Public Overridable Overloads Sub Fill(ByVal AuditStaffId As String, ByVal AuditId As Long, ByVal PlanId As Long) Implements IUserDefinedObnoraViewPelvinexStaffauditinfos.Fill
             Filter.Reset()
             Filter.Add("AuditStaffId", AuditStaffId)
             Filter.Add("AuditId", CStr(AuditId))

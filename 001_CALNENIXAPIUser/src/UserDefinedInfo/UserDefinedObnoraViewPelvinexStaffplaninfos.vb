@@ -2,7 +2,6 @@ Imports System
 Imports System.Runtime.Serialization
 Imports System.ComponentModel
 Imports CALNENIX.API.Core
-Imports CALNENIX = CALNENIX.API.Core
 
 Namespace UserDefinedInfo
 ''' <summary>

@@ -68,9 +68,9 @@ Namespace UserDefinedInfo
 					' here, so the types the App maps to these interfaces are the ones created and
 					' cast to.
 					_ListInterface = GetType(IUserDefinedObnoraViewShptTimeslipsbymembers)
-					_ListType = Global.App.GetAPITypeForInterface(_ListInterface)
+					_ListType = [Global].App.GetAPITypeForInterface(_ListInterface)
 					_ItemInterface = GetType(IUserDefinedObnoraViewShptTimeslipsbymember)
-					_ItemType = Global.App.GetAPITypeForInterface(_ItemInterface)
+					_ItemType = [Global].App.GetAPITypeForInterface(_ItemInterface)
 				End Sub
 
 
@@ -346,7 +346,7 @@ Namespace UserDefinedInfo
 			End Sub
 
 				Public Shared Shadows Function PropertyDescriptors() As PropertyDescriptorCollection
-					Dim objectType As Type = Global.App.GetAPITypeForInterface(GetType(IUserDefinedObnoraViewShptTimeslipsbymember))
+					Dim objectType As Type = [Global].App.GetAPITypeForInterface(GetType(IUserDefinedObnoraViewShptTimeslipsbymember))
 					' FlattenHierarchy lets a public shared PropertyDescriptors declared on a base
 					' class of the item type be found as well.
 					Dim method As Reflection.MethodInfo = objectType.GetMethod("PropertyDescriptors", Reflection.BindingFlags.Public Or Reflection.BindingFlags.FlattenHierarchy Or Reflection.BindingFlags.Static)

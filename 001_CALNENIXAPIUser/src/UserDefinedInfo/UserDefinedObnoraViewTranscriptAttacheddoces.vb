@@ -98,7 +98,7 @@ Namespace UserDefinedInfo
 
 #Region " Methods "
 
-        Public Overridable Sub Fill(ByVal CustomerRelatedDocumentId As Long, ByVal CourseCode As String) Implements IUserDefinedObnoraViewTranscriptAttacheddoces.Fill
+        Public Overridable Overloads Sub Fill(ByVal CustomerRelatedDocumentId As Long, ByVal CourseCode As String) Implements IUserDefinedObnoraViewTranscriptAttacheddoces.Fill
             ' Clears criteria from any earlier call first, so a second Fill on the same collection
             ' does not combine its filters with the previous ones.
             Filter.Reset()

@@ -34,9 +34,9 @@ Public Class UserDefinedObnoraViewWebRegiones
       _ListInterface = GetType(IUserDefinedObnoraViewWebRegiones)
       ' The list and item types are looked up from their interfaces, so the concrete classes are
       ' whatever App maps those interfaces to.
-      _ListType = Global.App.GetAPITypeForInterface(_ListInterface)
+      _ListType = [Global].App.GetAPITypeForInterface(_ListInterface)
       _ItemInterface = GetType(IUserDefinedObnoraViewWebRegions)
-      _ItemType = Global.App.GetAPITypeForInterface(_ItemInterface)
+      _ItemType = [Global].App.GetAPITypeForInterface(_ItemInterface)
     End Sub
 
     Public Default ReadOnly Property Item(ByVal nIndex As Integer) As IUserDefinedObnoraViewWebRegions Implements IUserDefinedObnoraViewWebRegiones.Item
@@ -206,7 +206,7 @@ Public Class UserDefinedObnoraViewWebRegiones
     End Sub
 
   	Public Overloads Shared Function PropertyDescriptors() As System.ComponentModel.PropertyDescriptorCollection
-      Dim _Type As Type = Global.App.GetAPITypeForInterface(GetType(IUserDefinedObnoraViewWebRegions))
+      Dim _Type As Type = [Global].App.GetAPITypeForInterface(GetType(IUserDefinedObnoraViewWebRegions))
       Dim mi As System.Reflection.MethodInfo
       ' FlattenHierarchy lets a public shared PropertyDescriptors declared on a base class of the
       ' item type be found too.

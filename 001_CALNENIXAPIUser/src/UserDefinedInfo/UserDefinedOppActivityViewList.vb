@@ -697,7 +697,7 @@ Public Class UserDefinedOppActivityViewList
 
         ' If no concrete type is registered for the item interface, t is Nothing and the GetMethod
         ' call below throws.
-        t = Global.App.GetAPITypeForInterface(GetType(IUserDefinedOppActivityView))
+        t = [Global].App.GetAPITypeForInterface(GetType(IUserDefinedOppActivityView))
         ' FlattenHierarchy lets a public shared PropertyDescriptors inherited by the item type be
         ' found as well as one it declares itself. If the name is overloaded, GetMethod throws
         ' AmbiguousMatchException.

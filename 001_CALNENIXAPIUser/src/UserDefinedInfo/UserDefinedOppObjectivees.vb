@@ -290,7 +290,7 @@ Namespace UserDefinedInfo
 				.AccessModifier = CType(1, CALNENIX.Enumerations.AccessModifiers)
 				' Date.Now is read once, when this schema is built, so every row that takes this
 				' default gets that same moment rather than its own creation time.
-				.DefaultValue = [Date].Now
+				.DefaultValue = Date.Now
 			End With
 			objSchema.Add(prop14)
 			Dim prop15 As CALNENIX.API.Core.StringValuePropertyInfo

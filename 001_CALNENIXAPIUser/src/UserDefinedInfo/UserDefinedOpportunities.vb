@@ -56,10 +56,10 @@ Namespace UserDefinedInfo
       ' The concrete list and item classes are not fixed here. They are whatever the application
       ' has registered for each interface, so a replacement class registered for either interface
       ' is used everywhere this collection creates or casts items.
-      _ListType = Global.App.GetAPITypeForInterface(_ListInterface)
+      _ListType = [Global].App.GetAPITypeForInterface(_ListInterface)
       _ItemInterface = GetType(IUserDefinedOpportunity)
       ' _ItemInterface must be assigned before this lookup, since it is the argument.
-      _ItemType = Global.App.GetAPITypeForInterface(_ItemInterface)
+      _ItemType = [Global].App.GetAPITypeForInterface(_ItemInterface)
    End Sub
 
    ''' <summary>
@@ -1041,7 +1041,7 @@ Namespace UserDefinedInfo
    ''' class's name.
    ''' </summary>
    Public Shared Shadows Function PropertyDescriptors() As PropertyDescriptorCollection
-      Dim oType As Type = Global.App.GetAPITypeForInterface(GetType(IUserDefinedOpportunity))
+      Dim oType As Type = [Global].App.GetAPITypeForInterface(GetType(IUserDefinedOpportunity))
       ' GetMethod with a name alone throws AmbiguousMatchException if more than one public static
       ' overload of that name exists. Invoke with no arguments also fails if the method found
       ' takes parameters. Keep that method a single overload with no parameters.

@@ -41,9 +41,9 @@ Namespace UserDefinedInfo
 			' The list and item types come from the interface through App.GetAPITypeForInterface,
 			' not from this class, so the concrete type can be another class that implements the
 			' interface.
-			_ListType = Global.App.GetAPITypeForInterface(_ListInterface)
+			_ListType = [Global].App.GetAPITypeForInterface(_ListInterface)
 			_ItemInterface = GetType(IUserDefinedOpportunityView)
-			_ItemType = Global.App.GetAPITypeForInterface(_ItemInterface)
+			_ItemType = [Global].App.GetAPITypeForInterface(_ItemInterface)
 		End Sub
 
 #End Region
@@ -683,7 +683,7 @@ Namespace UserDefinedInfo
 			Dim mcsGeneratedItemType As System.Type
 			Dim mrmcStaticMethod As System.Reflection.MethodInfo
 
-			mcsGeneratedItemType = Global.App.GetAPITypeForInterface(GetType(IUserDefinedOpportunityView))
+			mcsGeneratedItemType = [Global].App.GetAPITypeForInterface(GetType(IUserDefinedOpportunityView))
 
 			' Looks for a public static PropertyDescriptors method on that type. FlattenHierarchy
 			' lets a static method declared on a base class be found too.

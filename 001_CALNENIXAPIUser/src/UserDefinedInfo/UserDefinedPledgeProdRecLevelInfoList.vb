@@ -73,7 +73,7 @@ Namespace UserDefinedInfo
         ''' Reset drops any earlier criteria, so only rows for this product are read. The id is
         ''' passed as text; for example, 1042 becomes "1042".
         ''' </summary>
-        Public Overridable Sub Fill(ByVal ProductId As Long) Implements IUserDefinedPledgeProdRecLevelInfoList.Fill
+        Public Overridable Overloads Sub Fill(ByVal ProductId As Long) Implements IUserDefinedPledgeProdRecLevelInfoList.Fill
             Me.Filter.Reset()
             Me.Filter.Add("ProductId", CStr(ProductId))
             ' The parameterless Fill runs with the filter just set.

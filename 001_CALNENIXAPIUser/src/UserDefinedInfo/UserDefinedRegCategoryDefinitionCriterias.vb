@@ -38,12 +38,12 @@ Namespace UserDefinedInfo
                 Me.Name = "UserDefinedRegCategoryDefinitionCriterias"
             End If
             Me.CALNENIXNamespace = CALNENIX.Enumerations.NamespaceEnum.UserDefinedInfo
-            Me._ListInterface = GetType(CALNENIX.Interface.IUserDefinedRegCategoryDefinitionCriterias)
+            Me._ListInterface = GetType(IUserDefinedRegCategoryDefinitionCriterias)
             ' The concrete list and item types come from the interface mapping, so a registered
             ' replacement type for either interface is used in place of this class.
             Me._ListType = [Global].App.GetAPITypeForInterface(Me._ListInterface)
 
-            Me._ItemInterface = GetType(CALNENIX.Interface.IUserDefinedRegCategoryDefinitionCriteria)
+            Me._ItemInterface = GetType(IUserDefinedRegCategoryDefinitionCriteria)
             Me._ItemType = [Global].App.GetAPITypeForInterface(Me._ItemInterface)
         End Sub
 
@@ -51,7 +51,7 @@ Namespace UserDefinedInfo
 
 #Region " Public Properties "
 
-        Default Public ReadOnly Property Item(ByVal nIndex As Integer) As CALNENIX.Interface.IUserDefinedRegCategoryDefinitionCriteria Implements CALNENIX.Interface.IUserDefinedRegCategoryDefinitionCriterias.Item
+        Default Public ReadOnly Property Item(ByVal nIndex As Integer) As IUserDefinedRegCategoryDefinitionCriteria Implements IUserDefinedRegCategoryDefinitionCriterias.Item
             Get
                 ' Uses And rather than AndAlso, so both bounds are always tested. An index outside
                 ' 0 to Count - 1 returns Nothing instead of throwing, so callers must check the
@@ -72,7 +72,7 @@ Namespace UserDefinedInfo
         ''' Loads only the criteria of one category by replacing the filter, then running the
         ''' general Fill.
         ''' </summary>
-        Public Overridable Overloads Sub Fill(ByVal CategoryId As Long) Implements CALNENIX.Interface.IUserDefinedRegCategoryDefinitionCriterias.Fill
+        Public Overridable Overloads Sub Fill(ByVal CategoryId As Long) Implements IUserDefinedRegCategoryDefinitionCriterias.Fill
             ' Clears any earlier filter first, so criteria from a previous load are not combined
             ' with this category. CStr turns the id into text, for example 42 becomes "42".
             Filter.Reset()
@@ -80,7 +80,7 @@ Namespace UserDefinedInfo
             Fill()
         End Sub
 
-        Public Overridable Function Add(ByVal Item As CALNENIX.Interface.IUserDefinedRegCategoryDefinitionCriteria) As Integer Implements CALNENIX.Interface.IUserDefinedRegCategoryDefinitionCriterias.Add
+        Public Overridable Function Add(ByVal Item As IUserDefinedRegCategoryDefinitionCriteria) As Integer Implements IUserDefinedRegCategoryDefinitionCriterias.Add
             ' The index returned below is Count - 1, so it points at the new entry only if the
             ' base Add appends at the end. AddNew relies on that index to hand back the entry it
             ' just added.
@@ -89,20 +89,20 @@ Namespace UserDefinedInfo
             Return Me.Count - 1
         End Function
 
-        Public Overridable Function AddNew() As CALNENIX.Interface.IUserDefinedRegCategoryDefinitionCriteria Implements CALNENIX.Interface.IUserDefinedRegCategoryDefinitionCriterias.AddNew
+        Public Overridable Function AddNew() As IUserDefinedRegCategoryDefinitionCriteria Implements IUserDefinedRegCategoryDefinitionCriterias.AddNew
             ' Creates an entry, adds it, then reads it back by the index Add returned. If that
             ' index is out of range, the indexer gives Nothing rather than an exception.
             Return Me.Item(Add(Me.CreateNew()))
         End Function
 
-        Public Overloads Function CreateNew() As CALNENIX.Interface.IUserDefinedRegCategoryDefinitionCriteria Implements CALNENIX.Interface.IUserDefinedRegCategoryDefinitionCriterias.CreateNew
-            Return DirectCast(MyBase.BaseCreateNew(), CALNENIX.Interface.IUserDefinedRegCategoryDefinitionCriteria)
+        Public Overloads Function CreateNew() As IUserDefinedRegCategoryDefinitionCriteria Implements IUserDefinedRegCategoryDefinitionCriterias.CreateNew
+            Return DirectCast(MyBase.BaseCreateNew(), IUserDefinedRegCategoryDefinitionCriteria)
         End Function
 
         ''' <summary>
         ''' Delegates to the base Remove. Any effect on the stored row is decided there.
         ''' </summary>
-        Public Overridable Overloads Sub Remove(ByVal Item As CALNENIX.Interface.IUserDefinedRegCategoryDefinitionCriteria) Implements CALNENIX.Interface.IUserDefinedRegCategoryDefinitionCriterias.Remove
+        Public Overridable Overloads Sub Remove(ByVal Item As IUserDefinedRegCategoryDefinitionCriteria) Implements IUserDefinedRegCategoryDefinitionCriterias.Remove
             MyBase.Remove(Item)
         End Sub
 

@@ -109,7 +109,7 @@ Namespace UserDefinedInfo
             ' Chains three steps: CreateNew builds the item, Add puts it in the list and returns
             ' Count - 1, and the indexer reads back at that index. The object returned is the one
             ' at the last position, so it is the new item only if the add left it there.
-            Return Me(Me.Add(Me.CreateNew()))
+            Return CType(Me(Me.Add(Me.CreateNew())), IUserDefinedSirCustomerCurrentMembershipInfoSnapshot)
         End Function
 
         '*******************************************************************************

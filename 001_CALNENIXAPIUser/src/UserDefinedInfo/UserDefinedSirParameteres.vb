@@ -35,9 +35,9 @@ Namespace UserDefinedInfo
         _ListInterface = GetType(IUserDefinedSirParameteres)
         ' The concrete list and item types are resolved from the interfaces at run time, not fixed
         ' to these classes.
-        _ListType = CALNENIX.API.Core.Global.App.GetAPITypeForInterface(_ListInterface)
+        _ListType = [Global].App.GetAPITypeForInterface(_ListInterface)
         _ItemInterface = GetType(IUserDefinedSirParameters)
-        _ItemType = CALNENIX.API.Core.Global.App.GetAPITypeForInterface(_ItemInterface)
+        _ItemType = [Global].App.GetAPITypeForInterface(_ItemInterface)
     End Sub
 #End Region
 
@@ -89,7 +89,7 @@ Namespace UserDefinedInfo
 #Region " PropertyDescriptors Method "
     Public Shared Function PropertyDescriptors() As System.ComponentModel.PropertyDescriptorCollection
         Dim m As System.Reflection.MethodInfo
-        Dim t As System.Type = CALNENIX.API.Core.Global.App.GetAPITypeForInterface(GetType(IUserDefinedSirParameters))
+        Dim t As System.Type = [Global].App.GetAPITypeForInterface(GetType(IUserDefinedSirParameters))
         ' FlattenHierarchy also finds a public static PropertyDescriptors inherited from a base
         ' class.
         m = t.GetMethod("PropertyDescriptors", System.Reflection.BindingFlags.Static Or System.Reflection.BindingFlags.Public Or System.Reflection.BindingFlags.FlattenHierarchy)

@@ -62,9 +62,9 @@ Namespace UserDefinedInfo
 			_ListInterface = GetType(IUserDefinedSirWeeksOuts)
 			' Concrete list and item types are looked up from the interfaces, so the classes
 			' actually created may differ from the ones in this file.
-			_ListType = Global.App.GetAPITypeForInterface(_ListInterface)
+			_ListType = [Global].App.GetAPITypeForInterface(_ListInterface)
 			_ItemInterface = GetType(IUserDefinedSirWeeksOut)
-			_ItemType = Global.App.GetAPITypeForInterface(_ItemInterface)
+			_ItemType = [Global].App.GetAPITypeForInterface(_ItemInterface)
 		End Sub
 
 		Default Public ReadOnly Property Item(ByVal nIndex As Integer) As IUserDefinedSirWeeksOut Implements IUserDefinedSirWeeksOuts.Item
@@ -312,7 +312,7 @@ Namespace UserDefinedInfo
 		End Sub
 
 		Public Shared Function PropertyDescriptors() As PropertyDescriptorCollection
-			Dim apiType As Type = Global.App.GetAPITypeForInterface(GetType(IUserDefinedSirWeeksOut))
+			Dim apiType As Type = [Global].App.GetAPITypeForInterface(GetType(IUserDefinedSirWeeksOut))
 			' FlattenHierarchy lets a public static PropertyDescriptors inherited from a base type
 			' count as well.
 			Dim mi As System.Reflection.MethodInfo = apiType.GetMethod("PropertyDescriptors", _

@@ -59,9 +59,9 @@ Namespace UserDefinedInfo
             _ListInterface = GetType(IUserDefinedSklGroupAssignments)
             ' Concrete types come from the interface mapping in Global.App, so a type registered
             ' there for the interface is used instead of this class.
-            _ListType = Global.App.GetAPITypeForInterface(_ListInterface)
+            _ListType = [Global].App.GetAPITypeForInterface(_ListInterface)
             _ItemInterface = GetType(IUserDefinedSklGroupAssignment)
-            _ItemType = Global.App.GetAPITypeForInterface(_ItemInterface)
+            _ItemType = [Global].App.GetAPITypeForInterface(_ItemInterface)
 
         End Sub
 
@@ -325,7 +325,7 @@ Namespace UserDefinedInfo
             Dim oType As System.Type
 
             '   Get the type of the concrete object
-            oType = Global.App.GetAPITypeForInterface(GetType(IUserDefinedSklGroupAssignment))
+            oType = [Global].App.GetAPITypeForInterface(GetType(IUserDefinedSklGroupAssignment))
             '	Lookup its PropertyDescriptors method and invoke it
             '	If there is no PropertyDescriptors method, then get the
             '	default set of PropertyDescriptors for the type

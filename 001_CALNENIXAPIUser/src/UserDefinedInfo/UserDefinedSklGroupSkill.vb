@@ -72,7 +72,7 @@ Namespace UserDefinedInfo
 
 #Region "Interface Methods"
 
-        Public Overridable Sub Fill(ByVal GroupId As Long, ByVal TrackId As Long, ByVal SkillId As Long) Implements IUserDefinedSklGroupSkills.Fill
+        Public Overridable Overloads Sub Fill(ByVal GroupId As Long, ByVal TrackId As Long, ByVal SkillId As Long) Implements IUserDefinedSklGroupSkills.Fill
             ' Reset clears earlier criteria first. Without it, filters from a previous Fill would
             ' combine with these and narrow the result.
             Filter.Reset()

@@ -58,7 +58,7 @@ Namespace UserDefinedInfo
 			End Get
 		End Property
 
-		Public Overridable Sub Fill(ByVal TrackId As Long) Implements IUserDefinedSklTracks.Fill
+		Public Overridable Overloads Sub Fill(ByVal TrackId As Long) Implements IUserDefinedSklTracks.Fill
 			' Reset first so conditions left from an earlier fill do not narrow this one. The id
 			' is passed as text, so 42 becomes "42".
 			Filter.Reset()

@@ -254,9 +254,9 @@ Protected Overrides Sub InitializeClass()
   If Name.Length = 0 Then Name = "UserDefinedTranscriptCourseSetupFacilitiees"
   CALNENIXNamespace = 33
   _ListInterface = GetType(IUserDefinedTranscriptCourseSetupFacilitiees)
-  _ListType = Global.App.GetAPITypeForInterface(_ListInterface)
+  _ListType = [Global].App.GetAPITypeForInterface(_ListInterface)
   _ItemInterface = GetType(IUserDefinedTranscriptCourseSetupFacilities)
-  _ItemType = Global.App.GetAPITypeForInterface(_ItemInterface)
+  _ItemType = [Global].App.GetAPITypeForInterface(_ItemInterface)
 End Sub
 
 Public Default ReadOnly Property Item(ByVal nIndex As Integer) As IUserDefinedTranscriptCourseSetupFacilities Implements IUserDefinedTranscriptCourseSetupFacilitiees.Item
@@ -551,7 +551,7 @@ End Sub
   #Region " Code-split class support "
     Public Shared Function PropertyDescriptors() As PropertyDescriptorCollection
         Dim created As Type
-        created = Global.App.GetAPITypeForInterface(GetType(IUserDefinedTranscriptCourseSetupFacilities))
+        created = [Global].App.GetAPITypeForInterface(GetType(IUserDefinedTranscriptCourseSetupFacilities))
         'try to call the partial class shared method first
         Dim mi As MethodInfo = created.GetMethod("PropertyDescriptors", BindingFlags.Public Or BindingFlags.Static Or BindingFlags.FlattenHierarchy)
         If (mi Is Nothing) Then

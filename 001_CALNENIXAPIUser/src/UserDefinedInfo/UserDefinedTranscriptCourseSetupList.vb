@@ -37,9 +37,9 @@ Public Class UserDefinedTranscriptCourseSetupList
 		_ListInterface = GetType(IUserDefinedTranscriptCourseSetupList)
 		' The concrete list and item types are resolved through Global.App from the interfaces,
 		' not fixed in this class.
-		_ListType = Global.App.GetAPITypeForInterface(_ListInterface)
+		_ListType = [Global].App.GetAPITypeForInterface(_ListInterface)
 		_ItemInterface = GetType(IUserDefinedTranscriptCourseSetup)
-		_ItemType = Global.App.GetAPITypeForInterface(_ItemInterface)
+		_ItemType = [Global].App.GetAPITypeForInterface(_ItemInterface)
 	End Sub
 
 	Default Public ReadOnly Property Item(ByVal nIndex As Integer) As IUserDefinedTranscriptCourseSetup Implements IUserDefinedTranscriptCourseSetupList.Item
@@ -414,7 +414,7 @@ Public Class UserDefinedTranscriptCourseSetupList
 		Dim oGetProperties As System.Reflection.MethodInfo
 
 		oInterfaceType = GetType(IUserDefinedTranscriptCourseSetup)
-		oImplementationType = Global.App.GetAPITypeForInterface(oInterfaceType)
+		oImplementationType = [Global].App.GetAPITypeForInterface(oInterfaceType)
 
 		' FlattenHierarchy lets a public static PropertyDescriptors declared on a base class of
 		' the implementation type be found as well.

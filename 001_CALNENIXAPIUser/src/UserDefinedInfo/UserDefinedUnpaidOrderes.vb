@@ -110,9 +110,9 @@ Namespace UserDefinedInfo
             _ListInterface = GetType(IUserDefinedUnpaidOrderes)
             ' List and item types are resolved from their interfaces through App at run time, not
             ' fixed to these classes.
-            _ListType = Global.App.GetAPITypeForInterface(_ListInterface)
+            _ListType = [Global].App.GetAPITypeForInterface(_ListInterface)
             _ItemInterface = GetType(IUserDefinedUnpaidOrders)
-            _ItemType = Global.App.GetAPITypeForInterface(_ItemInterface)
+            _ItemType = [Global].App.GetAPITypeForInterface(_ItemInterface)
         End Sub
 
 
@@ -335,7 +335,7 @@ Namespace UserDefinedInfo
         Public Shared Shadows Function PropertyDescriptors() As System.ComponentModel.PropertyDescriptorCollection
             ' The descriptors come from the item type, so binding to this list shows the item's
             ' columns, not the collection's own members.
-            Dim objType As System.Type = Global.App.GetAPITypeForInterface(GetType(IUserDefinedUnpaidOrders))
+            Dim objType As System.Type = [Global].App.GetAPITypeForInterface(GetType(IUserDefinedUnpaidOrders))
             ' FlattenHierarchy lets an inherited public static PropertyDescriptors be found, not
             ' just one declared on the item type.
             Dim [shadows] As System.Reflection.MethodInfo = objType.GetMethod("PropertyDescriptors", CType(((System.Reflection.BindingFlags.Static Or System.Reflection.BindingFlags.Public) _

@@ -74,7 +74,7 @@ Namespace UserDefinedInfo
     ''' <summary>
     ''' Loads only the records for CustomerId and replaces any earlier filter.
     ''' </summary>
-    Public Overridable Sub Fill(CustomerId As Long) Implements IUserDefinedWebApplicationCustomers.Fill
+    Public Overridable Overloads Sub Fill(CustomerId As Long) Implements IUserDefinedWebApplicationCustomers.Fill
       ' Clears any criteria left from an earlier Fill. Without it a reused collection would also
       ' keep the previous filter, so a second call would not select by the new customer alone.
       Filter.Reset()

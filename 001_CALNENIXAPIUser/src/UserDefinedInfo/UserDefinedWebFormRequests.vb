@@ -62,7 +62,7 @@ Namespace UserDefinedInfo
             End Get
         End Property
 
-        Public Overridable Sub Fill(ByVal RequestId As Long) Implements IUserDefinedWebFormRequests.Fill
+        Public Overridable Overloads Sub Fill(ByVal RequestId As Long) Implements IUserDefinedWebFormRequests.Fill
             ' Earlier filter criteria are cleared first, so this fill selects by request id alone.
             Filter.Reset()
             ' The id is passed as its decimal text, so 42 becomes "42".

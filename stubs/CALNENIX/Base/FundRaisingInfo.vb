@@ -4,6 +4,254 @@
 Namespace CALNENIX.API.Base.FundRaisingInfo
 
     <Serializable()>
+    Partial Public Class FundRaisingAppeal
+        Inherits CALNENIX.API.Generated.FundRaisingInfo.FundRaisingAppeal
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class FundRaisingAppealActivity
+        Inherits CALNENIX.API.Generated.FundRaisingInfo.FundRaisingAppealActivity
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class FundRaisingAppealPremium
+        Inherits CALNENIX.API.Generated.FundRaisingInfo.FundRaisingAppealPremium
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class FundRaisingAppeals
+        Inherits CALNENIX.API.Generated.FundRaisingInfo.FundRaisingAppeals
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class FundRaisingAuctionItem
+        Inherits CALNENIX.API.Generated.FundRaisingInfo.FundRaisingAuctionItem
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class FundRaisingAuctionItemDefault
+        Inherits CALNENIX.API.Generated.FundRaisingInfo.FundRaisingAuctionItemDefault
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class FundRaisingCampaign
+        Inherits CALNENIX.API.Generated.FundRaisingInfo.FundRaisingCampaign
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class FundRaisingCampaigns
+        Inherits CALNENIX.API.Generated.FundRaisingInfo.FundRaisingCampaigns
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class FundRaisingCapabilityScores
+        Inherits CALNENIX.API.Generated.FundRaisingInfo.FundRaisingCapabilityScores
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class FundRaisingCredit
+        Inherits CALNENIX.API.Generated.FundRaisingInfo.FundRaisingCredit
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class FundRaisingCredits
+        Inherits CALNENIX.API.Generated.FundRaisingInfo.FundRaisingCredits
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class FundRaisingCustomer
+        Inherits CALNENIX.API.Generated.FundRaisingInfo.FundRaisingCustomer
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class FundRaisingCustomerGoal
+        Inherits CALNENIX.API.Generated.FundRaisingInfo.FundRaisingCustomerGoal
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
     Partial Public Class FundRaisingCustomerSolicitorTeam
         Inherits CALNENIX.API.Generated.FundRaisingInfo.FundRaisingCustomerSolicitorTeam
         Public Sub New()
@@ -26,6 +274,23 @@ Namespace CALNENIX.API.Base.FundRaisingInfo
     <Serializable()>
     Partial Public Class FundRaisingCustomerSolicitorTeams
         Inherits CALNENIX.API.Generated.FundRaisingInfo.FundRaisingCustomerSolicitorTeams
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class FundRaisingCustomers
+        Inherits CALNENIX.API.Generated.FundRaisingInfo.FundRaisingCustomers
         Public Sub New()
             MyBase.New()
         End Sub

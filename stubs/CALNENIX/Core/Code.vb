@@ -50,6 +50,10 @@ Namespace CALNENIX.API.Core
             End Get
         End Property
 
+        Public Function ToCodeObject() As ICode
+            Return Me
+        End Function
+
         Public Overrides Function ToString() As String
             Return Code
         End Function
@@ -60,6 +64,37 @@ Namespace CALNENIX.API.Core
         Public Sub New(ByVal list As CodeList, ByVal code As String)
             MyBase.New(list, code)
         End Sub
+    End Class
+
+    ''' <summary>Code kinds that name their list by type (LANGUAGE, STATE, CURRENCY) in APP_CODE.</summary>
+    <Serializable()> Public Class AppLanguage
+        Inherits AppCode
+        Public Sub New(ByVal list As CodeList, ByVal code As String)
+            MyBase.New(list, code)
+        End Sub
+    End Class
+
+    <Serializable()> Public Class StateCode
+        Inherits AppCode
+        Public Sub New(ByVal list As CodeList, ByVal code As String)
+            MyBase.New(list, code)
+        End Sub
+    End Class
+
+    <Serializable()> Public Class CurrencyCode
+        Inherits AppCode
+        Public Sub New(ByVal list As CodeList, ByVal code As String)
+            MyBase.New(list, code)
+        End Sub
+    End Class
+
+    ''' <summary>The code lists of the application by type name (App.Codes("Language")).</summary>
+    Public Class AppCodes
+        Default Public ReadOnly Property Item(ByVal type As String) As ICode
+            Get
+                Return New AppCode(New CodeList(Nothing, type, Nothing, False), "")
+            End Get
+        End Property
     End Class
 
     <Serializable()> Public Class CodeListMember

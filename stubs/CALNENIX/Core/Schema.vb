@@ -80,10 +80,42 @@ Namespace CALNENIX.API.Core
         Public Function AsText(ByVal value As Object) As String
             Return Convert.ToString(value)
         End Function
+
+        Public Function Clone() As PropertyInfo
+            Return CType(MemberwiseClone(), PropertyInfo)
+        End Function
     End Class
+
+    Public Interface IValuePropertyInfo
+        Inherits IPropertyInfo
+    End Interface
+
+    Public Interface IStringValuePropertyInfo
+        Inherits IValuePropertyInfo
+    End Interface
+
+    Public Interface IDateValuePropertyInfo
+        Inherits IValuePropertyInfo
+    End Interface
+
+    Public Interface ILongValuePropertyInfo
+        Inherits IValuePropertyInfo
+    End Interface
+
+    Public Interface ICodePropertyInfo
+        Inherits IValuePropertyInfo
+        ReadOnly Property Parameters As List(Of CodeParameter)
+    End Interface
+
+    Public Interface ICodeParameter
+        Property Name As String
+        Property Value As String
+        Property IsColumn As Boolean
+    End Interface
 
     <Serializable()> Public Class ValuePropertyInfo
         Inherits PropertyInfo
+        Implements IValuePropertyInfo
         Public Sub New()
         End Sub
         Public Sub New(ByVal name As String)
@@ -93,15 +125,21 @@ Namespace CALNENIX.API.Core
 
     <Serializable()> Public Class StringValuePropertyInfo
         Inherits ValuePropertyInfo
+        Implements IStringValuePropertyInfo
         Public Sub New()
         End Sub
         Public Sub New(ByVal name As String)
             MyBase.New(name)
         End Sub
+        Public Sub New(ByVal name As String, ByVal caption As String, ByVal columnName As String, ByVal propertyType As PropertyTypeEnum, ByVal isValueType As Boolean)
+            MyBase.New(name)
+            Me.Caption = caption : Me.ColumnName = columnName : Me.PropertyType = propertyType : Me.IsValueType = isValueType
+        End Sub
     End Class
 
     <Serializable()> Public Class DateValuePropertyInfo
         Inherits ValuePropertyInfo
+        Implements IDateValuePropertyInfo
         Public Sub New()
         End Sub
         Public Sub New(ByVal name As String)
@@ -111,6 +149,7 @@ Namespace CALNENIX.API.Core
 
     <Serializable()> Public Class LongValuePropertyInfo
         Inherits ValuePropertyInfo
+        Implements ILongValuePropertyInfo
         Public Sub New()
         End Sub
         Public Sub New(ByVal name As String)
@@ -124,6 +163,10 @@ Namespace CALNENIX.API.Core
         End Sub
         Public Sub New(ByVal name As String)
             MyBase.New(name)
+        End Sub
+        Public Sub New(ByVal name As String, ByVal caption As String, ByVal columnName As String, ByVal propertyType As PropertyTypeEnum, ByVal isValueType As Boolean)
+            MyBase.New(name)
+            Me.Caption = caption : Me.ColumnName = columnName : Me.PropertyType = propertyType : Me.IsValueType = isValueType
         End Sub
     End Class
 
@@ -143,12 +186,17 @@ Namespace CALNENIX.API.Core
         Public Sub New(ByVal name As String)
             MyBase.New(name)
         End Sub
+        Public Sub New(ByVal name As String, ByVal caption As String, ByVal columnName As String, ByVal propertyType As PropertyTypeEnum, ByVal isValueType As Boolean)
+            MyBase.New(name)
+            Me.Caption = caption : Me.ColumnName = columnName : Me.PropertyType = propertyType : Me.IsValueType = isValueType
+        End Sub
     End Class
 
     ''' <summary>A code property: its valid codes come from the code table, chosen by Parameters.</summary>
     <Serializable()> Public Class CodePropertyInfo
         Inherits ValuePropertyInfo
-        Public ReadOnly Property Parameters As New List(Of CodeParameter)
+        Implements ICodePropertyInfo
+        Public ReadOnly Property Parameters As New List(Of CodeParameter) Implements ICodePropertyInfo.Parameters
         Public Sub New()
         End Sub
         Public Sub New(ByVal name As String)
@@ -158,9 +206,13 @@ Namespace CALNENIX.API.Core
 
     ''' <summary>Subsystem / Type / Code of a code list; IsColumn: Value names a column of the same row.</summary>
     <Serializable()> Public Class CodeParameter
-        Public Property Name As String
-        Public Property Value As String
-        Public Property IsColumn As Boolean
+        Implements ICodeParameter
+        Public Property Name As String Implements ICodeParameter.Name
+        Public Property Value As String Implements ICodeParameter.Value
+        Public Property IsColumn As Boolean Implements ICodeParameter.IsColumn
+        Public Sub New(ByVal name As String, ByVal value As String)
+            Me.New(name, value, False)
+        End Sub
         Public Sub New(ByVal name As String, ByVal value As String, ByVal isColumn As Boolean)
             Me.Name = name : Me.Value = value : Me.IsColumn = isColumn
         End Sub
@@ -175,6 +227,14 @@ Namespace CALNENIX.API.Core
         Public Sub New(ByVal name As String)
             MyBase.New(name)
         End Sub
+        Public Sub New(ByVal name As String, ByVal caption As String, ByVal type As Type, ByVal targetCollectionInterface As Type, ByVal minOccurs As Integer, ByVal maxOccurs As Integer,
+                       ByVal relationshipType As RelationshipTypeEnum, ByVal propertyType As PropertyTypeEnum, ByVal isValueType As Boolean, ByVal source As String, ByVal target As String, ByVal isKey As Boolean)
+            MyBase.New(name)
+            Me.Caption = caption : Me.Type = type : Me.PropertyType = propertyType : Me.IsValueType = isValueType
+            Relationship.TargetCollectionInterface = targetCollectionInterface
+            Relationship.MinOccurs = minOccurs : Relationship.MaxOccurs = maxOccurs : Relationship.RelationshipType = relationshipType
+            Relationship.Add(New RelationshipPair(source, target, isKey, ValuePropogationFlags.Query))
+        End Sub
     End Class
 
     <Serializable()> Public Class Relationship
@@ -183,6 +243,7 @@ Namespace CALNENIX.API.Core
         Public Property MinOccurs As Integer
         Public Property MaxOccurs As Integer
         Public Property RelationshipType As RelationshipTypeEnum
+        Public Property AttributeName As String
         Public ReadOnly Property Pairs As New List(Of RelationshipPair)
         Public Sub Add(ByVal pair As RelationshipPair)
             Pairs.Add(pair)
@@ -247,6 +308,8 @@ Namespace CALNENIX.API.Core
         Property TableName As String
         Property DatabaseObjectType As DatabaseObjectTypeEnum
         ReadOnly Property PropertyInfoList As IPropertyInfoList
+        ReadOnly Property PropertyInfos As IPropertyInfoList
+        ReadOnly Property Properties As IPropertyInfoList
         Sub Add(ByVal info As IPropertyInfo)
     End Interface
 
@@ -258,7 +321,13 @@ Namespace CALNENIX.API.Core
         Public Property DatabaseObjectType As DatabaseObjectTypeEnum Implements ISchema.DatabaseObjectType
         Public ReadOnly Property PropertyInfoList As IPropertyInfoList = New PropertyInfoList() Implements ISchema.PropertyInfoList
 
-        Public ReadOnly Property Properties As IPropertyInfoList
+        Public ReadOnly Property PropertyInfos As IPropertyInfoList Implements ISchema.PropertyInfos
+            Get
+                Return PropertyInfoList
+            End Get
+        End Property
+
+        Public ReadOnly Property Properties As IPropertyInfoList Implements ISchema.Properties
             Get
                 Return PropertyInfoList
             End Get
@@ -269,8 +338,31 @@ Namespace CALNENIX.API.Core
         End Sub
     End Class
 
+    Public Interface ISchemaList
+        Sub Add(ByVal schema As ISchema)
+        Default ReadOnly Property Item(ByVal index As Integer) As ISchema
+        ReadOnly Property Count As Integer
+    End Interface
+
     <Serializable()> Public Class SchemaList
         Inherits List(Of ISchema)
+        Implements ISchemaList
+
+        Private Sub AddSchema(ByVal schema As ISchema) Implements ISchemaList.Add
+            Add(schema)
+        End Sub
+
+        Private ReadOnly Property ItemAt(ByVal index As Integer) As ISchema Implements ISchemaList.Item
+            Get
+                Return Me(index)
+            End Get
+        End Property
+
+        Private ReadOnly Property CountOf As Integer Implements ISchemaList.Count
+            Get
+                Return Count
+            End Get
+        End Property
     End Class
 
 End Namespace
