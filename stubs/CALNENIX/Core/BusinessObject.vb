@@ -99,6 +99,11 @@ Namespace CALNENIX.API.Core
                 If list.IsSubcodeList Then Return New AppSubcode(list, Convert.ToString(v))
                 Return New AppCode(list, Convert.ToString(v))
             End If
+            ' A value-type property reads its type's value: the type's default when the column is empty.
+            If p IsNot Nothing AndAlso p.Type IsNot Nothing AndAlso p.Type.IsValueType AndAlso Not p.Type.IsEnum Then
+                If v Is Nothing Then Return Activator.CreateInstance(p.Type)
+                If v.GetType() IsNot p.Type AndAlso TypeOf v Is IConvertible Then Return Convert.ChangeType(v, p.Type, Globalization.CultureInfo.InvariantCulture)
+            End If
             Return v
         End Function
 

@@ -217,6 +217,7 @@ Namespace CALNENIX.API.Core
             For Each item As IBusinessObject In _items
                 Dim bo As BusinessObject = TryCast(item, BusinessObject)
                 If bo Is Nothing OrElse bo.Row Is Nothing Then Continue For
+                If bo.Row.RowState = DataRowState.Added Then Number(bo)
                 If bo.Row.RowState = DataRowState.Added OrElse bo.Row.RowState = DataRowState.Modified Then Validator.Check(bo, _issues)
             Next
             If _issues.ErrorCount > 0 Then Return False
@@ -225,6 +226,22 @@ Namespace CALNENIX.API.Core
             If t IsNot Nothing Then t.AcceptChanges()
             Return True
         End Function
+
+        ''' <summary>Gives a new row's empty auto-numbered columns the next number of their column.</summary>
+        Private Sub Number(ByVal item As BusinessObject)
+            If Schema Is Nothing Then Return
+            For Each p As IPropertyInfo In Schema.PropertyInfoList
+                If Not p.IsAutoNumbered Then Continue For
+                Dim column As String = item.ColumnFor(p.Name)
+                Dim v As Object = item.ColumnValue(column)
+                If v IsNot Nothing AndAlso Convert.ToString(v) <> "0" AndAlso Convert.ToString(v) <> "" Then Continue For
+                Dim max As Decimal = 0
+                For Each r As DataRow In item.Row.Table.Rows
+                    If r.RowState <> DataRowState.Deleted AndAlso r.Table.Columns.Contains(column) AndAlso Not r.IsNull(column) Then max = Math.Max(max, Convert.ToDecimal(r(column)))
+                Next
+                item.Setter(p.Name, max + 1)
+            Next
+        End Sub
 
         Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
             Return _items.GetEnumerator()
