@@ -18,21 +18,27 @@ Namespace CALNENIX.API.AccountingInfo
         Overloads Sub Fill(ByVal ParamArray keys As Object())
     End Interface
 
+    Public Interface IARBatche
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
+        Property Details As Global.CALNENIX.API.AccountingInfo.IARBatchDetails
+    End Interface
+
     Public Interface IARBatches
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.Core.IBusinessObject
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.AccountingInfo.IARBatche
+        Shadows ReadOnly Property ValidationIssues As Global.CALNENIX.API.Core.Validation.IIssuesCollection
     End Interface
 
     Public Interface IARReceipt
         Inherits Global.CALNENIX.API.Core.IBusinessObject
-        Property ActualAmount As Nullable(Of Decimal)
+        Property ActualAmount As Decimal
         Property AddCCToOrderLine As Boolean
         Property BankAccountNumber As String
         Property BankRoutingNumber As String
         Property BatchDetailInfo As Global.CALNENIX.API.AccountingInfo.IBatchDetailInfo
         Property BatchInfo As Global.CALNENIX.API.AccountingInfo.IBatchInfo
         Property BillMasterCustomerId As String
-        Property BillSubCustomerId As Nullable(Of Integer)
+        Property BillSubCustomerId As Integer
         Property BirthDate As Date
         Property CCAddress1 As String
         Property CCAuthorization As String
@@ -57,21 +63,21 @@ Namespace CALNENIX.API.AccountingInfo
         Property IPAddress As String
         Property IsCreditCardReceipt As Boolean
         Property MasterCustomerId As String
-        Property PartialCCAccountNumber As String
+        Property PartialCCAccountNumber As Object()
         Property PayorHasCreditCardOfRecord As Boolean
         Property PaypalPayorId As String
         Property PaypalToken As String
         Property PaypalTransactionId As String
         Property PersonalIdentifier As String
         Property PhoneNumber As String
-        Property ReceiptDate As Nullable(Of Date)
-        Property ReceiptNumber As Nullable(Of Long)
+        Property ReceiptDate As Date
+        Property ReceiptNumber As Long
         Property ReceiptStatusCodeString As String
         Property ReceiptTypeCodeString As String
         Property ReceiptTypeInfo As Global.CALNENIX.API.AccountingInfo.IReceiptTypeInfo
-        Property SubCustomerId As Nullable(Of Integer)
+        Property SubCustomerId As Integer
         Property Transactions As Global.CALNENIX.API.AccountingInfo.IARTransactions
-        Property ValidationIssues As Global.CALNENIX.API.Core.Validation.IssuesCollection
+        Property ValidationIssues As Global.CALNENIX.API.Core.Validation.IIssuesCollection
         Property XferOrderLineNumberFrom As Integer
         Property XferOrderLineNumberTo As Integer
         Property XferOrderNumberFrom As String
@@ -102,6 +108,7 @@ Namespace CALNENIX.API.AccountingInfo
     Public Interface IARReceipts
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.AccountingInfo.IARReceipt
+        Shadows ReadOnly Property ValidationIssues As Global.CALNENIX.API.Core.Validation.IIssuesCollection
         Property AddModOperatorAlias As String
         Function AddNew() As Global.CALNENIX.API.AccountingInfo.IARReceipt
         Sub CreateReceiptForUnsavedOrder(ByVal p0 As Global.CALNENIX.API.OrderInfo.IOrderMasters, ByVal p1 As String, ByVal p2 As Decimal, ByVal p3 As Boolean, ByVal p4 As Boolean, ByVal p5 As Boolean, ByVal p6 As Long, Optional ByVal p7 As String = Nothing, Optional ByVal p8 As String = Nothing)
@@ -114,7 +121,12 @@ Namespace CALNENIX.API.AccountingInfo
         Inherits Global.CALNENIX.API.Core.IBusinessObject
         Property ActualAmount As Decimal
         Property BaseAmount As Decimal
+        Property BillMasterCustomerId As Object()
+        Property BillSubCustomerId As String
         Property Children As Global.CALNENIX.API.OrderInfo.IChildren
+        Property InvoiceNumber As String
+        Property OrderLineNumber As String
+        Property OrderNumber As String
         Property ReceiptNumber As Integer
         Property TransactionTypeCodeString As String
     End Interface
@@ -231,6 +243,35 @@ Namespace CALNENIX.API.Generated.AccountingInfo
     End Class
 
     <Serializable()>
+    Partial Public Class ARBatche
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.AccountingInfo.IARBatche
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private Property IARBatche_Details As Global.CALNENIX.API.AccountingInfo.IARBatchDetails Implements Global.CALNENIX.API.AccountingInfo.IARBatche.Details
+            Get
+                Return CType(S.Children(Me, "Details", GetType(Global.CALNENIX.API.AccountingInfo.IARBatchDetails)), Global.CALNENIX.API.AccountingInfo.IARBatchDetails)
+            End Get
+            Set(ByVal value As Global.CALNENIX.API.AccountingInfo.IARBatchDetails)
+                S.SetRelated(Me, "Details", value)
+            End Set
+        End Property
+    End Class
+
+    <Serializable()>
     Partial Public Class ARBatches
         Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
         Implements Global.CALNENIX.API.AccountingInfo.IARBatches
@@ -246,20 +287,25 @@ Namespace CALNENIX.API.Generated.AccountingInfo
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
-        Private ReadOnly Property IARBatches_Item(ByVal index As Integer) As Global.CALNENIX.API.Core.IBusinessObject Implements Global.CALNENIX.API.AccountingInfo.IARBatches.Item
+        Private ReadOnly Property IARBatches_Item(ByVal index As Integer) As Global.CALNENIX.API.AccountingInfo.IARBatche Implements Global.CALNENIX.API.AccountingInfo.IARBatches.Item
             Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.Core.IBusinessObject)
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.AccountingInfo.IARBatche)
+            End Get
+        End Property
+        Private ReadOnly Property IARBatches_ValidationIssues As Global.CALNENIX.API.Core.Validation.IIssuesCollection Implements Global.CALNENIX.API.AccountingInfo.IARBatches.ValidationIssues
+            Get
+                Return MyBase.ValidationIssues
             End Get
         End Property
     End Class
 
     Partial Public Class ARReceipt
         Implements Global.CALNENIX.API.AccountingInfo.IARReceipt
-        Private Property IARReceipt_ActualAmount As Nullable(Of Decimal) Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.ActualAmount
+        Private Property IARReceipt_ActualAmount As Decimal Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.ActualAmount
             Get
-                Return S.Value(Of Nullable(Of Decimal))(Me, "ActualAmount")
+                Return S.Value(Of Decimal)(Me, "ActualAmount")
             End Get
-            Set(ByVal value As Nullable(Of Decimal))
+            Set(ByVal value As Decimal)
                 S.SetValue(Me, "ActualAmount", value)
             End Set
         End Property
@@ -311,11 +357,11 @@ Namespace CALNENIX.API.Generated.AccountingInfo
                 S.SetValue(Me, "BillMasterCustomerId", value)
             End Set
         End Property
-        Private Property IARReceipt_BillSubCustomerId As Nullable(Of Integer) Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.BillSubCustomerId
+        Private Property IARReceipt_BillSubCustomerId As Integer Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.BillSubCustomerId
             Get
-                Return S.Value(Of Nullable(Of Integer))(Me, "BillSubCustomerId")
+                Return S.Value(Of Integer)(Me, "BillSubCustomerId")
             End Get
-            Set(ByVal value As Nullable(Of Integer))
+            Set(ByVal value As Integer)
                 S.SetValue(Me, "BillSubCustomerId", value)
             End Set
         End Property
@@ -511,11 +557,11 @@ Namespace CALNENIX.API.Generated.AccountingInfo
                 S.SetValue(Me, "MasterCustomerId", value)
             End Set
         End Property
-        Private Property IARReceipt_PartialCCAccountNumber As String Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.PartialCCAccountNumber
+        Private Property IARReceipt_PartialCCAccountNumber As Object() Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.PartialCCAccountNumber
             Get
-                Return S.Value(Of String)(Me, "PartialCCAccountNumber")
+                Return S.Value(Of Object())(Me, "PartialCCAccountNumber")
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Object())
                 S.SetValue(Me, "PartialCCAccountNumber", value)
             End Set
         End Property
@@ -567,19 +613,19 @@ Namespace CALNENIX.API.Generated.AccountingInfo
                 S.SetValue(Me, "PhoneNumber", value)
             End Set
         End Property
-        Private Property IARReceipt_ReceiptDate As Nullable(Of Date) Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.ReceiptDate
+        Private Property IARReceipt_ReceiptDate As Date Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.ReceiptDate
             Get
-                Return S.Value(Of Nullable(Of Date))(Me, "ReceiptDate")
+                Return S.Value(Of Date)(Me, "ReceiptDate")
             End Get
-            Set(ByVal value As Nullable(Of Date))
+            Set(ByVal value As Date)
                 S.SetValue(Me, "ReceiptDate", value)
             End Set
         End Property
-        Private Property IARReceipt_ReceiptNumber As Nullable(Of Long) Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.ReceiptNumber
+        Private Property IARReceipt_ReceiptNumber As Long Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.ReceiptNumber
             Get
-                Return S.Value(Of Nullable(Of Long))(Me, "ReceiptNumber")
+                Return S.Value(Of Long)(Me, "ReceiptNumber")
             End Get
-            Set(ByVal value As Nullable(Of Long))
+            Set(ByVal value As Long)
                 S.SetValue(Me, "ReceiptNumber", value)
             End Set
         End Property
@@ -607,11 +653,11 @@ Namespace CALNENIX.API.Generated.AccountingInfo
                 S.SetRelated(Me, "ReceiptTypeInfo", value)
             End Set
         End Property
-        Private Property IARReceipt_SubCustomerId As Nullable(Of Integer) Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.SubCustomerId
+        Private Property IARReceipt_SubCustomerId As Integer Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.SubCustomerId
             Get
-                Return S.Value(Of Nullable(Of Integer))(Me, "SubCustomerId")
+                Return S.Value(Of Integer)(Me, "SubCustomerId")
             End Get
-            Set(ByVal value As Nullable(Of Integer))
+            Set(ByVal value As Integer)
                 S.SetValue(Me, "SubCustomerId", value)
             End Set
         End Property
@@ -623,11 +669,11 @@ Namespace CALNENIX.API.Generated.AccountingInfo
                 S.SetRelated(Me, "Transactions", value)
             End Set
         End Property
-        Private Property IARReceipt_ValidationIssues As Global.CALNENIX.API.Core.Validation.IssuesCollection Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.ValidationIssues
+        Private Property IARReceipt_ValidationIssues As Global.CALNENIX.API.Core.Validation.IIssuesCollection Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.ValidationIssues
             Get
                 Return S.Issues(Me)
             End Get
-            Set(ByVal value As Global.CALNENIX.API.Core.Validation.IssuesCollection)
+            Set(ByVal value As Global.CALNENIX.API.Core.Validation.IIssuesCollection)
             End Set
         End Property
         Private Property IARReceipt_XferOrderLineNumberFrom As Integer Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.XferOrderLineNumberFrom
@@ -773,6 +819,11 @@ Namespace CALNENIX.API.Generated.AccountingInfo
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.AccountingInfo.IARReceipt)
             End Get
         End Property
+        Private ReadOnly Property IARReceipts_ValidationIssues As Global.CALNENIX.API.Core.Validation.IIssuesCollection Implements Global.CALNENIX.API.AccountingInfo.IARReceipts.ValidationIssues
+            Get
+                Return MyBase.ValidationIssues
+            End Get
+        End Property
         Private Property IARReceipts_AddModOperatorAlias As String Implements Global.CALNENIX.API.AccountingInfo.IARReceipts.AddModOperatorAlias
             Get
                 Return S.Extra(Of String)(Me, "AddModOperatorAlias")
@@ -833,12 +884,52 @@ Namespace CALNENIX.API.Generated.AccountingInfo
                 S.SetValue(Me, "BaseAmount", value)
             End Set
         End Property
+        Private Property IARTransaction_BillMasterCustomerId As Object() Implements Global.CALNENIX.API.AccountingInfo.IARTransaction.BillMasterCustomerId
+            Get
+                Return S.Value(Of Object())(Me, "BillMasterCustomerId")
+            End Get
+            Set(ByVal value As Object())
+                S.SetValue(Me, "BillMasterCustomerId", value)
+            End Set
+        End Property
+        Private Property IARTransaction_BillSubCustomerId As String Implements Global.CALNENIX.API.AccountingInfo.IARTransaction.BillSubCustomerId
+            Get
+                Return S.Value(Of String)(Me, "BillSubCustomerId")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "BillSubCustomerId", value)
+            End Set
+        End Property
         Private Property IARTransaction_Children As Global.CALNENIX.API.OrderInfo.IChildren Implements Global.CALNENIX.API.AccountingInfo.IARTransaction.Children
             Get
                 Return CType(S.Children(Me, "Children", GetType(Global.CALNENIX.API.OrderInfo.IChildren)), Global.CALNENIX.API.OrderInfo.IChildren)
             End Get
             Set(ByVal value As Global.CALNENIX.API.OrderInfo.IChildren)
                 S.SetRelated(Me, "Children", value)
+            End Set
+        End Property
+        Private Property IARTransaction_InvoiceNumber As String Implements Global.CALNENIX.API.AccountingInfo.IARTransaction.InvoiceNumber
+            Get
+                Return S.Value(Of String)(Me, "InvoiceNumber")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "InvoiceNumber", value)
+            End Set
+        End Property
+        Private Property IARTransaction_OrderLineNumber As String Implements Global.CALNENIX.API.AccountingInfo.IARTransaction.OrderLineNumber
+            Get
+                Return S.Value(Of String)(Me, "OrderLineNumber")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "OrderLineNumber", value)
+            End Set
+        End Property
+        Private Property IARTransaction_OrderNumber As String Implements Global.CALNENIX.API.AccountingInfo.IARTransaction.OrderNumber
+            Get
+                Return S.Value(Of String)(Me, "OrderNumber")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "OrderNumber", value)
             End Set
         End Property
         Private Property IARTransaction_ReceiptNumber As Integer Implements Global.CALNENIX.API.AccountingInfo.IARTransaction.ReceiptNumber

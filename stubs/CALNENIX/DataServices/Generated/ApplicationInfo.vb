@@ -6,9 +6,11 @@ Namespace CALNENIX.API.ApplicationInfo
 
     Public Interface IApplicationCode
         Inherits Global.CALNENIX.API.Core.IBusinessObject
+        Property ActiveFlag As Boolean
         Property AvailableToWebFlag As Boolean
         Property Code As String
         Property Description As String
+        Property DisplayOrder As Integer
         Property Option1 As String
         Property Option3 As String
         Property Option4 As String
@@ -33,6 +35,11 @@ Namespace CALNENIX.API.ApplicationInfo
         Property PhoneCountryCode As String
     End Interface
 
+    Public Interface IApplicationCurrencies
+        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.ApplicationInfo.IApplicationCurrency
+    End Interface
+
     Public Interface IApplicationCurrency
         Inherits Global.CALNENIX.API.Core.IBusinessObject
         Property CurrencyCode As String
@@ -42,6 +49,11 @@ Namespace CALNENIX.API.ApplicationInfo
     Public Interface IApplicationExchangeRate
         Inherits Global.CALNENIX.API.Core.IBusinessObject
         Property Xrate As Object
+    End Interface
+
+    Public Interface IApplicationExchangeRates
+        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.ApplicationInfo.IApplicationExchangeRate
     End Interface
 
     Public Interface IApplicationGdprMasterConsentOptInOptOut
@@ -57,13 +69,18 @@ Namespace CALNENIX.API.ApplicationInfo
     Public Interface IApplicationGdprMasterConsentOptInOptOuts
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.ApplicationInfo.IApplicationGdprMasterConsentOptInOptOut
+        Shadows ReadOnly Property ValidationIssues As Global.CALNENIX.API.Core.Validation.IIssuesCollection
         Function AddNew() As Global.CALNENIX.API.ApplicationInfo.IApplicationGdprMasterConsentOptInOptOut
         Overloads Sub Fill(ByVal ParamArray keys As Object())
     End Interface
 
+    Public Interface IApplicationImage
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
+    End Interface
+
     Public Interface IApplicationImages
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.Core.IBusinessObject
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.ApplicationInfo.IApplicationImage
         Overloads Sub Fill(ByVal ParamArray keys As Object())
         Sub Remove(ByVal p0 As Object)
         Overloads Function Save() As Boolean
@@ -72,16 +89,32 @@ Namespace CALNENIX.API.ApplicationInfo
     Public Interface IApplicationOrganization
         Inherits Global.CALNENIX.API.Core.IBusinessObject
         Property CurrencyCodeString As String
+        Property DefaultCountryCodeString As String
+    End Interface
+
+    Public Interface IApplicationOrganizationUnit
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
+        Property BillMePurchaseOrderRequiredFlag As Boolean
+        Property OrderDomesticShipCountries As Global.CALNENIX.API.Core.IBusinessObjectCollection
+        Property SubAuditPersonalQuestion As String
+        Property WebDomesticShipViaString As String
+        Property WebForeignShipViaString As String
+        Function SetCurrentECommerceBatch() As Global.CALNENIX.API.AccountingInfo.IARBatches
     End Interface
 
     Public Interface IApplicationOrganizationUnits
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.Core.IBusinessObject
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.ApplicationInfo.IApplicationOrganizationUnit
+    End Interface
+
+    Public Interface IApplicationParameter
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
+        Property ParameterValue As String
     End Interface
 
     Public Interface IApplicationParameters
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.Core.IBusinessObject
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.ApplicationInfo.IApplicationParameter
         Overloads Sub Fill(ByVal ParamArray keys As Object())
     End Interface
 
@@ -114,11 +147,18 @@ Namespace CALNENIX.API.ApplicationInfo
 
     Public Interface IApplicationSubcode
         Inherits Global.CALNENIX.API.Core.IBusinessObject
+        Property ActiveFlag As Boolean
+        Property AvailableToWebFlag As Boolean
     End Interface
 
     Public Interface IApplicationSubcodes
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.ApplicationInfo.IApplicationSubcode
+    End Interface
+
+    Public Interface IOrderDomesticShipCountrys
+        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderDomesticShipCountry
     End Interface
 
 End Namespace
@@ -127,6 +167,14 @@ Namespace CALNENIX.API.Generated.ApplicationInfo
 
     Partial Public Class ApplicationCode
         Implements Global.CALNENIX.API.ApplicationInfo.IApplicationCode
+        Private Property IApplicationCode_ActiveFlag As Boolean Implements Global.CALNENIX.API.ApplicationInfo.IApplicationCode.ActiveFlag
+            Get
+                Return S.Value(Of Boolean)(Me, "ActiveFlag")
+            End Get
+            Set(ByVal value As Boolean)
+                S.SetValue(Me, "ActiveFlag", value)
+            End Set
+        End Property
         Private Property IApplicationCode_AvailableToWebFlag As Boolean Implements Global.CALNENIX.API.ApplicationInfo.IApplicationCode.AvailableToWebFlag
             Get
                 Return S.Value(Of Boolean)(Me, "AvailableToWebFlag")
@@ -149,6 +197,14 @@ Namespace CALNENIX.API.Generated.ApplicationInfo
             End Get
             Set(ByVal value As String)
                 S.SetValue(Me, "Description", value)
+            End Set
+        End Property
+        Private Property IApplicationCode_DisplayOrder As Integer Implements Global.CALNENIX.API.ApplicationInfo.IApplicationCode.DisplayOrder
+            Get
+                Return S.Value(Of Integer)(Me, "DisplayOrder")
+            End Get
+            Set(ByVal value As Integer)
+                S.SetValue(Me, "DisplayOrder", value)
             End Set
         End Property
         Private Property IApplicationCode_Option1 As String Implements Global.CALNENIX.API.ApplicationInfo.IApplicationCode.Option1
@@ -234,6 +290,15 @@ Namespace CALNENIX.API.Generated.ApplicationInfo
         End Property
     End Class
 
+    Partial Public Class ApplicationCurrencies
+        Implements Global.CALNENIX.API.ApplicationInfo.IApplicationCurrencies
+        Private ReadOnly Property IApplicationCurrencies_Item(ByVal index As Integer) As Global.CALNENIX.API.ApplicationInfo.IApplicationCurrency Implements Global.CALNENIX.API.ApplicationInfo.IApplicationCurrencies.Item
+            Get
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.ApplicationInfo.IApplicationCurrency)
+            End Get
+        End Property
+    End Class
+
     Partial Public Class ApplicationCurrency
         Implements Global.CALNENIX.API.ApplicationInfo.IApplicationCurrency
         Private Property IApplicationCurrency_CurrencyCode As String Implements Global.CALNENIX.API.ApplicationInfo.IApplicationCurrency.CurrencyCode
@@ -263,6 +328,15 @@ Namespace CALNENIX.API.Generated.ApplicationInfo
             Set(ByVal value As Object)
                 S.SetValue(Me, "Xrate", value)
             End Set
+        End Property
+    End Class
+
+    Partial Public Class ApplicationExchangeRates
+        Implements Global.CALNENIX.API.ApplicationInfo.IApplicationExchangeRates
+        Private ReadOnly Property IApplicationExchangeRates_Item(ByVal index As Integer) As Global.CALNENIX.API.ApplicationInfo.IApplicationExchangeRate Implements Global.CALNENIX.API.ApplicationInfo.IApplicationExchangeRates.Item
+            Get
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.ApplicationInfo.IApplicationExchangeRate)
+            End Get
         End Property
     End Class
 
@@ -356,11 +430,37 @@ Namespace CALNENIX.API.Generated.ApplicationInfo
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.ApplicationInfo.IApplicationGdprMasterConsentOptInOptOut)
             End Get
         End Property
+        Private ReadOnly Property IApplicationGdprMasterConsentOptInOptOuts_ValidationIssues As Global.CALNENIX.API.Core.Validation.IIssuesCollection Implements Global.CALNENIX.API.ApplicationInfo.IApplicationGdprMasterConsentOptInOptOuts.ValidationIssues
+            Get
+                Return MyBase.ValidationIssues
+            End Get
+        End Property
         Private Function IApplicationGdprMasterConsentOptInOptOuts_AddNew() As Global.CALNENIX.API.ApplicationInfo.IApplicationGdprMasterConsentOptInOptOut Implements Global.CALNENIX.API.ApplicationInfo.IApplicationGdprMasterConsentOptInOptOuts.AddNew
             Return CType(S.AddNew(Me), Global.CALNENIX.API.ApplicationInfo.IApplicationGdprMasterConsentOptInOptOut)
         End Function
         Private Sub IApplicationGdprMasterConsentOptInOptOuts_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.ApplicationInfo.IApplicationGdprMasterConsentOptInOptOuts.Fill
             S.FillByKeys(Me, keys)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class ApplicationImage
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.ApplicationInfo.IApplicationImage
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
         End Sub
     End Class
 
@@ -380,9 +480,9 @@ Namespace CALNENIX.API.Generated.ApplicationInfo
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
-        Private ReadOnly Property IApplicationImages_Item(ByVal index As Integer) As Global.CALNENIX.API.Core.IBusinessObject Implements Global.CALNENIX.API.ApplicationInfo.IApplicationImages.Item
+        Private ReadOnly Property IApplicationImages_Item(ByVal index As Integer) As Global.CALNENIX.API.ApplicationInfo.IApplicationImage Implements Global.CALNENIX.API.ApplicationInfo.IApplicationImages.Item
             Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.Core.IBusinessObject)
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.ApplicationInfo.IApplicationImage)
             End Get
         End Property
         Private Sub IApplicationImages_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.ApplicationInfo.IApplicationImages.Fill
@@ -406,6 +506,78 @@ Namespace CALNENIX.API.Generated.ApplicationInfo
                 S.SetValue(Me, "CurrencyCodeString", value)
             End Set
         End Property
+        Private Property IApplicationOrganization_DefaultCountryCodeString As String Implements Global.CALNENIX.API.ApplicationInfo.IApplicationOrganization.DefaultCountryCodeString
+            Get
+                Return S.Value(Of String)(Me, "DefaultCountryCodeString")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "DefaultCountryCodeString", value)
+            End Set
+        End Property
+    End Class
+
+    <Serializable()>
+    Partial Public Class ApplicationOrganizationUnit
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.ApplicationInfo.IApplicationOrganizationUnit
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private Property IApplicationOrganizationUnit_BillMePurchaseOrderRequiredFlag As Boolean Implements Global.CALNENIX.API.ApplicationInfo.IApplicationOrganizationUnit.BillMePurchaseOrderRequiredFlag
+            Get
+                Return S.Value(Of Boolean)(Me, "BillMePurchaseOrderRequiredFlag")
+            End Get
+            Set(ByVal value As Boolean)
+                S.SetValue(Me, "BillMePurchaseOrderRequiredFlag", value)
+            End Set
+        End Property
+        Private Property IApplicationOrganizationUnit_OrderDomesticShipCountries As Global.CALNENIX.API.Core.IBusinessObjectCollection Implements Global.CALNENIX.API.ApplicationInfo.IApplicationOrganizationUnit.OrderDomesticShipCountries
+            Get
+                Return CType(S.Children(Me, "OrderDomesticShipCountries", GetType(Global.CALNENIX.API.Core.IBusinessObjectCollection)), Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            End Get
+            Set(ByVal value As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+                S.SetRelated(Me, "OrderDomesticShipCountries", value)
+            End Set
+        End Property
+        Private Property IApplicationOrganizationUnit_SubAuditPersonalQuestion As String Implements Global.CALNENIX.API.ApplicationInfo.IApplicationOrganizationUnit.SubAuditPersonalQuestion
+            Get
+                Return S.Value(Of String)(Me, "SubAuditPersonalQuestion")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "SubAuditPersonalQuestion", value)
+            End Set
+        End Property
+        Private Property IApplicationOrganizationUnit_WebDomesticShipViaString As String Implements Global.CALNENIX.API.ApplicationInfo.IApplicationOrganizationUnit.WebDomesticShipViaString
+            Get
+                Return S.Value(Of String)(Me, "WebDomesticShipViaString")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "WebDomesticShipViaString", value)
+            End Set
+        End Property
+        Private Property IApplicationOrganizationUnit_WebForeignShipViaString As String Implements Global.CALNENIX.API.ApplicationInfo.IApplicationOrganizationUnit.WebForeignShipViaString
+            Get
+                Return S.Value(Of String)(Me, "WebForeignShipViaString")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "WebForeignShipViaString", value)
+            End Set
+        End Property
+        Private Function IApplicationOrganizationUnit_SetCurrentECommerceBatch() As Global.CALNENIX.API.AccountingInfo.IARBatches Implements Global.CALNENIX.API.ApplicationInfo.IApplicationOrganizationUnit.SetCurrentECommerceBatch
+            Return Nothing
+        End Function
     End Class
 
     <Serializable()>
@@ -424,10 +596,39 @@ Namespace CALNENIX.API.Generated.ApplicationInfo
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
-        Private ReadOnly Property IApplicationOrganizationUnits_Item(ByVal index As Integer) As Global.CALNENIX.API.Core.IBusinessObject Implements Global.CALNENIX.API.ApplicationInfo.IApplicationOrganizationUnits.Item
+        Private ReadOnly Property IApplicationOrganizationUnits_Item(ByVal index As Integer) As Global.CALNENIX.API.ApplicationInfo.IApplicationOrganizationUnit Implements Global.CALNENIX.API.ApplicationInfo.IApplicationOrganizationUnits.Item
             Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.Core.IBusinessObject)
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.ApplicationInfo.IApplicationOrganizationUnit)
             End Get
+        End Property
+    End Class
+
+    <Serializable()>
+    Partial Public Class ApplicationParameter
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.ApplicationInfo.IApplicationParameter
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private Property IApplicationParameter_ParameterValue As String Implements Global.CALNENIX.API.ApplicationInfo.IApplicationParameter.ParameterValue
+            Get
+                Return S.Value(Of String)(Me, "ParameterValue")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "ParameterValue", value)
+            End Set
         End Property
     End Class
 
@@ -447,9 +648,9 @@ Namespace CALNENIX.API.Generated.ApplicationInfo
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
-        Private ReadOnly Property IApplicationParameters_Item(ByVal index As Integer) As Global.CALNENIX.API.Core.IBusinessObject Implements Global.CALNENIX.API.ApplicationInfo.IApplicationParameters.Item
+        Private ReadOnly Property IApplicationParameters_Item(ByVal index As Integer) As Global.CALNENIX.API.ApplicationInfo.IApplicationParameter Implements Global.CALNENIX.API.ApplicationInfo.IApplicationParameters.Item
             Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.Core.IBusinessObject)
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.ApplicationInfo.IApplicationParameter)
             End Get
         End Property
         Private Sub IApplicationParameters_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.ApplicationInfo.IApplicationParameters.Fill
@@ -619,6 +820,22 @@ Namespace CALNENIX.API.Generated.ApplicationInfo
 
     Partial Public Class ApplicationSubcode
         Implements Global.CALNENIX.API.ApplicationInfo.IApplicationSubcode
+        Private Property IApplicationSubcode_ActiveFlag As Boolean Implements Global.CALNENIX.API.ApplicationInfo.IApplicationSubcode.ActiveFlag
+            Get
+                Return S.Value(Of Boolean)(Me, "ActiveFlag")
+            End Get
+            Set(ByVal value As Boolean)
+                S.SetValue(Me, "ActiveFlag", value)
+            End Set
+        End Property
+        Private Property IApplicationSubcode_AvailableToWebFlag As Boolean Implements Global.CALNENIX.API.ApplicationInfo.IApplicationSubcode.AvailableToWebFlag
+            Get
+                Return S.Value(Of Boolean)(Me, "AvailableToWebFlag")
+            End Get
+            Set(ByVal value As Boolean)
+                S.SetValue(Me, "AvailableToWebFlag", value)
+            End Set
+        End Property
     End Class
 
     Partial Public Class ApplicationSubcodes
@@ -626,6 +843,29 @@ Namespace CALNENIX.API.Generated.ApplicationInfo
         Private ReadOnly Property IApplicationSubcodes_Item(ByVal index As Integer) As Global.CALNENIX.API.ApplicationInfo.IApplicationSubcode Implements Global.CALNENIX.API.ApplicationInfo.IApplicationSubcodes.Item
             Get
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.ApplicationInfo.IApplicationSubcode)
+            End Get
+        End Property
+    End Class
+
+    <Serializable()>
+    Partial Public Class OrderDomesticShipCountrys
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
+        Implements Global.CALNENIX.API.ApplicationInfo.IOrderDomesticShipCountrys
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private ReadOnly Property IOrderDomesticShipCountrys_Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderDomesticShipCountry Implements Global.CALNENIX.API.ApplicationInfo.IOrderDomesticShipCountrys.Item
+            Get
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.OrderInfo.IOrderDomesticShipCountry)
             End Get
         End Property
     End Class

@@ -6,6 +6,7 @@ Namespace CALNENIX.API.AwardInfo
 
     Public Interface IAwardNomineeDocument
         Inherits Global.CALNENIX.API.Core.IBusinessObject
+        Property AwardNomineeDocumentId As Long
     End Interface
 
     Public Interface IAwardNomineeDocuments
@@ -36,6 +37,9 @@ Namespace CALNENIX.API.AwardInfo
 
     Public Interface IAwardProgramCondition
         Inherits Global.CALNENIX.API.Core.IBusinessObject
+        Property ConditionTypeCodeString As String
+        Property Description As String
+        Property SortOrder As Integer
     End Interface
 
     Public Interface IAwardProgramConditions
@@ -45,6 +49,7 @@ Namespace CALNENIX.API.AwardInfo
 
     Public Interface IAwardProgramFile
         Inherits Global.CALNENIX.API.Core.IBusinessObject
+        Property SortOrder As Object
     End Interface
 
     Public Interface IAwardProgramFiles
@@ -55,6 +60,7 @@ Namespace CALNENIX.API.AwardInfo
 
     Public Interface IAwardProgramLink
         Inherits Global.CALNENIX.API.Core.IBusinessObject
+        Property SortOrder As Object
     End Interface
 
     Public Interface IAwardProgramLinks
@@ -66,6 +72,7 @@ Namespace CALNENIX.API.AwardInfo
     Public Interface IAwardProgramSponsor
         Inherits Global.CALNENIX.API.Core.IBusinessObject
         Property AwardId As String
+        Property SponsorLabelName As String
     End Interface
 
     Public Interface IAwardProgramSponsors
@@ -110,6 +117,14 @@ Namespace CALNENIX.API.Generated.AwardInfo
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
+        Private Property IAwardNomineeDocument_AwardNomineeDocumentId As Long Implements Global.CALNENIX.API.AwardInfo.IAwardNomineeDocument.AwardNomineeDocumentId
+            Get
+                Return S.Value(Of Long)(Me, "AwardNomineeDocumentId")
+            End Get
+            Set(ByVal value As Long)
+                S.SetValue(Me, "AwardNomineeDocumentId", value)
+            End Set
+        End Property
     End Class
 
     <Serializable()>
@@ -247,6 +262,30 @@ Namespace CALNENIX.API.Generated.AwardInfo
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
+        Private Property IAwardProgramCondition_ConditionTypeCodeString As String Implements Global.CALNENIX.API.AwardInfo.IAwardProgramCondition.ConditionTypeCodeString
+            Get
+                Return S.Value(Of String)(Me, "ConditionTypeCodeString")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "ConditionTypeCodeString", value)
+            End Set
+        End Property
+        Private Property IAwardProgramCondition_Description As String Implements Global.CALNENIX.API.AwardInfo.IAwardProgramCondition.Description
+            Get
+                Return S.Value(Of String)(Me, "Description")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "Description", value)
+            End Set
+        End Property
+        Private Property IAwardProgramCondition_SortOrder As Integer Implements Global.CALNENIX.API.AwardInfo.IAwardProgramCondition.SortOrder
+            Get
+                Return S.Value(Of Integer)(Me, "SortOrder")
+            End Get
+            Set(ByVal value As Integer)
+                S.SetValue(Me, "SortOrder", value)
+            End Set
+        End Property
     End Class
 
     <Serializable()>
@@ -291,6 +330,14 @@ Namespace CALNENIX.API.Generated.AwardInfo
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
+        Private Property IAwardProgramFile_SortOrder As Object Implements Global.CALNENIX.API.AwardInfo.IAwardProgramFile.SortOrder
+            Get
+                Return S.Value(Of Object)(Me, "SortOrder")
+            End Get
+            Set(ByVal value As Object)
+                S.SetValue(Me, "SortOrder", value)
+            End Set
+        End Property
     End Class
 
     <Serializable()>
@@ -338,6 +385,14 @@ Namespace CALNENIX.API.Generated.AwardInfo
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
+        Private Property IAwardProgramLink_SortOrder As Object Implements Global.CALNENIX.API.AwardInfo.IAwardProgramLink.SortOrder
+            Get
+                Return S.Value(Of Object)(Me, "SortOrder")
+            End Get
+            Set(ByVal value As Object)
+                S.SetValue(Me, "SortOrder", value)
+            End Set
+        End Property
     End Class
 
     <Serializable()>
@@ -376,6 +431,14 @@ Namespace CALNENIX.API.Generated.AwardInfo
                 S.SetValue(Me, "AwardId", value)
             End Set
         End Property
+        Private Property IAwardProgramSponsor_SponsorLabelName As String Implements Global.CALNENIX.API.AwardInfo.IAwardProgramSponsor.SponsorLabelName
+            Get
+                Return S.Value(Of String)(Me, "SponsorLabelName")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "SponsorLabelName", value)
+            End Set
+        End Property
     End Class
 
     Partial Public Class AwardProgramSponsors
@@ -387,25 +450,12 @@ Namespace CALNENIX.API.Generated.AwardInfo
         End Property
     End Class
 
-    <Serializable()>
+End Namespace
+
+Namespace CALNENIX.API.Generated.OrderInfo
+
     Partial Public Class OrderDetailAwardNomination
-        Inherits Global.CALNENIX.API.Core.BusinessObject
         Implements Global.CALNENIX.API.AwardInfo.IOrderDetailAwardNomination
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
         Private Property IOrderDetailAwardNomination_AwardNomineeNominationId As String Implements Global.CALNENIX.API.AwardInfo.IOrderDetailAwardNomination.AwardNomineeNominationId
             Get
                 Return S.Value(Of String)(Me, "AwardNomineeNominationId")
@@ -440,22 +490,8 @@ Namespace CALNENIX.API.Generated.AwardInfo
         End Property
     End Class
 
-    <Serializable()>
     Partial Public Class OrderDetailAwardNominations
-        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
         Implements Global.CALNENIX.API.AwardInfo.IOrderDetailAwardNominations
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
-            MyBase.New(OrgId, OrgUnitId)
-        End Sub
-        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
-            MyBase.New(Name, ParentObject)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
         Private ReadOnly Property IOrderDetailAwardNominations_Item(ByVal index As Integer) As Global.CALNENIX.API.AwardInfo.IOrderDetailAwardNomination Implements Global.CALNENIX.API.AwardInfo.IOrderDetailAwardNominations.Item
             Get
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.AwardInfo.IOrderDetailAwardNomination)

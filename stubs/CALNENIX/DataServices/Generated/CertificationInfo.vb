@@ -6,15 +6,15 @@ Namespace CALNENIX.API.CertificationInfo
 
     Public Interface ICertificationCustomerCertification
         Inherits Global.CALNENIX.API.Core.IBusinessObject
-        Property ApplicationDate As Nullable(Of Date)
+        Property ApplicationDate As Date
         Property CertificationCodeString As String
-        Property CertificationCompletionDate As Nullable(Of Date)
-        Property CertificationExpirationDate As Nullable(Of Date)
+        Property CertificationCompletionDate As Date
+        Property CertificationExpirationDate As Date
         Property CertificationId As Long
         Property CertificationInfo As Global.CALNENIX.API.Core.ICode
         Property CertificationStatusCode As Global.CALNENIX.API.Core.ICode
         Property CertificationStatusCodeString As String
-        Property ProcessExpirationDate As Nullable(Of Date)
+        Property ProcessExpirationDate As Date
         Property Requirements As Global.CALNENIX.API.CertificationInfo.ICertificationCustomerRequirements
     End Interface
 
@@ -26,20 +26,25 @@ Namespace CALNENIX.API.CertificationInfo
 
     Public Interface ICertificationCustomerRequirement
         Inherits Global.CALNENIX.API.Core.IBusinessObject
-        Property Details As Object
-        Property NthWithinOption As Nullable(Of Long)
+        Property Details As Global.CALNENIX.API.CertificationInfo.ICertificationCustomerRequirementDetails
+        Property NthWithinOption As Long
         Property RequirementDescription As String
         Property RequirementIdString As String
-        Property RequirementSatisfiedDate As Nullable(Of Date)
+        Property RequirementSatisfiedDate As Date
         Property RequirementStatusCodeString As String
     End Interface
 
     Public Interface ICertificationCustomerRequirementDetail
         Inherits Global.CALNENIX.API.Core.IBusinessObject
-        Property CompletedDate As Nullable(Of Date)
-        Property CompletedFlag As Nullable(Of Boolean)
+        Property CompletedDate As Date
+        Property CompletedFlag As Boolean
         Property Description As String
-        Property OptionNumber As Nullable(Of Integer)
+        Property OptionNumber As Integer
+    End Interface
+
+    Public Interface ICertificationCustomerRequirementDetails
+        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CertificationInfo.ICertificationCustomerRequirementDetail
     End Interface
 
     Public Interface ICertificationCustomerRequirements
@@ -53,11 +58,11 @@ Namespace CALNENIX.API.Generated.CertificationInfo
 
     Partial Public Class CertificationCustomerCertification
         Implements Global.CALNENIX.API.CertificationInfo.ICertificationCustomerCertification
-        Private Property ICertificationCustomerCertification_ApplicationDate As Nullable(Of Date) Implements Global.CALNENIX.API.CertificationInfo.ICertificationCustomerCertification.ApplicationDate
+        Private Property ICertificationCustomerCertification_ApplicationDate As Date Implements Global.CALNENIX.API.CertificationInfo.ICertificationCustomerCertification.ApplicationDate
             Get
-                Return S.Value(Of Nullable(Of Date))(Me, "ApplicationDate")
+                Return S.Value(Of Date)(Me, "ApplicationDate")
             End Get
-            Set(ByVal value As Nullable(Of Date))
+            Set(ByVal value As Date)
                 S.SetValue(Me, "ApplicationDate", value)
             End Set
         End Property
@@ -69,19 +74,19 @@ Namespace CALNENIX.API.Generated.CertificationInfo
                 S.SetValue(Me, "CertificationCodeString", value)
             End Set
         End Property
-        Private Property ICertificationCustomerCertification_CertificationCompletionDate As Nullable(Of Date) Implements Global.CALNENIX.API.CertificationInfo.ICertificationCustomerCertification.CertificationCompletionDate
+        Private Property ICertificationCustomerCertification_CertificationCompletionDate As Date Implements Global.CALNENIX.API.CertificationInfo.ICertificationCustomerCertification.CertificationCompletionDate
             Get
-                Return S.Value(Of Nullable(Of Date))(Me, "CertificationCompletionDate")
+                Return S.Value(Of Date)(Me, "CertificationCompletionDate")
             End Get
-            Set(ByVal value As Nullable(Of Date))
+            Set(ByVal value As Date)
                 S.SetValue(Me, "CertificationCompletionDate", value)
             End Set
         End Property
-        Private Property ICertificationCustomerCertification_CertificationExpirationDate As Nullable(Of Date) Implements Global.CALNENIX.API.CertificationInfo.ICertificationCustomerCertification.CertificationExpirationDate
+        Private Property ICertificationCustomerCertification_CertificationExpirationDate As Date Implements Global.CALNENIX.API.CertificationInfo.ICertificationCustomerCertification.CertificationExpirationDate
             Get
-                Return S.Value(Of Nullable(Of Date))(Me, "CertificationExpirationDate")
+                Return S.Value(Of Date)(Me, "CertificationExpirationDate")
             End Get
-            Set(ByVal value As Nullable(Of Date))
+            Set(ByVal value As Date)
                 S.SetValue(Me, "CertificationExpirationDate", value)
             End Set
         End Property
@@ -117,11 +122,11 @@ Namespace CALNENIX.API.Generated.CertificationInfo
                 S.SetValue(Me, "CertificationStatusCodeString", value)
             End Set
         End Property
-        Private Property ICertificationCustomerCertification_ProcessExpirationDate As Nullable(Of Date) Implements Global.CALNENIX.API.CertificationInfo.ICertificationCustomerCertification.ProcessExpirationDate
+        Private Property ICertificationCustomerCertification_ProcessExpirationDate As Date Implements Global.CALNENIX.API.CertificationInfo.ICertificationCustomerCertification.ProcessExpirationDate
             Get
-                Return S.Value(Of Nullable(Of Date))(Me, "ProcessExpirationDate")
+                Return S.Value(Of Date)(Me, "ProcessExpirationDate")
             End Get
-            Set(ByVal value As Nullable(Of Date))
+            Set(ByVal value As Date)
                 S.SetValue(Me, "ProcessExpirationDate", value)
             End Set
         End Property
@@ -166,19 +171,19 @@ Namespace CALNENIX.API.Generated.CertificationInfo
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
-        Private Property ICertificationCustomerRequirement_Details As Object Implements Global.CALNENIX.API.CertificationInfo.ICertificationCustomerRequirement.Details
+        Private Property ICertificationCustomerRequirement_Details As Global.CALNENIX.API.CertificationInfo.ICertificationCustomerRequirementDetails Implements Global.CALNENIX.API.CertificationInfo.ICertificationCustomerRequirement.Details
             Get
-                Return S.Value(Of Object)(Me, "Details")
+                Return CType(S.Children(Me, "Details", GetType(Global.CALNENIX.API.CertificationInfo.ICertificationCustomerRequirementDetails)), Global.CALNENIX.API.CertificationInfo.ICertificationCustomerRequirementDetails)
             End Get
-            Set(ByVal value As Object)
-                S.SetValue(Me, "Details", value)
+            Set(ByVal value As Global.CALNENIX.API.CertificationInfo.ICertificationCustomerRequirementDetails)
+                S.SetRelated(Me, "Details", value)
             End Set
         End Property
-        Private Property ICertificationCustomerRequirement_NthWithinOption As Nullable(Of Long) Implements Global.CALNENIX.API.CertificationInfo.ICertificationCustomerRequirement.NthWithinOption
+        Private Property ICertificationCustomerRequirement_NthWithinOption As Long Implements Global.CALNENIX.API.CertificationInfo.ICertificationCustomerRequirement.NthWithinOption
             Get
-                Return S.Value(Of Nullable(Of Long))(Me, "NthWithinOption")
+                Return S.Value(Of Long)(Me, "NthWithinOption")
             End Get
-            Set(ByVal value As Nullable(Of Long))
+            Set(ByVal value As Long)
                 S.SetValue(Me, "NthWithinOption", value)
             End Set
         End Property
@@ -198,11 +203,11 @@ Namespace CALNENIX.API.Generated.CertificationInfo
                 S.SetValue(Me, "RequirementIdString", value)
             End Set
         End Property
-        Private Property ICertificationCustomerRequirement_RequirementSatisfiedDate As Nullable(Of Date) Implements Global.CALNENIX.API.CertificationInfo.ICertificationCustomerRequirement.RequirementSatisfiedDate
+        Private Property ICertificationCustomerRequirement_RequirementSatisfiedDate As Date Implements Global.CALNENIX.API.CertificationInfo.ICertificationCustomerRequirement.RequirementSatisfiedDate
             Get
-                Return S.Value(Of Nullable(Of Date))(Me, "RequirementSatisfiedDate")
+                Return S.Value(Of Date)(Me, "RequirementSatisfiedDate")
             End Get
-            Set(ByVal value As Nullable(Of Date))
+            Set(ByVal value As Date)
                 S.SetValue(Me, "RequirementSatisfiedDate", value)
             End Set
         End Property
@@ -235,19 +240,19 @@ Namespace CALNENIX.API.Generated.CertificationInfo
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
-        Private Property ICertificationCustomerRequirementDetail_CompletedDate As Nullable(Of Date) Implements Global.CALNENIX.API.CertificationInfo.ICertificationCustomerRequirementDetail.CompletedDate
+        Private Property ICertificationCustomerRequirementDetail_CompletedDate As Date Implements Global.CALNENIX.API.CertificationInfo.ICertificationCustomerRequirementDetail.CompletedDate
             Get
-                Return S.Value(Of Nullable(Of Date))(Me, "CompletedDate")
+                Return S.Value(Of Date)(Me, "CompletedDate")
             End Get
-            Set(ByVal value As Nullable(Of Date))
+            Set(ByVal value As Date)
                 S.SetValue(Me, "CompletedDate", value)
             End Set
         End Property
-        Private Property ICertificationCustomerRequirementDetail_CompletedFlag As Nullable(Of Boolean) Implements Global.CALNENIX.API.CertificationInfo.ICertificationCustomerRequirementDetail.CompletedFlag
+        Private Property ICertificationCustomerRequirementDetail_CompletedFlag As Boolean Implements Global.CALNENIX.API.CertificationInfo.ICertificationCustomerRequirementDetail.CompletedFlag
             Get
-                Return S.Value(Of Nullable(Of Boolean))(Me, "CompletedFlag")
+                Return S.Value(Of Boolean)(Me, "CompletedFlag")
             End Get
-            Set(ByVal value As Nullable(Of Boolean))
+            Set(ByVal value As Boolean)
                 S.SetValue(Me, "CompletedFlag", value)
             End Set
         End Property
@@ -259,13 +264,36 @@ Namespace CALNENIX.API.Generated.CertificationInfo
                 S.SetValue(Me, "Description", value)
             End Set
         End Property
-        Private Property ICertificationCustomerRequirementDetail_OptionNumber As Nullable(Of Integer) Implements Global.CALNENIX.API.CertificationInfo.ICertificationCustomerRequirementDetail.OptionNumber
+        Private Property ICertificationCustomerRequirementDetail_OptionNumber As Integer Implements Global.CALNENIX.API.CertificationInfo.ICertificationCustomerRequirementDetail.OptionNumber
             Get
-                Return S.Value(Of Nullable(Of Integer))(Me, "OptionNumber")
+                Return S.Value(Of Integer)(Me, "OptionNumber")
             End Get
-            Set(ByVal value As Nullable(Of Integer))
+            Set(ByVal value As Integer)
                 S.SetValue(Me, "OptionNumber", value)
             End Set
+        End Property
+    End Class
+
+    <Serializable()>
+    Partial Public Class CertificationCustomerRequirementDetails
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
+        Implements Global.CALNENIX.API.CertificationInfo.ICertificationCustomerRequirementDetails
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private ReadOnly Property ICertificationCustomerRequirementDetails_Item(ByVal index As Integer) As Global.CALNENIX.API.CertificationInfo.ICertificationCustomerRequirementDetail Implements Global.CALNENIX.API.CertificationInfo.ICertificationCustomerRequirementDetails.Item
+            Get
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.CertificationInfo.ICertificationCustomerRequirementDetail)
+            End Get
         End Property
     End Class
 

@@ -23,6 +23,7 @@ Namespace CALNENIX.API.CommitteeInfo
     Public Interface ICommitteeMembers
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CommitteeInfo.ICommitteeMember
+        Shadows ReadOnly Property ValidationIssues As Global.CALNENIX.API.Core.Validation.IIssuesCollection
         Function AddNew() As Global.CALNENIX.API.CommitteeInfo.ICommitteeMember
     End Interface
 
@@ -135,6 +136,11 @@ Namespace CALNENIX.API.Generated.CommitteeInfo
         Private ReadOnly Property ICommitteeMembers_Item(ByVal index As Integer) As Global.CALNENIX.API.CommitteeInfo.ICommitteeMember Implements Global.CALNENIX.API.CommitteeInfo.ICommitteeMembers.Item
             Get
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.CommitteeInfo.ICommitteeMember)
+            End Get
+        End Property
+        Private ReadOnly Property ICommitteeMembers_ValidationIssues As Global.CALNENIX.API.Core.Validation.IIssuesCollection Implements Global.CALNENIX.API.CommitteeInfo.ICommitteeMembers.ValidationIssues
+            Get
+                Return MyBase.ValidationIssues
             End Get
         End Property
         Private Function ICommitteeMembers_AddNew() As Global.CALNENIX.API.CommitteeInfo.ICommitteeMember Implements Global.CALNENIX.API.CommitteeInfo.ICommitteeMembers.AddNew

@@ -4,12 +4,6 @@ Imports S = CALNENIX.StandIn.ObjectSupport
 
 Namespace CALNENIX.API.CustomerInfo
 
-    Public Interface IAddresses
-        Inherits Global.CALNENIX.API.Core.IBusinessObject
-        Sub Add(ByVal p0 As Global.CALNENIX.API.CustomerInfo.ICustomerAddress)
-        Sub Validate()
-    End Interface
-
     Public Interface IBusinessContext
         Inherits Global.CALNENIX.API.Core.IBusinessObject
         Property OrgId As String
@@ -32,7 +26,7 @@ Namespace CALNENIX.API.CustomerInfo
     Public Interface ICustomer
         Inherits Global.CALNENIX.API.Core.IBusinessObject
         Property AddressDetails As Global.CALNENIX.API.CustomerInfo.ICustomerAddressDetails
-        Property Addresses As Global.CALNENIX.API.CustomerInfo.IAddresses
+        Property Addresses As Global.CALNENIX.API.CustomerInfo.ICustomerAddresses
         Property AllowAdvocacyFlag As Boolean
         Property AllowEmailFlag As Boolean
         Property AllowFaxFlag As Boolean
@@ -59,6 +53,7 @@ Namespace CALNENIX.API.CustomerInfo
         Property LabelName As String
         Property LastFirstName As String
         Property LastName As String
+        Property LiveRelationships As Global.CALNENIX.API.CustomerInfo.ILiveRelationships
         Property MasterCustomerId As String
         Property MiddleName As String
         Property NameCredentials As String
@@ -84,16 +79,16 @@ Namespace CALNENIX.API.CustomerInfo
         Property SSOCustomerTokenNeeded As Boolean
         Property SSONewCustomerChoosePassword As Boolean
         Property SourceRow As Global.CALNENIX.API.CustomerInfo.ISourceRow
-        Property SubCustomerId As Nullable(Of Integer)
+        Property SubCustomerId As Integer
         Property WebPassword As String
         Property WebUserID As String
         Function AddCreditCardOfRecord(ByVal p0 As Global.CALNENIX.API.CustomerInfo.ICreditCard) As Boolean
         Function CreateDefaultAddress() As Global.CALNENIX.API.CustomerInfo.ICustomerAddressDetail
-        Function CreateRelationship(ByVal p0 As Object, ByVal p1 As Object, ByVal p2 As String, ByVal p3 As String, ByVal p4 As String, ByVal p5 As Object, ByVal p6 As Boolean) As Global.CALNENIX.API.CustomerInfo.ICustomerRelationship
+        Function CreateRelationship(ByVal p0 As String, ByVal p1 As Integer, ByVal p2 As String, ByVal p3 As String, ByVal p4 As String, ByVal p5 As Object, ByVal p6 As Boolean) As Global.CALNENIX.API.CustomerInfo.ICustomerRelationship
         Function DeleteCreditCardOfRecord(ByVal p0 As Long) As Boolean
         Function DeleteCustomerAddress(ByVal p0 As Long, ByVal p1 As String) As Boolean
         Function DeleteRelatedDocument(ByVal p0 As Long) As Boolean
-        Function GetAddressDetailArray(ByVal p0 As Object) As Object
+        Function GetAddressDetailArray(ByVal p0 As Long) As Object
         Function GetInvolvementInfo(ByVal p0 As Boolean) As Global.System.Data.DataSet
         Function GetPotentialOneClickDuplicateCustomer() As String
         Function GetSSOLoginManager() As Object
@@ -145,7 +140,7 @@ Namespace CALNENIX.API.CustomerInfo
         Property IsAddressValidationAutoRespond As Boolean
         Property PostalCode As String
         Property State As String
-        Property ValidationIssuesForMe As Global.CALNENIX.API.Core.Validation.IssuesCollection
+        Property ValidationIssuesForMe As Global.CALNENIX.API.Core.Validation.IIssuesCollection
     End Interface
 
     Public Interface ICustomerAddressDetail
@@ -164,7 +159,7 @@ Namespace CALNENIX.API.CustomerInfo
         Property CompanySubCustomer As Integer
         Property ConfidentialFlag As Boolean
         Property CreateCorporateRelationshipFlag As Boolean
-        Property CustomerAddressId As Nullable(Of Long)
+        Property CustomerAddressId As Long
         Property DirectoryFlag As Boolean
         Property FormattedDetail As String
         Property IsAddressLinked As Boolean
@@ -173,7 +168,7 @@ Namespace CALNENIX.API.CustomerInfo
         Property MailStop As String
         Property ManualBadStatusFlag As Boolean
         Property PersonalLine As String
-        Property PrioritySeq As Integer
+        Property PrioritySeq As Nullable(Of Integer)
         Property RecurFlag As Boolean
         Property SeasonalEndDate As Date
         Property SeasonalStartDate As Date
@@ -190,6 +185,13 @@ Namespace CALNENIX.API.CustomerInfo
         Overloads Sub Fill(ByVal ParamArray keys As Object())
         Function FindObject(ByVal p0 As Object, Optional ByVal p1 As Nullable(Of Long) = Nothing) As Global.CALNENIX.API.CustomerInfo.ICustomerAddressDetail
         Overloads Function Save() As Nullable(Of Boolean)
+    End Interface
+
+    Public Interface ICustomerAddresses
+        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ICustomerAddress
+        Sub Add(ByVal p0 As Global.CALNENIX.API.CustomerInfo.ICustomerAddress)
+        Sub Validate()
     End Interface
 
     Public Interface ICustomerAuditDefault
@@ -236,7 +238,7 @@ Namespace CALNENIX.API.CustomerInfo
         Property PublishFlag As Boolean
         Property SearchPhoneAddress As String
         Property UseForDigitalSubscriptionFlag As Boolean
-        Property ValidationIssues As Global.CALNENIX.API.Core.Validation.IssuesCollection
+        Property ValidationIssues As Global.CALNENIX.API.Core.Validation.IIssuesCollection
         Property WebMobileDirectory As Boolean
     End Interface
 
@@ -262,7 +264,7 @@ Namespace CALNENIX.API.CustomerInfo
         Property MasterCustomerId As String
         Property ReceiptTypeCodeString As String
         Property SubCustomerId As Integer
-        Property ValidationIssues As Global.CALNENIX.API.Core.Validation.IssuesCollection
+        Property ValidationIssues As Global.CALNENIX.API.Core.Validation.IIssuesCollection
     End Interface
 
     Public Interface ICustomerCreditCards
@@ -291,8 +293,10 @@ Namespace CALNENIX.API.CustomerInfo
 
     Public Interface ICustomerRelationship
         Inherits Global.CALNENIX.API.Core.IBusinessObject
-        Property BeginDate As Nullable(Of Date)
-        Property EndDate As Nullable(Of Date)
+        Property ActiveFlag As Boolean
+        Property BeginDate As Date
+        Property EndDate As Date
+        Property PrimaryContactFlag As Boolean
         Property PrimaryEmployerFlag As Boolean
         Property ReciprocalCodeString As String
         Property RelatedMasterCustomerId As String
@@ -300,6 +304,7 @@ Namespace CALNENIX.API.CustomerInfo
         Property RelatedSubCustomerId As Integer
         Property RelationshipCodeString As String
         Property RelationshipTypeString As String
+        Property SubCustomerId As Short
     End Interface
 
     Public Interface ICustomerRelationships
@@ -309,16 +314,38 @@ Namespace CALNENIX.API.CustomerInfo
         Overloads Sub Fill(ByVal ParamArray keys As Object())
     End Interface
 
+    Public Interface ICustomerSegmentControl
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
+        Property CanAddMemberFlag As Boolean
+        Property CanAssignGroupManager As Boolean
+        Property CanEditSegmentOwnerFlag As Boolean
+        Property CanPlaceOrderFlag As Boolean
+        Property CanRemoveMemberFlag As Boolean
+        Property MasterCustomerId As String
+        Property OrganizationId As String
+        Property OrganizationUnitId As String
+        Property ReadOnlyFlag As Boolean
+        Property SegmentControlFlag As Boolean
+        Property SegmentQualifier1 As Object
+        Property SegmentQualifier2 As Object
+        Property SegmentRuleCodeString As String
+        Property SubCustomerId As Integer
+        Property UserId As String
+        Property WebSegmentControlFlag As Boolean
+    End Interface
+
     Public Interface ICustomerSegmentControls
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.Core.IBusinessObject
-        Function AddNew() As Global.CALNENIX.API.Core.IBusinessObject
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ICustomerSegmentControl
+        Shadows ReadOnly Property ValidationIssues As Global.CALNENIX.API.Core.Validation.IIssuesCollection
+        Function AddNew() As Global.CALNENIX.API.CustomerInfo.ICustomerSegmentControl
         Overloads Sub Fill(ByVal ParamArray keys As Object())
     End Interface
 
     Public Interface ICustomers
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ICustomer
+        Shadows ReadOnly Property ValidationIssues As Global.CALNENIX.API.Core.Validation.IIssuesCollection
         Property AddModOperatorAlias As String
         Function AddNew() As Global.CALNENIX.API.CustomerInfo.ICustomer
         Overloads Sub Fill(ByVal ParamArray keys As Object())
@@ -332,9 +359,14 @@ Namespace CALNENIX.API.CustomerInfo
         Function AddNew() As Global.CALNENIX.API.Core.IBusinessObject
     End Interface
 
+    Public Interface ILiveRelationships
+        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.Core.IBusinessObject
+    End Interface
+
     Public Interface IPrimaryAddress
         Inherits Global.CALNENIX.API.Core.IBusinessObject
-        Property CustomerAddressId As Nullable(Of Long)
+        Property CustomerAddressId As Long
         Property JobTitle As String
     End Interface
 
@@ -347,7 +379,7 @@ Namespace CALNENIX.API.CustomerInfo
         Inherits Global.CALNENIX.API.Core.IBusinessObject
         Property LabelName As String
         Property MasterCustomerId As String
-        Property SubCustomerId As Nullable(Of Integer)
+        Property SubCustomerId As Integer
     End Interface
 
     Public Interface ISourceRow
@@ -358,33 +390,6 @@ Namespace CALNENIX.API.CustomerInfo
 End Namespace
 
 Namespace CALNENIX.API.Generated.CustomerInfo
-
-    <Serializable()>
-    Partial Public Class Addresses
-        Inherits Global.CALNENIX.API.Core.BusinessObject
-        Implements Global.CALNENIX.API.CustomerInfo.IAddresses
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-        Private Sub IAddresses_Add(ByVal p0 As Global.CALNENIX.API.CustomerInfo.ICustomerAddress) Implements Global.CALNENIX.API.CustomerInfo.IAddresses.Add
-            
-        End Sub
-        Private Sub IAddresses_Validate() Implements Global.CALNENIX.API.CustomerInfo.IAddresses.Validate
-            S.ValidateItem(Me)
-        End Sub
-    End Class
 
     <Serializable()>
     Partial Public Class BusinessContext
@@ -526,11 +531,11 @@ Namespace CALNENIX.API.Generated.CustomerInfo
                 S.SetRelated(Me, "AddressDetails", value)
             End Set
         End Property
-        Private Property ICustomer_Addresses As Global.CALNENIX.API.CustomerInfo.IAddresses Implements Global.CALNENIX.API.CustomerInfo.ICustomer.Addresses
+        Private Property ICustomer_Addresses As Global.CALNENIX.API.CustomerInfo.ICustomerAddresses Implements Global.CALNENIX.API.CustomerInfo.ICustomer.Addresses
             Get
-                Return CType(S.Related(Me, "Addresses", GetType(Global.CALNENIX.API.CustomerInfo.IAddresses)), Global.CALNENIX.API.CustomerInfo.IAddresses)
+                Return CType(S.Children(Me, "Addresses", GetType(Global.CALNENIX.API.CustomerInfo.ICustomerAddresses)), Global.CALNENIX.API.CustomerInfo.ICustomerAddresses)
             End Get
-            Set(ByVal value As Global.CALNENIX.API.CustomerInfo.IAddresses)
+            Set(ByVal value As Global.CALNENIX.API.CustomerInfo.ICustomerAddresses)
                 S.SetRelated(Me, "Addresses", value)
             End Set
         End Property
@@ -742,6 +747,14 @@ Namespace CALNENIX.API.Generated.CustomerInfo
                 S.SetValue(Me, "LastName", value)
             End Set
         End Property
+        Private Property ICustomer_LiveRelationships As Global.CALNENIX.API.CustomerInfo.ILiveRelationships Implements Global.CALNENIX.API.CustomerInfo.ICustomer.LiveRelationships
+            Get
+                Return CType(S.Children(Me, "LiveRelationships", GetType(Global.CALNENIX.API.CustomerInfo.ILiveRelationships)), Global.CALNENIX.API.CustomerInfo.ILiveRelationships)
+            End Get
+            Set(ByVal value As Global.CALNENIX.API.CustomerInfo.ILiveRelationships)
+                S.SetRelated(Me, "LiveRelationships", value)
+            End Set
+        End Property
         Private Property ICustomer_MasterCustomerId As String Implements Global.CALNENIX.API.CustomerInfo.ICustomer.MasterCustomerId
             Get
                 Return S.Value(Of String)(Me, "MasterCustomerId")
@@ -942,11 +955,11 @@ Namespace CALNENIX.API.Generated.CustomerInfo
                 S.SetRelated(Me, "SourceRow", value)
             End Set
         End Property
-        Private Property ICustomer_SubCustomerId As Nullable(Of Integer) Implements Global.CALNENIX.API.CustomerInfo.ICustomer.SubCustomerId
+        Private Property ICustomer_SubCustomerId As Integer Implements Global.CALNENIX.API.CustomerInfo.ICustomer.SubCustomerId
             Get
-                Return S.Value(Of Nullable(Of Integer))(Me, "SubCustomerId")
+                Return S.Value(Of Integer)(Me, "SubCustomerId")
             End Get
-            Set(ByVal value As Nullable(Of Integer))
+            Set(ByVal value As Integer)
                 S.SetValue(Me, "SubCustomerId", value)
             End Set
         End Property
@@ -972,7 +985,7 @@ Namespace CALNENIX.API.Generated.CustomerInfo
         Private Function ICustomer_CreateDefaultAddress() As Global.CALNENIX.API.CustomerInfo.ICustomerAddressDetail Implements Global.CALNENIX.API.CustomerInfo.ICustomer.CreateDefaultAddress
             Return Nothing
         End Function
-        Private Function ICustomer_CreateRelationship(ByVal p0 As Object, ByVal p1 As Object, ByVal p2 As String, ByVal p3 As String, ByVal p4 As String, ByVal p5 As Object, ByVal p6 As Boolean) As Global.CALNENIX.API.CustomerInfo.ICustomerRelationship Implements Global.CALNENIX.API.CustomerInfo.ICustomer.CreateRelationship
+        Private Function ICustomer_CreateRelationship(ByVal p0 As String, ByVal p1 As Integer, ByVal p2 As String, ByVal p3 As String, ByVal p4 As String, ByVal p5 As Object, ByVal p6 As Boolean) As Global.CALNENIX.API.CustomerInfo.ICustomerRelationship Implements Global.CALNENIX.API.CustomerInfo.ICustomer.CreateRelationship
             Return Nothing
         End Function
         Private Function ICustomer_DeleteCreditCardOfRecord(ByVal p0 As Long) As Boolean Implements Global.CALNENIX.API.CustomerInfo.ICustomer.DeleteCreditCardOfRecord
@@ -984,7 +997,7 @@ Namespace CALNENIX.API.Generated.CustomerInfo
         Private Function ICustomer_DeleteRelatedDocument(ByVal p0 As Long) As Boolean Implements Global.CALNENIX.API.CustomerInfo.ICustomer.DeleteRelatedDocument
             Return Nothing
         End Function
-        Private Function ICustomer_GetAddressDetailArray(ByVal p0 As Object) As Object Implements Global.CALNENIX.API.CustomerInfo.ICustomer.GetAddressDetailArray
+        Private Function ICustomer_GetAddressDetailArray(ByVal p0 As Long) As Object Implements Global.CALNENIX.API.CustomerInfo.ICustomer.GetAddressDetailArray
             Return Nothing
         End Function
         Private Function ICustomer_GetInvolvementInfo(ByVal p0 As Boolean) As Global.System.Data.DataSet Implements Global.CALNENIX.API.CustomerInfo.ICustomer.GetInvolvementInfo
@@ -1022,25 +1035,8 @@ Namespace CALNENIX.API.Generated.CustomerInfo
         End Sub
     End Class
 
-    <Serializable()>
     Partial Public Class CustomerActivity
-        Inherits Global.CALNENIX.API.Core.BusinessObject
         Implements Global.CALNENIX.API.CustomerInfo.ICustomerActivity
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
         Private Property ICustomerActivity_ActivityCode As Global.CALNENIX.API.Core.ICode Implements Global.CALNENIX.API.CustomerInfo.ICustomerActivity.ActivityCode
             Get
                 Return S.Code(Me, "ActivityCode")
@@ -1302,11 +1298,11 @@ Namespace CALNENIX.API.Generated.CustomerInfo
                 S.SetValue(Me, "State", value)
             End Set
         End Property
-        Private Property ICustomerAddress_ValidationIssuesForMe As Global.CALNENIX.API.Core.Validation.IssuesCollection Implements Global.CALNENIX.API.CustomerInfo.ICustomerAddress.ValidationIssuesForMe
+        Private Property ICustomerAddress_ValidationIssuesForMe As Global.CALNENIX.API.Core.Validation.IIssuesCollection Implements Global.CALNENIX.API.CustomerInfo.ICustomerAddress.ValidationIssuesForMe
             Get
                 Return S.Issues(Me)
             End Get
-            Set(ByVal value As Global.CALNENIX.API.Core.Validation.IssuesCollection)
+            Set(ByVal value As Global.CALNENIX.API.Core.Validation.IIssuesCollection)
             End Set
         End Property
     End Class
@@ -1442,11 +1438,11 @@ Namespace CALNENIX.API.Generated.CustomerInfo
                 S.SetValue(Me, "CreateCorporateRelationshipFlag", value)
             End Set
         End Property
-        Private Property ICustomerAddressDetail_CustomerAddressId As Nullable(Of Long) Implements Global.CALNENIX.API.CustomerInfo.ICustomerAddressDetail.CustomerAddressId
+        Private Property ICustomerAddressDetail_CustomerAddressId As Long Implements Global.CALNENIX.API.CustomerInfo.ICustomerAddressDetail.CustomerAddressId
             Get
-                Return S.Value(Of Nullable(Of Long))(Me, "CustomerAddressId")
+                Return S.Value(Of Long)(Me, "CustomerAddressId")
             End Get
-            Set(ByVal value As Nullable(Of Long))
+            Set(ByVal value As Long)
                 S.SetValue(Me, "CustomerAddressId", value)
             End Set
         End Property
@@ -1514,11 +1510,11 @@ Namespace CALNENIX.API.Generated.CustomerInfo
                 S.SetValue(Me, "PersonalLine", value)
             End Set
         End Property
-        Private Property ICustomerAddressDetail_PrioritySeq As Integer Implements Global.CALNENIX.API.CustomerInfo.ICustomerAddressDetail.PrioritySeq
+        Private Property ICustomerAddressDetail_PrioritySeq As Nullable(Of Integer) Implements Global.CALNENIX.API.CustomerInfo.ICustomerAddressDetail.PrioritySeq
             Get
-                Return S.Value(Of Integer)(Me, "PrioritySeq")
+                Return S.Value(Of Nullable(Of Integer))(Me, "PrioritySeq")
             End Get
-            Set(ByVal value As Integer)
+            Set(ByVal value As Nullable(Of Integer))
                 S.SetValue(Me, "PrioritySeq", value)
             End Set
         End Property
@@ -1603,6 +1599,35 @@ Namespace CALNENIX.API.Generated.CustomerInfo
         Private Function ICustomerAddressDetails_Save() As Nullable(Of Boolean) Implements Global.CALNENIX.API.CustomerInfo.ICustomerAddressDetails.Save
             Return S.Save(Me)
         End Function
+    End Class
+
+    <Serializable()>
+    Partial Public Class CustomerAddresses
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
+        Implements Global.CALNENIX.API.CustomerInfo.ICustomerAddresses
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private ReadOnly Property ICustomerAddresses_Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ICustomerAddress Implements Global.CALNENIX.API.CustomerInfo.ICustomerAddresses.Item
+            Get
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.ICustomerAddress)
+            End Get
+        End Property
+        Private Sub ICustomerAddresses_Add(ByVal p0 As Global.CALNENIX.API.CustomerInfo.ICustomerAddress) Implements Global.CALNENIX.API.CustomerInfo.ICustomerAddresses.Add
+            
+        End Sub
+        Private Sub ICustomerAddresses_Validate() Implements Global.CALNENIX.API.CustomerInfo.ICustomerAddresses.Validate
+            S.IsValid(Me)
+        End Sub
     End Class
 
     <Serializable()>
@@ -1917,11 +1942,11 @@ Namespace CALNENIX.API.Generated.CustomerInfo
                 S.SetValue(Me, "UseForDigitalSubscriptionFlag", value)
             End Set
         End Property
-        Private Property ICustomerCommunication_ValidationIssues As Global.CALNENIX.API.Core.Validation.IssuesCollection Implements Global.CALNENIX.API.CustomerInfo.ICustomerCommunication.ValidationIssues
+        Private Property ICustomerCommunication_ValidationIssues As Global.CALNENIX.API.Core.Validation.IIssuesCollection Implements Global.CALNENIX.API.CustomerInfo.ICustomerCommunication.ValidationIssues
             Get
                 Return S.Issues(Me)
             End Get
-            Set(ByVal value As Global.CALNENIX.API.Core.Validation.IssuesCollection)
+            Set(ByVal value As Global.CALNENIX.API.Core.Validation.IIssuesCollection)
             End Set
         End Property
         Private Property ICustomerCommunication_WebMobileDirectory As Boolean Implements Global.CALNENIX.API.CustomerInfo.ICustomerCommunication.WebMobileDirectory
@@ -2081,11 +2106,11 @@ Namespace CALNENIX.API.Generated.CustomerInfo
                 S.SetValue(Me, "SubCustomerId", value)
             End Set
         End Property
-        Private Property ICustomerCreditCard_ValidationIssues As Global.CALNENIX.API.Core.Validation.IssuesCollection Implements Global.CALNENIX.API.CustomerInfo.ICustomerCreditCard.ValidationIssues
+        Private Property ICustomerCreditCard_ValidationIssues As Global.CALNENIX.API.Core.Validation.IIssuesCollection Implements Global.CALNENIX.API.CustomerInfo.ICustomerCreditCard.ValidationIssues
             Get
                 Return S.Issues(Me)
             End Get
-            Set(ByVal value As Global.CALNENIX.API.Core.Validation.IssuesCollection)
+            Set(ByVal value As Global.CALNENIX.API.Core.Validation.IIssuesCollection)
             End Set
         End Property
     End Class
@@ -2231,20 +2256,36 @@ Namespace CALNENIX.API.Generated.CustomerInfo
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
-        Private Property ICustomerRelationship_BeginDate As Nullable(Of Date) Implements Global.CALNENIX.API.CustomerInfo.ICustomerRelationship.BeginDate
+        Private Property ICustomerRelationship_ActiveFlag As Boolean Implements Global.CALNENIX.API.CustomerInfo.ICustomerRelationship.ActiveFlag
             Get
-                Return S.Value(Of Nullable(Of Date))(Me, "BeginDate")
+                Return S.Value(Of Boolean)(Me, "ActiveFlag")
             End Get
-            Set(ByVal value As Nullable(Of Date))
+            Set(ByVal value As Boolean)
+                S.SetValue(Me, "ActiveFlag", value)
+            End Set
+        End Property
+        Private Property ICustomerRelationship_BeginDate As Date Implements Global.CALNENIX.API.CustomerInfo.ICustomerRelationship.BeginDate
+            Get
+                Return S.Value(Of Date)(Me, "BeginDate")
+            End Get
+            Set(ByVal value As Date)
                 S.SetValue(Me, "BeginDate", value)
             End Set
         End Property
-        Private Property ICustomerRelationship_EndDate As Nullable(Of Date) Implements Global.CALNENIX.API.CustomerInfo.ICustomerRelationship.EndDate
+        Private Property ICustomerRelationship_EndDate As Date Implements Global.CALNENIX.API.CustomerInfo.ICustomerRelationship.EndDate
             Get
-                Return S.Value(Of Nullable(Of Date))(Me, "EndDate")
+                Return S.Value(Of Date)(Me, "EndDate")
             End Get
-            Set(ByVal value As Nullable(Of Date))
+            Set(ByVal value As Date)
                 S.SetValue(Me, "EndDate", value)
+            End Set
+        End Property
+        Private Property ICustomerRelationship_PrimaryContactFlag As Boolean Implements Global.CALNENIX.API.CustomerInfo.ICustomerRelationship.PrimaryContactFlag
+            Get
+                Return S.Value(Of Boolean)(Me, "PrimaryContactFlag")
+            End Get
+            Set(ByVal value As Boolean)
+                S.SetValue(Me, "PrimaryContactFlag", value)
             End Set
         End Property
         Private Property ICustomerRelationship_PrimaryEmployerFlag As Boolean Implements Global.CALNENIX.API.CustomerInfo.ICustomerRelationship.PrimaryEmployerFlag
@@ -2303,6 +2344,14 @@ Namespace CALNENIX.API.Generated.CustomerInfo
                 S.SetValue(Me, "RelationshipTypeString", value)
             End Set
         End Property
+        Private Property ICustomerRelationship_SubCustomerId As Short Implements Global.CALNENIX.API.CustomerInfo.ICustomerRelationship.SubCustomerId
+            Get
+                Return S.Value(Of Short)(Me, "SubCustomerId")
+            End Get
+            Set(ByVal value As Short)
+                S.SetValue(Me, "SubCustomerId", value)
+            End Set
+        End Property
     End Class
 
     <Serializable()>
@@ -2335,6 +2384,155 @@ Namespace CALNENIX.API.Generated.CustomerInfo
     End Class
 
     <Serializable()>
+    Partial Public Class CustomerSegmentControl
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.CustomerInfo.ICustomerSegmentControl
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private Property ICustomerSegmentControl_CanAddMemberFlag As Boolean Implements Global.CALNENIX.API.CustomerInfo.ICustomerSegmentControl.CanAddMemberFlag
+            Get
+                Return S.Value(Of Boolean)(Me, "CanAddMemberFlag")
+            End Get
+            Set(ByVal value As Boolean)
+                S.SetValue(Me, "CanAddMemberFlag", value)
+            End Set
+        End Property
+        Private Property ICustomerSegmentControl_CanAssignGroupManager As Boolean Implements Global.CALNENIX.API.CustomerInfo.ICustomerSegmentControl.CanAssignGroupManager
+            Get
+                Return S.Value(Of Boolean)(Me, "CanAssignGroupManager")
+            End Get
+            Set(ByVal value As Boolean)
+                S.SetValue(Me, "CanAssignGroupManager", value)
+            End Set
+        End Property
+        Private Property ICustomerSegmentControl_CanEditSegmentOwnerFlag As Boolean Implements Global.CALNENIX.API.CustomerInfo.ICustomerSegmentControl.CanEditSegmentOwnerFlag
+            Get
+                Return S.Value(Of Boolean)(Me, "CanEditSegmentOwnerFlag")
+            End Get
+            Set(ByVal value As Boolean)
+                S.SetValue(Me, "CanEditSegmentOwnerFlag", value)
+            End Set
+        End Property
+        Private Property ICustomerSegmentControl_CanPlaceOrderFlag As Boolean Implements Global.CALNENIX.API.CustomerInfo.ICustomerSegmentControl.CanPlaceOrderFlag
+            Get
+                Return S.Value(Of Boolean)(Me, "CanPlaceOrderFlag")
+            End Get
+            Set(ByVal value As Boolean)
+                S.SetValue(Me, "CanPlaceOrderFlag", value)
+            End Set
+        End Property
+        Private Property ICustomerSegmentControl_CanRemoveMemberFlag As Boolean Implements Global.CALNENIX.API.CustomerInfo.ICustomerSegmentControl.CanRemoveMemberFlag
+            Get
+                Return S.Value(Of Boolean)(Me, "CanRemoveMemberFlag")
+            End Get
+            Set(ByVal value As Boolean)
+                S.SetValue(Me, "CanRemoveMemberFlag", value)
+            End Set
+        End Property
+        Private Property ICustomerSegmentControl_MasterCustomerId As String Implements Global.CALNENIX.API.CustomerInfo.ICustomerSegmentControl.MasterCustomerId
+            Get
+                Return S.Value(Of String)(Me, "MasterCustomerId")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "MasterCustomerId", value)
+            End Set
+        End Property
+        Private Property ICustomerSegmentControl_OrganizationId As String Implements Global.CALNENIX.API.CustomerInfo.ICustomerSegmentControl.OrganizationId
+            Get
+                Return S.Value(Of String)(Me, "OrganizationId")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "OrganizationId", value)
+            End Set
+        End Property
+        Private Property ICustomerSegmentControl_OrganizationUnitId As String Implements Global.CALNENIX.API.CustomerInfo.ICustomerSegmentControl.OrganizationUnitId
+            Get
+                Return S.Value(Of String)(Me, "OrganizationUnitId")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "OrganizationUnitId", value)
+            End Set
+        End Property
+        Private Property ICustomerSegmentControl_ReadOnlyFlag As Boolean Implements Global.CALNENIX.API.CustomerInfo.ICustomerSegmentControl.ReadOnlyFlag
+            Get
+                Return S.Value(Of Boolean)(Me, "ReadOnlyFlag")
+            End Get
+            Set(ByVal value As Boolean)
+                S.SetValue(Me, "ReadOnlyFlag", value)
+            End Set
+        End Property
+        Private Property ICustomerSegmentControl_SegmentControlFlag As Boolean Implements Global.CALNENIX.API.CustomerInfo.ICustomerSegmentControl.SegmentControlFlag
+            Get
+                Return S.Value(Of Boolean)(Me, "SegmentControlFlag")
+            End Get
+            Set(ByVal value As Boolean)
+                S.SetValue(Me, "SegmentControlFlag", value)
+            End Set
+        End Property
+        Private Property ICustomerSegmentControl_SegmentQualifier1 As Object Implements Global.CALNENIX.API.CustomerInfo.ICustomerSegmentControl.SegmentQualifier1
+            Get
+                Return S.Value(Of Object)(Me, "SegmentQualifier1")
+            End Get
+            Set(ByVal value As Object)
+                S.SetValue(Me, "SegmentQualifier1", value)
+            End Set
+        End Property
+        Private Property ICustomerSegmentControl_SegmentQualifier2 As Object Implements Global.CALNENIX.API.CustomerInfo.ICustomerSegmentControl.SegmentQualifier2
+            Get
+                Return S.Value(Of Object)(Me, "SegmentQualifier2")
+            End Get
+            Set(ByVal value As Object)
+                S.SetValue(Me, "SegmentQualifier2", value)
+            End Set
+        End Property
+        Private Property ICustomerSegmentControl_SegmentRuleCodeString As String Implements Global.CALNENIX.API.CustomerInfo.ICustomerSegmentControl.SegmentRuleCodeString
+            Get
+                Return S.Value(Of String)(Me, "SegmentRuleCodeString")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "SegmentRuleCodeString", value)
+            End Set
+        End Property
+        Private Property ICustomerSegmentControl_SubCustomerId As Integer Implements Global.CALNENIX.API.CustomerInfo.ICustomerSegmentControl.SubCustomerId
+            Get
+                Return S.Value(Of Integer)(Me, "SubCustomerId")
+            End Get
+            Set(ByVal value As Integer)
+                S.SetValue(Me, "SubCustomerId", value)
+            End Set
+        End Property
+        Private Property ICustomerSegmentControl_UserId As String Implements Global.CALNENIX.API.CustomerInfo.ICustomerSegmentControl.UserId
+            Get
+                Return S.Value(Of String)(Me, "UserId")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "UserId", value)
+            End Set
+        End Property
+        Private Property ICustomerSegmentControl_WebSegmentControlFlag As Boolean Implements Global.CALNENIX.API.CustomerInfo.ICustomerSegmentControl.WebSegmentControlFlag
+            Get
+                Return S.Value(Of Boolean)(Me, "WebSegmentControlFlag")
+            End Get
+            Set(ByVal value As Boolean)
+                S.SetValue(Me, "WebSegmentControlFlag", value)
+            End Set
+        End Property
+    End Class
+
+    <Serializable()>
     Partial Public Class CustomerSegmentControls
         Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
         Implements Global.CALNENIX.API.CustomerInfo.ICustomerSegmentControls
@@ -2350,13 +2548,18 @@ Namespace CALNENIX.API.Generated.CustomerInfo
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
-        Private ReadOnly Property ICustomerSegmentControls_Item(ByVal index As Integer) As Global.CALNENIX.API.Core.IBusinessObject Implements Global.CALNENIX.API.CustomerInfo.ICustomerSegmentControls.Item
+        Private ReadOnly Property ICustomerSegmentControls_Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ICustomerSegmentControl Implements Global.CALNENIX.API.CustomerInfo.ICustomerSegmentControls.Item
             Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.Core.IBusinessObject)
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.ICustomerSegmentControl)
             End Get
         End Property
-        Private Function ICustomerSegmentControls_AddNew() As Global.CALNENIX.API.Core.IBusinessObject Implements Global.CALNENIX.API.CustomerInfo.ICustomerSegmentControls.AddNew
-            Return CType(S.AddNew(Me), Global.CALNENIX.API.Core.IBusinessObject)
+        Private ReadOnly Property ICustomerSegmentControls_ValidationIssues As Global.CALNENIX.API.Core.Validation.IIssuesCollection Implements Global.CALNENIX.API.CustomerInfo.ICustomerSegmentControls.ValidationIssues
+            Get
+                Return MyBase.ValidationIssues
+            End Get
+        End Property
+        Private Function ICustomerSegmentControls_AddNew() As Global.CALNENIX.API.CustomerInfo.ICustomerSegmentControl Implements Global.CALNENIX.API.CustomerInfo.ICustomerSegmentControls.AddNew
+            Return CType(S.AddNew(Me), Global.CALNENIX.API.CustomerInfo.ICustomerSegmentControl)
         End Function
         Private Sub ICustomerSegmentControls_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.CustomerInfo.ICustomerSegmentControls.Fill
             S.FillByKeys(Me, keys)
@@ -2368,6 +2571,11 @@ Namespace CALNENIX.API.Generated.CustomerInfo
         Private ReadOnly Property ICustomers_Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ICustomer Implements Global.CALNENIX.API.CustomerInfo.ICustomers.Item
             Get
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.ICustomer)
+            End Get
+        End Property
+        Private ReadOnly Property ICustomers_ValidationIssues As Global.CALNENIX.API.Core.Validation.IIssuesCollection Implements Global.CALNENIX.API.CustomerInfo.ICustomers.ValidationIssues
+            Get
+                Return MyBase.ValidationIssues
             End Get
         End Property
         Private Property ICustomers_AddModOperatorAlias As String Implements Global.CALNENIX.API.CustomerInfo.ICustomers.AddModOperatorAlias
@@ -2419,6 +2627,29 @@ Namespace CALNENIX.API.Generated.CustomerInfo
     End Class
 
     <Serializable()>
+    Partial Public Class LiveRelationships
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
+        Implements Global.CALNENIX.API.CustomerInfo.ILiveRelationships
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private ReadOnly Property ILiveRelationships_Item(ByVal index As Integer) As Global.CALNENIX.API.Core.IBusinessObject Implements Global.CALNENIX.API.CustomerInfo.ILiveRelationships.Item
+            Get
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.Core.IBusinessObject)
+            End Get
+        End Property
+    End Class
+
+    <Serializable()>
     Partial Public Class PrimaryAddress
         Inherits Global.CALNENIX.API.Core.BusinessObject
         Implements Global.CALNENIX.API.CustomerInfo.IPrimaryAddress
@@ -2437,11 +2668,11 @@ Namespace CALNENIX.API.Generated.CustomerInfo
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
-        Private Property IPrimaryAddress_CustomerAddressId As Nullable(Of Long) Implements Global.CALNENIX.API.CustomerInfo.IPrimaryAddress.CustomerAddressId
+        Private Property IPrimaryAddress_CustomerAddressId As Long Implements Global.CALNENIX.API.CustomerInfo.IPrimaryAddress.CustomerAddressId
             Get
-                Return S.Value(Of Nullable(Of Long))(Me, "CustomerAddressId")
+                Return S.Value(Of Long)(Me, "CustomerAddressId")
             End Get
-            Set(ByVal value As Nullable(Of Long))
+            Set(ByVal value As Long)
                 S.SetValue(Me, "CustomerAddressId", value)
             End Set
         End Property
@@ -2519,11 +2750,11 @@ Namespace CALNENIX.API.Generated.CustomerInfo
                 S.SetValue(Me, "MasterCustomerId", value)
             End Set
         End Property
-        Private Property IPrimaryEmployer_SubCustomerId As Nullable(Of Integer) Implements Global.CALNENIX.API.CustomerInfo.IPrimaryEmployer.SubCustomerId
+        Private Property IPrimaryEmployer_SubCustomerId As Integer Implements Global.CALNENIX.API.CustomerInfo.IPrimaryEmployer.SubCustomerId
             Get
-                Return S.Value(Of Nullable(Of Integer))(Me, "SubCustomerId")
+                Return S.Value(Of Integer)(Me, "SubCustomerId")
             End Get
-            Set(ByVal value As Nullable(Of Integer))
+            Set(ByVal value As Integer)
                 S.SetValue(Me, "SubCustomerId", value)
             End Set
         End Property

@@ -6,27 +6,27 @@ Namespace CALNENIX.API.DigitalContentDeliveryInfo
 
     Public Interface IDigitalContentDeliverySetup
         Inherits Global.CALNENIX.API.Core.IBusinessObject
-        Property AccessDownloadFlag As Nullable(Of Boolean)
-        Property AccessViewFlag As Nullable(Of Boolean)
-        Property AllowPrintFlag As Nullable(Of Boolean)
-        Property AllowedTimeToDownload As Nullable(Of Integer)
+        Property AccessDownloadFlag As Boolean
+        Property AccessViewFlag As Boolean
+        Property AllowPrintFlag As Boolean
+        Property AllowedTimeToDownload As Integer
         Property ContentSize As String
         Property ContentSourceCodeString As String
         Property ContentTypeCodeString As String
         Property CopyrightText As String
         Property Description As String
-        Property DisplayCopyrightAccessFlag As Nullable(Of Boolean)
+        Property DisplayCopyrightAccessFlag As Boolean
         Property DisplayCopyrightFlag As Boolean
-        Property DisplayWatermarkFlag As Nullable(Of Boolean)
+        Property DisplayWatermarkFlag As Boolean
         Property DocumentTitle As String
-        Property DownloadsAllowed As Nullable(Of Long)
-        Property FileId As Nullable(Of Long)
+        Property DownloadsAllowed As Long
+        Property FileId As Long
         Property FileName As String
-        Property LimitedDownloadsFlag As Nullable(Of Boolean)
-        Property ProductId As Nullable(Of Long)
+        Property LimitedDownloadsFlag As Boolean
+        Property ProductId As Long
         Property TimeToDownloadUnitCodeString As String
-        Property ValidFrom As Nullable(Of Date)
-        Property ValidTo As Nullable(Of Date)
+        Property ValidFrom As Date
+        Property ValidTo As Date
         Property WatermarkText As String
     End Interface
 
@@ -40,54 +40,37 @@ End Namespace
 
 Namespace CALNENIX.API.Generated.DigitalContentDeliveryInfo
 
-    <Serializable()>
     Partial Public Class DigitalContentDeliverySetup
-        Inherits Global.CALNENIX.API.Core.BusinessObject
         Implements Global.CALNENIX.API.DigitalContentDeliveryInfo.IDigitalContentDeliverySetup
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-        Private Property IDigitalContentDeliverySetup_AccessDownloadFlag As Nullable(Of Boolean) Implements Global.CALNENIX.API.DigitalContentDeliveryInfo.IDigitalContentDeliverySetup.AccessDownloadFlag
+        Private Property IDigitalContentDeliverySetup_AccessDownloadFlag As Boolean Implements Global.CALNENIX.API.DigitalContentDeliveryInfo.IDigitalContentDeliverySetup.AccessDownloadFlag
             Get
-                Return S.Value(Of Nullable(Of Boolean))(Me, "AccessDownloadFlag")
+                Return S.Value(Of Boolean)(Me, "AccessDownloadFlag")
             End Get
-            Set(ByVal value As Nullable(Of Boolean))
+            Set(ByVal value As Boolean)
                 S.SetValue(Me, "AccessDownloadFlag", value)
             End Set
         End Property
-        Private Property IDigitalContentDeliverySetup_AccessViewFlag As Nullable(Of Boolean) Implements Global.CALNENIX.API.DigitalContentDeliveryInfo.IDigitalContentDeliverySetup.AccessViewFlag
+        Private Property IDigitalContentDeliverySetup_AccessViewFlag As Boolean Implements Global.CALNENIX.API.DigitalContentDeliveryInfo.IDigitalContentDeliverySetup.AccessViewFlag
             Get
-                Return S.Value(Of Nullable(Of Boolean))(Me, "AccessViewFlag")
+                Return S.Value(Of Boolean)(Me, "AccessViewFlag")
             End Get
-            Set(ByVal value As Nullable(Of Boolean))
+            Set(ByVal value As Boolean)
                 S.SetValue(Me, "AccessViewFlag", value)
             End Set
         End Property
-        Private Property IDigitalContentDeliverySetup_AllowPrintFlag As Nullable(Of Boolean) Implements Global.CALNENIX.API.DigitalContentDeliveryInfo.IDigitalContentDeliverySetup.AllowPrintFlag
+        Private Property IDigitalContentDeliverySetup_AllowPrintFlag As Boolean Implements Global.CALNENIX.API.DigitalContentDeliveryInfo.IDigitalContentDeliverySetup.AllowPrintFlag
             Get
-                Return S.Value(Of Nullable(Of Boolean))(Me, "AllowPrintFlag")
+                Return S.Value(Of Boolean)(Me, "AllowPrintFlag")
             End Get
-            Set(ByVal value As Nullable(Of Boolean))
+            Set(ByVal value As Boolean)
                 S.SetValue(Me, "AllowPrintFlag", value)
             End Set
         End Property
-        Private Property IDigitalContentDeliverySetup_AllowedTimeToDownload As Nullable(Of Integer) Implements Global.CALNENIX.API.DigitalContentDeliveryInfo.IDigitalContentDeliverySetup.AllowedTimeToDownload
+        Private Property IDigitalContentDeliverySetup_AllowedTimeToDownload As Integer Implements Global.CALNENIX.API.DigitalContentDeliveryInfo.IDigitalContentDeliverySetup.AllowedTimeToDownload
             Get
-                Return S.Value(Of Nullable(Of Integer))(Me, "AllowedTimeToDownload")
+                Return S.Value(Of Integer)(Me, "AllowedTimeToDownload")
             End Get
-            Set(ByVal value As Nullable(Of Integer))
+            Set(ByVal value As Integer)
                 S.SetValue(Me, "AllowedTimeToDownload", value)
             End Set
         End Property
@@ -131,11 +114,11 @@ Namespace CALNENIX.API.Generated.DigitalContentDeliveryInfo
                 S.SetValue(Me, "Description", value)
             End Set
         End Property
-        Private Property IDigitalContentDeliverySetup_DisplayCopyrightAccessFlag As Nullable(Of Boolean) Implements Global.CALNENIX.API.DigitalContentDeliveryInfo.IDigitalContentDeliverySetup.DisplayCopyrightAccessFlag
+        Private Property IDigitalContentDeliverySetup_DisplayCopyrightAccessFlag As Boolean Implements Global.CALNENIX.API.DigitalContentDeliveryInfo.IDigitalContentDeliverySetup.DisplayCopyrightAccessFlag
             Get
-                Return S.Value(Of Nullable(Of Boolean))(Me, "DisplayCopyrightAccessFlag")
+                Return S.Value(Of Boolean)(Me, "DisplayCopyrightAccessFlag")
             End Get
-            Set(ByVal value As Nullable(Of Boolean))
+            Set(ByVal value As Boolean)
                 S.SetValue(Me, "DisplayCopyrightAccessFlag", value)
             End Set
         End Property
@@ -147,11 +130,11 @@ Namespace CALNENIX.API.Generated.DigitalContentDeliveryInfo
                 S.SetValue(Me, "DisplayCopyrightFlag", value)
             End Set
         End Property
-        Private Property IDigitalContentDeliverySetup_DisplayWatermarkFlag As Nullable(Of Boolean) Implements Global.CALNENIX.API.DigitalContentDeliveryInfo.IDigitalContentDeliverySetup.DisplayWatermarkFlag
+        Private Property IDigitalContentDeliverySetup_DisplayWatermarkFlag As Boolean Implements Global.CALNENIX.API.DigitalContentDeliveryInfo.IDigitalContentDeliverySetup.DisplayWatermarkFlag
             Get
-                Return S.Value(Of Nullable(Of Boolean))(Me, "DisplayWatermarkFlag")
+                Return S.Value(Of Boolean)(Me, "DisplayWatermarkFlag")
             End Get
-            Set(ByVal value As Nullable(Of Boolean))
+            Set(ByVal value As Boolean)
                 S.SetValue(Me, "DisplayWatermarkFlag", value)
             End Set
         End Property
@@ -163,19 +146,19 @@ Namespace CALNENIX.API.Generated.DigitalContentDeliveryInfo
                 S.SetValue(Me, "DocumentTitle", value)
             End Set
         End Property
-        Private Property IDigitalContentDeliverySetup_DownloadsAllowed As Nullable(Of Long) Implements Global.CALNENIX.API.DigitalContentDeliveryInfo.IDigitalContentDeliverySetup.DownloadsAllowed
+        Private Property IDigitalContentDeliverySetup_DownloadsAllowed As Long Implements Global.CALNENIX.API.DigitalContentDeliveryInfo.IDigitalContentDeliverySetup.DownloadsAllowed
             Get
-                Return S.Value(Of Nullable(Of Long))(Me, "DownloadsAllowed")
+                Return S.Value(Of Long)(Me, "DownloadsAllowed")
             End Get
-            Set(ByVal value As Nullable(Of Long))
+            Set(ByVal value As Long)
                 S.SetValue(Me, "DownloadsAllowed", value)
             End Set
         End Property
-        Private Property IDigitalContentDeliverySetup_FileId As Nullable(Of Long) Implements Global.CALNENIX.API.DigitalContentDeliveryInfo.IDigitalContentDeliverySetup.FileId
+        Private Property IDigitalContentDeliverySetup_FileId As Long Implements Global.CALNENIX.API.DigitalContentDeliveryInfo.IDigitalContentDeliverySetup.FileId
             Get
-                Return S.Value(Of Nullable(Of Long))(Me, "FileId")
+                Return S.Value(Of Long)(Me, "FileId")
             End Get
-            Set(ByVal value As Nullable(Of Long))
+            Set(ByVal value As Long)
                 S.SetValue(Me, "FileId", value)
             End Set
         End Property
@@ -187,19 +170,19 @@ Namespace CALNENIX.API.Generated.DigitalContentDeliveryInfo
                 S.SetValue(Me, "FileName", value)
             End Set
         End Property
-        Private Property IDigitalContentDeliverySetup_LimitedDownloadsFlag As Nullable(Of Boolean) Implements Global.CALNENIX.API.DigitalContentDeliveryInfo.IDigitalContentDeliverySetup.LimitedDownloadsFlag
+        Private Property IDigitalContentDeliverySetup_LimitedDownloadsFlag As Boolean Implements Global.CALNENIX.API.DigitalContentDeliveryInfo.IDigitalContentDeliverySetup.LimitedDownloadsFlag
             Get
-                Return S.Value(Of Nullable(Of Boolean))(Me, "LimitedDownloadsFlag")
+                Return S.Value(Of Boolean)(Me, "LimitedDownloadsFlag")
             End Get
-            Set(ByVal value As Nullable(Of Boolean))
+            Set(ByVal value As Boolean)
                 S.SetValue(Me, "LimitedDownloadsFlag", value)
             End Set
         End Property
-        Private Property IDigitalContentDeliverySetup_ProductId As Nullable(Of Long) Implements Global.CALNENIX.API.DigitalContentDeliveryInfo.IDigitalContentDeliverySetup.ProductId
+        Private Property IDigitalContentDeliverySetup_ProductId As Long Implements Global.CALNENIX.API.DigitalContentDeliveryInfo.IDigitalContentDeliverySetup.ProductId
             Get
-                Return S.Value(Of Nullable(Of Long))(Me, "ProductId")
+                Return S.Value(Of Long)(Me, "ProductId")
             End Get
-            Set(ByVal value As Nullable(Of Long))
+            Set(ByVal value As Long)
                 S.SetValue(Me, "ProductId", value)
             End Set
         End Property
@@ -211,19 +194,19 @@ Namespace CALNENIX.API.Generated.DigitalContentDeliveryInfo
                 S.SetValue(Me, "TimeToDownloadUnitCodeString", value)
             End Set
         End Property
-        Private Property IDigitalContentDeliverySetup_ValidFrom As Nullable(Of Date) Implements Global.CALNENIX.API.DigitalContentDeliveryInfo.IDigitalContentDeliverySetup.ValidFrom
+        Private Property IDigitalContentDeliverySetup_ValidFrom As Date Implements Global.CALNENIX.API.DigitalContentDeliveryInfo.IDigitalContentDeliverySetup.ValidFrom
             Get
-                Return S.Value(Of Nullable(Of Date))(Me, "ValidFrom")
+                Return S.Value(Of Date)(Me, "ValidFrom")
             End Get
-            Set(ByVal value As Nullable(Of Date))
+            Set(ByVal value As Date)
                 S.SetValue(Me, "ValidFrom", value)
             End Set
         End Property
-        Private Property IDigitalContentDeliverySetup_ValidTo As Nullable(Of Date) Implements Global.CALNENIX.API.DigitalContentDeliveryInfo.IDigitalContentDeliverySetup.ValidTo
+        Private Property IDigitalContentDeliverySetup_ValidTo As Date Implements Global.CALNENIX.API.DigitalContentDeliveryInfo.IDigitalContentDeliverySetup.ValidTo
             Get
-                Return S.Value(Of Nullable(Of Date))(Me, "ValidTo")
+                Return S.Value(Of Date)(Me, "ValidTo")
             End Get
-            Set(ByVal value As Nullable(Of Date))
+            Set(ByVal value As Date)
                 S.SetValue(Me, "ValidTo", value)
             End Set
         End Property
@@ -237,22 +220,8 @@ Namespace CALNENIX.API.Generated.DigitalContentDeliveryInfo
         End Property
     End Class
 
-    <Serializable()>
     Partial Public Class DigitalContentDeliverySetupList
-        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
         Implements Global.CALNENIX.API.DigitalContentDeliveryInfo.IDigitalContentDeliverySetupList
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
-            MyBase.New(OrgId, OrgUnitId)
-        End Sub
-        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
-            MyBase.New(Name, ParentObject)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
         Private ReadOnly Property IDigitalContentDeliverySetupList_Item(ByVal index As Integer) As Global.CALNENIX.API.DigitalContentDeliveryInfo.IDigitalContentDeliverySetup Implements Global.CALNENIX.API.DigitalContentDeliveryInfo.IDigitalContentDeliverySetupList.Item
             Get
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.DigitalContentDeliveryInfo.IDigitalContentDeliverySetup)

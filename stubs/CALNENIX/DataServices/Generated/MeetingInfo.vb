@@ -6,8 +6,8 @@ Namespace CALNENIX.API.MeetingInfo
 
     Public Interface IMeetingProduct
         Inherits Global.CALNENIX.API.Core.IBusinessObject
-        Property EndDate As Nullable(Of Date)
-        Property StartDate As Nullable(Of Date)
+        Property EndDate As Date
+        Property StartDate As Date
     End Interface
 
 End Namespace
@@ -16,19 +16,19 @@ Namespace CALNENIX.API.Generated.MeetingInfo
 
     Partial Public Class MeetingProduct
         Implements Global.CALNENIX.API.MeetingInfo.IMeetingProduct
-        Private Property IMeetingProduct_EndDate As Nullable(Of Date) Implements Global.CALNENIX.API.MeetingInfo.IMeetingProduct.EndDate
+        Private Property IMeetingProduct_EndDate As Date Implements Global.CALNENIX.API.MeetingInfo.IMeetingProduct.EndDate
             Get
-                Return S.Value(Of Nullable(Of Date))(Me, "EndDate")
+                Return S.Value(Of Date)(Me, "EndDate")
             End Get
-            Set(ByVal value As Nullable(Of Date))
+            Set(ByVal value As Date)
                 S.SetValue(Me, "EndDate", value)
             End Set
         End Property
-        Private Property IMeetingProduct_StartDate As Nullable(Of Date) Implements Global.CALNENIX.API.MeetingInfo.IMeetingProduct.StartDate
+        Private Property IMeetingProduct_StartDate As Date Implements Global.CALNENIX.API.MeetingInfo.IMeetingProduct.StartDate
             Get
-                Return S.Value(Of Nullable(Of Date))(Me, "StartDate")
+                Return S.Value(Of Date)(Me, "StartDate")
             End Get
-            Set(ByVal value As Nullable(Of Date))
+            Set(ByVal value As Date)
                 S.SetValue(Me, "StartDate", value)
             End Set
         End Property

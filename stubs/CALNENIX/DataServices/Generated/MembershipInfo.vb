@@ -8,7 +8,7 @@ Namespace CALNENIX.API.MembershipInfo
         Inherits Global.CALNENIX.API.Core.IBusinessObject
         Property EffectiveBeginDate As Date
         Property EffectiveEndDate As Date
-        Property SubProductId As Nullable(Of Long)
+        Property SubProductId As Long
         Property SubscriptionProduct As Global.CALNENIX.API.SubscriptionInfo.ISubscriptionProduct
     End Interface
 
@@ -40,11 +40,11 @@ Namespace CALNENIX.API.Generated.MembershipInfo
                 S.SetValue(Me, "EffectiveEndDate", value)
             End Set
         End Property
-        Private Property IMembershipRateSubscription_SubProductId As Nullable(Of Long) Implements Global.CALNENIX.API.MembershipInfo.IMembershipRateSubscription.SubProductId
+        Private Property IMembershipRateSubscription_SubProductId As Long Implements Global.CALNENIX.API.MembershipInfo.IMembershipRateSubscription.SubProductId
             Get
-                Return S.Value(Of Nullable(Of Long))(Me, "SubProductId")
+                Return S.Value(Of Long)(Me, "SubProductId")
             End Get
-            Set(ByVal value As Nullable(Of Long))
+            Set(ByVal value As Long)
                 S.SetValue(Me, "SubProductId", value)
             End Set
         End Property

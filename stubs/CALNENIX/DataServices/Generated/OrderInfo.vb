@@ -63,16 +63,11 @@ Namespace CALNENIX.API.OrderInfo
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.FundRaisingInfo.IFundRaisingAppealPremium
     End Interface
 
-    Public Interface ILiveRelationships
-        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.Core.IBusinessObject
-    End Interface
-
     Public Interface IOrderDetail
         Inherits Global.CALNENIX.API.Core.IBusinessObject
-        Property ActualAdjustment As Nullable(Of Decimal)
+        Property ActualAdjustment As Decimal
         Property ActualFreeShipAmount As Integer
-        Property ActualTotalAmount As Nullable(Of Decimal)
+        Property ActualTotalAmount As Decimal
         Property ActualUnitPrice As Object
         Property AddressTypeCode As Global.CALNENIX.API.Core.ICode
         Property AlwaysRenewFlag As Boolean
@@ -83,11 +78,11 @@ Namespace CALNENIX.API.OrderInfo
         Property AwardNominee As Global.CALNENIX.API.OrderInfo.IAwardNominee
         Property Badges As Global.CALNENIX.API.OrderInfo.IOrderDetailBadges
         Property BaseCouponAmount As Decimal
-        Property BaseShipAmount As Nullable(Of Decimal)
-        Property BaseTaxAmount As Nullable(Of Decimal)
-        Property BaseTotalAmount As Nullable(Of Decimal)
+        Property BaseShipAmount As Decimal
+        Property BaseTaxAmount As Decimal
+        Property BaseTotalAmount As Decimal
         Property BaseUnitDiscount As Decimal
-        Property BaseUnitPrice As Nullable(Of Decimal)
+        Property BaseUnitPrice As Decimal
         Property Batch As Object
         Property BoothAdjustmentSqUnits As Decimal
         Property BoothLength As Decimal
@@ -96,26 +91,26 @@ Namespace CALNENIX.API.OrderInfo
         Property CCInfo As Global.CALNENIX.API.OrderInfo.IOrderDetailCCInfo
         Property Campaign As String
         Property CampaignInfo As Global.CALNENIX.API.Core.ICode
-        Property CanCreateHotelReservationBridge As Nullable(Of Boolean)
+        Property CanCreateHotelReservationBridge As Boolean
         Property Children As Global.CALNENIX.API.OrderInfo.IChildren
         Property ComponentQuantity As Integer
         Property Coupon As Global.CALNENIX.API.Core.ICode
         Property CouponCode As String
         Property CurrencyCode As String
         Property CurrencyInfo As Global.CALNENIX.API.OrderInfo.ICurrencyInfo
-        Property CurrentBalanceDuebySchedule As Nullable(Of Decimal)
-        Property CycleBeginDate As Nullable(Of Date)
-        Property CycleEndDate As Nullable(Of Date)
+        Property CurrentBalanceDuebySchedule As Decimal
+        Property CycleBeginDate As Date
+        Property CycleEndDate As Date
         Property DCDInfoList As Global.CALNENIX.API.OrderInfo.IDCDInfoList
         Property Description As String
         Property DisplayAgencyUnitDiscount As Integer
         Property DisplayCouponAmount As Decimal
-        Property DisplayFreeShipAmount As Nullable(Of Decimal)
-        Property DisplayShipAmount As Nullable(Of Decimal)
-        Property DisplayTaxAmount As Nullable(Of Decimal)
-        Property DisplayTotalAmount As Nullable(Of Decimal)
+        Property DisplayFreeShipAmount As Decimal
+        Property DisplayShipAmount As Decimal
+        Property DisplayTaxAmount As Decimal
+        Property DisplayTotalAmount As Decimal
         Property DisplayUnitDiscount As Integer
-        Property DisplayUnitPrice As Nullable(Of Decimal)
+        Property DisplayUnitPrice As Decimal
         Property Fund As String
         Property FundInfo As Global.CALNENIX.API.Core.ICode
         Property Guid As String
@@ -128,6 +123,7 @@ Namespace CALNENIX.API.OrderInfo
         Property IsRecordTypeDonation As Boolean
         Property KeyCode As String
         Property LineBalanceAmount As Decimal
+        Property LineLevel As Integer
         Property LineStatusCodeString As String
         Property LineTypeCodeString As String
         Property ListCode As String
@@ -135,10 +131,10 @@ Namespace CALNENIX.API.OrderInfo
         Property MarketCodeInfo As Global.CALNENIX.API.Core.ICode
         Property MembershipSubscriptions As Global.CALNENIX.API.OrderInfo.IOrderMembershipSubscriptions
         Property ObjectState As Global.CALNENIX.Enumerations.BusinessObjectState
-        Property OrderDate As Nullable(Of Date)
+        Property OrderDate As Date
         Property OrderDetailHotels As Global.CALNENIX.API.OrderInfo.IOrderDetailHotels
         Property OrderFundRaisingDetail As Global.CALNENIX.API.OrderInfo.IOrderFundRaisingDetail
-        Property OrderLineNumber As Nullable(Of Integer)
+        Property OrderLineNumber As Integer
         Property OrderMaster As Global.CALNENIX.API.OrderInfo.IOrderMaster
         Property OrderNumber As String
         Property OrderQuantity As Long
@@ -146,7 +142,7 @@ Namespace CALNENIX.API.OrderInfo
         Property OrderTransactions As Global.CALNENIX.API.AccountingInfo.IARTransactions
         Property OrganizationId As String
         Property OrganizationUnitId As String
-        Property PaidAmount As Nullable(Of Decimal)
+        Property PaidAmount As Decimal
         Property ParentDetail As Global.CALNENIX.API.OrderInfo.IParentDetail
         Property PayFrequencyCodeString As String
         Property PaymentSchedules As Global.CALNENIX.API.OrderInfo.IOrderPaymentSchedules
@@ -154,32 +150,32 @@ Namespace CALNENIX.API.OrderInfo
         Property ProductDescription As String
         Property ProductDiscountId As String
         Property ProductDiscountList As Global.CALNENIX.API.OrderInfo.IProductDiscountList
-        Property ProductId As Nullable(Of Long)
+        Property ProductId As Long
         Property ProductTypeCodeString As String
         Property Productbooth As String
-        Property QuestionnaireExist As Nullable(Of Boolean)
+        Property QuestionnaireExist As Boolean
         Property RateCode As Global.CALNENIX.API.Core.ICode
         Property RateCodeItem As Global.CALNENIX.API.OrderInfo.IRateCodeItem
         Property RateCodeString As String
         Property RateStructure As Global.CALNENIX.API.Core.ICode
         Property RateStructureString As String
-        Property RelatedLineNumber As Nullable(Of Integer)
+        Property RelatedLineNumber As Integer
         Property RenewToCCFlag As Boolean
         Property Schema As Global.CALNENIX.API.Core.ISchema
         Property ShipAddress As Global.CALNENIX.API.OrderInfo.IShipAddress
         Property ShipAddressDetailInfo As Global.CALNENIX.API.CustomerInfo.ICustomerAddressDetail
-        Property ShipAddressId As Nullable(Of Long)
+        Property ShipAddressId As Long
         Property ShipAddressTypeCodeString As String
         Property ShipCustomer As Global.CALNENIX.API.CustomerInfo.ICustomer
         Property ShipMasterCustomerId As String
-        Property ShipSubCustomerId As Nullable(Of Integer)
+        Property ShipSubCustomerId As Integer
         Property ShipViaCode As Global.CALNENIX.API.Core.ICode
         Property ShipViaCodeString As String
         Property Subsystem As String
-        Property TotalFinalBalance As Nullable(Of Decimal)
+        Property TotalFinalBalance As Decimal
         Property UpdateableBenefitsOnSave As Global.CALNENIX.API.OrderInfo.IUpdateableBenefitsOnSave
-        Property ValidationIssues As Global.CALNENIX.API.Core.Validation.IssuesCollection
-        Property ValidationIssuesForMe As Global.CALNENIX.API.Core.Validation.IssuesCollection
+        Property ValidationIssues As Global.CALNENIX.API.Core.Validation.IIssuesCollection
+        Property ValidationIssuesForMe As Global.CALNENIX.API.Core.Validation.IIssuesCollection
         Property WebShoppingCartItemId As Long
         Property GetOriginalPropertyValue(ByVal p0 As String) As Decimal
         Sub AddDCDFiles(ByVal p0 As Long())
@@ -187,13 +183,14 @@ Namespace CALNENIX.API.OrderInfo
         Sub CreateHotelReservationBridgeForShipCustomer()
         Sub CreatePaymentSchedule(ByVal p0 As Object, ByVal p1 As Date, Optional ByVal p2 As Object = Nothing, Optional ByVal p3 As Integer = Nothing)
         Function GetPropertyValue(ByVal p0 As String) As Object
+        Function IsFreeShipViaCode() As Boolean
         Sub SetDisplayAmountValues(Optional ByVal p0 As Object = Nothing)
         Sub SetPropertyValue(ByVal p0 As Object, ByVal p1 As Object, ByVal p2 As Object)
     End Interface
 
     Public Interface IOrderDetailBadge
         Inherits Global.CALNENIX.API.Core.IBusinessObject
-        Property BadgeSeq As Nullable(Of Long)
+        Property BadgeSeq As Long
         Property BadgeTypeCode As Global.CALNENIX.API.OrderInfo.IBadgeTypeCode
         Property BadgeTypeCodeString As String
         Property City As String
@@ -205,7 +202,7 @@ Namespace CALNENIX.API.OrderInfo
         Property IsDirty As Boolean
         Property LastName As String
         Property Nickname As String
-        Property OrderLineNumber As Nullable(Of Integer)
+        Property OrderLineNumber As Integer
         Property OrderNumber As String
         Property PaidFlag As Boolean
         Property PostalCode As String
@@ -217,6 +214,7 @@ Namespace CALNENIX.API.OrderInfo
     Public Interface IOrderDetailBadges
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderDetailBadge
+        Shadows ReadOnly Property ValidationIssues As Global.CALNENIX.API.Core.Validation.IIssuesCollection
         Function AddNew() As Global.CALNENIX.API.OrderInfo.IOrderDetailBadge
         Overloads Sub Fill(ByVal ParamArray keys As Object())
         Sub RemoveAll()
@@ -233,7 +231,7 @@ Namespace CALNENIX.API.OrderInfo
         Property CCPostalCode As String
         Property CCReferenceDecrypted As String
         Property CCState As String
-        Property CustomerCreditCardProfileId As Nullable(Of Long)
+        Property CustomerCreditCardProfileId As Long
         Property Cvv2Number As String
         Property OrderDetail As Global.CALNENIX.API.OrderInfo.IOrderDetail
         Property ReceiptTypeCodeString As String
@@ -243,11 +241,11 @@ Namespace CALNENIX.API.OrderInfo
     Public Interface IOrderDetailECDInfo
         Inherits Global.CALNENIX.API.Core.IBusinessObject
         Property DCDFileDetails As Global.CALNENIX.API.OrderInfo.IDCDFileDetails
-        Property DownloadCount As Nullable(Of Long)
-        Property DownloadUntilDate As Nullable(Of Date)
-        Property FileId As Nullable(Of Long)
+        Property DownloadCount As Long
+        Property DownloadUntilDate As Date
+        Property FileId As Long
         Property FileName As String
-        Property NumberOfDownloadsPurchased As Nullable(Of Long)
+        Property NumberOfDownloadsPurchased As Long
         Property OrderDetail As Global.CALNENIX.API.OrderInfo.IOrderDetail
         Property OrderLineNumber As Decimal
         Property OrderNumber As String
@@ -262,6 +260,8 @@ Namespace CALNENIX.API.OrderInfo
 
     Public Interface IOrderDetailHotel
         Inherits Global.CALNENIX.API.Core.IBusinessObject
+        Property HotelReservationId As String
+        Property HotelReservationStatus As String
         Property HotelReservationURL As String
     End Interface
 
@@ -284,21 +284,22 @@ Namespace CALNENIX.API.OrderInfo
 
     Public Interface IOrderDomesticShipCountry
         Inherits Global.CALNENIX.API.Core.IBusinessObject
+        Property CountryCode As String
     End Interface
 
     Public Interface IOrderFundRaisingDetail
         Inherits Global.CALNENIX.API.Core.IBusinessObject
-        Property AnonymousFlag As Nullable(Of Boolean)
+        Property AnonymousFlag As Boolean
         Property GiftFrequencyCode As Global.CALNENIX.API.Core.ICode
         Property InTributeToDescription As String
         Property IsAddressValidated As Boolean
         Property ListDonorAs As String
         Property MatchingGiftCompanyName As String
         Property MatchingGiftEmployeeName As String
-        Property OrderLineNumber As Nullable(Of Integer)
+        Property OrderLineNumber As Integer
         Property OrderNumber As String
         Property PledgePaymentFrequencyCode As Global.CALNENIX.API.Core.ICode
-        Property PledgePeriods As Nullable(Of Integer)
+        Property PledgePeriods As Integer
         Property RecurringGiftFlag As Boolean
         Property TributeAcknowledgementToAddress1 As String
         Property TributeAcknowledgementToAddress2 As String
@@ -319,6 +320,7 @@ Namespace CALNENIX.API.OrderInfo
     Public Interface IOrderFundRaisingDetails
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderFundRaisingDetail
+        Shadows ReadOnly Property ValidationIssues As Global.CALNENIX.API.Core.Validation.IIssuesCollection
         Overloads Sub Fill(ByVal ParamArray keys As Object())
     End Interface
 
@@ -328,12 +330,12 @@ Namespace CALNENIX.API.OrderInfo
         Property AmountDisplayMode As Object
         Property AutoCancel As Boolean
         Property BillAddressDetailInfo As Global.CALNENIX.API.CustomerInfo.ICustomerAddressDetail
-        Property BillAddressId As Nullable(Of Long)
+        Property BillAddressId As Long
         Property BillAddressTypeCodeString As String
         Property BillMasterCustomerId As String
-        Property BillSubCustomerId As Nullable(Of Integer)
+        Property BillSubCustomerId As Integer
         Property BillToCustomer As Global.CALNENIX.API.CustomerInfo.ICustomer
-        Property CanBillPrimaryEmployer As Nullable(Of Boolean)
+        Property CanBillPrimaryEmployer As Boolean
         Property CouponCode As String
         Property CurrencyCode As Global.CALNENIX.API.Core.ICode
         Property CurrencyCodeString As String
@@ -346,7 +348,7 @@ Namespace CALNENIX.API.OrderInfo
         Property ExcludedChaptersFromWebJoin As String
         Property FreeShippingQualificationTypeString As String
         Property IsAutoRefund As Boolean
-        Property IsBilledToPrimaryEmployer As Nullable(Of Boolean)
+        Property IsBilledToPrimaryEmployer As Boolean
         Property IsDataPreserved As Boolean
         Property IsDirtyLineExists As Boolean
         Property IsDomesticAddress As Boolean
@@ -355,7 +357,7 @@ Namespace CALNENIX.API.OrderInfo
         Property LinesRemovedDuringRenewal As String
         Property ListCode As String
         Property MarketCode As String
-        Property OrderBalance As Nullable(Of Decimal)
+        Property OrderBalance As Decimal
         Property OrderMethodCode As Global.CALNENIX.API.Core.ICode
         Property OrderMethodCodeString As String
         Property OrderNumber As String
@@ -365,20 +367,20 @@ Namespace CALNENIX.API.OrderInfo
         Property OriginalOrderNumber As String
         Property PONumber As String
         Property PreservedOrderDetails As Global.CALNENIX.API.OrderInfo.IPreservedOrderDetails
-        Property QualifiedForFreeShipping As Nullable(Of Boolean)
+        Property QualifiedForFreeShipping As Boolean
         Property RateStructureString As String
         Property ShipAddressDetailInfo As Global.CALNENIX.API.CustomerInfo.ICustomerAddressDetail
-        Property ShipAddressId As Nullable(Of Long)
+        Property ShipAddressId As Long
         Property ShipAddressTypeCodeString As String
         Property ShipMasterCustomerId As String
-        Property ShipSubCustomerId As Nullable(Of Integer)
+        Property ShipSubCustomerId As Integer
         Property ShipToCustomer As Global.CALNENIX.API.CustomerInfo.ICustomer
-        Property TotalDiscountAmount As Nullable(Of Decimal)
-        Property TotalShippingAmount As Nullable(Of Decimal)
-        Property TotalTaxAmount As Nullable(Of Decimal)
-        Property TotalUnitPrice As Nullable(Of Decimal)
+        Property TotalDiscountAmount As Decimal
+        Property TotalShippingAmount As Decimal
+        Property TotalTaxAmount As Decimal
+        Property TotalUnitPrice As Decimal
         Property TotalWebBillMeNowOrderAmount As Decimal
-        Property ValidationIssues As Global.CALNENIX.API.Core.Validation.IssuesCollection
+        Property ValidationIssues As Global.CALNENIX.API.Core.Validation.IIssuesCollection
         Sub AddComponent(ByVal p0 As Long, ByVal p1 As Object)
         Function AddProduct(ByVal p0 As Long, Optional ByVal p1 As Object = Nothing, Optional ByVal p2 As Object = Nothing) As Object
         Function AddSubProduct(ByVal p0 As Long, ByVal p1 As Integer) As Boolean
@@ -397,6 +399,7 @@ Namespace CALNENIX.API.OrderInfo
     Public Interface IOrderMasters
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderMaster
+        Shadows ReadOnly Property ValidationIssues As Global.CALNENIX.API.Core.Validation.IIssuesCollection
         Property AddModOperatorAlias As String
         Property CreateOrderInPreviewMode As Boolean
         Property IsDomesticAddress As Boolean
@@ -421,7 +424,7 @@ Namespace CALNENIX.API.OrderInfo
         Property OptedOut As Boolean
         Property Product As Global.CALNENIX.API.ProductInfo.IProduct
         Property SubscriptionProductName As String
-        Property ValidationIssues As Global.CALNENIX.API.Core.Validation.IssuesCollection
+        Property ValidationIssues As Global.CALNENIX.API.Core.Validation.IIssuesCollection
         Function TransferToAlternateEdition() As Boolean
     End Interface
 
@@ -435,6 +438,7 @@ Namespace CALNENIX.API.OrderInfo
     Public Interface IOrderPaymentSchedule
         Inherits Global.CALNENIX.API.Core.IBusinessObject
         Property ActualDueAmount As Decimal
+        Property DueAmount As Object
         Property DueDate As Date
         Property PaymentStatusCodeString As String
     End Interface
@@ -453,12 +457,13 @@ Namespace CALNENIX.API.OrderInfo
     Public Interface IParentDetail
         Inherits Global.CALNENIX.API.Core.IBusinessObject
         Property Product As Global.CALNENIX.API.ProductInfo.IProduct
-        Property ProductId As Nullable(Of Long)
+        Property ProductId As Long
     End Interface
 
     Public Interface IPreservedOrderDetails
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.Core.IBusinessObject
+        Function Count() As Integer
     End Interface
 
     Public Interface IProductDiscountList
@@ -489,7 +494,7 @@ Namespace CALNENIX.API.OrderInfo
     Public Interface IShipToCustomer
         Inherits Global.CALNENIX.API.Core.IBusinessObject
         Property LastFirstName As String
-        Property LiveRelationships As Global.CALNENIX.API.OrderInfo.ILiveRelationships
+        Property LiveRelationships As Global.CALNENIX.API.CustomerInfo.ILiveRelationships
     End Interface
 
     Public Interface IUpdateableBenefitsOnSave
@@ -500,6 +505,19 @@ Namespace CALNENIX.API.OrderInfo
         Function FirstOrDefault(ByVal p0 As Object) As Object
         Sub Remove(ByVal p0 As Object)
     End Interface
+
+End Namespace
+
+Namespace CALNENIX.API.Generated.FundRaisingInfo
+
+    Partial Public Class FundRaisingAppealPremiums
+        Implements Global.CALNENIX.API.OrderInfo.IFundRaisingAppealPremiums
+        Private ReadOnly Property IFundRaisingAppealPremiums_Item(ByVal index As Integer) As Global.CALNENIX.API.FundRaisingInfo.IFundRaisingAppealPremium Implements Global.CALNENIX.API.OrderInfo.IFundRaisingAppealPremiums.Item
+            Get
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.FundRaisingInfo.IFundRaisingAppealPremium)
+            End Get
+        End Property
+    End Class
 
 End Namespace
 
@@ -809,59 +827,13 @@ Namespace CALNENIX.API.Generated.OrderInfo
         End Property
     End Class
 
-    <Serializable()>
-    Partial Public Class FundRaisingAppealPremiums
-        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
-        Implements Global.CALNENIX.API.OrderInfo.IFundRaisingAppealPremiums
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
-            MyBase.New(OrgId, OrgUnitId)
-        End Sub
-        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
-            MyBase.New(Name, ParentObject)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-        Private ReadOnly Property IFundRaisingAppealPremiums_Item(ByVal index As Integer) As Global.CALNENIX.API.FundRaisingInfo.IFundRaisingAppealPremium Implements Global.CALNENIX.API.OrderInfo.IFundRaisingAppealPremiums.Item
-            Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.FundRaisingInfo.IFundRaisingAppealPremium)
-            End Get
-        End Property
-    End Class
-
-    <Serializable()>
-    Partial Public Class LiveRelationships
-        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
-        Implements Global.CALNENIX.API.OrderInfo.ILiveRelationships
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
-            MyBase.New(OrgId, OrgUnitId)
-        End Sub
-        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
-            MyBase.New(Name, ParentObject)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-        Private ReadOnly Property ILiveRelationships_Item(ByVal index As Integer) As Global.CALNENIX.API.Core.IBusinessObject Implements Global.CALNENIX.API.OrderInfo.ILiveRelationships.Item
-            Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.Core.IBusinessObject)
-            End Get
-        End Property
-    End Class
-
     Partial Public Class OrderDetail
         Implements Global.CALNENIX.API.OrderInfo.IOrderDetail
-        Private Property IOrderDetail_ActualAdjustment As Nullable(Of Decimal) Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.ActualAdjustment
+        Private Property IOrderDetail_ActualAdjustment As Decimal Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.ActualAdjustment
             Get
-                Return S.Value(Of Nullable(Of Decimal))(Me, "ActualAdjustment")
+                Return S.Value(Of Decimal)(Me, "ActualAdjustment")
             End Get
-            Set(ByVal value As Nullable(Of Decimal))
+            Set(ByVal value As Decimal)
                 S.SetValue(Me, "ActualAdjustment", value)
             End Set
         End Property
@@ -873,11 +845,11 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetValue(Me, "ActualFreeShipAmount", value)
             End Set
         End Property
-        Private Property IOrderDetail_ActualTotalAmount As Nullable(Of Decimal) Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.ActualTotalAmount
+        Private Property IOrderDetail_ActualTotalAmount As Decimal Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.ActualTotalAmount
             Get
-                Return S.Value(Of Nullable(Of Decimal))(Me, "ActualTotalAmount")
+                Return S.Value(Of Decimal)(Me, "ActualTotalAmount")
             End Get
-            Set(ByVal value As Nullable(Of Decimal))
+            Set(ByVal value As Decimal)
                 S.SetValue(Me, "ActualTotalAmount", value)
             End Set
         End Property
@@ -961,27 +933,27 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetValue(Me, "BaseCouponAmount", value)
             End Set
         End Property
-        Private Property IOrderDetail_BaseShipAmount As Nullable(Of Decimal) Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.BaseShipAmount
+        Private Property IOrderDetail_BaseShipAmount As Decimal Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.BaseShipAmount
             Get
-                Return S.Value(Of Nullable(Of Decimal))(Me, "BaseShipAmount")
+                Return S.Value(Of Decimal)(Me, "BaseShipAmount")
             End Get
-            Set(ByVal value As Nullable(Of Decimal))
+            Set(ByVal value As Decimal)
                 S.SetValue(Me, "BaseShipAmount", value)
             End Set
         End Property
-        Private Property IOrderDetail_BaseTaxAmount As Nullable(Of Decimal) Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.BaseTaxAmount
+        Private Property IOrderDetail_BaseTaxAmount As Decimal Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.BaseTaxAmount
             Get
-                Return S.Value(Of Nullable(Of Decimal))(Me, "BaseTaxAmount")
+                Return S.Value(Of Decimal)(Me, "BaseTaxAmount")
             End Get
-            Set(ByVal value As Nullable(Of Decimal))
+            Set(ByVal value As Decimal)
                 S.SetValue(Me, "BaseTaxAmount", value)
             End Set
         End Property
-        Private Property IOrderDetail_BaseTotalAmount As Nullable(Of Decimal) Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.BaseTotalAmount
+        Private Property IOrderDetail_BaseTotalAmount As Decimal Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.BaseTotalAmount
             Get
-                Return S.Value(Of Nullable(Of Decimal))(Me, "BaseTotalAmount")
+                Return S.Value(Of Decimal)(Me, "BaseTotalAmount")
             End Get
-            Set(ByVal value As Nullable(Of Decimal))
+            Set(ByVal value As Decimal)
                 S.SetValue(Me, "BaseTotalAmount", value)
             End Set
         End Property
@@ -993,11 +965,11 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetValue(Me, "BaseUnitDiscount", value)
             End Set
         End Property
-        Private Property IOrderDetail_BaseUnitPrice As Nullable(Of Decimal) Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.BaseUnitPrice
+        Private Property IOrderDetail_BaseUnitPrice As Decimal Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.BaseUnitPrice
             Get
-                Return S.Value(Of Nullable(Of Decimal))(Me, "BaseUnitPrice")
+                Return S.Value(Of Decimal)(Me, "BaseUnitPrice")
             End Get
-            Set(ByVal value As Nullable(Of Decimal))
+            Set(ByVal value As Decimal)
                 S.SetValue(Me, "BaseUnitPrice", value)
             End Set
         End Property
@@ -1065,11 +1037,11 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetValue(Me, "CampaignInfo", value)
             End Set
         End Property
-        Private Property IOrderDetail_CanCreateHotelReservationBridge As Nullable(Of Boolean) Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.CanCreateHotelReservationBridge
+        Private Property IOrderDetail_CanCreateHotelReservationBridge As Boolean Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.CanCreateHotelReservationBridge
             Get
-                Return S.Value(Of Nullable(Of Boolean))(Me, "CanCreateHotelReservationBridge")
+                Return S.Value(Of Boolean)(Me, "CanCreateHotelReservationBridge")
             End Get
-            Set(ByVal value As Nullable(Of Boolean))
+            Set(ByVal value As Boolean)
                 S.SetValue(Me, "CanCreateHotelReservationBridge", value)
             End Set
         End Property
@@ -1121,27 +1093,27 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetRelated(Me, "CurrencyInfo", value)
             End Set
         End Property
-        Private Property IOrderDetail_CurrentBalanceDuebySchedule As Nullable(Of Decimal) Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.CurrentBalanceDuebySchedule
+        Private Property IOrderDetail_CurrentBalanceDuebySchedule As Decimal Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.CurrentBalanceDuebySchedule
             Get
-                Return S.Value(Of Nullable(Of Decimal))(Me, "CurrentBalanceDuebySchedule")
+                Return S.Value(Of Decimal)(Me, "CurrentBalanceDuebySchedule")
             End Get
-            Set(ByVal value As Nullable(Of Decimal))
+            Set(ByVal value As Decimal)
                 S.SetValue(Me, "CurrentBalanceDuebySchedule", value)
             End Set
         End Property
-        Private Property IOrderDetail_CycleBeginDate As Nullable(Of Date) Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.CycleBeginDate
+        Private Property IOrderDetail_CycleBeginDate As Date Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.CycleBeginDate
             Get
-                Return S.Value(Of Nullable(Of Date))(Me, "CycleBeginDate")
+                Return S.Value(Of Date)(Me, "CycleBeginDate")
             End Get
-            Set(ByVal value As Nullable(Of Date))
+            Set(ByVal value As Date)
                 S.SetValue(Me, "CycleBeginDate", value)
             End Set
         End Property
-        Private Property IOrderDetail_CycleEndDate As Nullable(Of Date) Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.CycleEndDate
+        Private Property IOrderDetail_CycleEndDate As Date Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.CycleEndDate
             Get
-                Return S.Value(Of Nullable(Of Date))(Me, "CycleEndDate")
+                Return S.Value(Of Date)(Me, "CycleEndDate")
             End Get
-            Set(ByVal value As Nullable(Of Date))
+            Set(ByVal value As Date)
                 S.SetValue(Me, "CycleEndDate", value)
             End Set
         End Property
@@ -1177,35 +1149,35 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetValue(Me, "DisplayCouponAmount", value)
             End Set
         End Property
-        Private Property IOrderDetail_DisplayFreeShipAmount As Nullable(Of Decimal) Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.DisplayFreeShipAmount
+        Private Property IOrderDetail_DisplayFreeShipAmount As Decimal Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.DisplayFreeShipAmount
             Get
-                Return S.Value(Of Nullable(Of Decimal))(Me, "DisplayFreeShipAmount")
+                Return S.Value(Of Decimal)(Me, "DisplayFreeShipAmount")
             End Get
-            Set(ByVal value As Nullable(Of Decimal))
+            Set(ByVal value As Decimal)
                 S.SetValue(Me, "DisplayFreeShipAmount", value)
             End Set
         End Property
-        Private Property IOrderDetail_DisplayShipAmount As Nullable(Of Decimal) Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.DisplayShipAmount
+        Private Property IOrderDetail_DisplayShipAmount As Decimal Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.DisplayShipAmount
             Get
-                Return S.Value(Of Nullable(Of Decimal))(Me, "DisplayShipAmount")
+                Return S.Value(Of Decimal)(Me, "DisplayShipAmount")
             End Get
-            Set(ByVal value As Nullable(Of Decimal))
+            Set(ByVal value As Decimal)
                 S.SetValue(Me, "DisplayShipAmount", value)
             End Set
         End Property
-        Private Property IOrderDetail_DisplayTaxAmount As Nullable(Of Decimal) Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.DisplayTaxAmount
+        Private Property IOrderDetail_DisplayTaxAmount As Decimal Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.DisplayTaxAmount
             Get
-                Return S.Value(Of Nullable(Of Decimal))(Me, "DisplayTaxAmount")
+                Return S.Value(Of Decimal)(Me, "DisplayTaxAmount")
             End Get
-            Set(ByVal value As Nullable(Of Decimal))
+            Set(ByVal value As Decimal)
                 S.SetValue(Me, "DisplayTaxAmount", value)
             End Set
         End Property
-        Private Property IOrderDetail_DisplayTotalAmount As Nullable(Of Decimal) Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.DisplayTotalAmount
+        Private Property IOrderDetail_DisplayTotalAmount As Decimal Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.DisplayTotalAmount
             Get
-                Return S.Value(Of Nullable(Of Decimal))(Me, "DisplayTotalAmount")
+                Return S.Value(Of Decimal)(Me, "DisplayTotalAmount")
             End Get
-            Set(ByVal value As Nullable(Of Decimal))
+            Set(ByVal value As Decimal)
                 S.SetValue(Me, "DisplayTotalAmount", value)
             End Set
         End Property
@@ -1217,11 +1189,11 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetValue(Me, "DisplayUnitDiscount", value)
             End Set
         End Property
-        Private Property IOrderDetail_DisplayUnitPrice As Nullable(Of Decimal) Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.DisplayUnitPrice
+        Private Property IOrderDetail_DisplayUnitPrice As Decimal Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.DisplayUnitPrice
             Get
-                Return S.Value(Of Nullable(Of Decimal))(Me, "DisplayUnitPrice")
+                Return S.Value(Of Decimal)(Me, "DisplayUnitPrice")
             End Get
-            Set(ByVal value As Nullable(Of Decimal))
+            Set(ByVal value As Decimal)
                 S.SetValue(Me, "DisplayUnitPrice", value)
             End Set
         End Property
@@ -1321,6 +1293,14 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetValue(Me, "LineBalanceAmount", value)
             End Set
         End Property
+        Private Property IOrderDetail_LineLevel As Integer Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.LineLevel
+            Get
+                Return S.Value(Of Integer)(Me, "LineLevel")
+            End Get
+            Set(ByVal value As Integer)
+                S.SetValue(Me, "LineLevel", value)
+            End Set
+        End Property
         Private Property IOrderDetail_LineStatusCodeString As String Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.LineStatusCodeString
             Get
                 Return S.Value(Of String)(Me, "LineStatusCodeString")
@@ -1377,11 +1357,11 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetValue(Me, "ObjectState", value)
             End Set
         End Property
-        Private Property IOrderDetail_OrderDate As Nullable(Of Date) Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.OrderDate
+        Private Property IOrderDetail_OrderDate As Date Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.OrderDate
             Get
-                Return S.Value(Of Nullable(Of Date))(Me, "OrderDate")
+                Return S.Value(Of Date)(Me, "OrderDate")
             End Get
-            Set(ByVal value As Nullable(Of Date))
+            Set(ByVal value As Date)
                 S.SetValue(Me, "OrderDate", value)
             End Set
         End Property
@@ -1401,11 +1381,11 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetRelated(Me, "OrderFundRaisingDetail", value)
             End Set
         End Property
-        Private Property IOrderDetail_OrderLineNumber As Nullable(Of Integer) Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.OrderLineNumber
+        Private Property IOrderDetail_OrderLineNumber As Integer Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.OrderLineNumber
             Get
-                Return S.Value(Of Nullable(Of Integer))(Me, "OrderLineNumber")
+                Return S.Value(Of Integer)(Me, "OrderLineNumber")
             End Get
-            Set(ByVal value As Nullable(Of Integer))
+            Set(ByVal value As Integer)
                 S.SetValue(Me, "OrderLineNumber", value)
             End Set
         End Property
@@ -1465,11 +1445,11 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetValue(Me, "OrganizationUnitId", value)
             End Set
         End Property
-        Private Property IOrderDetail_PaidAmount As Nullable(Of Decimal) Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.PaidAmount
+        Private Property IOrderDetail_PaidAmount As Decimal Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.PaidAmount
             Get
-                Return S.Value(Of Nullable(Of Decimal))(Me, "PaidAmount")
+                Return S.Value(Of Decimal)(Me, "PaidAmount")
             End Get
-            Set(ByVal value As Nullable(Of Decimal))
+            Set(ByVal value As Decimal)
                 S.SetValue(Me, "PaidAmount", value)
             End Set
         End Property
@@ -1529,11 +1509,11 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetRelated(Me, "ProductDiscountList", value)
             End Set
         End Property
-        Private Property IOrderDetail_ProductId As Nullable(Of Long) Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.ProductId
+        Private Property IOrderDetail_ProductId As Long Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.ProductId
             Get
-                Return S.Value(Of Nullable(Of Long))(Me, "ProductId")
+                Return S.Value(Of Long)(Me, "ProductId")
             End Get
-            Set(ByVal value As Nullable(Of Long))
+            Set(ByVal value As Long)
                 S.SetValue(Me, "ProductId", value)
             End Set
         End Property
@@ -1553,11 +1533,11 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetValue(Me, "Productbooth", value)
             End Set
         End Property
-        Private Property IOrderDetail_QuestionnaireExist As Nullable(Of Boolean) Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.QuestionnaireExist
+        Private Property IOrderDetail_QuestionnaireExist As Boolean Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.QuestionnaireExist
             Get
-                Return S.Value(Of Nullable(Of Boolean))(Me, "QuestionnaireExist")
+                Return S.Value(Of Boolean)(Me, "QuestionnaireExist")
             End Get
-            Set(ByVal value As Nullable(Of Boolean))
+            Set(ByVal value As Boolean)
                 S.SetValue(Me, "QuestionnaireExist", value)
             End Set
         End Property
@@ -1601,11 +1581,11 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetValue(Me, "RateStructureString", value)
             End Set
         End Property
-        Private Property IOrderDetail_RelatedLineNumber As Nullable(Of Integer) Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.RelatedLineNumber
+        Private Property IOrderDetail_RelatedLineNumber As Integer Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.RelatedLineNumber
             Get
-                Return S.Value(Of Nullable(Of Integer))(Me, "RelatedLineNumber")
+                Return S.Value(Of Integer)(Me, "RelatedLineNumber")
             End Get
-            Set(ByVal value As Nullable(Of Integer))
+            Set(ByVal value As Integer)
                 S.SetValue(Me, "RelatedLineNumber", value)
             End Set
         End Property
@@ -1640,11 +1620,11 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetRelated(Me, "ShipAddressDetailInfo", value)
             End Set
         End Property
-        Private Property IOrderDetail_ShipAddressId As Nullable(Of Long) Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.ShipAddressId
+        Private Property IOrderDetail_ShipAddressId As Long Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.ShipAddressId
             Get
-                Return S.Value(Of Nullable(Of Long))(Me, "ShipAddressId")
+                Return S.Value(Of Long)(Me, "ShipAddressId")
             End Get
-            Set(ByVal value As Nullable(Of Long))
+            Set(ByVal value As Long)
                 S.SetValue(Me, "ShipAddressId", value)
             End Set
         End Property
@@ -1672,11 +1652,11 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetValue(Me, "ShipMasterCustomerId", value)
             End Set
         End Property
-        Private Property IOrderDetail_ShipSubCustomerId As Nullable(Of Integer) Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.ShipSubCustomerId
+        Private Property IOrderDetail_ShipSubCustomerId As Integer Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.ShipSubCustomerId
             Get
-                Return S.Value(Of Nullable(Of Integer))(Me, "ShipSubCustomerId")
+                Return S.Value(Of Integer)(Me, "ShipSubCustomerId")
             End Get
-            Set(ByVal value As Nullable(Of Integer))
+            Set(ByVal value As Integer)
                 S.SetValue(Me, "ShipSubCustomerId", value)
             End Set
         End Property
@@ -1704,11 +1684,11 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetValue(Me, "Subsystem", value)
             End Set
         End Property
-        Private Property IOrderDetail_TotalFinalBalance As Nullable(Of Decimal) Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.TotalFinalBalance
+        Private Property IOrderDetail_TotalFinalBalance As Decimal Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.TotalFinalBalance
             Get
-                Return S.Value(Of Nullable(Of Decimal))(Me, "TotalFinalBalance")
+                Return S.Value(Of Decimal)(Me, "TotalFinalBalance")
             End Get
-            Set(ByVal value As Nullable(Of Decimal))
+            Set(ByVal value As Decimal)
                 S.SetValue(Me, "TotalFinalBalance", value)
             End Set
         End Property
@@ -1720,18 +1700,18 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetRelated(Me, "UpdateableBenefitsOnSave", value)
             End Set
         End Property
-        Private Property IOrderDetail_ValidationIssues As Global.CALNENIX.API.Core.Validation.IssuesCollection Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.ValidationIssues
+        Private Property IOrderDetail_ValidationIssues As Global.CALNENIX.API.Core.Validation.IIssuesCollection Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.ValidationIssues
             Get
                 Return S.Issues(Me)
             End Get
-            Set(ByVal value As Global.CALNENIX.API.Core.Validation.IssuesCollection)
+            Set(ByVal value As Global.CALNENIX.API.Core.Validation.IIssuesCollection)
             End Set
         End Property
-        Private Property IOrderDetail_ValidationIssuesForMe As Global.CALNENIX.API.Core.Validation.IssuesCollection Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.ValidationIssuesForMe
+        Private Property IOrderDetail_ValidationIssuesForMe As Global.CALNENIX.API.Core.Validation.IIssuesCollection Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.ValidationIssuesForMe
             Get
                 Return S.Issues(Me)
             End Get
-            Set(ByVal value As Global.CALNENIX.API.Core.Validation.IssuesCollection)
+            Set(ByVal value As Global.CALNENIX.API.Core.Validation.IIssuesCollection)
             End Set
         End Property
         Private Property IOrderDetail_WebShoppingCartItemId As Long Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.WebShoppingCartItemId
@@ -1765,6 +1745,9 @@ Namespace CALNENIX.API.Generated.OrderInfo
         Private Function IOrderDetail_GetPropertyValue(ByVal p0 As String) As Object Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.GetPropertyValue
             Return Me.Getter(p0)
         End Function
+        Private Function IOrderDetail_IsFreeShipViaCode() As Boolean Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.IsFreeShipViaCode
+            Return Nothing
+        End Function
         Private Sub IOrderDetail_SetDisplayAmountValues(Optional ByVal p0 As Object = Nothing) Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.SetDisplayAmountValues
             
         End Sub
@@ -1773,30 +1756,13 @@ Namespace CALNENIX.API.Generated.OrderInfo
         End Sub
     End Class
 
-    <Serializable()>
     Partial Public Class OrderDetailBadge
-        Inherits Global.CALNENIX.API.Core.BusinessObject
         Implements Global.CALNENIX.API.OrderInfo.IOrderDetailBadge
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-        Private Property IOrderDetailBadge_BadgeSeq As Nullable(Of Long) Implements Global.CALNENIX.API.OrderInfo.IOrderDetailBadge.BadgeSeq
+        Private Property IOrderDetailBadge_BadgeSeq As Long Implements Global.CALNENIX.API.OrderInfo.IOrderDetailBadge.BadgeSeq
             Get
-                Return S.Value(Of Nullable(Of Long))(Me, "BadgeSeq")
+                Return S.Value(Of Long)(Me, "BadgeSeq")
             End Get
-            Set(ByVal value As Nullable(Of Long))
+            Set(ByVal value As Long)
                 S.SetValue(Me, "BadgeSeq", value)
             End Set
         End Property
@@ -1888,11 +1854,11 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetValue(Me, "Nickname", value)
             End Set
         End Property
-        Private Property IOrderDetailBadge_OrderLineNumber As Nullable(Of Integer) Implements Global.CALNENIX.API.OrderInfo.IOrderDetailBadge.OrderLineNumber
+        Private Property IOrderDetailBadge_OrderLineNumber As Integer Implements Global.CALNENIX.API.OrderInfo.IOrderDetailBadge.OrderLineNumber
             Get
-                Return S.Value(Of Nullable(Of Integer))(Me, "OrderLineNumber")
+                Return S.Value(Of Integer)(Me, "OrderLineNumber")
             End Get
-            Set(ByVal value As Nullable(Of Integer))
+            Set(ByVal value As Integer)
                 S.SetValue(Me, "OrderLineNumber", value)
             End Set
         End Property
@@ -1946,25 +1912,16 @@ Namespace CALNENIX.API.Generated.OrderInfo
         End Property
     End Class
 
-    <Serializable()>
     Partial Public Class OrderDetailBadges
-        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
         Implements Global.CALNENIX.API.OrderInfo.IOrderDetailBadges
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
-            MyBase.New(OrgId, OrgUnitId)
-        End Sub
-        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
-            MyBase.New(Name, ParentObject)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
         Private ReadOnly Property IOrderDetailBadges_Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderDetailBadge Implements Global.CALNENIX.API.OrderInfo.IOrderDetailBadges.Item
             Get
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.OrderInfo.IOrderDetailBadge)
+            End Get
+        End Property
+        Private ReadOnly Property IOrderDetailBadges_ValidationIssues As Global.CALNENIX.API.Core.Validation.IIssuesCollection Implements Global.CALNENIX.API.OrderInfo.IOrderDetailBadges.ValidationIssues
+            Get
+                Return MyBase.ValidationIssues
             End Get
         End Property
         Private Function IOrderDetailBadges_AddNew() As Global.CALNENIX.API.OrderInfo.IOrderDetailBadge Implements Global.CALNENIX.API.OrderInfo.IOrderDetailBadges.AddNew
@@ -1981,25 +1938,8 @@ Namespace CALNENIX.API.Generated.OrderInfo
         End Function
     End Class
 
-    <Serializable()>
     Partial Public Class OrderDetailCCInfo
-        Inherits Global.CALNENIX.API.Core.BusinessObject
         Implements Global.CALNENIX.API.OrderInfo.IOrderDetailCCInfo
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
         Private Property IOrderDetailCCInfo_CCAddress1 As String Implements Global.CALNENIX.API.OrderInfo.IOrderDetailCCInfo.CCAddress1
             Get
                 Return S.Value(Of String)(Me, "CCAddress1")
@@ -2064,11 +2004,11 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetValue(Me, "CCState", value)
             End Set
         End Property
-        Private Property IOrderDetailCCInfo_CustomerCreditCardProfileId As Nullable(Of Long) Implements Global.CALNENIX.API.OrderInfo.IOrderDetailCCInfo.CustomerCreditCardProfileId
+        Private Property IOrderDetailCCInfo_CustomerCreditCardProfileId As Long Implements Global.CALNENIX.API.OrderInfo.IOrderDetailCCInfo.CustomerCreditCardProfileId
             Get
-                Return S.Value(Of Nullable(Of Long))(Me, "CustomerCreditCardProfileId")
+                Return S.Value(Of Long)(Me, "CustomerCreditCardProfileId")
             End Get
-            Set(ByVal value As Nullable(Of Long))
+            Set(ByVal value As Long)
                 S.SetValue(Me, "CustomerCreditCardProfileId", value)
             End Set
         End Property
@@ -2128,27 +2068,27 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetRelated(Me, "DCDFileDetails", value)
             End Set
         End Property
-        Private Property IOrderDetailECDInfo_DownloadCount As Nullable(Of Long) Implements Global.CALNENIX.API.OrderInfo.IOrderDetailECDInfo.DownloadCount
+        Private Property IOrderDetailECDInfo_DownloadCount As Long Implements Global.CALNENIX.API.OrderInfo.IOrderDetailECDInfo.DownloadCount
             Get
-                Return S.Value(Of Nullable(Of Long))(Me, "DownloadCount")
+                Return S.Value(Of Long)(Me, "DownloadCount")
             End Get
-            Set(ByVal value As Nullable(Of Long))
+            Set(ByVal value As Long)
                 S.SetValue(Me, "DownloadCount", value)
             End Set
         End Property
-        Private Property IOrderDetailECDInfo_DownloadUntilDate As Nullable(Of Date) Implements Global.CALNENIX.API.OrderInfo.IOrderDetailECDInfo.DownloadUntilDate
+        Private Property IOrderDetailECDInfo_DownloadUntilDate As Date Implements Global.CALNENIX.API.OrderInfo.IOrderDetailECDInfo.DownloadUntilDate
             Get
-                Return S.Value(Of Nullable(Of Date))(Me, "DownloadUntilDate")
+                Return S.Value(Of Date)(Me, "DownloadUntilDate")
             End Get
-            Set(ByVal value As Nullable(Of Date))
+            Set(ByVal value As Date)
                 S.SetValue(Me, "DownloadUntilDate", value)
             End Set
         End Property
-        Private Property IOrderDetailECDInfo_FileId As Nullable(Of Long) Implements Global.CALNENIX.API.OrderInfo.IOrderDetailECDInfo.FileId
+        Private Property IOrderDetailECDInfo_FileId As Long Implements Global.CALNENIX.API.OrderInfo.IOrderDetailECDInfo.FileId
             Get
-                Return S.Value(Of Nullable(Of Long))(Me, "FileId")
+                Return S.Value(Of Long)(Me, "FileId")
             End Get
-            Set(ByVal value As Nullable(Of Long))
+            Set(ByVal value As Long)
                 S.SetValue(Me, "FileId", value)
             End Set
         End Property
@@ -2160,11 +2100,11 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetValue(Me, "FileName", value)
             End Set
         End Property
-        Private Property IOrderDetailECDInfo_NumberOfDownloadsPurchased As Nullable(Of Long) Implements Global.CALNENIX.API.OrderInfo.IOrderDetailECDInfo.NumberOfDownloadsPurchased
+        Private Property IOrderDetailECDInfo_NumberOfDownloadsPurchased As Long Implements Global.CALNENIX.API.OrderInfo.IOrderDetailECDInfo.NumberOfDownloadsPurchased
             Get
-                Return S.Value(Of Nullable(Of Long))(Me, "NumberOfDownloadsPurchased")
+                Return S.Value(Of Long)(Me, "NumberOfDownloadsPurchased")
             End Get
-            Set(ByVal value As Nullable(Of Long))
+            Set(ByVal value As Long)
                 S.SetValue(Me, "NumberOfDownloadsPurchased", value)
             End Set
         End Property
@@ -2228,25 +2168,24 @@ Namespace CALNENIX.API.Generated.OrderInfo
         End Sub
     End Class
 
-    <Serializable()>
     Partial Public Class OrderDetailHotel
-        Inherits Global.CALNENIX.API.Core.BusinessObject
         Implements Global.CALNENIX.API.OrderInfo.IOrderDetailHotel
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
+        Private Property IOrderDetailHotel_HotelReservationId As String Implements Global.CALNENIX.API.OrderInfo.IOrderDetailHotel.HotelReservationId
+            Get
+                Return S.Value(Of String)(Me, "HotelReservationId")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "HotelReservationId", value)
+            End Set
+        End Property
+        Private Property IOrderDetailHotel_HotelReservationStatus As String Implements Global.CALNENIX.API.OrderInfo.IOrderDetailHotel.HotelReservationStatus
+            Get
+                Return S.Value(Of String)(Me, "HotelReservationStatus")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "HotelReservationStatus", value)
+            End Set
+        End Property
         Private Property IOrderDetailHotel_HotelReservationURL As String Implements Global.CALNENIX.API.OrderInfo.IOrderDetailHotel.HotelReservationURL
             Get
                 Return S.Value(Of String)(Me, "HotelReservationURL")
@@ -2257,22 +2196,8 @@ Namespace CALNENIX.API.Generated.OrderInfo
         End Property
     End Class
 
-    <Serializable()>
     Partial Public Class OrderDetailHotels
-        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
         Implements Global.CALNENIX.API.OrderInfo.IOrderDetailHotels
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
-            MyBase.New(OrgId, OrgUnitId)
-        End Sub
-        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
-            MyBase.New(Name, ParentObject)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
         Private ReadOnly Property IOrderDetailHotels_Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderDetailHotel Implements Global.CALNENIX.API.OrderInfo.IOrderDetailHotels.Item
             Get
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.OrderInfo.IOrderDetailHotel)
@@ -2312,32 +2237,23 @@ Namespace CALNENIX.API.Generated.OrderInfo
 
     Partial Public Class OrderDomesticShipCountry
         Implements Global.CALNENIX.API.OrderInfo.IOrderDomesticShipCountry
+        Private Property IOrderDomesticShipCountry_CountryCode As String Implements Global.CALNENIX.API.OrderInfo.IOrderDomesticShipCountry.CountryCode
+            Get
+                Return S.Value(Of String)(Me, "CountryCode")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "CountryCode", value)
+            End Set
+        End Property
     End Class
 
-    <Serializable()>
     Partial Public Class OrderFundRaisingDetail
-        Inherits Global.CALNENIX.API.Core.BusinessObject
         Implements Global.CALNENIX.API.OrderInfo.IOrderFundRaisingDetail
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-        Private Property IOrderFundRaisingDetail_AnonymousFlag As Nullable(Of Boolean) Implements Global.CALNENIX.API.OrderInfo.IOrderFundRaisingDetail.AnonymousFlag
+        Private Property IOrderFundRaisingDetail_AnonymousFlag As Boolean Implements Global.CALNENIX.API.OrderInfo.IOrderFundRaisingDetail.AnonymousFlag
             Get
-                Return S.Value(Of Nullable(Of Boolean))(Me, "AnonymousFlag")
+                Return S.Value(Of Boolean)(Me, "AnonymousFlag")
             End Get
-            Set(ByVal value As Nullable(Of Boolean))
+            Set(ByVal value As Boolean)
                 S.SetValue(Me, "AnonymousFlag", value)
             End Set
         End Property
@@ -2389,11 +2305,11 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetValue(Me, "MatchingGiftEmployeeName", value)
             End Set
         End Property
-        Private Property IOrderFundRaisingDetail_OrderLineNumber As Nullable(Of Integer) Implements Global.CALNENIX.API.OrderInfo.IOrderFundRaisingDetail.OrderLineNumber
+        Private Property IOrderFundRaisingDetail_OrderLineNumber As Integer Implements Global.CALNENIX.API.OrderInfo.IOrderFundRaisingDetail.OrderLineNumber
             Get
-                Return S.Value(Of Nullable(Of Integer))(Me, "OrderLineNumber")
+                Return S.Value(Of Integer)(Me, "OrderLineNumber")
             End Get
-            Set(ByVal value As Nullable(Of Integer))
+            Set(ByVal value As Integer)
                 S.SetValue(Me, "OrderLineNumber", value)
             End Set
         End Property
@@ -2413,11 +2329,11 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetValue(Me, "PledgePaymentFrequencyCode", value)
             End Set
         End Property
-        Private Property IOrderFundRaisingDetail_PledgePeriods As Nullable(Of Integer) Implements Global.CALNENIX.API.OrderInfo.IOrderFundRaisingDetail.PledgePeriods
+        Private Property IOrderFundRaisingDetail_PledgePeriods As Integer Implements Global.CALNENIX.API.OrderInfo.IOrderFundRaisingDetail.PledgePeriods
             Get
-                Return S.Value(Of Nullable(Of Integer))(Me, "PledgePeriods")
+                Return S.Value(Of Integer)(Me, "PledgePeriods")
             End Get
-            Set(ByVal value As Nullable(Of Integer))
+            Set(ByVal value As Integer)
                 S.SetValue(Me, "PledgePeriods", value)
             End Set
         End Property
@@ -2543,25 +2459,16 @@ Namespace CALNENIX.API.Generated.OrderInfo
         End Property
     End Class
 
-    <Serializable()>
     Partial Public Class OrderFundRaisingDetails
-        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
         Implements Global.CALNENIX.API.OrderInfo.IOrderFundRaisingDetails
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
-            MyBase.New(OrgId, OrgUnitId)
-        End Sub
-        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
-            MyBase.New(Name, ParentObject)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
         Private ReadOnly Property IOrderFundRaisingDetails_Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderFundRaisingDetail Implements Global.CALNENIX.API.OrderInfo.IOrderFundRaisingDetails.Item
             Get
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.OrderInfo.IOrderFundRaisingDetail)
+            End Get
+        End Property
+        Private ReadOnly Property IOrderFundRaisingDetails_ValidationIssues As Global.CALNENIX.API.Core.Validation.IIssuesCollection Implements Global.CALNENIX.API.OrderInfo.IOrderFundRaisingDetails.ValidationIssues
+            Get
+                Return MyBase.ValidationIssues
             End Get
         End Property
         Private Sub IOrderFundRaisingDetails_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.OrderInfo.IOrderFundRaisingDetails.Fill
@@ -2603,11 +2510,11 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetRelated(Me, "BillAddressDetailInfo", value)
             End Set
         End Property
-        Private Property IOrderMaster_BillAddressId As Nullable(Of Long) Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.BillAddressId
+        Private Property IOrderMaster_BillAddressId As Long Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.BillAddressId
             Get
-                Return S.Value(Of Nullable(Of Long))(Me, "BillAddressId")
+                Return S.Value(Of Long)(Me, "BillAddressId")
             End Get
-            Set(ByVal value As Nullable(Of Long))
+            Set(ByVal value As Long)
                 S.SetValue(Me, "BillAddressId", value)
             End Set
         End Property
@@ -2627,11 +2534,11 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetValue(Me, "BillMasterCustomerId", value)
             End Set
         End Property
-        Private Property IOrderMaster_BillSubCustomerId As Nullable(Of Integer) Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.BillSubCustomerId
+        Private Property IOrderMaster_BillSubCustomerId As Integer Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.BillSubCustomerId
             Get
-                Return S.Value(Of Nullable(Of Integer))(Me, "BillSubCustomerId")
+                Return S.Value(Of Integer)(Me, "BillSubCustomerId")
             End Get
-            Set(ByVal value As Nullable(Of Integer))
+            Set(ByVal value As Integer)
                 S.SetValue(Me, "BillSubCustomerId", value)
             End Set
         End Property
@@ -2643,11 +2550,11 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetRelated(Me, "BillToCustomer", value)
             End Set
         End Property
-        Private Property IOrderMaster_CanBillPrimaryEmployer As Nullable(Of Boolean) Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.CanBillPrimaryEmployer
+        Private Property IOrderMaster_CanBillPrimaryEmployer As Boolean Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.CanBillPrimaryEmployer
             Get
-                Return S.Value(Of Nullable(Of Boolean))(Me, "CanBillPrimaryEmployer")
+                Return S.Value(Of Boolean)(Me, "CanBillPrimaryEmployer")
             End Get
-            Set(ByVal value As Nullable(Of Boolean))
+            Set(ByVal value As Boolean)
                 S.SetValue(Me, "CanBillPrimaryEmployer", value)
             End Set
         End Property
@@ -2747,11 +2654,11 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetValue(Me, "IsAutoRefund", value)
             End Set
         End Property
-        Private Property IOrderMaster_IsBilledToPrimaryEmployer As Nullable(Of Boolean) Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.IsBilledToPrimaryEmployer
+        Private Property IOrderMaster_IsBilledToPrimaryEmployer As Boolean Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.IsBilledToPrimaryEmployer
             Get
-                Return S.Value(Of Nullable(Of Boolean))(Me, "IsBilledToPrimaryEmployer")
+                Return S.Value(Of Boolean)(Me, "IsBilledToPrimaryEmployer")
             End Get
-            Set(ByVal value As Nullable(Of Boolean))
+            Set(ByVal value As Boolean)
                 S.SetValue(Me, "IsBilledToPrimaryEmployer", value)
             End Set
         End Property
@@ -2819,11 +2726,11 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetValue(Me, "MarketCode", value)
             End Set
         End Property
-        Private Property IOrderMaster_OrderBalance As Nullable(Of Decimal) Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.OrderBalance
+        Private Property IOrderMaster_OrderBalance As Decimal Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.OrderBalance
             Get
-                Return S.Value(Of Nullable(Of Decimal))(Me, "OrderBalance")
+                Return S.Value(Of Decimal)(Me, "OrderBalance")
             End Get
-            Set(ByVal value As Nullable(Of Decimal))
+            Set(ByVal value As Decimal)
                 S.SetValue(Me, "OrderBalance", value)
             End Set
         End Property
@@ -2899,11 +2806,11 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetRelated(Me, "PreservedOrderDetails", value)
             End Set
         End Property
-        Private Property IOrderMaster_QualifiedForFreeShipping As Nullable(Of Boolean) Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.QualifiedForFreeShipping
+        Private Property IOrderMaster_QualifiedForFreeShipping As Boolean Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.QualifiedForFreeShipping
             Get
-                Return S.Value(Of Nullable(Of Boolean))(Me, "QualifiedForFreeShipping")
+                Return S.Value(Of Boolean)(Me, "QualifiedForFreeShipping")
             End Get
-            Set(ByVal value As Nullable(Of Boolean))
+            Set(ByVal value As Boolean)
                 S.SetValue(Me, "QualifiedForFreeShipping", value)
             End Set
         End Property
@@ -2923,11 +2830,11 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetRelated(Me, "ShipAddressDetailInfo", value)
             End Set
         End Property
-        Private Property IOrderMaster_ShipAddressId As Nullable(Of Long) Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.ShipAddressId
+        Private Property IOrderMaster_ShipAddressId As Long Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.ShipAddressId
             Get
-                Return S.Value(Of Nullable(Of Long))(Me, "ShipAddressId")
+                Return S.Value(Of Long)(Me, "ShipAddressId")
             End Get
-            Set(ByVal value As Nullable(Of Long))
+            Set(ByVal value As Long)
                 S.SetValue(Me, "ShipAddressId", value)
             End Set
         End Property
@@ -2947,11 +2854,11 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetValue(Me, "ShipMasterCustomerId", value)
             End Set
         End Property
-        Private Property IOrderMaster_ShipSubCustomerId As Nullable(Of Integer) Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.ShipSubCustomerId
+        Private Property IOrderMaster_ShipSubCustomerId As Integer Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.ShipSubCustomerId
             Get
-                Return S.Value(Of Nullable(Of Integer))(Me, "ShipSubCustomerId")
+                Return S.Value(Of Integer)(Me, "ShipSubCustomerId")
             End Get
-            Set(ByVal value As Nullable(Of Integer))
+            Set(ByVal value As Integer)
                 S.SetValue(Me, "ShipSubCustomerId", value)
             End Set
         End Property
@@ -2963,35 +2870,35 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetRelated(Me, "ShipToCustomer", value)
             End Set
         End Property
-        Private Property IOrderMaster_TotalDiscountAmount As Nullable(Of Decimal) Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.TotalDiscountAmount
+        Private Property IOrderMaster_TotalDiscountAmount As Decimal Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.TotalDiscountAmount
             Get
-                Return S.Value(Of Nullable(Of Decimal))(Me, "TotalDiscountAmount")
+                Return S.Value(Of Decimal)(Me, "TotalDiscountAmount")
             End Get
-            Set(ByVal value As Nullable(Of Decimal))
+            Set(ByVal value As Decimal)
                 S.SetValue(Me, "TotalDiscountAmount", value)
             End Set
         End Property
-        Private Property IOrderMaster_TotalShippingAmount As Nullable(Of Decimal) Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.TotalShippingAmount
+        Private Property IOrderMaster_TotalShippingAmount As Decimal Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.TotalShippingAmount
             Get
-                Return S.Value(Of Nullable(Of Decimal))(Me, "TotalShippingAmount")
+                Return S.Value(Of Decimal)(Me, "TotalShippingAmount")
             End Get
-            Set(ByVal value As Nullable(Of Decimal))
+            Set(ByVal value As Decimal)
                 S.SetValue(Me, "TotalShippingAmount", value)
             End Set
         End Property
-        Private Property IOrderMaster_TotalTaxAmount As Nullable(Of Decimal) Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.TotalTaxAmount
+        Private Property IOrderMaster_TotalTaxAmount As Decimal Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.TotalTaxAmount
             Get
-                Return S.Value(Of Nullable(Of Decimal))(Me, "TotalTaxAmount")
+                Return S.Value(Of Decimal)(Me, "TotalTaxAmount")
             End Get
-            Set(ByVal value As Nullable(Of Decimal))
+            Set(ByVal value As Decimal)
                 S.SetValue(Me, "TotalTaxAmount", value)
             End Set
         End Property
-        Private Property IOrderMaster_TotalUnitPrice As Nullable(Of Decimal) Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.TotalUnitPrice
+        Private Property IOrderMaster_TotalUnitPrice As Decimal Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.TotalUnitPrice
             Get
-                Return S.Value(Of Nullable(Of Decimal))(Me, "TotalUnitPrice")
+                Return S.Value(Of Decimal)(Me, "TotalUnitPrice")
             End Get
-            Set(ByVal value As Nullable(Of Decimal))
+            Set(ByVal value As Decimal)
                 S.SetValue(Me, "TotalUnitPrice", value)
             End Set
         End Property
@@ -3003,11 +2910,11 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetValue(Me, "TotalWebBillMeNowOrderAmount", value)
             End Set
         End Property
-        Private Property IOrderMaster_ValidationIssues As Global.CALNENIX.API.Core.Validation.IssuesCollection Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.ValidationIssues
+        Private Property IOrderMaster_ValidationIssues As Global.CALNENIX.API.Core.Validation.IIssuesCollection Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.ValidationIssues
             Get
                 Return S.Issues(Me)
             End Get
-            Set(ByVal value As Global.CALNENIX.API.Core.Validation.IssuesCollection)
+            Set(ByVal value As Global.CALNENIX.API.Core.Validation.IIssuesCollection)
             End Set
         End Property
         Private Sub IOrderMaster_AddComponent(ByVal p0 As Long, ByVal p1 As Object) Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.AddComponent
@@ -3056,6 +2963,11 @@ Namespace CALNENIX.API.Generated.OrderInfo
         Private ReadOnly Property IOrderMasters_Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderMaster Implements Global.CALNENIX.API.OrderInfo.IOrderMasters.Item
             Get
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.OrderInfo.IOrderMaster)
+            End Get
+        End Property
+        Private ReadOnly Property IOrderMasters_ValidationIssues As Global.CALNENIX.API.Core.Validation.IIssuesCollection Implements Global.CALNENIX.API.OrderInfo.IOrderMasters.ValidationIssues
+            Get
+                Return MyBase.ValidationIssues
             End Get
         End Property
         Private Property IOrderMasters_AddModOperatorAlias As String Implements Global.CALNENIX.API.OrderInfo.IOrderMasters.AddModOperatorAlias
@@ -3151,25 +3063,8 @@ Namespace CALNENIX.API.Generated.OrderInfo
         End Sub
     End Class
 
-    <Serializable()>
     Partial Public Class OrderMembershipSubscription
-        Inherits Global.CALNENIX.API.Core.BusinessObject
         Implements Global.CALNENIX.API.OrderInfo.IOrderMembershipSubscription
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
         Private Property IOrderMembershipSubscription_OptedOut As Boolean Implements Global.CALNENIX.API.OrderInfo.IOrderMembershipSubscription.OptedOut
             Get
                 Return S.Value(Of Boolean)(Me, "OptedOut")
@@ -3194,11 +3089,11 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetValue(Me, "SubscriptionProductName", value)
             End Set
         End Property
-        Private Property IOrderMembershipSubscription_ValidationIssues As Global.CALNENIX.API.Core.Validation.IssuesCollection Implements Global.CALNENIX.API.OrderInfo.IOrderMembershipSubscription.ValidationIssues
+        Private Property IOrderMembershipSubscription_ValidationIssues As Global.CALNENIX.API.Core.Validation.IIssuesCollection Implements Global.CALNENIX.API.OrderInfo.IOrderMembershipSubscription.ValidationIssues
             Get
                 Return S.Issues(Me)
             End Get
-            Set(ByVal value As Global.CALNENIX.API.Core.Validation.IssuesCollection)
+            Set(ByVal value As Global.CALNENIX.API.Core.Validation.IIssuesCollection)
             End Set
         End Property
         Private Function IOrderMembershipSubscription_TransferToAlternateEdition() As Boolean Implements Global.CALNENIX.API.OrderInfo.IOrderMembershipSubscription.TransferToAlternateEdition
@@ -3206,22 +3101,8 @@ Namespace CALNENIX.API.Generated.OrderInfo
         End Function
     End Class
 
-    <Serializable()>
     Partial Public Class OrderMembershipSubscriptions
-        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
         Implements Global.CALNENIX.API.OrderInfo.IOrderMembershipSubscriptions
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
-            MyBase.New(OrgId, OrgUnitId)
-        End Sub
-        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
-            MyBase.New(Name, ParentObject)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
         Private ReadOnly Property IOrderMembershipSubscriptions_Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderMembershipSubscription Implements Global.CALNENIX.API.OrderInfo.IOrderMembershipSubscriptions.Item
             Get
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.OrderInfo.IOrderMembershipSubscription)
@@ -3235,31 +3116,22 @@ Namespace CALNENIX.API.Generated.OrderInfo
         End Sub
     End Class
 
-    <Serializable()>
     Partial Public Class OrderPaymentSchedule
-        Inherits Global.CALNENIX.API.Core.BusinessObject
         Implements Global.CALNENIX.API.OrderInfo.IOrderPaymentSchedule
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
         Private Property IOrderPaymentSchedule_ActualDueAmount As Decimal Implements Global.CALNENIX.API.OrderInfo.IOrderPaymentSchedule.ActualDueAmount
             Get
                 Return S.Value(Of Decimal)(Me, "ActualDueAmount")
             End Get
             Set(ByVal value As Decimal)
                 S.SetValue(Me, "ActualDueAmount", value)
+            End Set
+        End Property
+        Private Property IOrderPaymentSchedule_DueAmount As Object Implements Global.CALNENIX.API.OrderInfo.IOrderPaymentSchedule.DueAmount
+            Get
+                Return S.Value(Of Object)(Me, "DueAmount")
+            End Get
+            Set(ByVal value As Object)
+                S.SetValue(Me, "DueAmount", value)
             End Set
         End Property
         Private Property IOrderPaymentSchedule_DueDate As Date Implements Global.CALNENIX.API.OrderInfo.IOrderPaymentSchedule.DueDate
@@ -3280,22 +3152,8 @@ Namespace CALNENIX.API.Generated.OrderInfo
         End Property
     End Class
 
-    <Serializable()>
     Partial Public Class OrderPaymentSchedules
-        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
         Implements Global.CALNENIX.API.OrderInfo.IOrderPaymentSchedules
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
-            MyBase.New(OrgId, OrgUnitId)
-        End Sub
-        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
-            MyBase.New(Name, ParentObject)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
         Private ReadOnly Property IOrderPaymentSchedules_Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderPaymentSchedule Implements Global.CALNENIX.API.OrderInfo.IOrderPaymentSchedules.Item
             Get
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.OrderInfo.IOrderPaymentSchedule)
@@ -3356,11 +3214,11 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetRelated(Me, "Product", value)
             End Set
         End Property
-        Private Property IParentDetail_ProductId As Nullable(Of Long) Implements Global.CALNENIX.API.OrderInfo.IParentDetail.ProductId
+        Private Property IParentDetail_ProductId As Long Implements Global.CALNENIX.API.OrderInfo.IParentDetail.ProductId
             Get
-                Return S.Value(Of Nullable(Of Long))(Me, "ProductId")
+                Return S.Value(Of Long)(Me, "ProductId")
             End Get
-            Set(ByVal value As Nullable(Of Long))
+            Set(ByVal value As Long)
                 S.SetValue(Me, "ProductId", value)
             End Set
         End Property
@@ -3387,6 +3245,9 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.Core.IBusinessObject)
             End Get
         End Property
+        Private Function IPreservedOrderDetails_Count() As Integer Implements Global.CALNENIX.API.OrderInfo.IPreservedOrderDetails.Count
+            Return Nothing
+        End Function
     End Class
 
     <Serializable()>
@@ -3566,11 +3427,11 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetValue(Me, "LastFirstName", value)
             End Set
         End Property
-        Private Property IShipToCustomer_LiveRelationships As Global.CALNENIX.API.OrderInfo.ILiveRelationships Implements Global.CALNENIX.API.OrderInfo.IShipToCustomer.LiveRelationships
+        Private Property IShipToCustomer_LiveRelationships As Global.CALNENIX.API.CustomerInfo.ILiveRelationships Implements Global.CALNENIX.API.OrderInfo.IShipToCustomer.LiveRelationships
             Get
-                Return CType(S.Children(Me, "LiveRelationships", GetType(Global.CALNENIX.API.OrderInfo.ILiveRelationships)), Global.CALNENIX.API.OrderInfo.ILiveRelationships)
+                Return CType(S.Children(Me, "LiveRelationships", GetType(Global.CALNENIX.API.CustomerInfo.ILiveRelationships)), Global.CALNENIX.API.CustomerInfo.ILiveRelationships)
             End Get
-            Set(ByVal value As Global.CALNENIX.API.OrderInfo.ILiveRelationships)
+            Set(ByVal value As Global.CALNENIX.API.CustomerInfo.ILiveRelationships)
                 S.SetRelated(Me, "LiveRelationships", value)
             End Set
         End Property

@@ -51,18 +51,18 @@ Namespace CALNENIX.API.ProductInfo
         Property DCDProduct As Global.CALNENIX.API.ProductInfo.IDCDProduct
         Property DCDProductInfo As Global.CALNENIX.API.ProductInfo.IDCDProduct
         Property DirectPriceUpdateFlag As Boolean
-        Property EligibleForFreeShipping As Nullable(Of Boolean)
+        Property EligibleForFreeShipping As Boolean
         Property ExhibitionProduct As Global.CALNENIX.API.ProductInfo.IExhibitionProduct
         Property InventoryProduct As Global.CALNENIX.API.ProductInfo.IInventoryProduct
         Property IsDonationFlag As Boolean
         Property IsPackageProduct As Boolean
         Property MeetingProduct As Global.CALNENIX.API.MeetingInfo.IMeetingProduct
         Property MembershipProduct As Global.CALNENIX.API.ProductInfo.IMembershipProduct
-        Property PackageDiscountPct As Nullable(Of Decimal)
+        Property PackageDiscountPct As Decimal
         Property ProductClassCodeString As String
         Property ProductCode As String
-        Property ProductId As Nullable(Of Long)
-        Property RateCodes As Object
+        Property ProductId As Long
+        Property RateCodes As Global.CALNENIX.API.ProductInfo.IProductRateCodes
         Property Relations As Global.CALNENIX.API.ProductInfo.IProductRelations
         Property RenewableFlag As Boolean
         Property ShortName As String
@@ -73,6 +73,7 @@ Namespace CALNENIX.API.ProductInfo
 
     Public Interface IProductComponent
         Inherits Global.CALNENIX.API.Core.IBusinessObject
+        Property ActiveFlag As Boolean
     End Interface
 
     Public Interface IProductComponents
@@ -82,20 +83,20 @@ Namespace CALNENIX.API.ProductInfo
 
     Public Interface IProductDiscount
         Inherits Global.CALNENIX.API.Core.IBusinessObject
-        Property ActiveFlag As Nullable(Of Boolean)
+        Property ActiveFlag As Boolean
         Property Description As String
         Property DiscountPercentage As Object
         Property ProductClassCode As Global.CALNENIX.API.Core.ICode
-        Property QuantityDiscountDisplayForOnlineCustomersFlag As Nullable(Of Boolean)
-        Property QuantityFrom As Nullable(Of Long)
-        Property QuantityTo As Nullable(Of Long)
+        Property QuantityDiscountDisplayForOnlineCustomersFlag As Boolean
+        Property QuantityFrom As Long
+        Property QuantityTo As Long
         Property Subsystem As Global.CALNENIX.API.Core.ICode
     End Interface
 
     Public Interface IProductEducationCE
         Inherits Global.CALNENIX.API.Core.IBusinessObject
         Property CECreditTypeCodeString As String
-        Property CECredits As Nullable(Of Decimal)
+        Property CECredits As Decimal
     End Interface
 
     Public Interface IProductEducationCEs
@@ -115,9 +116,17 @@ Namespace CALNENIX.API.ProductInfo
         Overloads Sub Fill(ByVal ParamArray keys As Object())
     End Interface
 
+    Public Interface IProductOption
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
+        Property ProductOption1Code As Global.CALNENIX.API.Core.ICode
+        Property ProductOption1Subcode As Global.CALNENIX.API.Core.ICode
+        Property ProductOption2Code As Global.CALNENIX.API.Core.ICode
+        Property ProductOption2Subcode As Global.CALNENIX.API.Core.ICode
+    End Interface
+
     Public Interface IProductOptions
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.Core.IBusinessObject
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.ProductInfo.IProductOption
         Overloads Sub Fill(ByVal ParamArray keys As Object())
     End Interface
 
@@ -140,21 +149,26 @@ Namespace CALNENIX.API.ProductInfo
         Inherits Global.CALNENIX.API.Core.IBusinessObject
         Property EcommerceFlag As Boolean
         Property MembershipRateSubscriptions As Object
-        Property NumberOfUnits As Nullable(Of Integer)
+        Property NumberOfUnits As Integer
         Property RateCodeString As String
         Property RateStructureString As String
-        Property SortOrder As Nullable(Of Integer)
+        Property SortOrder As Integer
+    End Interface
+
+    Public Interface IProductRateCodes
+        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.ProductInfo.IProductRateCode
     End Interface
 
     Public Interface IProductRelation
         Inherits Global.CALNENIX.API.Core.IBusinessObject
         Property Description As String
-        Property ExpirationDate As Nullable(Of Date)
+        Property ExpirationDate As Date
         Property IsEndDateValid As Boolean
         Property IsStartDateValid As Boolean
-        Property RelatedProductId As Nullable(Of Long)
+        Property RelatedProductId As Long
         Property RelationTypeCodeString As String
-        Property StartDate As Nullable(Of Date)
+        Property StartDate As Date
     End Interface
 
     Public Interface IProductRelations
@@ -163,9 +177,15 @@ Namespace CALNENIX.API.ProductInfo
         Overloads Sub Fill(ByVal ParamArray keys As Object())
     End Interface
 
+    Public Interface IProductSEOMetadata
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
+        Property Content As String
+        Property Name As String
+    End Interface
+
     Public Interface IProductSEOMetadataList
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.Core.IBusinessObject
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.ProductInfo.IProductSEOMetadata
         Overloads Sub Fill(ByVal ParamArray keys As Object())
     End Interface
 
@@ -176,7 +196,7 @@ Namespace CALNENIX.API.ProductInfo
         Property FlaggedBySubCustomerId As Integer
         Property InappropriateFlag As Boolean
         Property ProductId As Long
-        Property ProductStarRatingId As Nullable(Of Long)
+        Property ProductStarRatingId As Long
         Property RatingTitle As String
         Property ReviewerMasterCustomerId As String
         Property StarRating As Decimal
@@ -185,6 +205,7 @@ Namespace CALNENIX.API.ProductInfo
     Public Interface IProductStarRatings
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.ProductInfo.IProductStarRating
+        Shadows ReadOnly Property ValidationIssues As Global.CALNENIX.API.Core.Validation.IIssuesCollection
         Function AddNew() As Global.CALNENIX.API.ProductInfo.IProductStarRating
         Overloads Sub Fill(ByVal ParamArray keys As Object())
     End Interface
@@ -194,7 +215,7 @@ Namespace CALNENIX.API.ProductInfo
         Property EcommerceBeginDate As Date
         Property EcommerceEndDate As Date
         Property ProductUrl As String
-        Property ShippableFlag As Nullable(Of Boolean)
+        Property ShippableFlag As Boolean
     End Interface
 
     Public Interface IProducts
@@ -203,9 +224,14 @@ Namespace CALNENIX.API.ProductInfo
         Overloads Sub Fill(ByVal ParamArray keys As Object())
     End Interface
 
+    Public Interface IRateStructure
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
+        Property RateStructure As String
+    End Interface
+
     Public Interface IRateStructures
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.Core.IBusinessObject
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.ProductInfo.IRateStructure
         Overloads Sub Fill(ByVal ParamArray keys As Object())
     End Interface
 
@@ -449,11 +475,11 @@ Namespace CALNENIX.API.Generated.ProductInfo
                 S.SetValue(Me, "DirectPriceUpdateFlag", value)
             End Set
         End Property
-        Private Property IProduct_EligibleForFreeShipping As Nullable(Of Boolean) Implements Global.CALNENIX.API.ProductInfo.IProduct.EligibleForFreeShipping
+        Private Property IProduct_EligibleForFreeShipping As Boolean Implements Global.CALNENIX.API.ProductInfo.IProduct.EligibleForFreeShipping
             Get
-                Return S.Value(Of Nullable(Of Boolean))(Me, "EligibleForFreeShipping")
+                Return S.Value(Of Boolean)(Me, "EligibleForFreeShipping")
             End Get
-            Set(ByVal value As Nullable(Of Boolean))
+            Set(ByVal value As Boolean)
                 S.SetValue(Me, "EligibleForFreeShipping", value)
             End Set
         End Property
@@ -505,11 +531,11 @@ Namespace CALNENIX.API.Generated.ProductInfo
                 S.SetRelated(Me, "MembershipProduct", value)
             End Set
         End Property
-        Private Property IProduct_PackageDiscountPct As Nullable(Of Decimal) Implements Global.CALNENIX.API.ProductInfo.IProduct.PackageDiscountPct
+        Private Property IProduct_PackageDiscountPct As Decimal Implements Global.CALNENIX.API.ProductInfo.IProduct.PackageDiscountPct
             Get
-                Return S.Value(Of Nullable(Of Decimal))(Me, "PackageDiscountPct")
+                Return S.Value(Of Decimal)(Me, "PackageDiscountPct")
             End Get
-            Set(ByVal value As Nullable(Of Decimal))
+            Set(ByVal value As Decimal)
                 S.SetValue(Me, "PackageDiscountPct", value)
             End Set
         End Property
@@ -529,20 +555,20 @@ Namespace CALNENIX.API.Generated.ProductInfo
                 S.SetValue(Me, "ProductCode", value)
             End Set
         End Property
-        Private Property IProduct_ProductId As Nullable(Of Long) Implements Global.CALNENIX.API.ProductInfo.IProduct.ProductId
+        Private Property IProduct_ProductId As Long Implements Global.CALNENIX.API.ProductInfo.IProduct.ProductId
             Get
-                Return S.Value(Of Nullable(Of Long))(Me, "ProductId")
+                Return S.Value(Of Long)(Me, "ProductId")
             End Get
-            Set(ByVal value As Nullable(Of Long))
+            Set(ByVal value As Long)
                 S.SetValue(Me, "ProductId", value)
             End Set
         End Property
-        Private Property IProduct_RateCodes As Object Implements Global.CALNENIX.API.ProductInfo.IProduct.RateCodes
+        Private Property IProduct_RateCodes As Global.CALNENIX.API.ProductInfo.IProductRateCodes Implements Global.CALNENIX.API.ProductInfo.IProduct.RateCodes
             Get
-                Return S.Value(Of Object)(Me, "RateCodes")
+                Return CType(S.Children(Me, "RateCodes", GetType(Global.CALNENIX.API.ProductInfo.IProductRateCodes)), Global.CALNENIX.API.ProductInfo.IProductRateCodes)
             End Get
-            Set(ByVal value As Object)
-                S.SetValue(Me, "RateCodes", value)
+            Set(ByVal value As Global.CALNENIX.API.ProductInfo.IProductRateCodes)
+                S.SetRelated(Me, "RateCodes", value)
             End Set
         End Property
         Private Property IProduct_Relations As Global.CALNENIX.API.ProductInfo.IProductRelations Implements Global.CALNENIX.API.ProductInfo.IProduct.Relations
@@ -595,43 +621,20 @@ Namespace CALNENIX.API.Generated.ProductInfo
         End Property
     End Class
 
-    <Serializable()>
     Partial Public Class ProductComponent
-        Inherits Global.CALNENIX.API.Core.BusinessObject
         Implements Global.CALNENIX.API.ProductInfo.IProductComponent
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
+        Private Property IProductComponent_ActiveFlag As Boolean Implements Global.CALNENIX.API.ProductInfo.IProductComponent.ActiveFlag
+            Get
+                Return S.Value(Of Boolean)(Me, "ActiveFlag")
+            End Get
+            Set(ByVal value As Boolean)
+                S.SetValue(Me, "ActiveFlag", value)
+            End Set
+        End Property
     End Class
 
-    <Serializable()>
     Partial Public Class ProductComponents
-        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
         Implements Global.CALNENIX.API.ProductInfo.IProductComponents
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
-            MyBase.New(OrgId, OrgUnitId)
-        End Sub
-        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
-            MyBase.New(Name, ParentObject)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
         Private ReadOnly Property IProductComponents_Item(ByVal index As Integer) As Global.CALNENIX.API.ProductInfo.IProductComponent Implements Global.CALNENIX.API.ProductInfo.IProductComponents.Item
             Get
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.ProductInfo.IProductComponent)
@@ -658,11 +661,11 @@ Namespace CALNENIX.API.Generated.ProductInfo
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
-        Private Property IProductDiscount_ActiveFlag As Nullable(Of Boolean) Implements Global.CALNENIX.API.ProductInfo.IProductDiscount.ActiveFlag
+        Private Property IProductDiscount_ActiveFlag As Boolean Implements Global.CALNENIX.API.ProductInfo.IProductDiscount.ActiveFlag
             Get
-                Return S.Value(Of Nullable(Of Boolean))(Me, "ActiveFlag")
+                Return S.Value(Of Boolean)(Me, "ActiveFlag")
             End Get
-            Set(ByVal value As Nullable(Of Boolean))
+            Set(ByVal value As Boolean)
                 S.SetValue(Me, "ActiveFlag", value)
             End Set
         End Property
@@ -690,27 +693,27 @@ Namespace CALNENIX.API.Generated.ProductInfo
                 S.SetValue(Me, "ProductClassCode", value)
             End Set
         End Property
-        Private Property IProductDiscount_QuantityDiscountDisplayForOnlineCustomersFlag As Nullable(Of Boolean) Implements Global.CALNENIX.API.ProductInfo.IProductDiscount.QuantityDiscountDisplayForOnlineCustomersFlag
+        Private Property IProductDiscount_QuantityDiscountDisplayForOnlineCustomersFlag As Boolean Implements Global.CALNENIX.API.ProductInfo.IProductDiscount.QuantityDiscountDisplayForOnlineCustomersFlag
             Get
-                Return S.Value(Of Nullable(Of Boolean))(Me, "QuantityDiscountDisplayForOnlineCustomersFlag")
+                Return S.Value(Of Boolean)(Me, "QuantityDiscountDisplayForOnlineCustomersFlag")
             End Get
-            Set(ByVal value As Nullable(Of Boolean))
+            Set(ByVal value As Boolean)
                 S.SetValue(Me, "QuantityDiscountDisplayForOnlineCustomersFlag", value)
             End Set
         End Property
-        Private Property IProductDiscount_QuantityFrom As Nullable(Of Long) Implements Global.CALNENIX.API.ProductInfo.IProductDiscount.QuantityFrom
+        Private Property IProductDiscount_QuantityFrom As Long Implements Global.CALNENIX.API.ProductInfo.IProductDiscount.QuantityFrom
             Get
-                Return S.Value(Of Nullable(Of Long))(Me, "QuantityFrom")
+                Return S.Value(Of Long)(Me, "QuantityFrom")
             End Get
-            Set(ByVal value As Nullable(Of Long))
+            Set(ByVal value As Long)
                 S.SetValue(Me, "QuantityFrom", value)
             End Set
         End Property
-        Private Property IProductDiscount_QuantityTo As Nullable(Of Long) Implements Global.CALNENIX.API.ProductInfo.IProductDiscount.QuantityTo
+        Private Property IProductDiscount_QuantityTo As Long Implements Global.CALNENIX.API.ProductInfo.IProductDiscount.QuantityTo
             Get
-                Return S.Value(Of Nullable(Of Long))(Me, "QuantityTo")
+                Return S.Value(Of Long)(Me, "QuantityTo")
             End Get
-            Set(ByVal value As Nullable(Of Long))
+            Set(ByVal value As Long)
                 S.SetValue(Me, "QuantityTo", value)
             End Set
         End Property
@@ -734,11 +737,11 @@ Namespace CALNENIX.API.Generated.ProductInfo
                 S.SetValue(Me, "CECreditTypeCodeString", value)
             End Set
         End Property
-        Private Property IProductEducationCE_CECredits As Nullable(Of Decimal) Implements Global.CALNENIX.API.ProductInfo.IProductEducationCE.CECredits
+        Private Property IProductEducationCE_CECredits As Decimal Implements Global.CALNENIX.API.ProductInfo.IProductEducationCE.CECredits
             Get
-                Return S.Value(Of Nullable(Of Decimal))(Me, "CECredits")
+                Return S.Value(Of Decimal)(Me, "CECredits")
             End Get
-            Set(ByVal value As Nullable(Of Decimal))
+            Set(ByVal value As Decimal)
                 S.SetValue(Me, "CECredits", value)
             End Set
         End Property
@@ -812,6 +815,59 @@ Namespace CALNENIX.API.Generated.ProductInfo
     End Class
 
     <Serializable()>
+    Partial Public Class ProductOption
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.ProductInfo.IProductOption
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private Property IProductOption_ProductOption1Code As Global.CALNENIX.API.Core.ICode Implements Global.CALNENIX.API.ProductInfo.IProductOption.ProductOption1Code
+            Get
+                Return S.Code(Me, "ProductOption1Code")
+            End Get
+            Set(ByVal value As Global.CALNENIX.API.Core.ICode)
+                S.SetValue(Me, "ProductOption1Code", value)
+            End Set
+        End Property
+        Private Property IProductOption_ProductOption1Subcode As Global.CALNENIX.API.Core.ICode Implements Global.CALNENIX.API.ProductInfo.IProductOption.ProductOption1Subcode
+            Get
+                Return S.Code(Me, "ProductOption1Subcode")
+            End Get
+            Set(ByVal value As Global.CALNENIX.API.Core.ICode)
+                S.SetValue(Me, "ProductOption1Subcode", value)
+            End Set
+        End Property
+        Private Property IProductOption_ProductOption2Code As Global.CALNENIX.API.Core.ICode Implements Global.CALNENIX.API.ProductInfo.IProductOption.ProductOption2Code
+            Get
+                Return S.Code(Me, "ProductOption2Code")
+            End Get
+            Set(ByVal value As Global.CALNENIX.API.Core.ICode)
+                S.SetValue(Me, "ProductOption2Code", value)
+            End Set
+        End Property
+        Private Property IProductOption_ProductOption2Subcode As Global.CALNENIX.API.Core.ICode Implements Global.CALNENIX.API.ProductInfo.IProductOption.ProductOption2Subcode
+            Get
+                Return S.Code(Me, "ProductOption2Subcode")
+            End Get
+            Set(ByVal value As Global.CALNENIX.API.Core.ICode)
+                S.SetValue(Me, "ProductOption2Subcode", value)
+            End Set
+        End Property
+    End Class
+
+    <Serializable()>
     Partial Public Class ProductOptions
         Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
         Implements Global.CALNENIX.API.ProductInfo.IProductOptions
@@ -827,9 +883,9 @@ Namespace CALNENIX.API.Generated.ProductInfo
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
-        Private ReadOnly Property IProductOptions_Item(ByVal index As Integer) As Global.CALNENIX.API.Core.IBusinessObject Implements Global.CALNENIX.API.ProductInfo.IProductOptions.Item
+        Private ReadOnly Property IProductOptions_Item(ByVal index As Integer) As Global.CALNENIX.API.ProductInfo.IProductOption Implements Global.CALNENIX.API.ProductInfo.IProductOptions.Item
             Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.Core.IBusinessObject)
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.ProductInfo.IProductOption)
             End Get
         End Property
         Private Sub IProductOptions_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.ProductInfo.IProductOptions.Fill
@@ -947,11 +1003,11 @@ Namespace CALNENIX.API.Generated.ProductInfo
                 S.SetValue(Me, "MembershipRateSubscriptions", value)
             End Set
         End Property
-        Private Property IProductRateCode_NumberOfUnits As Nullable(Of Integer) Implements Global.CALNENIX.API.ProductInfo.IProductRateCode.NumberOfUnits
+        Private Property IProductRateCode_NumberOfUnits As Integer Implements Global.CALNENIX.API.ProductInfo.IProductRateCode.NumberOfUnits
             Get
-                Return S.Value(Of Nullable(Of Integer))(Me, "NumberOfUnits")
+                Return S.Value(Of Integer)(Me, "NumberOfUnits")
             End Get
-            Set(ByVal value As Nullable(Of Integer))
+            Set(ByVal value As Integer)
                 S.SetValue(Me, "NumberOfUnits", value)
             End Set
         End Property
@@ -971,13 +1027,22 @@ Namespace CALNENIX.API.Generated.ProductInfo
                 S.SetValue(Me, "RateStructureString", value)
             End Set
         End Property
-        Private Property IProductRateCode_SortOrder As Nullable(Of Integer) Implements Global.CALNENIX.API.ProductInfo.IProductRateCode.SortOrder
+        Private Property IProductRateCode_SortOrder As Integer Implements Global.CALNENIX.API.ProductInfo.IProductRateCode.SortOrder
             Get
-                Return S.Value(Of Nullable(Of Integer))(Me, "SortOrder")
+                Return S.Value(Of Integer)(Me, "SortOrder")
             End Get
-            Set(ByVal value As Nullable(Of Integer))
+            Set(ByVal value As Integer)
                 S.SetValue(Me, "SortOrder", value)
             End Set
+        End Property
+    End Class
+
+    Partial Public Class ProductRateCodes
+        Implements Global.CALNENIX.API.ProductInfo.IProductRateCodes
+        Private ReadOnly Property IProductRateCodes_Item(ByVal index As Integer) As Global.CALNENIX.API.ProductInfo.IProductRateCode Implements Global.CALNENIX.API.ProductInfo.IProductRateCodes.Item
+            Get
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.ProductInfo.IProductRateCode)
+            End Get
         End Property
     End Class
 
@@ -1008,11 +1073,11 @@ Namespace CALNENIX.API.Generated.ProductInfo
                 S.SetValue(Me, "Description", value)
             End Set
         End Property
-        Private Property IProductRelation_ExpirationDate As Nullable(Of Date) Implements Global.CALNENIX.API.ProductInfo.IProductRelation.ExpirationDate
+        Private Property IProductRelation_ExpirationDate As Date Implements Global.CALNENIX.API.ProductInfo.IProductRelation.ExpirationDate
             Get
-                Return S.Value(Of Nullable(Of Date))(Me, "ExpirationDate")
+                Return S.Value(Of Date)(Me, "ExpirationDate")
             End Get
-            Set(ByVal value As Nullable(Of Date))
+            Set(ByVal value As Date)
                 S.SetValue(Me, "ExpirationDate", value)
             End Set
         End Property
@@ -1032,11 +1097,11 @@ Namespace CALNENIX.API.Generated.ProductInfo
                 S.SetValue(Me, "IsStartDateValid", value)
             End Set
         End Property
-        Private Property IProductRelation_RelatedProductId As Nullable(Of Long) Implements Global.CALNENIX.API.ProductInfo.IProductRelation.RelatedProductId
+        Private Property IProductRelation_RelatedProductId As Long Implements Global.CALNENIX.API.ProductInfo.IProductRelation.RelatedProductId
             Get
-                Return S.Value(Of Nullable(Of Long))(Me, "RelatedProductId")
+                Return S.Value(Of Long)(Me, "RelatedProductId")
             End Get
-            Set(ByVal value As Nullable(Of Long))
+            Set(ByVal value As Long)
                 S.SetValue(Me, "RelatedProductId", value)
             End Set
         End Property
@@ -1048,11 +1113,11 @@ Namespace CALNENIX.API.Generated.ProductInfo
                 S.SetValue(Me, "RelationTypeCodeString", value)
             End Set
         End Property
-        Private Property IProductRelation_StartDate As Nullable(Of Date) Implements Global.CALNENIX.API.ProductInfo.IProductRelation.StartDate
+        Private Property IProductRelation_StartDate As Date Implements Global.CALNENIX.API.ProductInfo.IProductRelation.StartDate
             Get
-                Return S.Value(Of Nullable(Of Date))(Me, "StartDate")
+                Return S.Value(Of Date)(Me, "StartDate")
             End Get
-            Set(ByVal value As Nullable(Of Date))
+            Set(ByVal value As Date)
                 S.SetValue(Me, "StartDate", value)
             End Set
         End Property
@@ -1085,6 +1150,43 @@ Namespace CALNENIX.API.Generated.ProductInfo
     End Class
 
     <Serializable()>
+    Partial Public Class ProductSEOMetadata
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.ProductInfo.IProductSEOMetadata
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private Property IProductSEOMetadata_Content As String Implements Global.CALNENIX.API.ProductInfo.IProductSEOMetadata.Content
+            Get
+                Return S.Value(Of String)(Me, "Content")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "Content", value)
+            End Set
+        End Property
+        Private Property IProductSEOMetadata_Name As String Implements Global.CALNENIX.API.ProductInfo.IProductSEOMetadata.Name
+            Get
+                Return S.Value(Of String)(Me, "Name")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "Name", value)
+            End Set
+        End Property
+    End Class
+
+    <Serializable()>
     Partial Public Class ProductSEOMetadataList
         Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
         Implements Global.CALNENIX.API.ProductInfo.IProductSEOMetadataList
@@ -1100,9 +1202,9 @@ Namespace CALNENIX.API.Generated.ProductInfo
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
-        Private ReadOnly Property IProductSEOMetadataList_Item(ByVal index As Integer) As Global.CALNENIX.API.Core.IBusinessObject Implements Global.CALNENIX.API.ProductInfo.IProductSEOMetadataList.Item
+        Private ReadOnly Property IProductSEOMetadataList_Item(ByVal index As Integer) As Global.CALNENIX.API.ProductInfo.IProductSEOMetadata Implements Global.CALNENIX.API.ProductInfo.IProductSEOMetadataList.Item
             Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.Core.IBusinessObject)
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.ProductInfo.IProductSEOMetadata)
             End Get
         End Property
         Private Sub IProductSEOMetadataList_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.ProductInfo.IProductSEOMetadataList.Fill
@@ -1169,11 +1271,11 @@ Namespace CALNENIX.API.Generated.ProductInfo
                 S.SetValue(Me, "ProductId", value)
             End Set
         End Property
-        Private Property IProductStarRating_ProductStarRatingId As Nullable(Of Long) Implements Global.CALNENIX.API.ProductInfo.IProductStarRating.ProductStarRatingId
+        Private Property IProductStarRating_ProductStarRatingId As Long Implements Global.CALNENIX.API.ProductInfo.IProductStarRating.ProductStarRatingId
             Get
-                Return S.Value(Of Nullable(Of Long))(Me, "ProductStarRatingId")
+                Return S.Value(Of Long)(Me, "ProductStarRatingId")
             End Get
-            Set(ByVal value As Nullable(Of Long))
+            Set(ByVal value As Long)
                 S.SetValue(Me, "ProductStarRatingId", value)
             End Set
         End Property
@@ -1222,6 +1324,11 @@ Namespace CALNENIX.API.Generated.ProductInfo
         Private ReadOnly Property IProductStarRatings_Item(ByVal index As Integer) As Global.CALNENIX.API.ProductInfo.IProductStarRating Implements Global.CALNENIX.API.ProductInfo.IProductStarRatings.Item
             Get
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.ProductInfo.IProductStarRating)
+            End Get
+        End Property
+        Private ReadOnly Property IProductStarRatings_ValidationIssues As Global.CALNENIX.API.Core.Validation.IIssuesCollection Implements Global.CALNENIX.API.ProductInfo.IProductStarRatings.ValidationIssues
+            Get
+                Return MyBase.ValidationIssues
             End Get
         End Property
         Private Function IProductStarRatings_AddNew() As Global.CALNENIX.API.ProductInfo.IProductStarRating Implements Global.CALNENIX.API.ProductInfo.IProductStarRatings.AddNew
@@ -1275,11 +1382,11 @@ Namespace CALNENIX.API.Generated.ProductInfo
                 S.SetValue(Me, "ProductUrl", value)
             End Set
         End Property
-        Private Property IProductWebControl_ShippableFlag As Nullable(Of Boolean) Implements Global.CALNENIX.API.ProductInfo.IProductWebControl.ShippableFlag
+        Private Property IProductWebControl_ShippableFlag As Boolean Implements Global.CALNENIX.API.ProductInfo.IProductWebControl.ShippableFlag
             Get
-                Return S.Value(Of Nullable(Of Boolean))(Me, "ShippableFlag")
+                Return S.Value(Of Boolean)(Me, "ShippableFlag")
             End Get
-            Set(ByVal value As Nullable(Of Boolean))
+            Set(ByVal value As Boolean)
                 S.SetValue(Me, "ShippableFlag", value)
             End Set
         End Property
@@ -1297,11 +1404,23 @@ Namespace CALNENIX.API.Generated.ProductInfo
         End Sub
     End Class
 
+    Partial Public Class RateStructure
+        Implements Global.CALNENIX.API.ProductInfo.IRateStructure
+        Private Property IRateStructure_RateStructure As String Implements Global.CALNENIX.API.ProductInfo.IRateStructure.RateStructure
+            Get
+                Return S.Value(Of String)(Me, "RateStructure")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "RateStructure", value)
+            End Set
+        End Property
+    End Class
+
     Partial Public Class RateStructures
         Implements Global.CALNENIX.API.ProductInfo.IRateStructures
-        Private ReadOnly Property IRateStructures_Item(ByVal index As Integer) As Global.CALNENIX.API.Core.IBusinessObject Implements Global.CALNENIX.API.ProductInfo.IRateStructures.Item
+        Private ReadOnly Property IRateStructures_Item(ByVal index As Integer) As Global.CALNENIX.API.ProductInfo.IRateStructure Implements Global.CALNENIX.API.ProductInfo.IRateStructures.Item
             Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.Core.IBusinessObject)
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.ProductInfo.IRateStructure)
             End Get
         End Property
         Private Sub IRateStructures_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.ProductInfo.IRateStructures.Fill

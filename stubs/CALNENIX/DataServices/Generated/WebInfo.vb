@@ -11,79 +11,79 @@ Namespace CALNENIX.API.WebInfo
 
     Public Interface ITmarWebProductView
         Inherits Global.CALNENIX.API.Core.IBusinessObject
-        Property AddToCartFlag As Nullable(Of Boolean)
-        Property AllowBackOrdersFlag As Nullable(Of Boolean)
-        Property AllowGroupPurchase As Nullable(Of Boolean)
-        Property AllowRecurringGiftFlag As Nullable(Of Boolean)
-        Property AllowRegistrationOfOthersFlag As Nullable(Of Boolean)
+        Property AddToCartFlag As Boolean
+        Property AllowBackOrdersFlag As Boolean
+        Property AllowGroupPurchase As Boolean
+        Property AllowRecurringGiftFlag As Boolean
+        Property AllowRegistrationOfOthersFlag As Boolean
         Property Alt1ImageAltText As String
         Property Alt1LargeImageFileName As String
         Property Alt1SmallImageFileName As String
         Property Alt2ImageAltText As String
         Property Alt2LargeImageFileName As String
         Property Alt2SmallImageFileName As String
-        Property AvailableDate As Nullable(Of Date)
-        Property AverageRating As Nullable(Of Decimal)
+        Property AvailableDate As Date
+        Property AverageRating As Decimal
         Property BadgeFormat As String
         Property CECredit As String
         Property CurrencyLockCode As String
-        Property DCDPreorderAvailableDate As Nullable(Of Date)
+        Property DCDPreorderAvailableDate As Date
         Property DefaultImageAltText As String
         Property DigitalContentDeliveryIsbn As String
-        Property DisplayBadgOnWebFlag As Nullable(Of Boolean)
-        Property DisplayEmergencyContact As Nullable(Of Boolean)
-        Property DisplayGroupSalePriceFlag As Nullable(Of Boolean)
-        Property DisplaySpecialNeedsControl As Nullable(Of Boolean)
-        Property EligibleForFreeShipping As Nullable(Of Boolean)
+        Property DisplayBadgOnWebFlag As Boolean
+        Property DisplayEmergencyContact As Boolean
+        Property DisplayGroupSalePriceFlag As Boolean
+        Property DisplaySpecialNeedsControl As Boolean
+        Property EligibleForFreeShipping As Boolean
         Property FacilityAddress As String
         Property FacilityName As String
-        Property GroupSaleEndDate As Nullable(Of Date)
+        Property GroupSaleEndDate As Date
         Property InventoryFlag As Boolean
         Property InventoryIsbn As String
         Property InventoryLimitedQuantityThreshold As Integer
-        Property IsSimpleMeeting As Nullable(Of Boolean)
+        Property IsSimpleMeeting As Boolean
         Property LanguageLong As String
         Property LanguageShort As String
         Property LargeImageFileName As String
-        Property ListComparisonPrice As Nullable(Of Decimal)
-        Property ListPrice As Nullable(Of Decimal)
-        Property ListSaleEndDate As Nullable(Of Date)
+        Property ListComparisonPrice As Decimal
+        Property ListPrice As Decimal
+        Property ListSaleEndDate As Date
         Property LongName As String
-        Property MaximumGroupListComparisonPrice As Nullable(Of Decimal)
-        Property MaximumGroupMemberComparisonPrice As Nullable(Of Decimal)
-        Property MeetingBadgeConfigMasterId As Nullable(Of Long)
+        Property MaximumGroupListComparisonPrice As Decimal
+        Property MaximumGroupMemberComparisonPrice As Decimal
+        Property MeetingBadgeConfigMasterId As Long
         Property MeetingCapacity As Object
-        Property MeetingEndDate As Nullable(Of Date)
+        Property MeetingEndDate As Date
         Property MeetingEndTime As Date
-        Property MeetingLastRegistrationDate As Nullable(Of Date)
+        Property MeetingLastRegistrationDate As Date
         Property MeetingLimitedSeatsThreshold As Integer
         Property MeetingLocation As String
         Property MeetingRegistrations As Object
-        Property MeetingStartDate As Nullable(Of Date)
+        Property MeetingStartDate As Date
         Property MeetingStartTime As Date
         Property MeetingTimeZone As String
         Property MeetingWaitListCapacity As Object
         Property MeetingWaitListRegistrations As Object
-        Property MemberComparisonPrice As Nullable(Of Decimal)
-        Property MemberPrice As Nullable(Of Decimal)
-        Property MemberSaleEndDate As Nullable(Of Date)
-        Property MembersOnlyFlag As Nullable(Of Boolean)
-        Property MinimumGroupListComparisonPrice As Nullable(Of Decimal)
-        Property MinimumGroupMemberComparisonPrice As Nullable(Of Decimal)
+        Property MemberComparisonPrice As Decimal
+        Property MemberPrice As Decimal
+        Property MemberSaleEndDate As Date
+        Property MembersOnlyFlag As Boolean
+        Property MinimumGroupListComparisonPrice As Decimal
+        Property MinimumGroupMemberComparisonPrice As Decimal
         Property NextInvReceiptDate As Date
-        Property PackageDiscountPercent As Nullable(Of Decimal)
+        Property PackageDiscountPercent As Decimal
         Property PageUrlMask As String
         Property ParentProduct As String
         Property PreorderAvailableDate As Date
         Property ProductClassCode As Global.CALNENIX.API.Core.ICode
         Property ProductClassCodeString As String
         Property ProductCode As String
-        Property ProductId As Nullable(Of Long)
+        Property ProductId As Long
         Property ProductStatusCodeString As String
         Property ProductTypeCodeString As String
         Property QuestionnaireTitle As String
-        Property RatingCount As Nullable(Of Integer)
-        Property RenewableFlag As Nullable(Of Boolean)
+        Property RatingCount As Integer
+        Property RenewableFlag As Boolean
         Property RepeatedEventID As String
         Property SEODescriptionContent As String
         Property SEOKeywordsContent As String
@@ -92,25 +92,25 @@ Namespace CALNENIX.API.WebInfo
         Property SessionRoom As String
         Property ShoppingCartTag As String
         Property ShortName As String
-        Property ShowEmployeesToNonManagersFlag As Nullable(Of Boolean)
+        Property ShowEmployeesToNonManagersFlag As Boolean
         Property SmallImageFileName As String
-        Property SubscriptionDigitalEditionFlag As Nullable(Of Boolean)
+        Property SubscriptionDigitalEditionFlag As Boolean
         Property SubscriptionFrequency As String
-        Property SubscriptionPrintEditionFlag As Nullable(Of Boolean)
+        Property SubscriptionPrintEditionFlag As Boolean
         Property Subsystem As String
         Property TimeZoneId As String
-        Property TotalAvailableInventory As Nullable(Of Integer)
+        Property TotalAvailableInventory As Integer
         Property TwitterHashtag As String
-        Property WebDisplayRegistrantContactInfoFlag As Nullable(Of Boolean)
+        Property WebDisplayRegistrantContactInfoFlag As Boolean
         Property WebLongDescription As String
         Property WebShippingMessageCode As Global.CALNENIX.API.Core.ICode
         Property WebShortDescription As String
-        Property YourComparisonPrice As Nullable(Of Decimal)
-        Property YourPrice As Nullable(Of Decimal)
-        Property YourPriceMaxBadges As Nullable(Of Integer)
+        Property YourComparisonPrice As Decimal
+        Property YourPrice As Decimal
+        Property YourPriceMaxBadges As Integer
         Property YourPriceRateCode As String
         Property YourPriceRateStructure As String
-        Property YourSaleEndDate As Nullable(Of Date)
+        Property YourSaleEndDate As Date
     End Interface
 
     Public Interface ITmarWebProductViewList
@@ -131,7 +131,7 @@ Namespace CALNENIX.API.WebInfo
         Property CurrencyCode As String
         Property CurrencyLockCode As String
         Property DeliveryMethodCode As String
-        Property DirectPriceUpdateFlag As Nullable(Of Boolean)
+        Property DirectPriceUpdateFlag As Boolean
         Property EndDate As Date
         Property InTributeToDescription As String
         Property LabelName As String
@@ -146,9 +146,9 @@ Namespace CALNENIX.API.WebInfo
         Property MaxTickets As Object
         Property MbrSubBenefitFlag As Boolean
         Property MemberPrice As Object
-        Property MembersOnlyFlag As Nullable(Of Boolean)
+        Property MembersOnlyFlag As Boolean
         Property OptedOutFlag As Boolean
-        Property OrderLineNumber As Nullable(Of Integer)
+        Property OrderLineNumber As Integer
         Property OrderNumber As String
         Property PayFrequencyCode As String
         Property PledgePeriods As Integer
@@ -162,7 +162,7 @@ Namespace CALNENIX.API.WebInfo
         Property RateCode As String
         Property RateStructure As String
         Property RecurringGiftFlag As Boolean
-        Property RelatedWebShoppingCartItemId As Nullable(Of Long)
+        Property RelatedWebShoppingCartItemId As Long
         Property SegmentName As String
         Property SegmentQualifier1 As String
         Property SegmentQualifier2 As String
@@ -173,13 +173,13 @@ Namespace CALNENIX.API.WebInfo
         Property ShoppingCartBadges As Global.CALNENIX.API.WebInfo.IWebShoppingCartItemBadges
         Property ShortName As String
         Property StartDate As Date
-        Property SubCustomerId As Nullable(Of Integer)
+        Property SubCustomerId As Integer
         Property Subsystem As String
         Property TotalOfYourPrice As Object
         Property TributeTypeCode As String
-        Property UmbrellaOptionProductId As Nullable(Of Long)
-        Property WebShoppingCartItemId As Nullable(Of Long)
-        Property WishListFlag As Nullable(Of Boolean)
+        Property UmbrellaOptionProductId As Long
+        Property WebShoppingCartItemId As Long
+        Property WishListFlag As Boolean
         Property WorkflowId As String
         Property WorkflowName As String
     End Interface
@@ -187,7 +187,7 @@ Namespace CALNENIX.API.WebInfo
     Public Interface IWebShoppingCartItemBadge
         Inherits Global.CALNENIX.API.Core.IBusinessObject
         Property BadgeTypeCode As Global.CALNENIX.API.Core.ICode
-        Property BadgeTypeCodeString As String
+        Property BadgeTypeCodeString As Object()
         Property City As String
         Property CompanyName As String
         Property CountryCode As String
@@ -228,22 +228,29 @@ Namespace CALNENIX.API.WebInfo
         Function AddNew() As Global.CALNENIX.API.WebInfo.IWebShoppingCartItemQuestionnaire
     End Interface
 
+    Public Interface IWebShoppingCartItemWorkflow
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
+        Property WebShoppingCartItemId As Integer
+        Property WorkflowId As String
+    End Interface
+
     Public Interface IWebShoppingCartItemWorkflows
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.Core.IBusinessObject
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.WebInfo.IWebShoppingCartItemWorkflow
         Overloads Sub Fill(ByVal ParamArray keys As Object())
     End Interface
 
     Public Interface IWebShoppingCartItems
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.WebInfo.IWebShoppingCartItem
+        Shadows ReadOnly Property ValidationIssues As Global.CALNENIX.API.Core.Validation.IIssuesCollection
         Property IsDirty As Boolean
         Property SortProperties As Global.CALNENIX.API.WebInfo.ISortProperties
         Function AddNew() As Global.CALNENIX.API.WebInfo.IWebShoppingCartItem
         Sub CopyTo(ByVal p0 As Object, ByVal p1 As Integer)
         Overloads Sub Fill(ByVal ParamArray keys As Object())
         Sub Remove(ByVal p0 As Global.CALNENIX.API.WebInfo.IWebShoppingCartItem)
-        Overloads Function Save() As Boolean
+        Overloads Function Save() As Nullable(Of Boolean)
     End Interface
 
 End Namespace
@@ -293,43 +300,43 @@ Namespace CALNENIX.API.Generated.WebInfo
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
-        Private Property ITmarWebProductView_AddToCartFlag As Nullable(Of Boolean) Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.AddToCartFlag
+        Private Property ITmarWebProductView_AddToCartFlag As Boolean Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.AddToCartFlag
             Get
-                Return S.Value(Of Nullable(Of Boolean))(Me, "AddToCartFlag")
+                Return S.Value(Of Boolean)(Me, "AddToCartFlag")
             End Get
-            Set(ByVal value As Nullable(Of Boolean))
+            Set(ByVal value As Boolean)
                 S.SetValue(Me, "AddToCartFlag", value)
             End Set
         End Property
-        Private Property ITmarWebProductView_AllowBackOrdersFlag As Nullable(Of Boolean) Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.AllowBackOrdersFlag
+        Private Property ITmarWebProductView_AllowBackOrdersFlag As Boolean Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.AllowBackOrdersFlag
             Get
-                Return S.Value(Of Nullable(Of Boolean))(Me, "AllowBackOrdersFlag")
+                Return S.Value(Of Boolean)(Me, "AllowBackOrdersFlag")
             End Get
-            Set(ByVal value As Nullable(Of Boolean))
+            Set(ByVal value As Boolean)
                 S.SetValue(Me, "AllowBackOrdersFlag", value)
             End Set
         End Property
-        Private Property ITmarWebProductView_AllowGroupPurchase As Nullable(Of Boolean) Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.AllowGroupPurchase
+        Private Property ITmarWebProductView_AllowGroupPurchase As Boolean Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.AllowGroupPurchase
             Get
-                Return S.Value(Of Nullable(Of Boolean))(Me, "AllowGroupPurchase")
+                Return S.Value(Of Boolean)(Me, "AllowGroupPurchase")
             End Get
-            Set(ByVal value As Nullable(Of Boolean))
+            Set(ByVal value As Boolean)
                 S.SetValue(Me, "AllowGroupPurchase", value)
             End Set
         End Property
-        Private Property ITmarWebProductView_AllowRecurringGiftFlag As Nullable(Of Boolean) Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.AllowRecurringGiftFlag
+        Private Property ITmarWebProductView_AllowRecurringGiftFlag As Boolean Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.AllowRecurringGiftFlag
             Get
-                Return S.Value(Of Nullable(Of Boolean))(Me, "AllowRecurringGiftFlag")
+                Return S.Value(Of Boolean)(Me, "AllowRecurringGiftFlag")
             End Get
-            Set(ByVal value As Nullable(Of Boolean))
+            Set(ByVal value As Boolean)
                 S.SetValue(Me, "AllowRecurringGiftFlag", value)
             End Set
         End Property
-        Private Property ITmarWebProductView_AllowRegistrationOfOthersFlag As Nullable(Of Boolean) Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.AllowRegistrationOfOthersFlag
+        Private Property ITmarWebProductView_AllowRegistrationOfOthersFlag As Boolean Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.AllowRegistrationOfOthersFlag
             Get
-                Return S.Value(Of Nullable(Of Boolean))(Me, "AllowRegistrationOfOthersFlag")
+                Return S.Value(Of Boolean)(Me, "AllowRegistrationOfOthersFlag")
             End Get
-            Set(ByVal value As Nullable(Of Boolean))
+            Set(ByVal value As Boolean)
                 S.SetValue(Me, "AllowRegistrationOfOthersFlag", value)
             End Set
         End Property
@@ -381,19 +388,19 @@ Namespace CALNENIX.API.Generated.WebInfo
                 S.SetValue(Me, "Alt2SmallImageFileName", value)
             End Set
         End Property
-        Private Property ITmarWebProductView_AvailableDate As Nullable(Of Date) Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.AvailableDate
+        Private Property ITmarWebProductView_AvailableDate As Date Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.AvailableDate
             Get
-                Return S.Value(Of Nullable(Of Date))(Me, "AvailableDate")
+                Return S.Value(Of Date)(Me, "AvailableDate")
             End Get
-            Set(ByVal value As Nullable(Of Date))
+            Set(ByVal value As Date)
                 S.SetValue(Me, "AvailableDate", value)
             End Set
         End Property
-        Private Property ITmarWebProductView_AverageRating As Nullable(Of Decimal) Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.AverageRating
+        Private Property ITmarWebProductView_AverageRating As Decimal Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.AverageRating
             Get
-                Return S.Value(Of Nullable(Of Decimal))(Me, "AverageRating")
+                Return S.Value(Of Decimal)(Me, "AverageRating")
             End Get
-            Set(ByVal value As Nullable(Of Decimal))
+            Set(ByVal value As Decimal)
                 S.SetValue(Me, "AverageRating", value)
             End Set
         End Property
@@ -421,11 +428,11 @@ Namespace CALNENIX.API.Generated.WebInfo
                 S.SetValue(Me, "CurrencyLockCode", value)
             End Set
         End Property
-        Private Property ITmarWebProductView_DCDPreorderAvailableDate As Nullable(Of Date) Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.DCDPreorderAvailableDate
+        Private Property ITmarWebProductView_DCDPreorderAvailableDate As Date Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.DCDPreorderAvailableDate
             Get
-                Return S.Value(Of Nullable(Of Date))(Me, "DCDPreorderAvailableDate")
+                Return S.Value(Of Date)(Me, "DCDPreorderAvailableDate")
             End Get
-            Set(ByVal value As Nullable(Of Date))
+            Set(ByVal value As Date)
                 S.SetValue(Me, "DCDPreorderAvailableDate", value)
             End Set
         End Property
@@ -445,43 +452,43 @@ Namespace CALNENIX.API.Generated.WebInfo
                 S.SetValue(Me, "DigitalContentDeliveryIsbn", value)
             End Set
         End Property
-        Private Property ITmarWebProductView_DisplayBadgOnWebFlag As Nullable(Of Boolean) Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.DisplayBadgOnWebFlag
+        Private Property ITmarWebProductView_DisplayBadgOnWebFlag As Boolean Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.DisplayBadgOnWebFlag
             Get
-                Return S.Value(Of Nullable(Of Boolean))(Me, "DisplayBadgOnWebFlag")
+                Return S.Value(Of Boolean)(Me, "DisplayBadgOnWebFlag")
             End Get
-            Set(ByVal value As Nullable(Of Boolean))
+            Set(ByVal value As Boolean)
                 S.SetValue(Me, "DisplayBadgOnWebFlag", value)
             End Set
         End Property
-        Private Property ITmarWebProductView_DisplayEmergencyContact As Nullable(Of Boolean) Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.DisplayEmergencyContact
+        Private Property ITmarWebProductView_DisplayEmergencyContact As Boolean Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.DisplayEmergencyContact
             Get
-                Return S.Value(Of Nullable(Of Boolean))(Me, "DisplayEmergencyContact")
+                Return S.Value(Of Boolean)(Me, "DisplayEmergencyContact")
             End Get
-            Set(ByVal value As Nullable(Of Boolean))
+            Set(ByVal value As Boolean)
                 S.SetValue(Me, "DisplayEmergencyContact", value)
             End Set
         End Property
-        Private Property ITmarWebProductView_DisplayGroupSalePriceFlag As Nullable(Of Boolean) Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.DisplayGroupSalePriceFlag
+        Private Property ITmarWebProductView_DisplayGroupSalePriceFlag As Boolean Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.DisplayGroupSalePriceFlag
             Get
-                Return S.Value(Of Nullable(Of Boolean))(Me, "DisplayGroupSalePriceFlag")
+                Return S.Value(Of Boolean)(Me, "DisplayGroupSalePriceFlag")
             End Get
-            Set(ByVal value As Nullable(Of Boolean))
+            Set(ByVal value As Boolean)
                 S.SetValue(Me, "DisplayGroupSalePriceFlag", value)
             End Set
         End Property
-        Private Property ITmarWebProductView_DisplaySpecialNeedsControl As Nullable(Of Boolean) Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.DisplaySpecialNeedsControl
+        Private Property ITmarWebProductView_DisplaySpecialNeedsControl As Boolean Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.DisplaySpecialNeedsControl
             Get
-                Return S.Value(Of Nullable(Of Boolean))(Me, "DisplaySpecialNeedsControl")
+                Return S.Value(Of Boolean)(Me, "DisplaySpecialNeedsControl")
             End Get
-            Set(ByVal value As Nullable(Of Boolean))
+            Set(ByVal value As Boolean)
                 S.SetValue(Me, "DisplaySpecialNeedsControl", value)
             End Set
         End Property
-        Private Property ITmarWebProductView_EligibleForFreeShipping As Nullable(Of Boolean) Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.EligibleForFreeShipping
+        Private Property ITmarWebProductView_EligibleForFreeShipping As Boolean Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.EligibleForFreeShipping
             Get
-                Return S.Value(Of Nullable(Of Boolean))(Me, "EligibleForFreeShipping")
+                Return S.Value(Of Boolean)(Me, "EligibleForFreeShipping")
             End Get
-            Set(ByVal value As Nullable(Of Boolean))
+            Set(ByVal value As Boolean)
                 S.SetValue(Me, "EligibleForFreeShipping", value)
             End Set
         End Property
@@ -501,11 +508,11 @@ Namespace CALNENIX.API.Generated.WebInfo
                 S.SetValue(Me, "FacilityName", value)
             End Set
         End Property
-        Private Property ITmarWebProductView_GroupSaleEndDate As Nullable(Of Date) Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.GroupSaleEndDate
+        Private Property ITmarWebProductView_GroupSaleEndDate As Date Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.GroupSaleEndDate
             Get
-                Return S.Value(Of Nullable(Of Date))(Me, "GroupSaleEndDate")
+                Return S.Value(Of Date)(Me, "GroupSaleEndDate")
             End Get
-            Set(ByVal value As Nullable(Of Date))
+            Set(ByVal value As Date)
                 S.SetValue(Me, "GroupSaleEndDate", value)
             End Set
         End Property
@@ -533,11 +540,11 @@ Namespace CALNENIX.API.Generated.WebInfo
                 S.SetValue(Me, "InventoryLimitedQuantityThreshold", value)
             End Set
         End Property
-        Private Property ITmarWebProductView_IsSimpleMeeting As Nullable(Of Boolean) Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.IsSimpleMeeting
+        Private Property ITmarWebProductView_IsSimpleMeeting As Boolean Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.IsSimpleMeeting
             Get
-                Return S.Value(Of Nullable(Of Boolean))(Me, "IsSimpleMeeting")
+                Return S.Value(Of Boolean)(Me, "IsSimpleMeeting")
             End Get
-            Set(ByVal value As Nullable(Of Boolean))
+            Set(ByVal value As Boolean)
                 S.SetValue(Me, "IsSimpleMeeting", value)
             End Set
         End Property
@@ -565,27 +572,27 @@ Namespace CALNENIX.API.Generated.WebInfo
                 S.SetValue(Me, "LargeImageFileName", value)
             End Set
         End Property
-        Private Property ITmarWebProductView_ListComparisonPrice As Nullable(Of Decimal) Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.ListComparisonPrice
+        Private Property ITmarWebProductView_ListComparisonPrice As Decimal Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.ListComparisonPrice
             Get
-                Return S.Value(Of Nullable(Of Decimal))(Me, "ListComparisonPrice")
+                Return S.Value(Of Decimal)(Me, "ListComparisonPrice")
             End Get
-            Set(ByVal value As Nullable(Of Decimal))
+            Set(ByVal value As Decimal)
                 S.SetValue(Me, "ListComparisonPrice", value)
             End Set
         End Property
-        Private Property ITmarWebProductView_ListPrice As Nullable(Of Decimal) Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.ListPrice
+        Private Property ITmarWebProductView_ListPrice As Decimal Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.ListPrice
             Get
-                Return S.Value(Of Nullable(Of Decimal))(Me, "ListPrice")
+                Return S.Value(Of Decimal)(Me, "ListPrice")
             End Get
-            Set(ByVal value As Nullable(Of Decimal))
+            Set(ByVal value As Decimal)
                 S.SetValue(Me, "ListPrice", value)
             End Set
         End Property
-        Private Property ITmarWebProductView_ListSaleEndDate As Nullable(Of Date) Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.ListSaleEndDate
+        Private Property ITmarWebProductView_ListSaleEndDate As Date Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.ListSaleEndDate
             Get
-                Return S.Value(Of Nullable(Of Date))(Me, "ListSaleEndDate")
+                Return S.Value(Of Date)(Me, "ListSaleEndDate")
             End Get
-            Set(ByVal value As Nullable(Of Date))
+            Set(ByVal value As Date)
                 S.SetValue(Me, "ListSaleEndDate", value)
             End Set
         End Property
@@ -597,27 +604,27 @@ Namespace CALNENIX.API.Generated.WebInfo
                 S.SetValue(Me, "LongName", value)
             End Set
         End Property
-        Private Property ITmarWebProductView_MaximumGroupListComparisonPrice As Nullable(Of Decimal) Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.MaximumGroupListComparisonPrice
+        Private Property ITmarWebProductView_MaximumGroupListComparisonPrice As Decimal Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.MaximumGroupListComparisonPrice
             Get
-                Return S.Value(Of Nullable(Of Decimal))(Me, "MaximumGroupListComparisonPrice")
+                Return S.Value(Of Decimal)(Me, "MaximumGroupListComparisonPrice")
             End Get
-            Set(ByVal value As Nullable(Of Decimal))
+            Set(ByVal value As Decimal)
                 S.SetValue(Me, "MaximumGroupListComparisonPrice", value)
             End Set
         End Property
-        Private Property ITmarWebProductView_MaximumGroupMemberComparisonPrice As Nullable(Of Decimal) Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.MaximumGroupMemberComparisonPrice
+        Private Property ITmarWebProductView_MaximumGroupMemberComparisonPrice As Decimal Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.MaximumGroupMemberComparisonPrice
             Get
-                Return S.Value(Of Nullable(Of Decimal))(Me, "MaximumGroupMemberComparisonPrice")
+                Return S.Value(Of Decimal)(Me, "MaximumGroupMemberComparisonPrice")
             End Get
-            Set(ByVal value As Nullable(Of Decimal))
+            Set(ByVal value As Decimal)
                 S.SetValue(Me, "MaximumGroupMemberComparisonPrice", value)
             End Set
         End Property
-        Private Property ITmarWebProductView_MeetingBadgeConfigMasterId As Nullable(Of Long) Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.MeetingBadgeConfigMasterId
+        Private Property ITmarWebProductView_MeetingBadgeConfigMasterId As Long Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.MeetingBadgeConfigMasterId
             Get
-                Return S.Value(Of Nullable(Of Long))(Me, "MeetingBadgeConfigMasterId")
+                Return S.Value(Of Long)(Me, "MeetingBadgeConfigMasterId")
             End Get
-            Set(ByVal value As Nullable(Of Long))
+            Set(ByVal value As Long)
                 S.SetValue(Me, "MeetingBadgeConfigMasterId", value)
             End Set
         End Property
@@ -629,11 +636,11 @@ Namespace CALNENIX.API.Generated.WebInfo
                 S.SetValue(Me, "MeetingCapacity", value)
             End Set
         End Property
-        Private Property ITmarWebProductView_MeetingEndDate As Nullable(Of Date) Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.MeetingEndDate
+        Private Property ITmarWebProductView_MeetingEndDate As Date Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.MeetingEndDate
             Get
-                Return S.Value(Of Nullable(Of Date))(Me, "MeetingEndDate")
+                Return S.Value(Of Date)(Me, "MeetingEndDate")
             End Get
-            Set(ByVal value As Nullable(Of Date))
+            Set(ByVal value As Date)
                 S.SetValue(Me, "MeetingEndDate", value)
             End Set
         End Property
@@ -645,11 +652,11 @@ Namespace CALNENIX.API.Generated.WebInfo
                 S.SetValue(Me, "MeetingEndTime", value)
             End Set
         End Property
-        Private Property ITmarWebProductView_MeetingLastRegistrationDate As Nullable(Of Date) Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.MeetingLastRegistrationDate
+        Private Property ITmarWebProductView_MeetingLastRegistrationDate As Date Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.MeetingLastRegistrationDate
             Get
-                Return S.Value(Of Nullable(Of Date))(Me, "MeetingLastRegistrationDate")
+                Return S.Value(Of Date)(Me, "MeetingLastRegistrationDate")
             End Get
-            Set(ByVal value As Nullable(Of Date))
+            Set(ByVal value As Date)
                 S.SetValue(Me, "MeetingLastRegistrationDate", value)
             End Set
         End Property
@@ -677,11 +684,11 @@ Namespace CALNENIX.API.Generated.WebInfo
                 S.SetValue(Me, "MeetingRegistrations", value)
             End Set
         End Property
-        Private Property ITmarWebProductView_MeetingStartDate As Nullable(Of Date) Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.MeetingStartDate
+        Private Property ITmarWebProductView_MeetingStartDate As Date Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.MeetingStartDate
             Get
-                Return S.Value(Of Nullable(Of Date))(Me, "MeetingStartDate")
+                Return S.Value(Of Date)(Me, "MeetingStartDate")
             End Get
-            Set(ByVal value As Nullable(Of Date))
+            Set(ByVal value As Date)
                 S.SetValue(Me, "MeetingStartDate", value)
             End Set
         End Property
@@ -717,51 +724,51 @@ Namespace CALNENIX.API.Generated.WebInfo
                 S.SetValue(Me, "MeetingWaitListRegistrations", value)
             End Set
         End Property
-        Private Property ITmarWebProductView_MemberComparisonPrice As Nullable(Of Decimal) Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.MemberComparisonPrice
+        Private Property ITmarWebProductView_MemberComparisonPrice As Decimal Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.MemberComparisonPrice
             Get
-                Return S.Value(Of Nullable(Of Decimal))(Me, "MemberComparisonPrice")
+                Return S.Value(Of Decimal)(Me, "MemberComparisonPrice")
             End Get
-            Set(ByVal value As Nullable(Of Decimal))
+            Set(ByVal value As Decimal)
                 S.SetValue(Me, "MemberComparisonPrice", value)
             End Set
         End Property
-        Private Property ITmarWebProductView_MemberPrice As Nullable(Of Decimal) Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.MemberPrice
+        Private Property ITmarWebProductView_MemberPrice As Decimal Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.MemberPrice
             Get
-                Return S.Value(Of Nullable(Of Decimal))(Me, "MemberPrice")
+                Return S.Value(Of Decimal)(Me, "MemberPrice")
             End Get
-            Set(ByVal value As Nullable(Of Decimal))
+            Set(ByVal value As Decimal)
                 S.SetValue(Me, "MemberPrice", value)
             End Set
         End Property
-        Private Property ITmarWebProductView_MemberSaleEndDate As Nullable(Of Date) Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.MemberSaleEndDate
+        Private Property ITmarWebProductView_MemberSaleEndDate As Date Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.MemberSaleEndDate
             Get
-                Return S.Value(Of Nullable(Of Date))(Me, "MemberSaleEndDate")
+                Return S.Value(Of Date)(Me, "MemberSaleEndDate")
             End Get
-            Set(ByVal value As Nullable(Of Date))
+            Set(ByVal value As Date)
                 S.SetValue(Me, "MemberSaleEndDate", value)
             End Set
         End Property
-        Private Property ITmarWebProductView_MembersOnlyFlag As Nullable(Of Boolean) Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.MembersOnlyFlag
+        Private Property ITmarWebProductView_MembersOnlyFlag As Boolean Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.MembersOnlyFlag
             Get
-                Return S.Value(Of Nullable(Of Boolean))(Me, "MembersOnlyFlag")
+                Return S.Value(Of Boolean)(Me, "MembersOnlyFlag")
             End Get
-            Set(ByVal value As Nullable(Of Boolean))
+            Set(ByVal value As Boolean)
                 S.SetValue(Me, "MembersOnlyFlag", value)
             End Set
         End Property
-        Private Property ITmarWebProductView_MinimumGroupListComparisonPrice As Nullable(Of Decimal) Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.MinimumGroupListComparisonPrice
+        Private Property ITmarWebProductView_MinimumGroupListComparisonPrice As Decimal Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.MinimumGroupListComparisonPrice
             Get
-                Return S.Value(Of Nullable(Of Decimal))(Me, "MinimumGroupListComparisonPrice")
+                Return S.Value(Of Decimal)(Me, "MinimumGroupListComparisonPrice")
             End Get
-            Set(ByVal value As Nullable(Of Decimal))
+            Set(ByVal value As Decimal)
                 S.SetValue(Me, "MinimumGroupListComparisonPrice", value)
             End Set
         End Property
-        Private Property ITmarWebProductView_MinimumGroupMemberComparisonPrice As Nullable(Of Decimal) Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.MinimumGroupMemberComparisonPrice
+        Private Property ITmarWebProductView_MinimumGroupMemberComparisonPrice As Decimal Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.MinimumGroupMemberComparisonPrice
             Get
-                Return S.Value(Of Nullable(Of Decimal))(Me, "MinimumGroupMemberComparisonPrice")
+                Return S.Value(Of Decimal)(Me, "MinimumGroupMemberComparisonPrice")
             End Get
-            Set(ByVal value As Nullable(Of Decimal))
+            Set(ByVal value As Decimal)
                 S.SetValue(Me, "MinimumGroupMemberComparisonPrice", value)
             End Set
         End Property
@@ -773,11 +780,11 @@ Namespace CALNENIX.API.Generated.WebInfo
                 S.SetValue(Me, "NextInvReceiptDate", value)
             End Set
         End Property
-        Private Property ITmarWebProductView_PackageDiscountPercent As Nullable(Of Decimal) Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.PackageDiscountPercent
+        Private Property ITmarWebProductView_PackageDiscountPercent As Decimal Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.PackageDiscountPercent
             Get
-                Return S.Value(Of Nullable(Of Decimal))(Me, "PackageDiscountPercent")
+                Return S.Value(Of Decimal)(Me, "PackageDiscountPercent")
             End Get
-            Set(ByVal value As Nullable(Of Decimal))
+            Set(ByVal value As Decimal)
                 S.SetValue(Me, "PackageDiscountPercent", value)
             End Set
         End Property
@@ -829,11 +836,11 @@ Namespace CALNENIX.API.Generated.WebInfo
                 S.SetValue(Me, "ProductCode", value)
             End Set
         End Property
-        Private Property ITmarWebProductView_ProductId As Nullable(Of Long) Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.ProductId
+        Private Property ITmarWebProductView_ProductId As Long Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.ProductId
             Get
-                Return S.Value(Of Nullable(Of Long))(Me, "ProductId")
+                Return S.Value(Of Long)(Me, "ProductId")
             End Get
-            Set(ByVal value As Nullable(Of Long))
+            Set(ByVal value As Long)
                 S.SetValue(Me, "ProductId", value)
             End Set
         End Property
@@ -861,19 +868,19 @@ Namespace CALNENIX.API.Generated.WebInfo
                 S.SetValue(Me, "QuestionnaireTitle", value)
             End Set
         End Property
-        Private Property ITmarWebProductView_RatingCount As Nullable(Of Integer) Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.RatingCount
+        Private Property ITmarWebProductView_RatingCount As Integer Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.RatingCount
             Get
-                Return S.Value(Of Nullable(Of Integer))(Me, "RatingCount")
+                Return S.Value(Of Integer)(Me, "RatingCount")
             End Get
-            Set(ByVal value As Nullable(Of Integer))
+            Set(ByVal value As Integer)
                 S.SetValue(Me, "RatingCount", value)
             End Set
         End Property
-        Private Property ITmarWebProductView_RenewableFlag As Nullable(Of Boolean) Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.RenewableFlag
+        Private Property ITmarWebProductView_RenewableFlag As Boolean Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.RenewableFlag
             Get
-                Return S.Value(Of Nullable(Of Boolean))(Me, "RenewableFlag")
+                Return S.Value(Of Boolean)(Me, "RenewableFlag")
             End Get
-            Set(ByVal value As Nullable(Of Boolean))
+            Set(ByVal value As Boolean)
                 S.SetValue(Me, "RenewableFlag", value)
             End Set
         End Property
@@ -941,11 +948,11 @@ Namespace CALNENIX.API.Generated.WebInfo
                 S.SetValue(Me, "ShortName", value)
             End Set
         End Property
-        Private Property ITmarWebProductView_ShowEmployeesToNonManagersFlag As Nullable(Of Boolean) Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.ShowEmployeesToNonManagersFlag
+        Private Property ITmarWebProductView_ShowEmployeesToNonManagersFlag As Boolean Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.ShowEmployeesToNonManagersFlag
             Get
-                Return S.Value(Of Nullable(Of Boolean))(Me, "ShowEmployeesToNonManagersFlag")
+                Return S.Value(Of Boolean)(Me, "ShowEmployeesToNonManagersFlag")
             End Get
-            Set(ByVal value As Nullable(Of Boolean))
+            Set(ByVal value As Boolean)
                 S.SetValue(Me, "ShowEmployeesToNonManagersFlag", value)
             End Set
         End Property
@@ -957,11 +964,11 @@ Namespace CALNENIX.API.Generated.WebInfo
                 S.SetValue(Me, "SmallImageFileName", value)
             End Set
         End Property
-        Private Property ITmarWebProductView_SubscriptionDigitalEditionFlag As Nullable(Of Boolean) Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.SubscriptionDigitalEditionFlag
+        Private Property ITmarWebProductView_SubscriptionDigitalEditionFlag As Boolean Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.SubscriptionDigitalEditionFlag
             Get
-                Return S.Value(Of Nullable(Of Boolean))(Me, "SubscriptionDigitalEditionFlag")
+                Return S.Value(Of Boolean)(Me, "SubscriptionDigitalEditionFlag")
             End Get
-            Set(ByVal value As Nullable(Of Boolean))
+            Set(ByVal value As Boolean)
                 S.SetValue(Me, "SubscriptionDigitalEditionFlag", value)
             End Set
         End Property
@@ -973,11 +980,11 @@ Namespace CALNENIX.API.Generated.WebInfo
                 S.SetValue(Me, "SubscriptionFrequency", value)
             End Set
         End Property
-        Private Property ITmarWebProductView_SubscriptionPrintEditionFlag As Nullable(Of Boolean) Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.SubscriptionPrintEditionFlag
+        Private Property ITmarWebProductView_SubscriptionPrintEditionFlag As Boolean Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.SubscriptionPrintEditionFlag
             Get
-                Return S.Value(Of Nullable(Of Boolean))(Me, "SubscriptionPrintEditionFlag")
+                Return S.Value(Of Boolean)(Me, "SubscriptionPrintEditionFlag")
             End Get
-            Set(ByVal value As Nullable(Of Boolean))
+            Set(ByVal value As Boolean)
                 S.SetValue(Me, "SubscriptionPrintEditionFlag", value)
             End Set
         End Property
@@ -997,11 +1004,11 @@ Namespace CALNENIX.API.Generated.WebInfo
                 S.SetValue(Me, "TimeZoneId", value)
             End Set
         End Property
-        Private Property ITmarWebProductView_TotalAvailableInventory As Nullable(Of Integer) Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.TotalAvailableInventory
+        Private Property ITmarWebProductView_TotalAvailableInventory As Integer Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.TotalAvailableInventory
             Get
-                Return S.Value(Of Nullable(Of Integer))(Me, "TotalAvailableInventory")
+                Return S.Value(Of Integer)(Me, "TotalAvailableInventory")
             End Get
-            Set(ByVal value As Nullable(Of Integer))
+            Set(ByVal value As Integer)
                 S.SetValue(Me, "TotalAvailableInventory", value)
             End Set
         End Property
@@ -1013,11 +1020,11 @@ Namespace CALNENIX.API.Generated.WebInfo
                 S.SetValue(Me, "TwitterHashtag", value)
             End Set
         End Property
-        Private Property ITmarWebProductView_WebDisplayRegistrantContactInfoFlag As Nullable(Of Boolean) Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.WebDisplayRegistrantContactInfoFlag
+        Private Property ITmarWebProductView_WebDisplayRegistrantContactInfoFlag As Boolean Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.WebDisplayRegistrantContactInfoFlag
             Get
-                Return S.Value(Of Nullable(Of Boolean))(Me, "WebDisplayRegistrantContactInfoFlag")
+                Return S.Value(Of Boolean)(Me, "WebDisplayRegistrantContactInfoFlag")
             End Get
-            Set(ByVal value As Nullable(Of Boolean))
+            Set(ByVal value As Boolean)
                 S.SetValue(Me, "WebDisplayRegistrantContactInfoFlag", value)
             End Set
         End Property
@@ -1045,27 +1052,27 @@ Namespace CALNENIX.API.Generated.WebInfo
                 S.SetValue(Me, "WebShortDescription", value)
             End Set
         End Property
-        Private Property ITmarWebProductView_YourComparisonPrice As Nullable(Of Decimal) Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.YourComparisonPrice
+        Private Property ITmarWebProductView_YourComparisonPrice As Decimal Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.YourComparisonPrice
             Get
-                Return S.Value(Of Nullable(Of Decimal))(Me, "YourComparisonPrice")
+                Return S.Value(Of Decimal)(Me, "YourComparisonPrice")
             End Get
-            Set(ByVal value As Nullable(Of Decimal))
+            Set(ByVal value As Decimal)
                 S.SetValue(Me, "YourComparisonPrice", value)
             End Set
         End Property
-        Private Property ITmarWebProductView_YourPrice As Nullable(Of Decimal) Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.YourPrice
+        Private Property ITmarWebProductView_YourPrice As Decimal Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.YourPrice
             Get
-                Return S.Value(Of Nullable(Of Decimal))(Me, "YourPrice")
+                Return S.Value(Of Decimal)(Me, "YourPrice")
             End Get
-            Set(ByVal value As Nullable(Of Decimal))
+            Set(ByVal value As Decimal)
                 S.SetValue(Me, "YourPrice", value)
             End Set
         End Property
-        Private Property ITmarWebProductView_YourPriceMaxBadges As Nullable(Of Integer) Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.YourPriceMaxBadges
+        Private Property ITmarWebProductView_YourPriceMaxBadges As Integer Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.YourPriceMaxBadges
             Get
-                Return S.Value(Of Nullable(Of Integer))(Me, "YourPriceMaxBadges")
+                Return S.Value(Of Integer)(Me, "YourPriceMaxBadges")
             End Get
-            Set(ByVal value As Nullable(Of Integer))
+            Set(ByVal value As Integer)
                 S.SetValue(Me, "YourPriceMaxBadges", value)
             End Set
         End Property
@@ -1085,11 +1092,11 @@ Namespace CALNENIX.API.Generated.WebInfo
                 S.SetValue(Me, "YourPriceRateStructure", value)
             End Set
         End Property
-        Private Property ITmarWebProductView_YourSaleEndDate As Nullable(Of Date) Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.YourSaleEndDate
+        Private Property ITmarWebProductView_YourSaleEndDate As Date Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.YourSaleEndDate
             Get
-                Return S.Value(Of Nullable(Of Date))(Me, "YourSaleEndDate")
+                Return S.Value(Of Date)(Me, "YourSaleEndDate")
             End Get
-            Set(ByVal value As Nullable(Of Date))
+            Set(ByVal value As Date)
                 S.SetValue(Me, "YourSaleEndDate", value)
             End Set
         End Property
@@ -1225,11 +1232,11 @@ Namespace CALNENIX.API.Generated.WebInfo
                 S.SetValue(Me, "DeliveryMethodCode", value)
             End Set
         End Property
-        Private Property IWebShoppingCartItem_DirectPriceUpdateFlag As Nullable(Of Boolean) Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItem.DirectPriceUpdateFlag
+        Private Property IWebShoppingCartItem_DirectPriceUpdateFlag As Boolean Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItem.DirectPriceUpdateFlag
             Get
-                Return S.Value(Of Nullable(Of Boolean))(Me, "DirectPriceUpdateFlag")
+                Return S.Value(Of Boolean)(Me, "DirectPriceUpdateFlag")
             End Get
-            Set(ByVal value As Nullable(Of Boolean))
+            Set(ByVal value As Boolean)
                 S.SetValue(Me, "DirectPriceUpdateFlag", value)
             End Set
         End Property
@@ -1345,11 +1352,11 @@ Namespace CALNENIX.API.Generated.WebInfo
                 S.SetValue(Me, "MemberPrice", value)
             End Set
         End Property
-        Private Property IWebShoppingCartItem_MembersOnlyFlag As Nullable(Of Boolean) Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItem.MembersOnlyFlag
+        Private Property IWebShoppingCartItem_MembersOnlyFlag As Boolean Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItem.MembersOnlyFlag
             Get
-                Return S.Value(Of Nullable(Of Boolean))(Me, "MembersOnlyFlag")
+                Return S.Value(Of Boolean)(Me, "MembersOnlyFlag")
             End Get
-            Set(ByVal value As Nullable(Of Boolean))
+            Set(ByVal value As Boolean)
                 S.SetValue(Me, "MembersOnlyFlag", value)
             End Set
         End Property
@@ -1361,11 +1368,11 @@ Namespace CALNENIX.API.Generated.WebInfo
                 S.SetValue(Me, "OptedOutFlag", value)
             End Set
         End Property
-        Private Property IWebShoppingCartItem_OrderLineNumber As Nullable(Of Integer) Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItem.OrderLineNumber
+        Private Property IWebShoppingCartItem_OrderLineNumber As Integer Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItem.OrderLineNumber
             Get
-                Return S.Value(Of Nullable(Of Integer))(Me, "OrderLineNumber")
+                Return S.Value(Of Integer)(Me, "OrderLineNumber")
             End Get
-            Set(ByVal value As Nullable(Of Integer))
+            Set(ByVal value As Integer)
                 S.SetValue(Me, "OrderLineNumber", value)
             End Set
         End Property
@@ -1473,11 +1480,11 @@ Namespace CALNENIX.API.Generated.WebInfo
                 S.SetValue(Me, "RecurringGiftFlag", value)
             End Set
         End Property
-        Private Property IWebShoppingCartItem_RelatedWebShoppingCartItemId As Nullable(Of Long) Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItem.RelatedWebShoppingCartItemId
+        Private Property IWebShoppingCartItem_RelatedWebShoppingCartItemId As Long Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItem.RelatedWebShoppingCartItemId
             Get
-                Return S.Value(Of Nullable(Of Long))(Me, "RelatedWebShoppingCartItemId")
+                Return S.Value(Of Long)(Me, "RelatedWebShoppingCartItemId")
             End Get
-            Set(ByVal value As Nullable(Of Long))
+            Set(ByVal value As Long)
                 S.SetValue(Me, "RelatedWebShoppingCartItemId", value)
             End Set
         End Property
@@ -1561,11 +1568,11 @@ Namespace CALNENIX.API.Generated.WebInfo
                 S.SetValue(Me, "StartDate", value)
             End Set
         End Property
-        Private Property IWebShoppingCartItem_SubCustomerId As Nullable(Of Integer) Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItem.SubCustomerId
+        Private Property IWebShoppingCartItem_SubCustomerId As Integer Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItem.SubCustomerId
             Get
-                Return S.Value(Of Nullable(Of Integer))(Me, "SubCustomerId")
+                Return S.Value(Of Integer)(Me, "SubCustomerId")
             End Get
-            Set(ByVal value As Nullable(Of Integer))
+            Set(ByVal value As Integer)
                 S.SetValue(Me, "SubCustomerId", value)
             End Set
         End Property
@@ -1593,27 +1600,27 @@ Namespace CALNENIX.API.Generated.WebInfo
                 S.SetValue(Me, "TributeTypeCode", value)
             End Set
         End Property
-        Private Property IWebShoppingCartItem_UmbrellaOptionProductId As Nullable(Of Long) Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItem.UmbrellaOptionProductId
+        Private Property IWebShoppingCartItem_UmbrellaOptionProductId As Long Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItem.UmbrellaOptionProductId
             Get
-                Return S.Value(Of Nullable(Of Long))(Me, "UmbrellaOptionProductId")
+                Return S.Value(Of Long)(Me, "UmbrellaOptionProductId")
             End Get
-            Set(ByVal value As Nullable(Of Long))
+            Set(ByVal value As Long)
                 S.SetValue(Me, "UmbrellaOptionProductId", value)
             End Set
         End Property
-        Private Property IWebShoppingCartItem_WebShoppingCartItemId As Nullable(Of Long) Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItem.WebShoppingCartItemId
+        Private Property IWebShoppingCartItem_WebShoppingCartItemId As Long Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItem.WebShoppingCartItemId
             Get
-                Return S.Value(Of Nullable(Of Long))(Me, "WebShoppingCartItemId")
+                Return S.Value(Of Long)(Me, "WebShoppingCartItemId")
             End Get
-            Set(ByVal value As Nullable(Of Long))
+            Set(ByVal value As Long)
                 S.SetValue(Me, "WebShoppingCartItemId", value)
             End Set
         End Property
-        Private Property IWebShoppingCartItem_WishListFlag As Nullable(Of Boolean) Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItem.WishListFlag
+        Private Property IWebShoppingCartItem_WishListFlag As Boolean Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItem.WishListFlag
             Get
-                Return S.Value(Of Nullable(Of Boolean))(Me, "WishListFlag")
+                Return S.Value(Of Boolean)(Me, "WishListFlag")
             End Get
-            Set(ByVal value As Nullable(Of Boolean))
+            Set(ByVal value As Boolean)
                 S.SetValue(Me, "WishListFlag", value)
             End Set
         End Property
@@ -1662,11 +1669,11 @@ Namespace CALNENIX.API.Generated.WebInfo
                 S.SetValue(Me, "BadgeTypeCode", value)
             End Set
         End Property
-        Private Property IWebShoppingCartItemBadge_BadgeTypeCodeString As String Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItemBadge.BadgeTypeCodeString
+        Private Property IWebShoppingCartItemBadge_BadgeTypeCodeString As Object() Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItemBadge.BadgeTypeCodeString
             Get
-                Return S.Value(Of String)(Me, "BadgeTypeCodeString")
+                Return S.Value(Of Object())(Me, "BadgeTypeCodeString")
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Object())
                 S.SetValue(Me, "BadgeTypeCodeString", value)
             End Set
         End Property
@@ -1922,6 +1929,43 @@ Namespace CALNENIX.API.Generated.WebInfo
     End Class
 
     <Serializable()>
+    Partial Public Class WebShoppingCartItemWorkflow
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItemWorkflow
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private Property IWebShoppingCartItemWorkflow_WebShoppingCartItemId As Integer Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItemWorkflow.WebShoppingCartItemId
+            Get
+                Return S.Value(Of Integer)(Me, "WebShoppingCartItemId")
+            End Get
+            Set(ByVal value As Integer)
+                S.SetValue(Me, "WebShoppingCartItemId", value)
+            End Set
+        End Property
+        Private Property IWebShoppingCartItemWorkflow_WorkflowId As String Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItemWorkflow.WorkflowId
+            Get
+                Return S.Value(Of String)(Me, "WorkflowId")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "WorkflowId", value)
+            End Set
+        End Property
+    End Class
+
+    <Serializable()>
     Partial Public Class WebShoppingCartItemWorkflows
         Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
         Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItemWorkflows
@@ -1937,9 +1981,9 @@ Namespace CALNENIX.API.Generated.WebInfo
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
-        Private ReadOnly Property IWebShoppingCartItemWorkflows_Item(ByVal index As Integer) As Global.CALNENIX.API.Core.IBusinessObject Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItemWorkflows.Item
+        Private ReadOnly Property IWebShoppingCartItemWorkflows_Item(ByVal index As Integer) As Global.CALNENIX.API.WebInfo.IWebShoppingCartItemWorkflow Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItemWorkflows.Item
             Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.Core.IBusinessObject)
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.WebInfo.IWebShoppingCartItemWorkflow)
             End Get
         End Property
         Private Sub IWebShoppingCartItemWorkflows_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItemWorkflows.Fill
@@ -1966,6 +2010,11 @@ Namespace CALNENIX.API.Generated.WebInfo
         Private ReadOnly Property IWebShoppingCartItems_Item(ByVal index As Integer) As Global.CALNENIX.API.WebInfo.IWebShoppingCartItem Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItems.Item
             Get
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.WebInfo.IWebShoppingCartItem)
+            End Get
+        End Property
+        Private ReadOnly Property IWebShoppingCartItems_ValidationIssues As Global.CALNENIX.API.Core.Validation.IIssuesCollection Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItems.ValidationIssues
+            Get
+                Return MyBase.ValidationIssues
             End Get
         End Property
         Private Property IWebShoppingCartItems_IsDirty As Boolean Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItems.IsDirty
@@ -1996,7 +2045,7 @@ Namespace CALNENIX.API.Generated.WebInfo
         Private Sub IWebShoppingCartItems_Remove(ByVal p0 As Global.CALNENIX.API.WebInfo.IWebShoppingCartItem) Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItems.Remove
             S.Remove(Me, p0)
         End Sub
-        Private Function IWebShoppingCartItems_Save() As Boolean Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItems.Save
+        Private Function IWebShoppingCartItems_Save() As Nullable(Of Boolean) Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItems.Save
             Return S.Save(Me)
         End Function
     End Class

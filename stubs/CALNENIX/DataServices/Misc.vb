@@ -1,0 +1,204 @@
+' Stand-in: smaller platform types the data services call - search objects, pricing structures,
+' issue types of the order and customer layers, the SSO login manager (users from the table SSOUsers)
+' and the mail manager (each message written as a file into the folder the appSetting
+' "CALNENIX.MailFolder" names).
+Imports System.Configuration
+Imports System.Data
+Imports CALNENIX.API.Core
+Imports CALNENIX.API.Core.Validation
+Imports CALNENIX.Enumerations
+
+Namespace CALNENIX.API.Core
+
+    <Serializable()> Public Class SearchParameterList
+        Inherits List(Of SearchProperty)
+        Public Overloads Sub Add(ByVal propertyName As String, ByVal value As String)
+            Add(New SearchProperty With {.PropertyName = propertyName, .Value = value, .UseInQuery = True})
+        End Sub
+    End Class
+
+    <Serializable()> Public Class SearchProperty
+        Public Property PropertyName As String
+        Public Property Value As String
+        Public Property UseInQuery As Boolean = True
+        Public Property ShowInResults As Boolean = True
+    End Class
+
+    ''' <summary>A search over a collection: each query parameter (a "Class.Property" name is taken by its
+    ''' property name) must equal its value.</summary>
+    <Serializable()> Public Class SearchObject
+        Public Sub New(ByVal orgId As String, ByVal orgUnitId As String)
+            OrganizationId = orgId : OrganizationUnitId = orgUnitId
+        End Sub
+        Public Property OrganizationId As String
+        Public Property OrganizationUnitId As String
+        Public Property Target As IBusinessObjectCollection
+        Public ReadOnly Property Parameters As New SearchParameterList
+        Public ReadOnly Property Results As IBusinessObjectCollection
+            Get
+                Return Target
+            End Get
+        End Property
+        Public Sub ApplyTo(ByVal filter As Filter)
+            filter.Reset()
+            For Each p As SearchProperty In Parameters
+                If p.UseInQuery Then filter.Add(p.PropertyName.Substring(p.PropertyName.LastIndexOf("."c) + 1), p.Value)
+            Next
+        End Sub
+        Public Sub Search()
+            If Target Is Nothing Then Return
+            ApplyTo(Target.Filter)
+            Target.Fill()
+        End Sub
+    End Class
+
+End Namespace
+
+Namespace CALNENIX.API.Core.CCProcessingInterface
+
+    <Serializable()> Public Class CreditCard
+        Inherits CALNENIX.API.Generated.CustomerInfo.CreditCard
+    End Class
+
+End Namespace
+
+Namespace CALNENIX.API.Base.OrderInfo
+
+    ''' <summary>Rate structures a customer may buy at: the rows of CustomerRateStructures for the ship or
+    ''' bill customer (MasterCustomerId, SubCustomerId, RateStructure), then the unit's default.</summary>
+    Public Class OrderDefaultStructure
+        Public Function GetRateStructuresForCustomer(ByVal orgId As String, ByVal orgUnitId As String, ByVal masterCustomerId As String, ByVal subCustomerId As Integer,
+                                                     ByVal billMasterCustomerId As String, ByVal billSubCustomerId As Integer, ByVal onDate As Date,
+                                                     ByVal marketCode As String, ByVal productCode As String) As ArrayList
+            Dim list As New ArrayList
+            Dim t As DataTable = StandIn.Database.Data.Tables("CustomerRateStructures")
+            If t IsNot Nothing Then
+                For Each r As DataRow In t.Rows
+                    If r.RowState = DataRowState.Deleted Then Continue For
+                    Dim m As String = Convert.ToString(r("MasterCustomerId")), s As String = Convert.ToString(r("SubCustomerId"))
+                    If (m = masterCustomerId AndAlso s = CStr(subCustomerId)) OrElse (m = billMasterCustomerId AndAlso s = CStr(billSubCustomerId)) Then
+                        Dim rs As String = Convert.ToString(r("RateStructure"))
+                        If Not list.Contains(rs) Then list.Add(rs)
+                    End If
+                Next
+            End If
+            Dim d As CachedApplicationData.RateStructureInfo = CachedApplicationData.ApplicationDataCache.DefaultRateStructure(orgId, orgUnitId)
+            If d IsNot Nothing AndAlso Not list.Contains(d.RateStructure) Then list.Add(d.RateStructure)
+            Return list
+        End Function
+    End Class
+
+    ''' <summary>The bill-to customer of an order was changed; the caller answers it.</summary>
+    <Serializable()> Public Class MasterBillCustomerChangeIssue
+        Inherits Issue
+        Public Sub New(ByVal order As API.OrderInfo.IOrderMaster)
+            MyBase.New(GetKey(order), "The bill-to customer of order " & order.OrderNumber & " changed.", CALNENIX.Enumerations.IssueSeverityEnum.Question)
+            CType(Me, IIssue).Responses.Add(New IssueResponse(CALNENIX.Enumerations.StandardResponseEnum.Yes))
+            CType(Me, IIssue).Responses.Add(New IssueResponse(CALNENIX.Enumerations.StandardResponseEnum.No))
+        End Sub
+        Public ReadOnly Property Responded As Boolean
+            Get
+                Return CType(Me, IIssue).Responded
+            End Get
+        End Property
+        Public Shared Function GetKey(ByVal order As API.OrderInfo.IOrderMaster) As String
+            Return "MasterBillCustomerChange:" & order.OrderNumber
+        End Function
+    End Class
+
+    ''' <summary>A warning shown on the web: added to the order's issues when the condition holds.</summary>
+    <Serializable()> Public Class GenericWarningForWeb
+        Inherits Issue
+        Public Sub New(ByVal key As String, ByVal message As String)
+            MyBase.New(key, message, CALNENIX.Enumerations.IssueSeverityEnum.Warning)
+        End Sub
+        Public Shared Sub Assert(ByVal condition As Boolean, ByVal order As API.OrderInfo.IOrderMaster, ByVal key As String, ByVal message As String, ByVal detail As String)
+            If condition Then CType(order.ValidationIssues, ICollection(Of IIssue)).Add(New GenericWarningForWeb(key, If(String.IsNullOrEmpty(detail), message, message & " " & detail)))
+        End Sub
+    End Class
+
+End Namespace
+
+Namespace CALNENIX.API.Base.CustomerInfo
+
+    <Serializable()> Public Class AddressValidationIssue
+        Inherits Issue
+        Public Sub New(ByVal key As String, ByVal message As String, ByVal severity As IssueSeverityEnum)
+            MyBase.New(key, message, severity)
+        End Sub
+    End Class
+
+    <Serializable()> Public Class DuplicateCustomerMatchesFoundIssue
+        Inherits Issue
+        Public Sub New(ByVal key As String, ByVal firstCustomer As API.CustomerInfo.ICustomer, ByVal duplicatesCount As Integer)
+            MyBase.New(key, duplicatesCount & " matching customers found.", CALNENIX.Enumerations.IssueSeverityEnum.Question)
+            Me.FirstCustomer = firstCustomer : Me.DuplicatesCount = duplicatesCount
+        End Sub
+        Public ReadOnly Property FirstCustomer As API.CustomerInfo.ICustomer
+        Public ReadOnly Property DuplicatesCount As Integer
+        Public Shared Function GetKey(ByVal customers As API.CustomerInfo.ICustomers) As String
+            Return "DuplicateCustomerMatchesFound"
+        End Function
+    End Class
+
+End Namespace
+
+Namespace CALNENIX
+
+    ''' <summary>Sign-in stand-in: the users are the rows of the table SSOUsers (UserName, Email, Password).</summary>
+    Public Class SSOLoginManager
+        Public Sub New(ByVal userName As String, ByVal password As String, ByVal webServiceUrl As String, ByVal vendorIdentifier As String, ByVal encrypted As Boolean)
+        End Sub
+        Private Shared Function Find(ByVal column As String, ByVal value As String) As DataRow
+            Dim t As DataTable = StandIn.Database.Data.Tables("SSOUsers")
+            If t Is Nothing OrElse Not t.Columns.Contains(column) Then Return Nothing
+            Return t.Rows.Cast(Of DataRow)().FirstOrDefault(Function(r) r.RowState <> DataRowState.Deleted AndAlso String.Equals(Convert.ToString(r(column)), value, StringComparison.OrdinalIgnoreCase))
+        End Function
+        Public Function DoesUserExist(ByVal userName As String) As Boolean
+            Return Find("UserName", userName) IsNot Nothing
+        End Function
+        Public Function DoesSSOEmailExist(ByVal email As String) As Boolean
+            Return Find("Email", email) IsNot Nothing
+        End Function
+        ''' <summary>Sends the user a reset mail; False when no user has this e-mail address.</summary>
+        Public Function SSOResetPAssword(ByVal email As String) As Boolean
+            If Find("Email", email) Is Nothing Then Return False
+            Dim m As New EmailManager With {.To = email, .Subject = "Password reset", .Body = "A password reset was requested for " & email & "."}
+            Return m.Send()
+        End Function
+    End Class
+
+    ''' <summary>Mail stand-in: Send writes the message as a text file into the folder that the appSetting
+    ''' "CALNENIX.MailFolder" names.</summary>
+    Public Class EmailManager
+        Public Property [To] As String
+        Public Property Cc As String
+        Public Property Bcc As String
+        Public Property ReplyTo As String
+        Public Property FromName As String
+        Public Property FromEmail As String
+        Public Property Subject As String
+        Public Property Body As String
+        Public Property IsBodyHtml As Boolean
+        Public Property Attachment As Object
+        Public Function Send() As Boolean
+            Dim folder As String = ConfigurationManager.AppSettings("CALNENIX.MailFolder")
+            If String.IsNullOrEmpty(folder) Then Throw New InvalidOperationException("The appSetting CALNENIX.MailFolder names no folder for mail.")
+            IO.Directory.CreateDirectory(folder)
+            Dim text As New Text.StringBuilder
+            text.AppendLine("From: " & FromName & " <" & FromEmail & ">")
+            text.AppendLine("To: " & [To])
+            If Not String.IsNullOrEmpty(Cc) Then text.AppendLine("Cc: " & Cc)
+            If Not String.IsNullOrEmpty(Bcc) Then text.AppendLine("Bcc: " & Bcc)
+            If Not String.IsNullOrEmpty(ReplyTo) Then text.AppendLine("Reply-To: " & ReplyTo)
+            text.AppendLine("Subject: " & Subject)
+            text.AppendLine("Content-Type: " & If(IsBodyHtml, "text/html", "text/plain"))
+            If Attachment IsNot Nothing Then text.AppendLine("X-Attachment: " & Attachment.ToString())
+            text.AppendLine()
+            text.Append(Body)
+            IO.File.WriteAllText(IO.Path.Combine(folder, Date.Now.ToString("yyyyMMddHHmmssfff") & "-" & Guid.NewGuid().ToString("N").Substring(0, 8) & ".eml"), text.ToString())
+            Return True
+        End Function
+    End Class
+
+End Namespace

@@ -1,0 +1,76 @@
+' Stand-in: the parts of the platform's validation issues that the data services use beyond the core:
+' the issues collection's interface, an issue's responses (the caller picks one; a response-required
+' issue counts as answered once one is selected) and the issue of a missing property.
+Imports CALNENIX.Enumerations
+
+Namespace CALNENIX.API.Core.Validation
+
+    Public Interface IIssuesCollection
+        Inherits IList(Of IIssue)
+        Function ErrorCount() As Integer
+    End Interface
+
+    Partial Public Class IssuesCollection
+        Implements IIssuesCollection
+        Private Function IIssuesCollection_ErrorCount() As Integer Implements IIssuesCollection.ErrorCount
+            Return ErrorCount
+        End Function
+    End Class
+
+    Partial Public Interface IIssue
+        ReadOnly Property Responses As IssueResponseCollection
+        ReadOnly Property ResponseRequired As Boolean
+        ReadOnly Property Responded As Boolean
+        ReadOnly Property Response As IssueResponse
+    End Interface
+
+    Partial Public Class Issue
+        Private ReadOnly _responses As New IssueResponseCollection
+        Private ReadOnly Property IIssue_Responses As IssueResponseCollection Implements IIssue.Responses
+            Get
+                Return _responses
+            End Get
+        End Property
+        Private ReadOnly Property IIssue_ResponseRequired As Boolean Implements IIssue.ResponseRequired
+            Get
+                Return _responses.Count > 0
+            End Get
+        End Property
+        Private ReadOnly Property IIssue_Responded As Boolean Implements IIssue.Responded
+            Get
+                Return _responses.SelectedResponse IsNot Nothing
+            End Get
+        End Property
+        Private ReadOnly Property IIssue_Response As IssueResponse Implements IIssue.Response
+            Get
+                Return _responses.SelectedResponse
+            End Get
+        End Property
+    End Class
+
+    <Serializable()> Public Class IssueResponse
+        Public Sub New(ByVal value As StandardResponseEnum)
+            Me.Value = value
+        End Sub
+        Public ReadOnly Property Value As StandardResponseEnum
+        Public Overrides Function ToString() As String
+            Return Value.ToString()
+        End Function
+    End Class
+
+    <Serializable()> Public Class IssueResponseCollection
+        Inherits System.Collections.ObjectModel.Collection(Of IssueResponse)
+        Public Property SelectedResponse As IssueResponse
+    End Class
+
+    ''' <summary>A required property of an item has no value.</summary>
+    <Serializable()> Public Class BusinessObjectPropertyMissingIssue
+        Inherits Issue
+        Public Sub New(ByVal propertyName As String, ByVal message As String)
+            MyBase.New(propertyName, message, IssueSeverityEnum.Error)
+            Me.PropertyName = propertyName
+        End Sub
+        Public ReadOnly Property PropertyName As String
+    End Class
+
+End Namespace
