@@ -22,6 +22,9 @@ Namespace CALNENIX
 
         Public ReadOnly Property FinancialBatches As New FinancialBatchList
 
+        ''' <summary>The data context of the current data-service call: its runtime parameters.</summary>
+        Public ReadOnly Property CurrentMilerelDataContext As New MilerelDataContext
+
         Public Function GetCollectionReadOnly(ByVal OrgId As String, ByVal OrgUnitId As String, ByVal [Namespace] As NamespaceEnum, ByVal CollectionName As String) As IBusinessObjectCollection
             Return App.GetCollection(OrgId, OrgUnitId, [Namespace], CollectionName)
         End Function
@@ -45,7 +48,7 @@ Namespace CALNENIX
             End Get
         End Property
 
-        Public ReadOnly Property ApplicationRuntimeParameters As New RuntimeParameters
+        Public ReadOnly Property ApplicationRuntimeParameters As New API.Core.ApplicationRuntimeParameters
 
         Public Function GetCollection(ByVal OrgId As String, ByVal OrgUnitId As String, ByVal collectionInterface As Type) As IBusinessObjectCollection
             Dim t As Type = If(collectionInterface.IsInterface, GetAPITypeForInterface(collectionInterface), GetAPITypeForClass(collectionInterface.FullName))
@@ -121,24 +124,6 @@ Namespace CALNENIX
 
     End Class
 
-    ''' <summary>Runtime switches, read from the appSettings "CALNENIX.&lt;name&gt;".</summary>
-    Public Class RuntimeParameters
-        Private Shared Function Flag(ByVal name As String) As Boolean
-            Dim v As String = ConfigurationManager.AppSettings("CALNENIX." & name)
-            Return v IsNot Nothing AndAlso (v.Equals("true", StringComparison.OrdinalIgnoreCase) OrElse v = "1" OrElse v.Equals("Y", StringComparison.OrdinalIgnoreCase))
-        End Function
-        Public ReadOnly Property UseBPAAudit As Boolean
-            Get
-                Return Flag("UseBPAAudit")
-            End Get
-        End Property
-        Public ReadOnly Property MultipleConcurrentEmployers As Boolean
-            Get
-                Return Flag("MultipleConcurrentEmployers")
-            End Get
-        End Property
-    End Class
-
     ''' <summary>Interface parameters: rows of the table InterfaceParameters (InterfaceType,
     ''' InterfaceExtension, ParameterName, ParameterValue).</summary>
     Public Class InterfaceParameterList
@@ -184,6 +169,14 @@ Namespace CALNENIX
 
     Public Class FinancialBatch
         Public Property BatchId As String
+    End Class
+
+    Public Class MilerelDataContext
+        Public ReadOnly Property ApplicationRuntimeParameters As API.Core.ApplicationRuntimeParameters
+            Get
+                Return App.ApplicationRuntimeParameters
+            End Get
+        End Property
     End Class
 
 End Namespace

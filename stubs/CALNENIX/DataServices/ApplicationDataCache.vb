@@ -263,6 +263,8 @@ Namespace CALNENIX.API.CachedApplicationData
         Public Property PriceEndDate As Date?
         Public Property PaymentFrequency As String
         Public Property NoOfUnit As Integer
+        Public Property MaxBadges As Integer
+        Public Property ComparisonPrice As Decimal
     End Class
 
     <Serializable()> Public Class DiscountDTO

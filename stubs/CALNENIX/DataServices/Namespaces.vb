@@ -226,11 +226,6 @@ Namespace CALNENIX.Common.SearchSpec
         None
     End Enum
 End Namespace
-Namespace CALNENIX.Configuration
-    Friend Enum DataServicesUsingMarker
-        None
-    End Enum
-End Namespace
 Namespace CALNENIX.Constants
     Friend Enum DataServicesUsingMarker
         None
@@ -322,11 +317,6 @@ Namespace CALNENIX.Sonoma.Shared.Data
     End Enum
 End Namespace
 Namespace CALNENIX.TSWeb
-    Friend Enum DataServicesUsingMarker
-        None
-    End Enum
-End Namespace
-Namespace CALNENIX.ThirdPartyInterfaces.FileOperation
     Friend Enum DataServicesUsingMarker
         None
     End Enum

@@ -131,10 +131,11 @@ Namespace CALNENIX.StandIn
 
         ' ---------------------------------------------------------------- keys, child lists, related items
 
-        ''' <summary>The key columns of a table: its primary key in the database file.</summary>
+        ''' <summary>The key columns of a table: its primary key in the database file, else its first column.</summary>
         Public Function KeyColumns(ByVal tableName As String) As String()
             Dim t As DataTable = Database.Data.Tables(tableName)
             If t Is Nothing Then Return New String() {}
+            If t.PrimaryKey.Length = 0 AndAlso t.Columns.Count > 0 Then Return New String() {t.Columns(0).ColumnName}
             Return t.PrimaryKey.Select(Function(c) c.ColumnName).ToArray()
         End Function
 
@@ -234,6 +235,11 @@ Namespace CALNENIX.StandIn
         ''' without values the collection's own filter is used.</summary>
         Public Sub FillByKeys(ByVal c As BusinessObjectCollection, ByVal keys As Object())
             If keys Is Nothing OrElse keys.Length = 0 Then
+                c.Fill()
+                Return
+            End If
+            If keys.Length = 1 AndAlso TypeOf keys(0) Is SearchObject Then
+                CType(keys(0), SearchObject).ApplyTo(c.Filter)
                 c.Fill()
                 Return
             End If

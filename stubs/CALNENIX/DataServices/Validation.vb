@@ -22,6 +22,8 @@ Namespace CALNENIX.API.Core.Validation
         ReadOnly Property ResponseRequired As Boolean
         ReadOnly Property Responded As Boolean
         ReadOnly Property Response As IssueResponse
+        ReadOnly Property Caption As String
+        ReadOnly Property FriendlyMessage As String
     End Interface
 
     Partial Public Class Issue
@@ -46,6 +48,16 @@ Namespace CALNENIX.API.Core.Validation
                 Return _responses.SelectedResponse
             End Get
         End Property
+        Private ReadOnly Property IIssue_Caption As String Implements IIssue.Caption
+            Get
+                Return Key
+            End Get
+        End Property
+        Private ReadOnly Property IIssue_FriendlyMessage As String Implements IIssue.FriendlyMessage
+            Get
+                Return Message
+            End Get
+        End Property
     End Class
 
     <Serializable()> Public Class IssueResponse
@@ -53,6 +65,11 @@ Namespace CALNENIX.API.Core.Validation
             Me.Value = value
         End Sub
         Public ReadOnly Property Value As StandardResponseEnum
+        Public ReadOnly Property Description As String
+            Get
+                Return Value.ToString()
+            End Get
+        End Property
         Public Overrides Function ToString() As String
             Return Value.ToString()
         End Function
@@ -61,6 +78,12 @@ Namespace CALNENIX.API.Core.Validation
     <Serializable()> Public Class IssueResponseCollection
         Inherits System.Collections.ObjectModel.Collection(Of IssueResponse)
         Public Property SelectedResponse As IssueResponse
+        ''' <summary>The response taken when the caller picks none: the first offered.</summary>
+        Public ReadOnly Property DefaultResponse As IssueResponse
+            Get
+                Return If(Count > 0, Me(0), Nothing)
+            End Get
+        End Property
     End Class
 
     ''' <summary>A required property of an item has no value.</summary>

@@ -149,6 +149,8 @@ Namespace CALNENIX.API.ApplicationInfo
         Inherits Global.CALNENIX.API.Core.IBusinessObject
         Property ActiveFlag As Boolean
         Property AvailableToWebFlag As Boolean
+        Property Code As String
+        Property Description As String
     End Interface
 
     Public Interface IApplicationSubcodes
@@ -834,6 +836,22 @@ Namespace CALNENIX.API.Generated.ApplicationInfo
             End Get
             Set(ByVal value As Boolean)
                 S.SetValue(Me, "AvailableToWebFlag", value)
+            End Set
+        End Property
+        Private Property IApplicationSubcode_Code As String Implements Global.CALNENIX.API.ApplicationInfo.IApplicationSubcode.Code
+            Get
+                Return S.Value(Of String)(Me, "Code")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "Code", value)
+            End Set
+        End Property
+        Private Property IApplicationSubcode_Description As String Implements Global.CALNENIX.API.ApplicationInfo.IApplicationSubcode.Description
+            Get
+                Return S.Value(Of String)(Me, "Description")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "Description", value)
             End Set
         End Property
     End Class

@@ -49,6 +49,9 @@ Namespace CALNENIX.API.AwardInfo
 
     Public Interface IAwardProgramFile
         Inherits Global.CALNENIX.API.Core.IBusinessObject
+        Property FileDescription As String
+        Property FileName As String
+        Property ResourceInfo As Global.CALNENIX.API.AwardInfo.IResourceInfo
         Property SortOrder As Object
     End Interface
 
@@ -60,7 +63,10 @@ Namespace CALNENIX.API.AwardInfo
 
     Public Interface IAwardProgramLink
         Inherits Global.CALNENIX.API.Core.IBusinessObject
+        Property Description As String
+        Property DisplayLabel As String
         Property SortOrder As Object
+        Property UrlPath As String
     End Interface
 
     Public Interface IAwardProgramLinks
@@ -92,6 +98,12 @@ Namespace CALNENIX.API.AwardInfo
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.AwardInfo.IOrderDetailAwardNomination
         Function AddNew() As Global.CALNENIX.API.AwardInfo.IOrderDetailAwardNomination
+    End Interface
+
+    Public Interface IResourceInfo
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
+        Property ResourceTypeCodeString As String
+        Property UserFriendlyName As String
     End Interface
 
 End Namespace
@@ -330,6 +342,30 @@ Namespace CALNENIX.API.Generated.AwardInfo
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
+        Private Property IAwardProgramFile_FileDescription As String Implements Global.CALNENIX.API.AwardInfo.IAwardProgramFile.FileDescription
+            Get
+                Return S.Value(Of String)(Me, "FileDescription")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "FileDescription", value)
+            End Set
+        End Property
+        Private Property IAwardProgramFile_FileName As String Implements Global.CALNENIX.API.AwardInfo.IAwardProgramFile.FileName
+            Get
+                Return S.Value(Of String)(Me, "FileName")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "FileName", value)
+            End Set
+        End Property
+        Private Property IAwardProgramFile_ResourceInfo As Global.CALNENIX.API.AwardInfo.IResourceInfo Implements Global.CALNENIX.API.AwardInfo.IAwardProgramFile.ResourceInfo
+            Get
+                Return CType(S.Related(Me, "ResourceInfo", GetType(Global.CALNENIX.API.AwardInfo.IResourceInfo)), Global.CALNENIX.API.AwardInfo.IResourceInfo)
+            End Get
+            Set(ByVal value As Global.CALNENIX.API.AwardInfo.IResourceInfo)
+                S.SetRelated(Me, "ResourceInfo", value)
+            End Set
+        End Property
         Private Property IAwardProgramFile_SortOrder As Object Implements Global.CALNENIX.API.AwardInfo.IAwardProgramFile.SortOrder
             Get
                 Return S.Value(Of Object)(Me, "SortOrder")
@@ -385,12 +421,36 @@ Namespace CALNENIX.API.Generated.AwardInfo
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
+        Private Property IAwardProgramLink_Description As String Implements Global.CALNENIX.API.AwardInfo.IAwardProgramLink.Description
+            Get
+                Return S.Value(Of String)(Me, "Description")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "Description", value)
+            End Set
+        End Property
+        Private Property IAwardProgramLink_DisplayLabel As String Implements Global.CALNENIX.API.AwardInfo.IAwardProgramLink.DisplayLabel
+            Get
+                Return S.Value(Of String)(Me, "DisplayLabel")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "DisplayLabel", value)
+            End Set
+        End Property
         Private Property IAwardProgramLink_SortOrder As Object Implements Global.CALNENIX.API.AwardInfo.IAwardProgramLink.SortOrder
             Get
                 Return S.Value(Of Object)(Me, "SortOrder")
             End Get
             Set(ByVal value As Object)
                 S.SetValue(Me, "SortOrder", value)
+            End Set
+        End Property
+        Private Property IAwardProgramLink_UrlPath As String Implements Global.CALNENIX.API.AwardInfo.IAwardProgramLink.UrlPath
+            Get
+                Return S.Value(Of String)(Me, "UrlPath")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "UrlPath", value)
             End Set
         End Property
     End Class
@@ -447,6 +507,43 @@ Namespace CALNENIX.API.Generated.AwardInfo
             Get
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.AwardInfo.IAwardProgramSponsor)
             End Get
+        End Property
+    End Class
+
+    <Serializable()>
+    Partial Public Class ResourceInfo
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.AwardInfo.IResourceInfo
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private Property IResourceInfo_ResourceTypeCodeString As String Implements Global.CALNENIX.API.AwardInfo.IResourceInfo.ResourceTypeCodeString
+            Get
+                Return S.Value(Of String)(Me, "ResourceTypeCodeString")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "ResourceTypeCodeString", value)
+            End Set
+        End Property
+        Private Property IResourceInfo_UserFriendlyName As String Implements Global.CALNENIX.API.AwardInfo.IResourceInfo.UserFriendlyName
+            Get
+                Return S.Value(Of String)(Me, "UserFriendlyName")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "UserFriendlyName", value)
+            End Set
         End Property
     End Class
 

@@ -298,6 +298,7 @@ Namespace CALNENIX.API.CustomerInfo
         Property EndDate As Date
         Property PrimaryContactFlag As Boolean
         Property PrimaryEmployerFlag As Boolean
+        Property ReciprocalCode As Global.CALNENIX.API.Core.ICode
         Property ReciprocalCodeString As String
         Property RelatedMasterCustomerId As String
         Property RelatedName As String
@@ -2294,6 +2295,14 @@ Namespace CALNENIX.API.Generated.CustomerInfo
             End Get
             Set(ByVal value As Boolean)
                 S.SetValue(Me, "PrimaryEmployerFlag", value)
+            End Set
+        End Property
+        Private Property ICustomerRelationship_ReciprocalCode As Global.CALNENIX.API.Core.ICode Implements Global.CALNENIX.API.CustomerInfo.ICustomerRelationship.ReciprocalCode
+            Get
+                Return S.Code(Me, "ReciprocalCode")
+            End Get
+            Set(ByVal value As Global.CALNENIX.API.Core.ICode)
+                S.SetValue(Me, "ReciprocalCode", value)
             End Set
         End Property
         Private Property ICustomerRelationship_ReciprocalCodeString As String Implements Global.CALNENIX.API.CustomerInfo.ICustomerRelationship.ReciprocalCodeString

@@ -66,6 +66,7 @@ Namespace CALNENIX.API.OrderInfo
     Public Interface IOrderDetail
         Inherits Global.CALNENIX.API.Core.IBusinessObject
         Property ActualAdjustment As Decimal
+        Property ActualExtendedAmount As Object
         Property ActualFreeShipAmount As Integer
         Property ActualTotalAmount As Decimal
         Property ActualUnitPrice As Object
@@ -835,6 +836,14 @@ Namespace CALNENIX.API.Generated.OrderInfo
             End Get
             Set(ByVal value As Decimal)
                 S.SetValue(Me, "ActualAdjustment", value)
+            End Set
+        End Property
+        Private Property IOrderDetail_ActualExtendedAmount As Object Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.ActualExtendedAmount
+            Get
+                Return S.Value(Of Object)(Me, "ActualExtendedAmount")
+            End Get
+            Set(ByVal value As Object)
+                S.SetValue(Me, "ActualExtendedAmount", value)
             End Set
         End Property
         Private Property IOrderDetail_ActualFreeShipAmount As Integer Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.ActualFreeShipAmount
@@ -2930,7 +2939,7 @@ Namespace CALNENIX.API.Generated.OrderInfo
             Return Nothing
         End Function
         Private Sub IOrderMaster_CancelOrder(ByVal p0 As Integer) Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.CancelOrder
-            
+            S.OrderMaster_CancelOrder(Me, p0)
         End Sub
         Private Function IOrderMaster_Delete(ByVal p0 As Integer) As Boolean Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.Delete
             Return S.DeleteItem(Me)

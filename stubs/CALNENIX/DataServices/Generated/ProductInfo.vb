@@ -74,6 +74,7 @@ Namespace CALNENIX.API.ProductInfo
     Public Interface IProductComponent
         Inherits Global.CALNENIX.API.Core.IBusinessObject
         Property ActiveFlag As Boolean
+        Property ComponentProductId As String
     End Interface
 
     Public Interface IProductComponents
@@ -629,6 +630,14 @@ Namespace CALNENIX.API.Generated.ProductInfo
             End Get
             Set(ByVal value As Boolean)
                 S.SetValue(Me, "ActiveFlag", value)
+            End Set
+        End Property
+        Private Property IProductComponent_ComponentProductId As String Implements Global.CALNENIX.API.ProductInfo.IProductComponent.ComponentProductId
+            Get
+                Return S.Value(Of String)(Me, "ComponentProductId")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "ComponentProductId", value)
             End Set
         End Property
     End Class

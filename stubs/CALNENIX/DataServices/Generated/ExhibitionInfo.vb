@@ -1,8 +1,8 @@
-' Stand-in (generated from what the data services call): the interfaces of CALNENIX.API.ExhibitInfo that the data services use, and the classes that implement them on the stand-in database.
+' Stand-in (generated from what the data services call): the interfaces of CALNENIX.API.ExhibitionInfo that the data services use, and the classes that implement them on the stand-in database.
 
 Imports S = CALNENIX.StandIn.ObjectSupport
 
-Namespace CALNENIX.API.ExhibitInfo
+Namespace CALNENIX.API.ExhibitionInfo
 
     Public Interface IExhibitionProductBooth
         Inherits Global.CALNENIX.API.Core.IBusinessObject
@@ -12,12 +12,12 @@ Namespace CALNENIX.API.ExhibitInfo
 
 End Namespace
 
-Namespace CALNENIX.API.Generated.ExhibitInfo
+Namespace CALNENIX.API.Generated.ExhibitionInfo
 
     <Serializable()>
     Partial Public Class ExhibitionProductBooth
         Inherits Global.CALNENIX.API.Core.BusinessObject
-        Implements Global.CALNENIX.API.ExhibitInfo.IExhibitionProductBooth
+        Implements Global.CALNENIX.API.ExhibitionInfo.IExhibitionProductBooth
         Public Sub New()
             MyBase.New()
         End Sub
@@ -33,7 +33,7 @@ Namespace CALNENIX.API.Generated.ExhibitInfo
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
-        Private Property IExhibitionProductBooth_ExhibitionProductBoothId As String Implements Global.CALNENIX.API.ExhibitInfo.IExhibitionProductBooth.ExhibitionProductBoothId
+        Private Property IExhibitionProductBooth_ExhibitionProductBoothId As String Implements Global.CALNENIX.API.ExhibitionInfo.IExhibitionProductBooth.ExhibitionProductBoothId
             Get
                 Return S.Value(Of String)(Me, "ExhibitionProductBoothId")
             End Get
@@ -41,7 +41,7 @@ Namespace CALNENIX.API.Generated.ExhibitInfo
                 S.SetValue(Me, "ExhibitionProductBoothId", value)
             End Set
         End Property
-        Private Property IExhibitionProductBooth_OrderNumber As String Implements Global.CALNENIX.API.ExhibitInfo.IExhibitionProductBooth.OrderNumber
+        Private Property IExhibitionProductBooth_OrderNumber As String Implements Global.CALNENIX.API.ExhibitionInfo.IExhibitionProductBooth.OrderNumber
             Get
                 Return S.Value(Of String)(Me, "OrderNumber")
             End Get
