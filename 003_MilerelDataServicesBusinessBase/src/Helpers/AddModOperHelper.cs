@@ -2,6 +2,7 @@ using Milerel.DataServices.Common.Helpers;
 using Milerel.DataServices.Common.Interfaces;
 using System;
 using System.Reflection;
+using PropertyInfo = System.Reflection.PropertyInfo;
 using CALNENIX.API.Core;
 
 namespace Milerel.DataServices.Business.Base.Helpers

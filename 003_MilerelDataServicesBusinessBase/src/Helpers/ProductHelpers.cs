@@ -27,6 +27,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
     using CALNENIX.Interfaces;
     using CALNENIX.Services;
     using CALNENIX.SqlObjects;
+    using StoredProcedureRequest = CALNENIX.SqlObjects.StoredProcedureRequest;
     using Milerel.DataServices.Common.MilerelAPIIntegration;
     using Milerel.DataServices.Common.Exceptions;
     using Milerel.DataServices.Common.Resources;

@@ -2,6 +2,7 @@ using System;
 using System.Collections.Generic;
 using CALNENIX.API.Core;
 using CALNENIX.API.WebInfo;
+using Milerel.DataServices.Business.Base.Helpers;
 
 namespace Milerel.DataServices.Business.OBNORA.Helpers
 {
