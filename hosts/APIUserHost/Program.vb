@@ -147,7 +147,8 @@ Public Module Program
             Dim values(ps.Length - 1) As Object
             Dim ok As Boolean = True
             For n As Integer = 0 To ps.Length - 1
-                Dim k As Integer = keys.FindIndex(Function(kv) String.Equals(kv.Key, ps(n).Name, StringComparison.OrdinalIgnoreCase))
+                Dim name As String = ps(n).Name
+                Dim k As Integer = keys.FindIndex(Function(kv) String.Equals(kv.Key, name, StringComparison.OrdinalIgnoreCase))
                 If k < 0 Then ok = False : Exit For
                 values(n) = ToType(keys(k).Value, ps(n).ParameterType)
             Next
