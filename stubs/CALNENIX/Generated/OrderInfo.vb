@@ -283,63 +283,6 @@ Namespace CALNENIX.API.Generated.OrderInfo
     End Class
 
     <Serializable()>
-    Partial Public Class OrderDetailBadge
-        Inherits CALNENIX.API.Core.BusinessObject
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-    End Class
-
-    <Serializable()>
-    Partial Public Class OrderDetailBadges
-        Inherits CALNENIX.API.Core.BusinessObjectCollection
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
-            MyBase.New(OrgId, OrgUnitId)
-        End Sub
-        Public Sub New(ByVal Name As String, ByVal ParentObject As CALNENIX.API.Core.IBusinessObject)
-            MyBase.New(Name, ParentObject)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-    End Class
-
-    <Serializable()>
-    Partial Public Class OrderDetailCCInfo
-        Inherits CALNENIX.API.Core.BusinessObject
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-    End Class
-
-    <Serializable()>
     Partial Public Class OrderDetailCCInfoList
         Inherits CALNENIX.API.Core.BusinessObjectCollection
         Public Sub New()
@@ -489,43 +432,6 @@ Namespace CALNENIX.API.Generated.OrderInfo
 
     <Serializable()>
     Partial Public Class OrderDetailEftInfoList
-        Inherits CALNENIX.API.Core.BusinessObjectCollection
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
-            MyBase.New(OrgId, OrgUnitId)
-        End Sub
-        Public Sub New(ByVal Name As String, ByVal ParentObject As CALNENIX.API.Core.IBusinessObject)
-            MyBase.New(Name, ParentObject)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-    End Class
-
-    <Serializable()>
-    Partial Public Class OrderDetailHotel
-        Inherits CALNENIX.API.Core.BusinessObject
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-    End Class
-
-    <Serializable()>
-    Partial Public Class OrderDetailHotels
         Inherits CALNENIX.API.Core.BusinessObjectCollection
         Public Sub New()
             MyBase.New()
@@ -818,43 +724,6 @@ Namespace CALNENIX.API.Generated.OrderInfo
     End Class
 
     <Serializable()>
-    Partial Public Class OrderFundRaisingDetail
-        Inherits CALNENIX.API.Core.BusinessObject
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-    End Class
-
-    <Serializable()>
-    Partial Public Class OrderFundRaisingDetails
-        Inherits CALNENIX.API.Core.BusinessObjectCollection
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
-            MyBase.New(OrgId, OrgUnitId)
-        End Sub
-        Public Sub New(ByVal Name As String, ByVal ParentObject As CALNENIX.API.Core.IBusinessObject)
-            MyBase.New(Name, ParentObject)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-    End Class
-
-    <Serializable()>
     Partial Public Class OrderMaster
         Inherits CALNENIX.API.Core.BusinessObject
         Public Sub New()
@@ -950,80 +819,6 @@ Namespace CALNENIX.API.Generated.OrderInfo
 
     <Serializable()>
     Partial Public Class OrderMembershipAssociates
-        Inherits CALNENIX.API.Core.BusinessObjectCollection
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
-            MyBase.New(OrgId, OrgUnitId)
-        End Sub
-        Public Sub New(ByVal Name As String, ByVal ParentObject As CALNENIX.API.Core.IBusinessObject)
-            MyBase.New(Name, ParentObject)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-    End Class
-
-    <Serializable()>
-    Partial Public Class OrderMembershipSubscription
-        Inherits CALNENIX.API.Core.BusinessObject
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-    End Class
-
-    <Serializable()>
-    Partial Public Class OrderMembershipSubscriptions
-        Inherits CALNENIX.API.Core.BusinessObjectCollection
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
-            MyBase.New(OrgId, OrgUnitId)
-        End Sub
-        Public Sub New(ByVal Name As String, ByVal ParentObject As CALNENIX.API.Core.IBusinessObject)
-            MyBase.New(Name, ParentObject)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-    End Class
-
-    <Serializable()>
-    Partial Public Class OrderPaymentSchedule
-        Inherits CALNENIX.API.Core.BusinessObject
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-    End Class
-
-    <Serializable()>
-    Partial Public Class OrderPaymentSchedules
         Inherits CALNENIX.API.Core.BusinessObjectCollection
         Public Sub New()
             MyBase.New()
