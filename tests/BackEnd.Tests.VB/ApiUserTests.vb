@@ -66,11 +66,10 @@ Public Class ApiUserTests
     End Sub
 
     <Fact>
-    Public Sub U5_StandardClassNameAndInterface_Hand_Out_001s_Classes()
-        Assert.Contains("collection: CALNENIX.API.User.CustomerInfo.Customers (items: CALNENIX.API.User.CustomerInfo.Customer)", Host("Customers"))
+    Public Sub U5_StandardInterfaces_Hand_Out_001s_Classes()
+        Assert.Contains("collection: CALNENIX.API.User.CustomerInfo.Customers (items: CALNENIX.API.User.CustomerInfo.Customer)", Host("ICustomers"))
+        Assert.Equal(GetType(CALNENIX.API.User.CustomerInfo.Customer), CALNENIX.Global.App.GetAPITypeForInterface(GetType(CALNENIX.API.CustomerInfo.ICustomer)))
         Assert.IsType(Of CALNENIX.API.User.CustomerInfo.Customers)(CALNENIX.Global.GetCollection("", "", NamespaceEnum.CustomerInfo, "Customers"))
-        Assert.Equal(GetType(CALNENIX.API.User.PersonaSecurityInfo.PersonaSecurityUser),
-                     CALNENIX.Global.App.GetAPITypeForClass("CALNENIX.API.Generated.PersonaSecurityInfo.PersonaSecurityUser"))
     End Sub
 
     <Fact>
