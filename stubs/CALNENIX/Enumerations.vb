@@ -1,4 +1,4 @@
-' Stand-in: the platform's enumerations (CALNENIX.Enumerations), with every member name the parts use.
+' Stand-in: the platform's enumerations (CALNENIX.Enumerations, and the two of CALNENIX.API.Core.Validation), with every member name the parts use.
 
 Namespace CALNENIX.Enumerations
 
@@ -308,10 +308,40 @@ Namespace CALNENIX.Enumerations
         [Ascending] = 1
     End Enum
 
+    Public Enum SourceFormatEnum
+        [XML] = 0
+    End Enum
+
+    Public Enum CollectionTypeEnum
+        [Order] = 0
+    End Enum
+
+End Namespace
+
+Namespace CALNENIX.Enumerations.Configuration
+
+    Public Enum SettingsPropertyTypeEnum
+        [ConfigFile] = 0
+    End Enum
+
+End Namespace
+
+Namespace CALNENIX.Enumerations.OrderInfo
+
+    ''' <summary>The currency an order's amounts are shown in.</summary>
+    Public Enum CurrencyToDisplay
+        [OrderCurrency] = 0
+        [BaseCurrency] = 1
+    End Enum
+
+End Namespace
+
+Namespace CALNENIX.API.Core.Validation
+
     Public Enum StandardResponseEnum
         [Cancel] = 0
         [Continue] = 1
-        [Ignore] = 2
+        [IGNORE] = 2
         [IgnoreErrorIgnoreData] = 3
         [No] = 4
         [Ok] = 5
@@ -331,22 +361,6 @@ Namespace CALNENIX.Enumerations
         [Question] = 4
         [Stop] = 5
         [Warning] = 6
-    End Enum
-
-    Public Enum SourceFormatEnum
-        [XML] = 0
-    End Enum
-
-    Public Enum CollectionTypeEnum
-        [Order] = 0
-    End Enum
-
-End Namespace
-
-Namespace CALNENIX.Enumerations.Configuration
-
-    Public Enum SettingsPropertyTypeEnum
-        [ConfigFile] = 0
     End Enum
 
 End Namespace

@@ -1,6 +1,5 @@
 ' Stand-in: the platform's validation (CALNENIX.API.Core.Validation). On save every new or changed
 ' item is checked against the rules its schema's property infos set: required, max length, range.
-Imports CALNENIX.Enumerations
 
 Namespace CALNENIX.API.Core.Validation
 
@@ -66,7 +65,7 @@ Namespace CALNENIX.API.Core
         End Function
 
         Private Shared Sub Add(ByVal issues As Validation.IssuesCollection, ByVal p As IPropertyInfo, ByVal message As String)
-            issues.Add(New Validation.Issue(p.Name, message, IssueSeverityEnum.Error))
+            issues.Add(New Validation.Issue(p.Name, message, Validation.IssueSeverityEnum.Error))
         End Sub
     End Class
 
