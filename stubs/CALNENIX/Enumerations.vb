@@ -1,4 +1,4 @@
-' Stand-in: the platform's enumerations (CALNENIX.Enumerations), with every member name the parts use.
+' Stand-in: the platform's enumerations (CALNENIX.Enumerations, and the two of CALNENIX.API.Core.Validation), with every member name the parts use.
 
 Namespace CALNENIX.Enumerations
 
@@ -82,30 +82,31 @@ Namespace CALNENIX.Enumerations
         [USER] = 76
         [User_Defined] = 77
         [User_Defined_Info] = 78
-        [User_UserDefined] = 79
-        [User_UserDefinedInfo] = 80
-        [User_UserDefinedInfoNamespace] = 81
-        [User_UserDefinedWebFormRequests] = 82
-        [UserBusinessObjects] = 83
-        [UserDefined] = 84
-        [UserDefined_Info] = 85
-        [UserDefinedCustomer] = 86
-        [UserDefinedCustomerUpdateCommunicationAdds] = 87
-        [UserDefinedInfo] = 88
-        [UserDefinedInfoAPI] = 89
-        [UserDefinedProject] = 90
-        [UserInfo] = 91
-        [UserNamespace] = 92
-        [USPNotifyObnoRaMeetingVirtualClassInfoChron] = 93
-        [USR] = 94
-        [USR_COURSE_SUBCATEGORIES] = 95
-        [USR_MembershipHistory] = 96
-        [USR_OBNORA] = 97
-        [USR_SIR_CUS_CURRENT_MEMBERSHIP_INFO_SNAPSHOT] = 98
-        [USR_TRN_COURSE_TEXT_INFO] = 99
-        [Web] = 100
-        [WebInfo] = 101
-        [WEBSITE] = 102
+        [User_Generated] = 79
+        [User_UserDefined] = 80
+        [User_UserDefinedInfo] = 81
+        [User_UserDefinedInfoNamespace] = 82
+        [User_UserDefinedWebFormRequests] = 83
+        [UserBusinessObjects] = 84
+        [UserDefined] = 85
+        [UserDefined_Info] = 86
+        [UserDefinedCustomer] = 87
+        [UserDefinedCustomerUpdateCommunicationAdds] = 88
+        [UserDefinedInfo] = 89
+        [UserDefinedInfoAPI] = 90
+        [UserDefinedProject] = 91
+        [UserInfo] = 92
+        [UserNamespace] = 93
+        [USPNotifyObnoRaMeetingVirtualClassInfoChron] = 94
+        [USR] = 95
+        [USR_COURSE_SUBCATEGORIES] = 96
+        [USR_MembershipHistory] = 97
+        [USR_OBNORA] = 98
+        [USR_SIR_CUS_CURRENT_MEMBERSHIP_INFO_SNAPSHOT] = 99
+        [USR_TRN_COURSE_TEXT_INFO] = 100
+        [Web] = 101
+        [WebInfo] = 102
+        [WEBSITE] = 103
     End Enum
 
     Public Enum PropertyTypeEnum
@@ -211,7 +212,7 @@ Namespace CALNENIX.Enumerations
         [PublicReadOnly] = 30
         [PublicReadPublicWrite] = 31
         [PublicReadWrite] = 32
-        [Read] = 33
+        [READ] = 33
         [Read_Write] = 34
         [READONLY] = 35
         [ReadStrict] = 36
@@ -307,10 +308,40 @@ Namespace CALNENIX.Enumerations
         [Ascending] = 1
     End Enum
 
+    Public Enum SourceFormatEnum
+        [XML] = 0
+    End Enum
+
+    Public Enum CollectionTypeEnum
+        [Order] = 0
+    End Enum
+
+End Namespace
+
+Namespace CALNENIX.Enumerations.Configuration
+
+    Public Enum SettingsPropertyTypeEnum
+        [ConfigFile] = 0
+    End Enum
+
+End Namespace
+
+Namespace CALNENIX.Enumerations.OrderInfo
+
+    ''' <summary>The currency an order's amounts are shown in.</summary>
+    Public Enum CurrencyToDisplay
+        [OrderCurrency] = 0
+        [BaseCurrency] = 1
+    End Enum
+
+End Namespace
+
+Namespace CALNENIX.API.Core.Validation
+
     Public Enum StandardResponseEnum
         [Cancel] = 0
         [Continue] = 1
-        [Ignore] = 2
+        [IGNORE] = 2
         [IgnoreErrorIgnoreData] = 3
         [No] = 4
         [Ok] = 5
@@ -330,22 +361,6 @@ Namespace CALNENIX.Enumerations
         [Question] = 4
         [Stop] = 5
         [Warning] = 6
-    End Enum
-
-    Public Enum SourceFormatEnum
-        [XML] = 0
-    End Enum
-
-    Public Enum CollectionTypeEnum
-        [Order] = 0
-    End Enum
-
-End Namespace
-
-Namespace CALNENIX.Enumerations.Configuration
-
-    Public Enum SettingsPropertyTypeEnum
-        [ConfigFile] = 0
     End Enum
 
 End Namespace
