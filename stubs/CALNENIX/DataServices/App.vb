@@ -60,6 +60,12 @@ Namespace CALNENIX
             Return StandIn.RequestAnswer.Execute(request)
         End Function
 
+        ''' <summary>The request run with further arguments (a transaction and options, none of which the
+        ''' stand-in database needs).</summary>
+        Public Function Execute(ByVal request As IBaseRequest, ByVal ParamArray args As Object()) As IQueryResult
+            Return StandIn.RequestAnswer.Execute(request)
+        End Function
+
         Public Function Execute(ByVal request As IQueryRequest) As IQueryResult
             Return StandIn.RequestAnswer.Execute(request.Request)
         End Function

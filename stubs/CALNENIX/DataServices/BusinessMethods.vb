@@ -9,7 +9,7 @@ Namespace CALNENIX.StandIn
     Partial Friend Module ObjectSupport
 
         Private Sub AddIssue(ByVal bo As Object, ByVal key As String, ByVal message As String)
-            Issues(bo).Add(New Issue(key, message, CALNENIX.Enumerations.IssueSeverityEnum.Error))
+            Issues(bo).Add(New Issue(key, message, Global.CALNENIX.API.Core.Validation.IssueSeverityEnum.Error))
         End Sub
 
         ''' <summary>Cancels one line (lineNumber &gt; 0) or the whole order: the line status becomes "C"; the

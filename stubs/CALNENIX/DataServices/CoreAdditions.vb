@@ -8,6 +8,7 @@ Namespace CALNENIX.API.Core
     Partial Public Interface IBusinessObject
         Function GetPropertyValue(ByVal name As String) As Object
         Sub SetPropertyValue(ByVal name As String, ByVal value As Object)
+        Sub SetPropertyValue(ByVal info As IPropertyInfo, ByVal value As Object, ByVal flags As ValuePropogationFlags)
         ReadOnly Property Schema As ISchema
     End Interface
 
@@ -18,6 +19,9 @@ Namespace CALNENIX.API.Core
         Private Sub IBusinessObject_SetPropertyValue(ByVal name As String, ByVal value As Object) Implements IBusinessObject.SetPropertyValue
             StandIn.ObjectSupport.SetValue(Me, name, value)
         End Sub
+        Private Sub IBusinessObject_SetPropertyValue(ByVal info As IPropertyInfo, ByVal value As Object, ByVal flags As ValuePropogationFlags) Implements IBusinessObject.SetPropertyValue
+            StandIn.ObjectSupport.SetValue(Me, info.Name, value)
+        End Sub
         Private ReadOnly Property IBusinessObject_Schema As ISchema Implements IBusinessObject.Schema
             Get
                 Return Schema
@@ -26,6 +30,7 @@ Namespace CALNENIX.API.Core
     End Class
 
     Partial Public Interface IBusinessObjectCollection
+        Default ReadOnly Property Item(ByVal index As Integer) As IBusinessObject
         ReadOnly Property Name As String
         ''' <summary>The operator recorded as adding or changing the rows on save.</summary>
         Property AddModOperatorAlias As String
@@ -35,6 +40,11 @@ Namespace CALNENIX.API.Core
     End Interface
 
     Partial Public Class BusinessObjectCollection
+        Private ReadOnly Property IBusinessObjectCollection_Item(ByVal index As Integer) As IBusinessObject Implements IBusinessObjectCollection.Item
+            Get
+                Return Item(index)
+            End Get
+        End Property
         Private ReadOnly Property IBusinessObjectCollection_Name As String Implements IBusinessObjectCollection.Name
             Get
                 Return Name
@@ -66,9 +76,46 @@ Namespace CALNENIX.API.Core
             If queryOperator.ToString().StartsWith("IsNull") OrElse queryOperator.ToString().StartsWith("IsEmpty") Then value = Nothing
             Add(name, value)
         End Sub
+        ''' <summary>A condition given as SQL text: kept as given (the stand-in database does not run SQL).</summary>
+        Public Sub Add(ByVal item As FilterItem)
+            If String.IsNullOrEmpty(item.Name) Then SqlConditions.Add(item.Sql) Else Items.Add(item)
+        End Sub
+        Public ReadOnly Property SqlConditions As New List(Of String)
         ''' <summary>The conditions as SQL text (for messages).</summary>
         Public Function SQL() As String
-            Return String.Join(" AND ", Items.Select(Function(i) i.Name & " = " & Global.CALNENIX.Common.Functions.QuoteString(i.Value)))
+            Return String.Join(" AND ", Items.Select(Function(i) i.Name & " = " & Global.CALNENIX.Common.Functions.QuoteString(i.Value)).Concat(SqlConditions))
+        End Function
+    End Class
+
+    Partial Public Class FilterItem
+        Public Sub New()
+        End Sub
+        ''' <summary>A condition given as SQL text.</summary>
+        Public Sub New(ByVal sql As String)
+            Me.Sql = sql
+        End Sub
+        Public Property Sql As String
+    End Class
+
+    ''' <summary>A code given by its value alone.</summary>
+    <Serializable()> Public Class Code
+        Implements ICode
+        Public Sub New(ByVal code As String)
+            Me.Code = code
+        End Sub
+        Public Property Code As String Implements ICode.Code
+        Public ReadOnly Property Description As String Implements ICode.Description
+            Get
+                Return ""
+            End Get
+        End Property
+        Public ReadOnly Property List As ICodeList Implements ICode.List
+            Get
+                Return Nothing
+            End Get
+        End Property
+        Public Overrides Function ToString() As String
+            Return Code
         End Function
     End Class
 
@@ -82,19 +129,22 @@ Namespace CALNENIX.API.Core
         End Function
     End Class
 
+    ''' <summary>When a property may not be written.</summary>
+    <Serializable()> Public Class ReadOnlyFlags
+        Public Property OnInsert As Boolean
+        Public Property OnUpdate As Boolean
+    End Class
+
     Partial Public Interface IPropertyInfo
-        Property IsReadOnly As Boolean
+        ReadOnly Property IsReadOnly As ReadOnlyFlags
     End Interface
 
     Partial Public Class PropertyInfo
-        Private _isReadOnly As Boolean
-        Private Property IPropertyInfo_IsReadOnly As Boolean Implements IPropertyInfo.IsReadOnly
+        Private ReadOnly _isReadOnly As New ReadOnlyFlags
+        Private ReadOnly Property IPropertyInfo_IsReadOnly As ReadOnlyFlags Implements IPropertyInfo.IsReadOnly
             Get
                 Return _isReadOnly
             End Get
-            Set(value As Boolean)
-                _isReadOnly = value
-            End Set
         End Property
     End Class
 

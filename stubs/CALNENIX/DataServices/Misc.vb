@@ -92,9 +92,9 @@ Namespace CALNENIX.API.Base.OrderInfo
     <Serializable()> Public Class MasterBillCustomerChangeIssue
         Inherits Issue
         Public Sub New(ByVal order As API.OrderInfo.IOrderMaster)
-            MyBase.New(GetKey(order), "The bill-to customer of order " & order.OrderNumber & " changed.", CALNENIX.Enumerations.IssueSeverityEnum.Question)
-            CType(Me, IIssue).Responses.Add(New IssueResponse(CALNENIX.Enumerations.StandardResponseEnum.Yes))
-            CType(Me, IIssue).Responses.Add(New IssueResponse(CALNENIX.Enumerations.StandardResponseEnum.No))
+            MyBase.New(GetKey(order), "The bill-to customer of order " & order.OrderNumber & " changed.", Global.CALNENIX.API.Core.Validation.IssueSeverityEnum.Question)
+            CType(Me, IIssue).Responses.Add(New IssueResponse(Global.CALNENIX.API.Core.Validation.StandardResponseEnum.Yes))
+            CType(Me, IIssue).Responses.Add(New IssueResponse(Global.CALNENIX.API.Core.Validation.StandardResponseEnum.No))
         End Sub
         Public ReadOnly Property Responded As Boolean
             Get
@@ -110,7 +110,7 @@ Namespace CALNENIX.API.Base.OrderInfo
     <Serializable()> Public Class GenericWarningForWeb
         Inherits Issue
         Public Sub New(ByVal key As String, ByVal message As String)
-            MyBase.New(key, message, CALNENIX.Enumerations.IssueSeverityEnum.Warning)
+            MyBase.New(key, message, Global.CALNENIX.API.Core.Validation.IssueSeverityEnum.Warning)
         End Sub
         Public Shared Sub Assert(ByVal condition As Boolean, ByVal order As API.OrderInfo.IOrderMaster, ByVal key As String, ByVal message As String, ByVal detail As String)
             If condition Then CType(order.ValidationIssues, ICollection(Of IIssue)).Add(New GenericWarningForWeb(key, If(String.IsNullOrEmpty(detail), message, message & " " & detail)))
@@ -130,14 +130,15 @@ Namespace CALNENIX.API.Base.CustomerInfo
 
     <Serializable()> Public Class DuplicateCustomerMatchesFoundIssue
         Inherits Issue
-        Public Sub New(ByVal key As String, ByVal firstCustomer As API.CustomerInfo.ICustomer, ByVal duplicatesCount As Integer)
-            MyBase.New(key, duplicatesCount & " matching customers found.", CALNENIX.Enumerations.IssueSeverityEnum.Question)
+        ''' <summary>firstCustomer: the first match as "MasterCustomerId-SubCustomerId".</summary>
+        Public Sub New(ByVal key As String, ByVal firstCustomer As String, ByVal duplicatesCount As Integer)
+            MyBase.New(key, duplicatesCount & " matching customers found.", Global.CALNENIX.API.Core.Validation.IssueSeverityEnum.Question)
             Me.FirstCustomer = firstCustomer : Me.DuplicatesCount = duplicatesCount
         End Sub
-        Public ReadOnly Property FirstCustomer As API.CustomerInfo.ICustomer
+        Public ReadOnly Property FirstCustomer As String
         Public ReadOnly Property DuplicatesCount As Integer
-        Public Shared Function GetKey(ByVal customers As API.CustomerInfo.ICustomers) As String
-            Return "DuplicateCustomerMatchesFound"
+        Public Shared Function GetKey(ByVal customer As API.CustomerInfo.ICustomer) As String
+            Return "DuplicateCustomerMatchesFound:" & Convert.ToString(CType(customer, IBusinessObject).Getter("MasterCustomerId")) & "-" & Convert.ToString(CType(customer, IBusinessObject).Getter("SubCustomerId"))
         End Function
     End Class
 
@@ -160,12 +161,27 @@ Namespace CALNENIX
         Public Function DoesSSOEmailExist(ByVal email As String) As Boolean
             Return Find("Email", email) IsNot Nothing
         End Function
+        ''' <summary>The SSO record of a customer: the SSOUsers row whose MasterCustomerId and SubCustomerId match.</summary>
+        Public Function GetSSOCustomerRecordByVendorCustomerId(ByVal masterCustomerId As String, ByVal subCustomerId As Integer) As SSOCustomerRecord
+            Dim t As DataTable = StandIn.Database.Data.Tables("SSOUsers")
+            Dim r As DataRow = Nothing
+            If t IsNot Nothing AndAlso t.Columns.Contains("MasterCustomerId") AndAlso t.Columns.Contains("SubCustomerId") Then
+                r = t.Rows.Cast(Of DataRow)().FirstOrDefault(Function(x) x.RowState <> DataRowState.Deleted AndAlso Convert.ToString(x("MasterCustomerId")) = masterCustomerId AndAlso Convert.ToString(x("SubCustomerId")) = CStr(subCustomerId))
+            End If
+            Return New SSOCustomerRecord With {.UserExists = r IsNot Nothing, .UserName = If(r Is Nothing, Nothing, Convert.ToString(r("UserName"))), .Email = If(r Is Nothing OrElse Not t.Columns.Contains("Email"), Nothing, Convert.ToString(r("Email")))}
+        End Function
         ''' <summary>Sends the user a reset mail; False when no user has this e-mail address.</summary>
         Public Function SSOResetPAssword(ByVal email As String) As Boolean
             If Find("Email", email) Is Nothing Then Return False
             Dim m As New EmailManager With {.To = email, .Subject = "Password reset", .Body = "A password reset was requested for " & email & "."}
             Return m.Send()
         End Function
+    End Class
+
+    Public Class SSOCustomerRecord
+        Public Property UserExists As Boolean
+        Public Property UserName As String
+        Public Property Email As String
     End Class
 
     ''' <summary>Mail stand-in: Send writes the message as a text file into the folder that the appSetting

@@ -147,13 +147,15 @@ Namespace CALNENIX.StandIn
 
         ''' <summary>A child list of an item: the collection registered for the interface, filled with the rows
         ''' whose columns equal the item's key columns.</summary>
-        Public Function Children(ByVal bo As BusinessObject, ByVal name As String, ByVal collectionInterface As Type) As IBusinessObjectCollection
-            Dim st As ItemState = State(bo)
+        Public Function Children(ByVal owner As Object, ByVal name As String, ByVal collectionInterface As Type) As IBusinessObjectCollection
+            Dim st As ItemState = State(owner)
+            Dim bo As BusinessObject = TryCast(owner, BusinessObject)
             Dim o As Object = Nothing
             If st.Related.TryGetValue(name, o) AndAlso o IsNot Nothing Then Return CType(o, IBusinessObjectCollection)
             Dim t As Type = [Global].App.GetAPITypeForInterface(collectionInterface)
             If t Is Nothing Then Return Nothing
             Dim c As BusinessObjectCollection = CType(Activator.CreateInstance(t, New Object() {name, CType(bo, IBusinessObject)}), BusinessObjectCollection)
+            If bo Is Nothing Then st.Related(name) = c : Return c
             For Each k As String In KeyColumns(TableOf(bo))
                 c.Filter.Add(k, bo.ColumnValue(k))
             Next
@@ -294,6 +296,10 @@ Namespace CALNENIX.StandIn
 
         Public Function Save(ByVal c As BusinessObjectCollection) As Boolean
             Return c.Save()
+        End Function
+
+        Public Function FirstItem(ByVal c As BusinessObjectCollection) As IBusinessObject
+            Return If(c.Count > 0, c(0), Nothing)
         End Function
 
         ''' <summary>Checks every item against its schema's rules; True when none is broken.</summary>

@@ -104,7 +104,7 @@ Namespace CALNENIX.API.Base.AccountingInfo
     <Serializable()> Public Class ChargeBackSettledCreditCardReceiptIssue
         Inherits Global.CALNENIX.API.Core.Validation.Issue
         Public Sub New(ByVal key As String, ByVal message As String)
-            MyBase.New(key, message, CALNENIX.Enumerations.IssueSeverityEnum.Error)
+            MyBase.New(key, message, Global.CALNENIX.API.Core.Validation.IssueSeverityEnum.Error)
         End Sub
     End Class
 

@@ -157,6 +157,10 @@ End Namespace
 
 Namespace CALNENIX.Interfaces
 
+    Public Interface IRequest
+        Inherits SqlObjects.IBaseRequest
+    End Interface
+
     Public Interface IResultSet
         Function Unpack() As DataSet
     End Interface
@@ -167,7 +171,7 @@ Namespace CALNENIX.DataAccess
 
     ''' <summary>A named request with its SQL text (kept as given) and parameters.</summary>
     <Serializable()> Public Class SimpleRequest
-        Implements SqlObjects.IBaseRequest
+        Implements Interfaces.IRequest
         Public Sub New(ByVal name As String, ByVal sql As String)
             Me.New(name, sql, Nothing)
         End Sub

@@ -8,6 +8,9 @@ Namespace CALNENIX.API.Core.Validation
     Public Interface IIssuesCollection
         Inherits IList(Of IIssue)
         Function ErrorCount() As Integer
+        ''' <summary>Whether an issue with this key is in the collection.</summary>
+        Overloads Function Contains(ByVal key As String) As Boolean
+        Default Overloads ReadOnly Property Item(ByVal key As String) As IIssue
     End Interface
 
     Partial Public Class IssuesCollection
@@ -15,6 +18,14 @@ Namespace CALNENIX.API.Core.Validation
         Private Function IIssuesCollection_ErrorCount() As Integer Implements IIssuesCollection.ErrorCount
             Return ErrorCount
         End Function
+        Private Function IIssuesCollection_Contains(ByVal key As String) As Boolean Implements IIssuesCollection.Contains
+            Return Me.Any(Function(i) i.Key = key)
+        End Function
+        Private ReadOnly Property IIssuesCollection_Item(ByVal key As String) As IIssue Implements IIssuesCollection.Item
+            Get
+                Return Me.FirstOrDefault(Function(i) i.Key = key)
+            End Get
+        End Property
     End Class
 
     Partial Public Interface IIssue
@@ -60,18 +71,19 @@ Namespace CALNENIX.API.Core.Validation
         End Property
     End Class
 
+    ''' <summary>A response a caller may give to an issue; its value is the standard response's name.</summary>
     <Serializable()> Public Class IssueResponse
         Public Sub New(ByVal value As StandardResponseEnum)
-            Me.Value = value
+            Me.Value = value.ToString()
         End Sub
-        Public ReadOnly Property Value As StandardResponseEnum
+        Public ReadOnly Property Value As String
         Public ReadOnly Property Description As String
             Get
-                Return Value.ToString()
+                Return Value
             End Get
         End Property
         Public Overrides Function ToString() As String
-            Return Value.ToString()
+            Return Value
         End Function
     End Class
 

@@ -8,6 +8,7 @@ Namespace CALNENIX.API.AccountingInfo
         Inherits Global.CALNENIX.API.Core.IBusinessObject
         Property CurrencyCode As Global.CALNENIX.API.Core.ICode
         Property CurrencyCodeString As String
+        Property PaymentHandlerString As String
         Property ReceiptTypeCodeString As String
         Property ReceiptTypeInfo As Object
     End Interface
@@ -35,7 +36,7 @@ Namespace CALNENIX.API.AccountingInfo
         Property AddCCToOrderLine As Boolean
         Property BankAccountNumber As String
         Property BankRoutingNumber As String
-        Property BatchDetailInfo As Global.CALNENIX.API.AccountingInfo.IBatchDetailInfo
+        Property BatchDetailInfo As Global.CALNENIX.API.AccountingInfo.IARBatchDetail
         Property BatchInfo As Global.CALNENIX.API.AccountingInfo.IBatchInfo
         Property BillMasterCustomerId As String
         Property BillSubCustomerId As Integer
@@ -63,7 +64,7 @@ Namespace CALNENIX.API.AccountingInfo
         Property IPAddress As String
         Property IsCreditCardReceipt As Boolean
         Property MasterCustomerId As String
-        Property PartialCCAccountNumber As Object()
+        Property PartialCCAccountNumber As String
         Property PayorHasCreditCardOfRecord As Boolean
         Property PaypalPayorId As String
         Property PaypalToken As String
@@ -74,7 +75,7 @@ Namespace CALNENIX.API.AccountingInfo
         Property ReceiptNumber As Long
         Property ReceiptStatusCodeString As String
         Property ReceiptTypeCodeString As String
-        Property ReceiptTypeInfo As Global.CALNENIX.API.AccountingInfo.IReceiptTypeInfo
+        Property ReceiptTypeInfo As Global.CALNENIX.API.AccountingInfo.IARReceiptType
         Property SubCustomerId As Integer
         Property Transactions As Global.CALNENIX.API.AccountingInfo.IARTransactions
         Property ValidationIssues As Global.CALNENIX.API.Core.Validation.IIssuesCollection
@@ -85,7 +86,7 @@ Namespace CALNENIX.API.AccountingInfo
         Property XferPopulateFromOrder As Boolean
         Property XferPopulateToOrder As Boolean
         Property XferTransferMode As String
-        Property Xrate As Object
+        Property Xrate As Decimal
         Property [ReadOnly](ByVal p0 As String) As Boolean
         Sub AddOrderLineToPayWithReceipt(ByVal p0 As Object, Optional ByVal p1 As Object = Nothing)
         Sub ApplyCash(ByVal p0 As Decimal, Optional ByVal p1 As String = Nothing, Optional ByVal p2 As Integer = Nothing, Optional ByVal p3 As Boolean = Nothing)
@@ -102,6 +103,7 @@ Namespace CALNENIX.API.AccountingInfo
     Public Interface IARReceiptType
         Inherits Global.CALNENIX.API.Core.IBusinessObject
         Property CreditCardReceiptFlag As Boolean
+        Property WebDescription As String
         Function IsCreditCardNumberValidForReceiptType(ByVal p0 As String) As Boolean
     End Interface
 
@@ -121,11 +123,11 @@ Namespace CALNENIX.API.AccountingInfo
         Inherits Global.CALNENIX.API.Core.IBusinessObject
         Property ActualAmount As Decimal
         Property BaseAmount As Decimal
-        Property BillMasterCustomerId As Object()
-        Property BillSubCustomerId As String
-        Property Children As Global.CALNENIX.API.OrderInfo.IChildren
+        Property BillMasterCustomerId As String
+        Property BillSubCustomerId As Integer
+        Property Children As Global.CALNENIX.API.OrderInfo.IOrderDetailChildren
         Property InvoiceNumber As String
-        Property OrderLineNumber As String
+        Property OrderLineNumber As Integer
         Property OrderNumber As String
         Property ReceiptNumber As Integer
         Property TransactionTypeCodeString As String
@@ -137,26 +139,16 @@ Namespace CALNENIX.API.AccountingInfo
         Sub RemoveAt(ByVal p0 As Integer)
     End Interface
 
-    Public Interface IBatchDetailInfo
-        Inherits Global.CALNENIX.API.Core.IBusinessObject
-        Property PaymentHandlerString As String
-    End Interface
-
     Public Interface IBatchInfo
-        Inherits Global.CALNENIX.API.Core.IBusinessObject
+        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.AccountingInfo.IBatchInfoItem
         Property CCSettledFlag As Boolean
         Property Details As Global.CALNENIX.API.OrderInfo.IOrderDetails
         Property [ReadOnly](ByVal p0 As String) As Boolean
     End Interface
 
-    Public Interface IChildrens
-        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IChildren
-    End Interface
-
-    Public Interface IReceiptTypeInfo
+    Public Interface IBatchInfoItem
         Inherits Global.CALNENIX.API.Core.IBusinessObject
-        Property WebDescription As String
     End Interface
 
 End Namespace
@@ -196,6 +188,14 @@ Namespace CALNENIX.API.Generated.AccountingInfo
             End Get
             Set(ByVal value As String)
                 S.SetValue(Me, "CurrencyCodeString", value)
+            End Set
+        End Property
+        Private Property IARBatchDetail_PaymentHandlerString As String Implements Global.CALNENIX.API.AccountingInfo.IARBatchDetail.PaymentHandlerString
+            Get
+                Return S.Value(Of String)(Me, "PaymentHandlerString")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "PaymentHandlerString", value)
             End Set
         End Property
         Private Property IARBatchDetail_ReceiptTypeCodeString As String Implements Global.CALNENIX.API.AccountingInfo.IARBatchDetail.ReceiptTypeCodeString
@@ -333,17 +333,17 @@ Namespace CALNENIX.API.Generated.AccountingInfo
                 S.SetValue(Me, "BankRoutingNumber", value)
             End Set
         End Property
-        Private Property IARReceipt_BatchDetailInfo As Global.CALNENIX.API.AccountingInfo.IBatchDetailInfo Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.BatchDetailInfo
+        Private Property IARReceipt_BatchDetailInfo As Global.CALNENIX.API.AccountingInfo.IARBatchDetail Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.BatchDetailInfo
             Get
-                Return CType(S.Related(Me, "BatchDetailInfo", GetType(Global.CALNENIX.API.AccountingInfo.IBatchDetailInfo)), Global.CALNENIX.API.AccountingInfo.IBatchDetailInfo)
+                Return CType(S.Related(Me, "BatchDetailInfo", GetType(Global.CALNENIX.API.AccountingInfo.IARBatchDetail)), Global.CALNENIX.API.AccountingInfo.IARBatchDetail)
             End Get
-            Set(ByVal value As Global.CALNENIX.API.AccountingInfo.IBatchDetailInfo)
+            Set(ByVal value As Global.CALNENIX.API.AccountingInfo.IARBatchDetail)
                 S.SetRelated(Me, "BatchDetailInfo", value)
             End Set
         End Property
         Private Property IARReceipt_BatchInfo As Global.CALNENIX.API.AccountingInfo.IBatchInfo Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.BatchInfo
             Get
-                Return CType(S.Related(Me, "BatchInfo", GetType(Global.CALNENIX.API.AccountingInfo.IBatchInfo)), Global.CALNENIX.API.AccountingInfo.IBatchInfo)
+                Return CType(S.Children(Me, "BatchInfo", GetType(Global.CALNENIX.API.AccountingInfo.IBatchInfo)), Global.CALNENIX.API.AccountingInfo.IBatchInfo)
             End Get
             Set(ByVal value As Global.CALNENIX.API.AccountingInfo.IBatchInfo)
                 S.SetRelated(Me, "BatchInfo", value)
@@ -557,11 +557,11 @@ Namespace CALNENIX.API.Generated.AccountingInfo
                 S.SetValue(Me, "MasterCustomerId", value)
             End Set
         End Property
-        Private Property IARReceipt_PartialCCAccountNumber As Object() Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.PartialCCAccountNumber
+        Private Property IARReceipt_PartialCCAccountNumber As String Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.PartialCCAccountNumber
             Get
-                Return S.Value(Of Object())(Me, "PartialCCAccountNumber")
+                Return S.Value(Of String)(Me, "PartialCCAccountNumber")
             End Get
-            Set(ByVal value As Object())
+            Set(ByVal value As String)
                 S.SetValue(Me, "PartialCCAccountNumber", value)
             End Set
         End Property
@@ -645,11 +645,11 @@ Namespace CALNENIX.API.Generated.AccountingInfo
                 S.SetValue(Me, "ReceiptTypeCodeString", value)
             End Set
         End Property
-        Private Property IARReceipt_ReceiptTypeInfo As Global.CALNENIX.API.AccountingInfo.IReceiptTypeInfo Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.ReceiptTypeInfo
+        Private Property IARReceipt_ReceiptTypeInfo As Global.CALNENIX.API.AccountingInfo.IARReceiptType Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.ReceiptTypeInfo
             Get
-                Return CType(S.Related(Me, "ReceiptTypeInfo", GetType(Global.CALNENIX.API.AccountingInfo.IReceiptTypeInfo)), Global.CALNENIX.API.AccountingInfo.IReceiptTypeInfo)
+                Return CType(S.Related(Me, "ReceiptTypeInfo", GetType(Global.CALNENIX.API.AccountingInfo.IARReceiptType)), Global.CALNENIX.API.AccountingInfo.IARReceiptType)
             End Get
-            Set(ByVal value As Global.CALNENIX.API.AccountingInfo.IReceiptTypeInfo)
+            Set(ByVal value As Global.CALNENIX.API.AccountingInfo.IARReceiptType)
                 S.SetRelated(Me, "ReceiptTypeInfo", value)
             End Set
         End Property
@@ -732,11 +732,11 @@ Namespace CALNENIX.API.Generated.AccountingInfo
                 S.SetValue(Me, "XferTransferMode", value)
             End Set
         End Property
-        Private Property IARReceipt_Xrate As Object Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.Xrate
+        Private Property IARReceipt_Xrate As Decimal Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.Xrate
             Get
-                Return S.Value(Of Object)(Me, "Xrate")
+                Return S.Value(Of Decimal)(Me, "Xrate")
             End Get
-            Set(ByVal value As Object)
+            Set(ByVal value As Decimal)
                 S.SetValue(Me, "Xrate", value)
             End Set
         End Property
@@ -805,6 +805,14 @@ Namespace CALNENIX.API.Generated.AccountingInfo
             End Get
             Set(ByVal value As Boolean)
                 S.SetValue(Me, "CreditCardReceiptFlag", value)
+            End Set
+        End Property
+        Private Property IARReceiptType_WebDescription As String Implements Global.CALNENIX.API.AccountingInfo.IARReceiptType.WebDescription
+            Get
+                Return S.Value(Of String)(Me, "WebDescription")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "WebDescription", value)
             End Set
         End Property
         Private Function IARReceiptType_IsCreditCardNumberValidForReceiptType(ByVal p0 As String) As Boolean Implements Global.CALNENIX.API.AccountingInfo.IARReceiptType.IsCreditCardNumberValidForReceiptType
@@ -884,27 +892,27 @@ Namespace CALNENIX.API.Generated.AccountingInfo
                 S.SetValue(Me, "BaseAmount", value)
             End Set
         End Property
-        Private Property IARTransaction_BillMasterCustomerId As Object() Implements Global.CALNENIX.API.AccountingInfo.IARTransaction.BillMasterCustomerId
+        Private Property IARTransaction_BillMasterCustomerId As String Implements Global.CALNENIX.API.AccountingInfo.IARTransaction.BillMasterCustomerId
             Get
-                Return S.Value(Of Object())(Me, "BillMasterCustomerId")
+                Return S.Value(Of String)(Me, "BillMasterCustomerId")
             End Get
-            Set(ByVal value As Object())
+            Set(ByVal value As String)
                 S.SetValue(Me, "BillMasterCustomerId", value)
             End Set
         End Property
-        Private Property IARTransaction_BillSubCustomerId As String Implements Global.CALNENIX.API.AccountingInfo.IARTransaction.BillSubCustomerId
+        Private Property IARTransaction_BillSubCustomerId As Integer Implements Global.CALNENIX.API.AccountingInfo.IARTransaction.BillSubCustomerId
             Get
-                Return S.Value(Of String)(Me, "BillSubCustomerId")
+                Return S.Value(Of Integer)(Me, "BillSubCustomerId")
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Integer)
                 S.SetValue(Me, "BillSubCustomerId", value)
             End Set
         End Property
-        Private Property IARTransaction_Children As Global.CALNENIX.API.OrderInfo.IChildren Implements Global.CALNENIX.API.AccountingInfo.IARTransaction.Children
+        Private Property IARTransaction_Children As Global.CALNENIX.API.OrderInfo.IOrderDetailChildren Implements Global.CALNENIX.API.AccountingInfo.IARTransaction.Children
             Get
-                Return CType(S.Children(Me, "Children", GetType(Global.CALNENIX.API.OrderInfo.IChildren)), Global.CALNENIX.API.OrderInfo.IChildren)
+                Return CType(S.Children(Me, "Children", GetType(Global.CALNENIX.API.OrderInfo.IOrderDetailChildren)), Global.CALNENIX.API.OrderInfo.IOrderDetailChildren)
             End Get
-            Set(ByVal value As Global.CALNENIX.API.OrderInfo.IChildren)
+            Set(ByVal value As Global.CALNENIX.API.OrderInfo.IOrderDetailChildren)
                 S.SetRelated(Me, "Children", value)
             End Set
         End Property
@@ -916,11 +924,11 @@ Namespace CALNENIX.API.Generated.AccountingInfo
                 S.SetValue(Me, "InvoiceNumber", value)
             End Set
         End Property
-        Private Property IARTransaction_OrderLineNumber As String Implements Global.CALNENIX.API.AccountingInfo.IARTransaction.OrderLineNumber
+        Private Property IARTransaction_OrderLineNumber As Integer Implements Global.CALNENIX.API.AccountingInfo.IARTransaction.OrderLineNumber
             Get
-                Return S.Value(Of String)(Me, "OrderLineNumber")
+                Return S.Value(Of Integer)(Me, "OrderLineNumber")
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Integer)
                 S.SetValue(Me, "OrderLineNumber", value)
             End Set
         End Property
@@ -977,59 +985,32 @@ Namespace CALNENIX.API.Generated.AccountingInfo
     End Class
 
     <Serializable()>
-    Partial Public Class BatchDetailInfo
-        Inherits Global.CALNENIX.API.Core.BusinessObject
-        Implements Global.CALNENIX.API.AccountingInfo.IBatchDetailInfo
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-        Private Property IBatchDetailInfo_PaymentHandlerString As String Implements Global.CALNENIX.API.AccountingInfo.IBatchDetailInfo.PaymentHandlerString
-            Get
-                Return S.Value(Of String)(Me, "PaymentHandlerString")
-            End Get
-            Set(ByVal value As String)
-                S.SetValue(Me, "PaymentHandlerString", value)
-            End Set
-        End Property
-    End Class
-
-    <Serializable()>
     Partial Public Class BatchInfo
-        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
         Implements Global.CALNENIX.API.AccountingInfo.IBatchInfo
         Public Sub New()
             MyBase.New()
         End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
         End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
         End Sub
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
+        Private ReadOnly Property IBatchInfo_Item(ByVal index As Integer) As Global.CALNENIX.API.AccountingInfo.IBatchInfoItem Implements Global.CALNENIX.API.AccountingInfo.IBatchInfo.Item
+            Get
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.AccountingInfo.IBatchInfoItem)
+            End Get
+        End Property
         Private Property IBatchInfo_CCSettledFlag As Boolean Implements Global.CALNENIX.API.AccountingInfo.IBatchInfo.CCSettledFlag
             Get
-                Return S.Value(Of Boolean)(Me, "CCSettledFlag")
+                Return S.Extra(Of Boolean)(Me, "CCSettledFlag")
             End Get
             Set(ByVal value As Boolean)
-                S.SetValue(Me, "CCSettledFlag", value)
+                S.SetExtra(Me, "CCSettledFlag", value)
             End Set
         End Property
         Private Property IBatchInfo_Details As Global.CALNENIX.API.OrderInfo.IOrderDetails Implements Global.CALNENIX.API.AccountingInfo.IBatchInfo.Details
@@ -1051,32 +1032,9 @@ Namespace CALNENIX.API.Generated.AccountingInfo
     End Class
 
     <Serializable()>
-    Partial Public Class Childrens
-        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
-        Implements Global.CALNENIX.API.AccountingInfo.IChildrens
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
-            MyBase.New(OrgId, OrgUnitId)
-        End Sub
-        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
-            MyBase.New(Name, ParentObject)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-        Private ReadOnly Property IChildrens_Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IChildren Implements Global.CALNENIX.API.AccountingInfo.IChildrens.Item
-            Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.OrderInfo.IChildren)
-            End Get
-        End Property
-    End Class
-
-    <Serializable()>
-    Partial Public Class ReceiptTypeInfo
+    Partial Public Class BatchInfoItem
         Inherits Global.CALNENIX.API.Core.BusinessObject
-        Implements Global.CALNENIX.API.AccountingInfo.IReceiptTypeInfo
+        Implements Global.CALNENIX.API.AccountingInfo.IBatchInfoItem
         Public Sub New()
             MyBase.New()
         End Sub
@@ -1092,14 +1050,6 @@ Namespace CALNENIX.API.Generated.AccountingInfo
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
-        Private Property IReceiptTypeInfo_WebDescription As String Implements Global.CALNENIX.API.AccountingInfo.IReceiptTypeInfo.WebDescription
-            Get
-                Return S.Value(Of String)(Me, "WebDescription")
-            End Get
-            Set(ByVal value As String)
-                S.SetValue(Me, "WebDescription", value)
-            End Set
-        End Property
     End Class
 
 End Namespace

@@ -48,7 +48,7 @@ Namespace CALNENIX.API.ApplicationInfo
 
     Public Interface IApplicationExchangeRate
         Inherits Global.CALNENIX.API.Core.IBusinessObject
-        Property Xrate As Object
+        Property Xrate As Decimal
     End Interface
 
     Public Interface IApplicationExchangeRates
@@ -61,7 +61,7 @@ Namespace CALNENIX.API.ApplicationInfo
         Property DataCategoryString As String
         Property MasterCustomerId As String
         Property OptInDate As Date
-        Property OptInOptOutFlag As Boolean
+        Property OptInOptOutFlag As Nullable(Of Boolean)
         Property OptOutDate As Date
         Property SubCustomerId As Integer
     End Interface
@@ -82,7 +82,7 @@ Namespace CALNENIX.API.ApplicationInfo
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.ApplicationInfo.IApplicationImage
         Overloads Sub Fill(ByVal ParamArray keys As Object())
-        Sub Remove(ByVal p0 As Object)
+        Sub Remove(ByVal p0 As Global.CALNENIX.API.ApplicationInfo.IApplicationImages())
         Overloads Function Save() As Boolean
     End Interface
 
@@ -95,7 +95,7 @@ Namespace CALNENIX.API.ApplicationInfo
     Public Interface IApplicationOrganizationUnit
         Inherits Global.CALNENIX.API.Core.IBusinessObject
         Property BillMePurchaseOrderRequiredFlag As Boolean
-        Property OrderDomesticShipCountries As Global.CALNENIX.API.Core.IBusinessObjectCollection
+        Property OrderDomesticShipCountries As Global.CALNENIX.API.ApplicationInfo.IOrderDomesticShipCountrys
         Property SubAuditPersonalQuestion As String
         Property WebDomesticShipViaString As String
         Property WebForeignShipViaString As String
@@ -126,13 +126,13 @@ Namespace CALNENIX.API.ApplicationInfo
         Property ApplicationQuestionId As Long
         Property CustomerResponseDate As Date
         Property MasterCustomerId As String
-        Property OrderLineNumber As String
+        Property OrderLineNumber As Integer
         Property OrderNumber As String
         Property ProductId As Long
         Property ProductUniqueId As Long
         Property QuestionResponseSeq As Long
         Property QuestionText As String
-        Property SubCustomerId As String
+        Property SubCustomerId As Integer
     End Interface
 
     Public Interface IApplicationResource
@@ -323,11 +323,11 @@ Namespace CALNENIX.API.Generated.ApplicationInfo
 
     Partial Public Class ApplicationExchangeRate
         Implements Global.CALNENIX.API.ApplicationInfo.IApplicationExchangeRate
-        Private Property IApplicationExchangeRate_Xrate As Object Implements Global.CALNENIX.API.ApplicationInfo.IApplicationExchangeRate.Xrate
+        Private Property IApplicationExchangeRate_Xrate As Decimal Implements Global.CALNENIX.API.ApplicationInfo.IApplicationExchangeRate.Xrate
             Get
-                Return S.Value(Of Object)(Me, "Xrate")
+                Return S.Value(Of Decimal)(Me, "Xrate")
             End Get
-            Set(ByVal value As Object)
+            Set(ByVal value As Decimal)
                 S.SetValue(Me, "Xrate", value)
             End Set
         End Property
@@ -385,11 +385,11 @@ Namespace CALNENIX.API.Generated.ApplicationInfo
                 S.SetValue(Me, "OptInDate", value)
             End Set
         End Property
-        Private Property IApplicationGdprMasterConsentOptInOptOut_OptInOptOutFlag As Boolean Implements Global.CALNENIX.API.ApplicationInfo.IApplicationGdprMasterConsentOptInOptOut.OptInOptOutFlag
+        Private Property IApplicationGdprMasterConsentOptInOptOut_OptInOptOutFlag As Nullable(Of Boolean) Implements Global.CALNENIX.API.ApplicationInfo.IApplicationGdprMasterConsentOptInOptOut.OptInOptOutFlag
             Get
-                Return S.Value(Of Boolean)(Me, "OptInOptOutFlag")
+                Return S.Value(Of Nullable(Of Boolean))(Me, "OptInOptOutFlag")
             End Get
-            Set(ByVal value As Boolean)
+            Set(ByVal value As Nullable(Of Boolean))
                 S.SetValue(Me, "OptInOptOutFlag", value)
             End Set
         End Property
@@ -490,7 +490,7 @@ Namespace CALNENIX.API.Generated.ApplicationInfo
         Private Sub IApplicationImages_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.ApplicationInfo.IApplicationImages.Fill
             S.FillByKeys(Me, keys)
         End Sub
-        Private Sub IApplicationImages_Remove(ByVal p0 As Object) Implements Global.CALNENIX.API.ApplicationInfo.IApplicationImages.Remove
+        Private Sub IApplicationImages_Remove(ByVal p0 As Global.CALNENIX.API.ApplicationInfo.IApplicationImages()) Implements Global.CALNENIX.API.ApplicationInfo.IApplicationImages.Remove
             S.Remove(Me, p0)
         End Sub
         Private Function IApplicationImages_Save() As Boolean Implements Global.CALNENIX.API.ApplicationInfo.IApplicationImages.Save
@@ -545,11 +545,11 @@ Namespace CALNENIX.API.Generated.ApplicationInfo
                 S.SetValue(Me, "BillMePurchaseOrderRequiredFlag", value)
             End Set
         End Property
-        Private Property IApplicationOrganizationUnit_OrderDomesticShipCountries As Global.CALNENIX.API.Core.IBusinessObjectCollection Implements Global.CALNENIX.API.ApplicationInfo.IApplicationOrganizationUnit.OrderDomesticShipCountries
+        Private Property IApplicationOrganizationUnit_OrderDomesticShipCountries As Global.CALNENIX.API.ApplicationInfo.IOrderDomesticShipCountrys Implements Global.CALNENIX.API.ApplicationInfo.IApplicationOrganizationUnit.OrderDomesticShipCountries
             Get
-                Return CType(S.Children(Me, "OrderDomesticShipCountries", GetType(Global.CALNENIX.API.Core.IBusinessObjectCollection)), Global.CALNENIX.API.Core.IBusinessObjectCollection)
+                Return CType(S.Children(Me, "OrderDomesticShipCountries", GetType(Global.CALNENIX.API.ApplicationInfo.IOrderDomesticShipCountrys)), Global.CALNENIX.API.ApplicationInfo.IOrderDomesticShipCountrys)
             End Get
-            Set(ByVal value As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            Set(ByVal value As Global.CALNENIX.API.ApplicationInfo.IOrderDomesticShipCountrys)
                 S.SetRelated(Me, "OrderDomesticShipCountries", value)
             End Set
         End Property
@@ -710,11 +710,11 @@ Namespace CALNENIX.API.Generated.ApplicationInfo
                 S.SetValue(Me, "MasterCustomerId", value)
             End Set
         End Property
-        Private Property IApplicationQuestionAnswer_OrderLineNumber As String Implements Global.CALNENIX.API.ApplicationInfo.IApplicationQuestionAnswer.OrderLineNumber
+        Private Property IApplicationQuestionAnswer_OrderLineNumber As Integer Implements Global.CALNENIX.API.ApplicationInfo.IApplicationQuestionAnswer.OrderLineNumber
             Get
-                Return S.Value(Of String)(Me, "OrderLineNumber")
+                Return S.Value(Of Integer)(Me, "OrderLineNumber")
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Integer)
                 S.SetValue(Me, "OrderLineNumber", value)
             End Set
         End Property
@@ -758,11 +758,11 @@ Namespace CALNENIX.API.Generated.ApplicationInfo
                 S.SetValue(Me, "QuestionText", value)
             End Set
         End Property
-        Private Property IApplicationQuestionAnswer_SubCustomerId As String Implements Global.CALNENIX.API.ApplicationInfo.IApplicationQuestionAnswer.SubCustomerId
+        Private Property IApplicationQuestionAnswer_SubCustomerId As Integer Implements Global.CALNENIX.API.ApplicationInfo.IApplicationQuestionAnswer.SubCustomerId
             Get
-                Return S.Value(Of String)(Me, "SubCustomerId")
+                Return S.Value(Of Integer)(Me, "SubCustomerId")
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Integer)
                 S.SetValue(Me, "SubCustomerId", value)
             End Set
         End Property

@@ -4,10 +4,91 @@ Imports S = CALNENIX.StandIn.ObjectSupport
 
 Namespace CALNENIX.API.CustomerInfo
 
+    Public Interface IActivityCode
+        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.IActivityCodeItem
+    End Interface
+
+    Public Interface IActivityCodeItem
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
+    End Interface
+
+    Public Interface IAddressStatusCode
+        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.IAddressStatusCodeItem
+    End Interface
+
+    Public Interface IAddressStatusCodeItem
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
+    End Interface
+
+    Public Interface IAddressTypeCode
+        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.IAddressTypeCodeItem
+    End Interface
+
+    Public Interface IAddressTypeCodeItem
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
+    End Interface
+
     Public Interface IBusinessContext
         Inherits Global.CALNENIX.API.Core.IBusinessObject
         Property OrgId As String
         Property OrgUnitId As String
+    End Interface
+
+    Public Interface ICallTopicCode
+        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ICallTopicCodeItem
+    End Interface
+
+    Public Interface ICallTopicCodeItem
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
+    End Interface
+
+    Public Interface ICallTopicSubcode
+        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ICallTopicSubcodeItem
+    End Interface
+
+    Public Interface ICallTopicSubcodeItem
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
+    End Interface
+
+    Public Interface ICallTypeCode
+        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ICallTypeCodeItem
+    End Interface
+
+    Public Interface ICallTypeCodeItem
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
+    End Interface
+
+    Public Interface ICommLocationCode
+        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ICommLocationCodeItem
+    End Interface
+
+    Public Interface ICommLocationCodeItem
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
+    End Interface
+
+    Public Interface ICommTypeCode
+        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ICommTypeCodeItem
+    End Interface
+
+    Public Interface ICommTypeCodeItem
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
+    End Interface
+
+    Public Interface ICountryCode
+        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ICountryCodeItem
+    End Interface
+
+    Public Interface ICountryCodeItem
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
     End Interface
 
     Public Interface ICreditCard
@@ -91,7 +172,7 @@ Namespace CALNENIX.API.CustomerInfo
         Function GetAddressDetailArray(ByVal p0 As Long) As Object
         Function GetInvolvementInfo(ByVal p0 As Boolean) As Global.System.Data.DataSet
         Function GetPotentialOneClickDuplicateCustomer() As String
-        Function GetSSOLoginManager() As Object
+        Function GetSSOLoginManager() As Global.CALNENIX.SSOLoginManager
         Function ReplaceCreditCard(ByVal p0 As Long, ByVal p1 As Global.CALNENIX.API.CustomerInfo.ICreditCard) As Boolean
         Function UpdateCreditCardOfRecord(ByVal p0 As Long, ByVal p1 As Global.CALNENIX.API.CustomerInfo.ICreditCard) As Boolean
     End Interface
@@ -119,7 +200,7 @@ Namespace CALNENIX.API.CustomerInfo
         Property PrivateContactFlag As Boolean
         Property ResolvedFlag As Boolean
         Property StaffUserId As Global.CALNENIX.API.Core.ICode
-        Property SubCustomerId As String
+        Property SubCustomerId As Integer
         Property Subsystem As Global.CALNENIX.API.Core.ICode
     End Interface
 
@@ -206,7 +287,7 @@ Namespace CALNENIX.API.CustomerInfo
         Property QualificationDate As Date
         Property ResponderName As String
         Property SicCodeString As String
-        Property SubCustomerId As String
+        Property SubCustomerId As Integer
     End Interface
 
     Public Interface ICustomerAuditDefaults
@@ -305,7 +386,7 @@ Namespace CALNENIX.API.CustomerInfo
         Property RelatedSubCustomerId As Integer
         Property RelationshipCodeString As String
         Property RelationshipTypeString As String
-        Property SubCustomerId As Short
+        Property SubCustomerId As Integer
     End Interface
 
     Public Interface ICustomerRelationships
@@ -356,13 +437,38 @@ Namespace CALNENIX.API.CustomerInfo
 
     Public Interface IGDPRConsentOptInOptOut
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.IGDPRConsentOptInOptOutItem
+        Function AddNew() As Global.CALNENIX.API.CustomerInfo.IGDPRConsentOptInOptOutItem
+    End Interface
+
+    Public Interface IGDPRConsentOptInOptOutItem
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
+        Property DataCategoryString As String
+        Property OptInDate As Date
+        Property OptInOptOutFlag As Boolean
+    End Interface
+
+    Public Interface IList
+        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.Core.IBusinessObject
-        Function AddNew() As Global.CALNENIX.API.Core.IBusinessObject
+    End Interface
+
+    Public Interface ILiveRelationship
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
     End Interface
 
     Public Interface ILiveRelationships
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.Core.IBusinessObject
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ILiveRelationship
+    End Interface
+
+    Public Interface IOriginalSourceCode
+        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.IOriginalSourceCodeItem
+    End Interface
+
+    Public Interface IOriginalSourceCodeItem
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
     End Interface
 
     Public Interface IPrimaryAddress
@@ -383,14 +489,191 @@ Namespace CALNENIX.API.CustomerInfo
         Property SubCustomerId As Integer
     End Interface
 
+    Public Interface IResponse
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
+    End Interface
+
+    Public Interface IResponses
+        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.IResponse
+        Property SelectedResponse As Object
+    End Interface
+
     Public Interface ISourceRow
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.Core.IBusinessObject
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ISourceRowItem
+    End Interface
+
+    Public Interface ISourceRowItem
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
+    End Interface
+
+    Public Interface IStaffUserId
+        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.IStaffUserIdItem
+    End Interface
+
+    Public Interface IStaffUserIdItem
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
+    End Interface
+
+    Public Interface ISubsystem
+        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ISubsystemItem
+    End Interface
+
+    Public Interface ISubsystemItem
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
+    End Interface
+
+    Public Interface IValidationIssue
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
+        Property Key As String
+        Property Responses As Global.CALNENIX.API.CustomerInfo.IResponses
+    End Interface
+
+    Public Interface IValidationIssues
+        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.IValidationIssue
+        Sub Add(ByVal p0 As Object)
+        Sub Remove(ByVal p0 As String)
     End Interface
 
 End Namespace
 
 Namespace CALNENIX.API.Generated.CustomerInfo
+
+    <Serializable()>
+    Partial Public Class ActivityCode
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
+        Implements Global.CALNENIX.API.CustomerInfo.IActivityCode
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private ReadOnly Property IActivityCode_Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.IActivityCodeItem Implements Global.CALNENIX.API.CustomerInfo.IActivityCode.Item
+            Get
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.IActivityCodeItem)
+            End Get
+        End Property
+    End Class
+
+    <Serializable()>
+    Partial Public Class ActivityCodeItem
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.CustomerInfo.IActivityCodeItem
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class AddressStatusCode
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
+        Implements Global.CALNENIX.API.CustomerInfo.IAddressStatusCode
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private ReadOnly Property IAddressStatusCode_Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.IAddressStatusCodeItem Implements Global.CALNENIX.API.CustomerInfo.IAddressStatusCode.Item
+            Get
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.IAddressStatusCodeItem)
+            End Get
+        End Property
+    End Class
+
+    <Serializable()>
+    Partial Public Class AddressStatusCodeItem
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.CustomerInfo.IAddressStatusCodeItem
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class AddressTypeCode
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
+        Implements Global.CALNENIX.API.CustomerInfo.IAddressTypeCode
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private ReadOnly Property IAddressTypeCode_Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.IAddressTypeCodeItem Implements Global.CALNENIX.API.CustomerInfo.IAddressTypeCode.Item
+            Get
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.IAddressTypeCodeItem)
+            End Get
+        End Property
+    End Class
+
+    <Serializable()>
+    Partial Public Class AddressTypeCodeItem
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.CustomerInfo.IAddressTypeCodeItem
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
 
     <Serializable()>
     Partial Public Class BusinessContext
@@ -427,6 +710,270 @@ Namespace CALNENIX.API.Generated.CustomerInfo
                 S.SetValue(Me, "OrgUnitId", value)
             End Set
         End Property
+    End Class
+
+    <Serializable()>
+    Partial Public Class CallTopicCode
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
+        Implements Global.CALNENIX.API.CustomerInfo.ICallTopicCode
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private ReadOnly Property ICallTopicCode_Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ICallTopicCodeItem Implements Global.CALNENIX.API.CustomerInfo.ICallTopicCode.Item
+            Get
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.ICallTopicCodeItem)
+            End Get
+        End Property
+    End Class
+
+    <Serializable()>
+    Partial Public Class CallTopicCodeItem
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.CustomerInfo.ICallTopicCodeItem
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class CallTopicSubcode
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
+        Implements Global.CALNENIX.API.CustomerInfo.ICallTopicSubcode
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private ReadOnly Property ICallTopicSubcode_Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ICallTopicSubcodeItem Implements Global.CALNENIX.API.CustomerInfo.ICallTopicSubcode.Item
+            Get
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.ICallTopicSubcodeItem)
+            End Get
+        End Property
+    End Class
+
+    <Serializable()>
+    Partial Public Class CallTopicSubcodeItem
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.CustomerInfo.ICallTopicSubcodeItem
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class CallTypeCode
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
+        Implements Global.CALNENIX.API.CustomerInfo.ICallTypeCode
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private ReadOnly Property ICallTypeCode_Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ICallTypeCodeItem Implements Global.CALNENIX.API.CustomerInfo.ICallTypeCode.Item
+            Get
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.ICallTypeCodeItem)
+            End Get
+        End Property
+    End Class
+
+    <Serializable()>
+    Partial Public Class CallTypeCodeItem
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.CustomerInfo.ICallTypeCodeItem
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class CommLocationCode
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
+        Implements Global.CALNENIX.API.CustomerInfo.ICommLocationCode
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private ReadOnly Property ICommLocationCode_Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ICommLocationCodeItem Implements Global.CALNENIX.API.CustomerInfo.ICommLocationCode.Item
+            Get
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.ICommLocationCodeItem)
+            End Get
+        End Property
+    End Class
+
+    <Serializable()>
+    Partial Public Class CommLocationCodeItem
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.CustomerInfo.ICommLocationCodeItem
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class CommTypeCode
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
+        Implements Global.CALNENIX.API.CustomerInfo.ICommTypeCode
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private ReadOnly Property ICommTypeCode_Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ICommTypeCodeItem Implements Global.CALNENIX.API.CustomerInfo.ICommTypeCode.Item
+            Get
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.ICommTypeCodeItem)
+            End Get
+        End Property
+    End Class
+
+    <Serializable()>
+    Partial Public Class CommTypeCodeItem
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.CustomerInfo.ICommTypeCodeItem
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class CountryCode
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
+        Implements Global.CALNENIX.API.CustomerInfo.ICountryCode
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private ReadOnly Property ICountryCode_Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ICountryCodeItem Implements Global.CALNENIX.API.CustomerInfo.ICountryCode.Item
+            Get
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.ICountryCodeItem)
+            End Get
+        End Property
+    End Class
+
+    <Serializable()>
+    Partial Public Class CountryCodeItem
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.CustomerInfo.ICountryCodeItem
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
     End Class
 
     <Serializable()>
@@ -1007,7 +1554,7 @@ Namespace CALNENIX.API.Generated.CustomerInfo
         Private Function ICustomer_GetPotentialOneClickDuplicateCustomer() As String Implements Global.CALNENIX.API.CustomerInfo.ICustomer.GetPotentialOneClickDuplicateCustomer
             Return Nothing
         End Function
-        Private Function ICustomer_GetSSOLoginManager() As Object Implements Global.CALNENIX.API.CustomerInfo.ICustomer.GetSSOLoginManager
+        Private Function ICustomer_GetSSOLoginManager() As Global.CALNENIX.SSOLoginManager Implements Global.CALNENIX.API.CustomerInfo.ICustomer.GetSSOLoginManager
             Return Nothing
         End Function
         Private Function ICustomer_ReplaceCreditCard(ByVal p0 As Long, ByVal p1 As Global.CALNENIX.API.CustomerInfo.ICreditCard) As Boolean Implements Global.CALNENIX.API.CustomerInfo.ICustomer.ReplaceCreditCard
@@ -1036,8 +1583,25 @@ Namespace CALNENIX.API.Generated.CustomerInfo
         End Sub
     End Class
 
+    <Serializable()>
     Partial Public Class CustomerActivity
+        Inherits Global.CALNENIX.API.Core.BusinessObject
         Implements Global.CALNENIX.API.CustomerInfo.ICustomerActivity
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
         Private Property ICustomerActivity_ActivityCode As Global.CALNENIX.API.Core.ICode Implements Global.CALNENIX.API.CustomerInfo.ICustomerActivity.ActivityCode
             Get
                 Return S.Code(Me, "ActivityCode")
@@ -1142,11 +1706,11 @@ Namespace CALNENIX.API.Generated.CustomerInfo
                 S.SetValue(Me, "StaffUserId", value)
             End Set
         End Property
-        Private Property ICustomerActivity_SubCustomerId As String Implements Global.CALNENIX.API.CustomerInfo.ICustomerActivity.SubCustomerId
+        Private Property ICustomerActivity_SubCustomerId As Integer Implements Global.CALNENIX.API.CustomerInfo.ICustomerActivity.SubCustomerId
             Get
-                Return S.Value(Of String)(Me, "SubCustomerId")
+                Return S.Value(Of Integer)(Me, "SubCustomerId")
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Integer)
                 S.SetValue(Me, "SubCustomerId", value)
             End Set
         End Property
@@ -1730,11 +2294,11 @@ Namespace CALNENIX.API.Generated.CustomerInfo
                 S.SetValue(Me, "SicCodeString", value)
             End Set
         End Property
-        Private Property ICustomerAuditDefault_SubCustomerId As String Implements Global.CALNENIX.API.CustomerInfo.ICustomerAuditDefault.SubCustomerId
+        Private Property ICustomerAuditDefault_SubCustomerId As Integer Implements Global.CALNENIX.API.CustomerInfo.ICustomerAuditDefault.SubCustomerId
             Get
-                Return S.Value(Of String)(Me, "SubCustomerId")
+                Return S.Value(Of Integer)(Me, "SubCustomerId")
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Integer)
                 S.SetValue(Me, "SubCustomerId", value)
             End Set
         End Property
@@ -2353,11 +2917,11 @@ Namespace CALNENIX.API.Generated.CustomerInfo
                 S.SetValue(Me, "RelationshipTypeString", value)
             End Set
         End Property
-        Private Property ICustomerRelationship_SubCustomerId As Short Implements Global.CALNENIX.API.CustomerInfo.ICustomerRelationship.SubCustomerId
+        Private Property ICustomerRelationship_SubCustomerId As Integer Implements Global.CALNENIX.API.CustomerInfo.ICustomerRelationship.SubCustomerId
             Get
-                Return S.Value(Of Short)(Me, "SubCustomerId")
+                Return S.Value(Of Integer)(Me, "SubCustomerId")
             End Get
-            Set(ByVal value As Short)
+            Set(ByVal value As Integer)
                 S.SetValue(Me, "SubCustomerId", value)
             End Set
         End Property
@@ -2625,14 +3189,103 @@ Namespace CALNENIX.API.Generated.CustomerInfo
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
-        Private ReadOnly Property IGDPRConsentOptInOptOut_Item(ByVal index As Integer) As Global.CALNENIX.API.Core.IBusinessObject Implements Global.CALNENIX.API.CustomerInfo.IGDPRConsentOptInOptOut.Item
+        Private ReadOnly Property IGDPRConsentOptInOptOut_Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.IGDPRConsentOptInOptOutItem Implements Global.CALNENIX.API.CustomerInfo.IGDPRConsentOptInOptOut.Item
+            Get
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.IGDPRConsentOptInOptOutItem)
+            End Get
+        End Property
+        Private Function IGDPRConsentOptInOptOut_AddNew() As Global.CALNENIX.API.CustomerInfo.IGDPRConsentOptInOptOutItem Implements Global.CALNENIX.API.CustomerInfo.IGDPRConsentOptInOptOut.AddNew
+            Return CType(S.AddNew(Me), Global.CALNENIX.API.CustomerInfo.IGDPRConsentOptInOptOutItem)
+        End Function
+    End Class
+
+    <Serializable()>
+    Partial Public Class GDPRConsentOptInOptOutItem
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.CustomerInfo.IGDPRConsentOptInOptOutItem
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private Property IGDPRConsentOptInOptOutItem_DataCategoryString As String Implements Global.CALNENIX.API.CustomerInfo.IGDPRConsentOptInOptOutItem.DataCategoryString
+            Get
+                Return S.Value(Of String)(Me, "DataCategoryString")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "DataCategoryString", value)
+            End Set
+        End Property
+        Private Property IGDPRConsentOptInOptOutItem_OptInDate As Date Implements Global.CALNENIX.API.CustomerInfo.IGDPRConsentOptInOptOutItem.OptInDate
+            Get
+                Return S.Value(Of Date)(Me, "OptInDate")
+            End Get
+            Set(ByVal value As Date)
+                S.SetValue(Me, "OptInDate", value)
+            End Set
+        End Property
+        Private Property IGDPRConsentOptInOptOutItem_OptInOptOutFlag As Boolean Implements Global.CALNENIX.API.CustomerInfo.IGDPRConsentOptInOptOutItem.OptInOptOutFlag
+            Get
+                Return S.Value(Of Boolean)(Me, "OptInOptOutFlag")
+            End Get
+            Set(ByVal value As Boolean)
+                S.SetValue(Me, "OptInOptOutFlag", value)
+            End Set
+        End Property
+    End Class
+
+    <Serializable()>
+    Partial Public Class List
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
+        Implements Global.CALNENIX.API.CustomerInfo.IList
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private ReadOnly Property IList_Item(ByVal index As Integer) As Global.CALNENIX.API.Core.IBusinessObject Implements Global.CALNENIX.API.CustomerInfo.IList.Item
             Get
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.Core.IBusinessObject)
             End Get
         End Property
-        Private Function IGDPRConsentOptInOptOut_AddNew() As Global.CALNENIX.API.Core.IBusinessObject Implements Global.CALNENIX.API.CustomerInfo.IGDPRConsentOptInOptOut.AddNew
-            Return CType(S.AddNew(Me), Global.CALNENIX.API.Core.IBusinessObject)
-        End Function
+    End Class
+
+    <Serializable()>
+    Partial Public Class LiveRelationship
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.CustomerInfo.ILiveRelationship
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
     End Class
 
     <Serializable()>
@@ -2651,11 +3304,55 @@ Namespace CALNENIX.API.Generated.CustomerInfo
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
-        Private ReadOnly Property ILiveRelationships_Item(ByVal index As Integer) As Global.CALNENIX.API.Core.IBusinessObject Implements Global.CALNENIX.API.CustomerInfo.ILiveRelationships.Item
+        Private ReadOnly Property ILiveRelationships_Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ILiveRelationship Implements Global.CALNENIX.API.CustomerInfo.ILiveRelationships.Item
             Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.Core.IBusinessObject)
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.ILiveRelationship)
             End Get
         End Property
+    End Class
+
+    <Serializable()>
+    Partial Public Class OriginalSourceCode
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
+        Implements Global.CALNENIX.API.CustomerInfo.IOriginalSourceCode
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private ReadOnly Property IOriginalSourceCode_Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.IOriginalSourceCodeItem Implements Global.CALNENIX.API.CustomerInfo.IOriginalSourceCode.Item
+            Get
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.IOriginalSourceCodeItem)
+            End Get
+        End Property
+    End Class
+
+    <Serializable()>
+    Partial Public Class OriginalSourceCodeItem
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.CustomerInfo.IOriginalSourceCodeItem
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
     End Class
 
     <Serializable()>
@@ -2770,6 +3467,58 @@ Namespace CALNENIX.API.Generated.CustomerInfo
     End Class
 
     <Serializable()>
+    Partial Public Class Response
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.CustomerInfo.IResponse
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class Responses
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
+        Implements Global.CALNENIX.API.CustomerInfo.IResponses
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private ReadOnly Property IResponses_Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.IResponse Implements Global.CALNENIX.API.CustomerInfo.IResponses.Item
+            Get
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.IResponse)
+            End Get
+        End Property
+        Private Property IResponses_SelectedResponse As Object Implements Global.CALNENIX.API.CustomerInfo.IResponses.SelectedResponse
+            Get
+                Return S.Extra(Of Object)(Me, "SelectedResponse")
+            End Get
+            Set(ByVal value As Object)
+                S.SetExtra(Me, "SelectedResponse", value)
+            End Set
+        End Property
+    End Class
+
+    <Serializable()>
     Partial Public Class SourceRow
         Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
         Implements Global.CALNENIX.API.CustomerInfo.ISourceRow
@@ -2785,11 +3534,186 @@ Namespace CALNENIX.API.Generated.CustomerInfo
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
-        Private ReadOnly Property ISourceRow_Item(ByVal index As Integer) As Global.CALNENIX.API.Core.IBusinessObject Implements Global.CALNENIX.API.CustomerInfo.ISourceRow.Item
+        Private ReadOnly Property ISourceRow_Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ISourceRowItem Implements Global.CALNENIX.API.CustomerInfo.ISourceRow.Item
             Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.Core.IBusinessObject)
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.ISourceRowItem)
             End Get
         End Property
+    End Class
+
+    <Serializable()>
+    Partial Public Class SourceRowItem
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.CustomerInfo.ISourceRowItem
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class StaffUserId
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
+        Implements Global.CALNENIX.API.CustomerInfo.IStaffUserId
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private ReadOnly Property IStaffUserId_Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.IStaffUserIdItem Implements Global.CALNENIX.API.CustomerInfo.IStaffUserId.Item
+            Get
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.IStaffUserIdItem)
+            End Get
+        End Property
+    End Class
+
+    <Serializable()>
+    Partial Public Class StaffUserIdItem
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.CustomerInfo.IStaffUserIdItem
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class Subsystem
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
+        Implements Global.CALNENIX.API.CustomerInfo.ISubsystem
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private ReadOnly Property ISubsystem_Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ISubsystemItem Implements Global.CALNENIX.API.CustomerInfo.ISubsystem.Item
+            Get
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.ISubsystemItem)
+            End Get
+        End Property
+    End Class
+
+    <Serializable()>
+    Partial Public Class SubsystemItem
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.CustomerInfo.ISubsystemItem
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class ValidationIssue
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.CustomerInfo.IValidationIssue
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private Property IValidationIssue_Key As String Implements Global.CALNENIX.API.CustomerInfo.IValidationIssue.Key
+            Get
+                Return S.Value(Of String)(Me, "Key")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "Key", value)
+            End Set
+        End Property
+        Private Property IValidationIssue_Responses As Global.CALNENIX.API.CustomerInfo.IResponses Implements Global.CALNENIX.API.CustomerInfo.IValidationIssue.Responses
+            Get
+                Return CType(S.Children(Me, "Responses", GetType(Global.CALNENIX.API.CustomerInfo.IResponses)), Global.CALNENIX.API.CustomerInfo.IResponses)
+            End Get
+            Set(ByVal value As Global.CALNENIX.API.CustomerInfo.IResponses)
+                S.SetRelated(Me, "Responses", value)
+            End Set
+        End Property
+    End Class
+
+    <Serializable()>
+    Partial Public Class ValidationIssues
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
+        Implements Global.CALNENIX.API.CustomerInfo.IValidationIssues
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private ReadOnly Property IValidationIssues_Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.IValidationIssue Implements Global.CALNENIX.API.CustomerInfo.IValidationIssues.Item
+            Get
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.IValidationIssue)
+            End Get
+        End Property
+        Private Sub IValidationIssues_Add(ByVal p0 As Object) Implements Global.CALNENIX.API.CustomerInfo.IValidationIssues.Add
+            
+        End Sub
+        Private Sub IValidationIssues_Remove(ByVal p0 As String) Implements Global.CALNENIX.API.CustomerInfo.IValidationIssues.Remove
+            S.Remove(Me, p0)
+        End Sub
     End Class
 
 End Namespace

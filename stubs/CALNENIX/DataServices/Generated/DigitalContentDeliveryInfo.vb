@@ -40,8 +40,25 @@ End Namespace
 
 Namespace CALNENIX.API.Generated.DigitalContentDeliveryInfo
 
+    <Serializable()>
     Partial Public Class DigitalContentDeliverySetup
+        Inherits Global.CALNENIX.API.Core.BusinessObject
         Implements Global.CALNENIX.API.DigitalContentDeliveryInfo.IDigitalContentDeliverySetup
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
         Private Property IDigitalContentDeliverySetup_AccessDownloadFlag As Boolean Implements Global.CALNENIX.API.DigitalContentDeliveryInfo.IDigitalContentDeliverySetup.AccessDownloadFlag
             Get
                 Return S.Value(Of Boolean)(Me, "AccessDownloadFlag")
@@ -220,8 +237,22 @@ Namespace CALNENIX.API.Generated.DigitalContentDeliveryInfo
         End Property
     End Class
 
+    <Serializable()>
     Partial Public Class DigitalContentDeliverySetupList
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
         Implements Global.CALNENIX.API.DigitalContentDeliveryInfo.IDigitalContentDeliverySetupList
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
         Private ReadOnly Property IDigitalContentDeliverySetupList_Item(ByVal index As Integer) As Global.CALNENIX.API.DigitalContentDeliveryInfo.IDigitalContentDeliverySetup Implements Global.CALNENIX.API.DigitalContentDeliveryInfo.IDigitalContentDeliverySetupList.Item
             Get
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.DigitalContentDeliveryInfo.IDigitalContentDeliverySetup)

@@ -15,8 +15,25 @@ End Namespace
 
 Namespace CALNENIX.API.Generated.FundRaisingInfo
 
+    <Serializable()>
     Partial Public Class FundRaisingAppealPremium
+        Inherits Global.CALNENIX.API.Core.BusinessObject
         Implements Global.CALNENIX.API.FundRaisingInfo.IFundRaisingAppealPremium
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
         Private Property IFundRaisingAppealPremium_FairMarketValue As Decimal Implements Global.CALNENIX.API.FundRaisingInfo.IFundRaisingAppealPremium.FairMarketValue
             Get
                 Return S.Value(Of Decimal)(Me, "FairMarketValue")

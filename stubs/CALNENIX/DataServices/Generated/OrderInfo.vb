@@ -5,18 +5,18 @@ Imports S = CALNENIX.StandIn.ObjectSupport
 Namespace CALNENIX.API.OrderInfo
 
     Public Interface IAppealInfo
-        Inherits Global.CALNENIX.API.Core.IBusinessObject
+        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IAppealInfoItem
         Property Premiums As Global.CALNENIX.API.OrderInfo.IFundRaisingAppealPremiums
+    End Interface
+
+    Public Interface IAppealInfoItem
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
     End Interface
 
     Public Interface IAwardNominee
         Inherits Global.CALNENIX.API.Core.IBusinessObject
         Property NomineeLastFirstName As String
-    End Interface
-
-    Public Interface IBadgeTypeCode
-        Inherits Global.CALNENIX.API.Core.IBusinessObject
-        Property ValidateCode As Boolean
     End Interface
 
     Public Interface IBillAddressDetailInfo
@@ -32,25 +32,39 @@ Namespace CALNENIX.API.OrderInfo
         Property LastFirstName As String
     End Interface
 
-    Public Interface IChildren
-        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.Core.IBusinessObject
-    End Interface
-
     Public Interface ICurrencyInfo
         Inherits Global.CALNENIX.API.Core.IBusinessObject
         Property CurrencyCode As String
         Property CurrencySymbol As String
     End Interface
 
+    Public Interface IDCDFileDetail
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
+        Property AccessDownloadFlag As Boolean
+        Property AccessViewFlag As Boolean
+        Property ContentSourceCodeString As String
+        Property ContentTypeCodeString As String
+        Property CopyrightText As String
+        Property DisplayCopyrightAccessFlag As Boolean
+        Property DocumentTitle As String
+        Property DownloadsAllowed As Long
+        Property LimitedDownloadsFlag As Boolean
+        Property ValidFrom As Date
+        Property ValidTo As Date
+    End Interface
+
     Public Interface IDCDFileDetails
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.Core.IBusinessObject
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IDCDFileDetail
+    End Interface
+
+    Public Interface IDCDInfo
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
     End Interface
 
     Public Interface IDCDInfoList
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.Core.IBusinessObject
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IDCDInfo
     End Interface
 
     Public Interface IEmployerCustomer
@@ -63,13 +77,18 @@ Namespace CALNENIX.API.OrderInfo
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.FundRaisingInfo.IFundRaisingAppealPremium
     End Interface
 
+    Public Interface IIsReadOnly
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
+        Property OnInsert As Boolean
+    End Interface
+
     Public Interface IOrderDetail
         Inherits Global.CALNENIX.API.Core.IBusinessObject
         Property ActualAdjustment As Decimal
-        Property ActualExtendedAmount As Object
+        Property ActualExtendedAmount As Decimal
         Property ActualFreeShipAmount As Integer
         Property ActualTotalAmount As Decimal
-        Property ActualUnitPrice As Object
+        Property ActualUnitPrice As Decimal
         Property AddressTypeCode As Global.CALNENIX.API.Core.ICode
         Property AlwaysRenewFlag As Boolean
         Property Appeal As String
@@ -93,7 +112,7 @@ Namespace CALNENIX.API.OrderInfo
         Property Campaign As String
         Property CampaignInfo As Global.CALNENIX.API.Core.ICode
         Property CanCreateHotelReservationBridge As Boolean
-        Property Children As Global.CALNENIX.API.OrderInfo.IChildren
+        Property Children As Global.CALNENIX.API.OrderInfo.IOrderDetailChildren
         Property ComponentQuantity As Integer
         Property Coupon As Global.CALNENIX.API.Core.ICode
         Property CouponCode As String
@@ -192,7 +211,7 @@ Namespace CALNENIX.API.OrderInfo
     Public Interface IOrderDetailBadge
         Inherits Global.CALNENIX.API.Core.IBusinessObject
         Property BadgeSeq As Long
-        Property BadgeTypeCode As Global.CALNENIX.API.OrderInfo.IBadgeTypeCode
+        Property BadgeTypeCode As Global.CALNENIX.API.WebInfo.IBadgeTypeCode
         Property BadgeTypeCodeString As String
         Property City As String
         Property CompanyName As String
@@ -234,9 +253,23 @@ Namespace CALNENIX.API.OrderInfo
         Property CCState As String
         Property CustomerCreditCardProfileId As Long
         Property Cvv2Number As String
+        Property IsFilled As Boolean
         Property OrderDetail As Global.CALNENIX.API.OrderInfo.IOrderDetail
         Property ReceiptTypeCodeString As String
+        Function AddNew() As Global.CALNENIX.API.OrderInfo.IOrderDetailCCInfo
+        Sub Remove(ByVal p0 As Global.CALNENIX.API.OrderInfo.IOrderDetailCCInfo)
+        Sub RemoveAt(ByVal p0 As Integer)
         Sub RetrieveCreditCardOfRecord(ByVal p0 As Long, ByVal p1 As String, Optional ByVal p2 As Object = Nothing)
+    End Interface
+
+    Public Interface IOrderDetailChildren
+        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderDetailCCInfo
+    End Interface
+
+    Public Interface IOrderDetailChildrens
+        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderDetailChildren
     End Interface
 
     Public Interface IOrderDetailECDInfo
@@ -269,6 +302,16 @@ Namespace CALNENIX.API.OrderInfo
     Public Interface IOrderDetailHotels
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderDetailHotel
+    End Interface
+
+    Public Interface IOrderDetailSchema
+        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderDetailSchemaItem
+    End Interface
+
+    Public Interface IOrderDetailSchemaItem
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
+        Property IsReadOnly As Global.CALNENIX.API.OrderInfo.IIsReadOnly
     End Interface
 
     Public Interface IOrderDetails
@@ -328,7 +371,7 @@ Namespace CALNENIX.API.OrderInfo
     Public Interface IOrderMaster
         Inherits Global.CALNENIX.API.Core.IBusinessObject
         Property AddModOperatorAlias As Object
-        Property AmountDisplayMode As Object
+        Property AmountDisplayMode As Global.CALNENIX.Enumerations.OrderInfo.CurrencyToDisplay
         Property AutoCancel As Boolean
         Property BillAddressDetailInfo As Global.CALNENIX.API.CustomerInfo.ICustomerAddressDetail
         Property BillAddressId As Long
@@ -439,7 +482,7 @@ Namespace CALNENIX.API.OrderInfo
     Public Interface IOrderPaymentSchedule
         Inherits Global.CALNENIX.API.Core.IBusinessObject
         Property ActualDueAmount As Decimal
-        Property DueAmount As Object
+        Property DueAmount As Decimal
         Property DueDate As Date
         Property PaymentStatusCodeString As String
     End Interface
@@ -449,10 +492,14 @@ Namespace CALNENIX.API.OrderInfo
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderPaymentSchedule
     End Interface
 
+    Public Interface IOrderQuestion
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
+    End Interface
+
     Public Interface IOrderQuestions
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.Core.IBusinessObject
-        Function AddNew() As Global.CALNENIX.API.Core.IBusinessObject
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderQuestion
+        Function AddNew() As Global.CALNENIX.API.OrderInfo.IOrderQuestion
     End Interface
 
     Public Interface IParentDetail
@@ -461,10 +508,13 @@ Namespace CALNENIX.API.OrderInfo
         Property ProductId As Long
     End Interface
 
+    Public Interface IPreservedOrderDetail
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
+    End Interface
+
     Public Interface IPreservedOrderDetails
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.Core.IBusinessObject
-        Function Count() As Integer
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IPreservedOrderDetail
     End Interface
 
     Public Interface IProductDiscountList
@@ -493,9 +543,14 @@ Namespace CALNENIX.API.OrderInfo
     End Interface
 
     Public Interface IShipToCustomer
-        Inherits Global.CALNENIX.API.Core.IBusinessObject
+        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IShipToCustomerItem
         Property LastFirstName As String
         Property LiveRelationships As Global.CALNENIX.API.CustomerInfo.ILiveRelationships
+    End Interface
+
+    Public Interface IShipToCustomerItem
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
     End Interface
 
     Public Interface IUpdateableBenefitsOnSave
@@ -505,6 +560,15 @@ Namespace CALNENIX.API.OrderInfo
         Sub Clear()
         Function FirstOrDefault(ByVal p0 As Object) As Object
         Sub Remove(ByVal p0 As Object)
+    End Interface
+
+    Public Interface IValidationIssuesForMe
+        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IValidationIssuesForMeItem
+    End Interface
+
+    Public Interface IValidationIssuesForMeItem
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
     End Interface
 
 End Namespace
@@ -526,8 +590,39 @@ Namespace CALNENIX.API.Generated.OrderInfo
 
     <Serializable()>
     Partial Public Class AppealInfo
-        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
         Implements Global.CALNENIX.API.OrderInfo.IAppealInfo
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private ReadOnly Property IAppealInfo_Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IAppealInfoItem Implements Global.CALNENIX.API.OrderInfo.IAppealInfo.Item
+            Get
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.OrderInfo.IAppealInfoItem)
+            End Get
+        End Property
+        Private Property IAppealInfo_Premiums As Global.CALNENIX.API.OrderInfo.IFundRaisingAppealPremiums Implements Global.CALNENIX.API.OrderInfo.IAppealInfo.Premiums
+            Get
+                Return CType(S.Children(Me, "Premiums", GetType(Global.CALNENIX.API.OrderInfo.IFundRaisingAppealPremiums)), Global.CALNENIX.API.OrderInfo.IFundRaisingAppealPremiums)
+            End Get
+            Set(ByVal value As Global.CALNENIX.API.OrderInfo.IFundRaisingAppealPremiums)
+                S.SetRelated(Me, "Premiums", value)
+            End Set
+        End Property
+    End Class
+
+    <Serializable()>
+    Partial Public Class AppealInfoItem
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.OrderInfo.IAppealInfoItem
         Public Sub New()
             MyBase.New()
         End Sub
@@ -543,14 +638,6 @@ Namespace CALNENIX.API.Generated.OrderInfo
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
-        Private Property IAppealInfo_Premiums As Global.CALNENIX.API.OrderInfo.IFundRaisingAppealPremiums Implements Global.CALNENIX.API.OrderInfo.IAppealInfo.Premiums
-            Get
-                Return CType(S.Children(Me, "Premiums", GetType(Global.CALNENIX.API.OrderInfo.IFundRaisingAppealPremiums)), Global.CALNENIX.API.OrderInfo.IFundRaisingAppealPremiums)
-            End Get
-            Set(ByVal value As Global.CALNENIX.API.OrderInfo.IFundRaisingAppealPremiums)
-                S.SetRelated(Me, "Premiums", value)
-            End Set
-        End Property
     End Class
 
     <Serializable()>
@@ -578,35 +665,6 @@ Namespace CALNENIX.API.Generated.OrderInfo
             End Get
             Set(ByVal value As String)
                 S.SetValue(Me, "NomineeLastFirstName", value)
-            End Set
-        End Property
-    End Class
-
-    <Serializable()>
-    Partial Public Class BadgeTypeCode
-        Inherits Global.CALNENIX.API.Core.BusinessObject
-        Implements Global.CALNENIX.API.OrderInfo.IBadgeTypeCode
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-        Private Property IBadgeTypeCode_ValidateCode As Boolean Implements Global.CALNENIX.API.OrderInfo.IBadgeTypeCode.ValidateCode
-            Get
-                Return S.Value(Of Boolean)(Me, "ValidateCode")
-            End Get
-            Set(ByVal value As Boolean)
-                S.SetValue(Me, "ValidateCode", value)
             End Set
         End Property
     End Class
@@ -694,29 +752,6 @@ Namespace CALNENIX.API.Generated.OrderInfo
     End Class
 
     <Serializable()>
-    Partial Public Class Children
-        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
-        Implements Global.CALNENIX.API.OrderInfo.IChildren
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
-            MyBase.New(OrgId, OrgUnitId)
-        End Sub
-        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
-            MyBase.New(Name, ParentObject)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-        Private ReadOnly Property IChildren_Item(ByVal index As Integer) As Global.CALNENIX.API.Core.IBusinessObject Implements Global.CALNENIX.API.OrderInfo.IChildren.Item
-            Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.Core.IBusinessObject)
-            End Get
-        End Property
-    End Class
-
-    <Serializable()>
     Partial Public Class CurrencyInfo
         Inherits Global.CALNENIX.API.Core.BusinessObject
         Implements Global.CALNENIX.API.OrderInfo.ICurrencyInfo
@@ -754,6 +789,115 @@ Namespace CALNENIX.API.Generated.OrderInfo
     End Class
 
     <Serializable()>
+    Partial Public Class DCDFileDetail
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.OrderInfo.IDCDFileDetail
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private Property IDCDFileDetail_AccessDownloadFlag As Boolean Implements Global.CALNENIX.API.OrderInfo.IDCDFileDetail.AccessDownloadFlag
+            Get
+                Return S.Value(Of Boolean)(Me, "AccessDownloadFlag")
+            End Get
+            Set(ByVal value As Boolean)
+                S.SetValue(Me, "AccessDownloadFlag", value)
+            End Set
+        End Property
+        Private Property IDCDFileDetail_AccessViewFlag As Boolean Implements Global.CALNENIX.API.OrderInfo.IDCDFileDetail.AccessViewFlag
+            Get
+                Return S.Value(Of Boolean)(Me, "AccessViewFlag")
+            End Get
+            Set(ByVal value As Boolean)
+                S.SetValue(Me, "AccessViewFlag", value)
+            End Set
+        End Property
+        Private Property IDCDFileDetail_ContentSourceCodeString As String Implements Global.CALNENIX.API.OrderInfo.IDCDFileDetail.ContentSourceCodeString
+            Get
+                Return S.Value(Of String)(Me, "ContentSourceCodeString")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "ContentSourceCodeString", value)
+            End Set
+        End Property
+        Private Property IDCDFileDetail_ContentTypeCodeString As String Implements Global.CALNENIX.API.OrderInfo.IDCDFileDetail.ContentTypeCodeString
+            Get
+                Return S.Value(Of String)(Me, "ContentTypeCodeString")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "ContentTypeCodeString", value)
+            End Set
+        End Property
+        Private Property IDCDFileDetail_CopyrightText As String Implements Global.CALNENIX.API.OrderInfo.IDCDFileDetail.CopyrightText
+            Get
+                Return S.Value(Of String)(Me, "CopyrightText")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "CopyrightText", value)
+            End Set
+        End Property
+        Private Property IDCDFileDetail_DisplayCopyrightAccessFlag As Boolean Implements Global.CALNENIX.API.OrderInfo.IDCDFileDetail.DisplayCopyrightAccessFlag
+            Get
+                Return S.Value(Of Boolean)(Me, "DisplayCopyrightAccessFlag")
+            End Get
+            Set(ByVal value As Boolean)
+                S.SetValue(Me, "DisplayCopyrightAccessFlag", value)
+            End Set
+        End Property
+        Private Property IDCDFileDetail_DocumentTitle As String Implements Global.CALNENIX.API.OrderInfo.IDCDFileDetail.DocumentTitle
+            Get
+                Return S.Value(Of String)(Me, "DocumentTitle")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "DocumentTitle", value)
+            End Set
+        End Property
+        Private Property IDCDFileDetail_DownloadsAllowed As Long Implements Global.CALNENIX.API.OrderInfo.IDCDFileDetail.DownloadsAllowed
+            Get
+                Return S.Value(Of Long)(Me, "DownloadsAllowed")
+            End Get
+            Set(ByVal value As Long)
+                S.SetValue(Me, "DownloadsAllowed", value)
+            End Set
+        End Property
+        Private Property IDCDFileDetail_LimitedDownloadsFlag As Boolean Implements Global.CALNENIX.API.OrderInfo.IDCDFileDetail.LimitedDownloadsFlag
+            Get
+                Return S.Value(Of Boolean)(Me, "LimitedDownloadsFlag")
+            End Get
+            Set(ByVal value As Boolean)
+                S.SetValue(Me, "LimitedDownloadsFlag", value)
+            End Set
+        End Property
+        Private Property IDCDFileDetail_ValidFrom As Date Implements Global.CALNENIX.API.OrderInfo.IDCDFileDetail.ValidFrom
+            Get
+                Return S.Value(Of Date)(Me, "ValidFrom")
+            End Get
+            Set(ByVal value As Date)
+                S.SetValue(Me, "ValidFrom", value)
+            End Set
+        End Property
+        Private Property IDCDFileDetail_ValidTo As Date Implements Global.CALNENIX.API.OrderInfo.IDCDFileDetail.ValidTo
+            Get
+                Return S.Value(Of Date)(Me, "ValidTo")
+            End Get
+            Set(ByVal value As Date)
+                S.SetValue(Me, "ValidTo", value)
+            End Set
+        End Property
+    End Class
+
+    <Serializable()>
     Partial Public Class DCDFileDetails
         Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
         Implements Global.CALNENIX.API.OrderInfo.IDCDFileDetails
@@ -769,11 +913,32 @@ Namespace CALNENIX.API.Generated.OrderInfo
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
-        Private ReadOnly Property IDCDFileDetails_Item(ByVal index As Integer) As Global.CALNENIX.API.Core.IBusinessObject Implements Global.CALNENIX.API.OrderInfo.IDCDFileDetails.Item
+        Private ReadOnly Property IDCDFileDetails_Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IDCDFileDetail Implements Global.CALNENIX.API.OrderInfo.IDCDFileDetails.Item
             Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.Core.IBusinessObject)
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.OrderInfo.IDCDFileDetail)
             End Get
         End Property
+    End Class
+
+    <Serializable()>
+    Partial Public Class DCDInfo
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.OrderInfo.IDCDInfo
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
     End Class
 
     <Serializable()>
@@ -792,9 +957,9 @@ Namespace CALNENIX.API.Generated.OrderInfo
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
-        Private ReadOnly Property IDCDInfoList_Item(ByVal index As Integer) As Global.CALNENIX.API.Core.IBusinessObject Implements Global.CALNENIX.API.OrderInfo.IDCDInfoList.Item
+        Private ReadOnly Property IDCDInfoList_Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IDCDInfo Implements Global.CALNENIX.API.OrderInfo.IDCDInfoList.Item
             Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.Core.IBusinessObject)
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.OrderInfo.IDCDInfo)
             End Get
         End Property
     End Class
@@ -828,6 +993,35 @@ Namespace CALNENIX.API.Generated.OrderInfo
         End Property
     End Class
 
+    <Serializable()>
+    Partial Public Class IsReadOnly
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.OrderInfo.IIsReadOnly
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private Property IIsReadOnly_OnInsert As Boolean Implements Global.CALNENIX.API.OrderInfo.IIsReadOnly.OnInsert
+            Get
+                Return S.Value(Of Boolean)(Me, "OnInsert")
+            End Get
+            Set(ByVal value As Boolean)
+                S.SetValue(Me, "OnInsert", value)
+            End Set
+        End Property
+    End Class
+
     Partial Public Class OrderDetail
         Implements Global.CALNENIX.API.OrderInfo.IOrderDetail
         Private Property IOrderDetail_ActualAdjustment As Decimal Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.ActualAdjustment
@@ -838,11 +1032,11 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetValue(Me, "ActualAdjustment", value)
             End Set
         End Property
-        Private Property IOrderDetail_ActualExtendedAmount As Object Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.ActualExtendedAmount
+        Private Property IOrderDetail_ActualExtendedAmount As Decimal Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.ActualExtendedAmount
             Get
-                Return S.Value(Of Object)(Me, "ActualExtendedAmount")
+                Return S.Value(Of Decimal)(Me, "ActualExtendedAmount")
             End Get
-            Set(ByVal value As Object)
+            Set(ByVal value As Decimal)
                 S.SetValue(Me, "ActualExtendedAmount", value)
             End Set
         End Property
@@ -862,11 +1056,11 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetValue(Me, "ActualTotalAmount", value)
             End Set
         End Property
-        Private Property IOrderDetail_ActualUnitPrice As Object Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.ActualUnitPrice
+        Private Property IOrderDetail_ActualUnitPrice As Decimal Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.ActualUnitPrice
             Get
-                Return S.Value(Of Object)(Me, "ActualUnitPrice")
+                Return S.Value(Of Decimal)(Me, "ActualUnitPrice")
             End Get
-            Set(ByVal value As Object)
+            Set(ByVal value As Decimal)
                 S.SetValue(Me, "ActualUnitPrice", value)
             End Set
         End Property
@@ -896,7 +1090,7 @@ Namespace CALNENIX.API.Generated.OrderInfo
         End Property
         Private Property IOrderDetail_AppealInfo As Global.CALNENIX.API.OrderInfo.IAppealInfo Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.AppealInfo
             Get
-                Return CType(S.Related(Me, "AppealInfo", GetType(Global.CALNENIX.API.OrderInfo.IAppealInfo)), Global.CALNENIX.API.OrderInfo.IAppealInfo)
+                Return CType(S.Children(Me, "AppealInfo", GetType(Global.CALNENIX.API.OrderInfo.IAppealInfo)), Global.CALNENIX.API.OrderInfo.IAppealInfo)
             End Get
             Set(ByVal value As Global.CALNENIX.API.OrderInfo.IAppealInfo)
                 S.SetRelated(Me, "AppealInfo", value)
@@ -1054,11 +1248,11 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetValue(Me, "CanCreateHotelReservationBridge", value)
             End Set
         End Property
-        Private Property IOrderDetail_Children As Global.CALNENIX.API.OrderInfo.IChildren Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.Children
+        Private Property IOrderDetail_Children As Global.CALNENIX.API.OrderInfo.IOrderDetailChildren Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.Children
             Get
-                Return CType(S.Children(Me, "Children", GetType(Global.CALNENIX.API.OrderInfo.IChildren)), Global.CALNENIX.API.OrderInfo.IChildren)
+                Return CType(S.Children(Me, "Children", GetType(Global.CALNENIX.API.OrderInfo.IOrderDetailChildren)), Global.CALNENIX.API.OrderInfo.IOrderDetailChildren)
             End Get
-            Set(ByVal value As Global.CALNENIX.API.OrderInfo.IChildren)
+            Set(ByVal value As Global.CALNENIX.API.OrderInfo.IOrderDetailChildren)
                 S.SetRelated(Me, "Children", value)
             End Set
         End Property
@@ -1765,8 +1959,25 @@ Namespace CALNENIX.API.Generated.OrderInfo
         End Sub
     End Class
 
+    <Serializable()>
     Partial Public Class OrderDetailBadge
+        Inherits Global.CALNENIX.API.Core.BusinessObject
         Implements Global.CALNENIX.API.OrderInfo.IOrderDetailBadge
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
         Private Property IOrderDetailBadge_BadgeSeq As Long Implements Global.CALNENIX.API.OrderInfo.IOrderDetailBadge.BadgeSeq
             Get
                 Return S.Value(Of Long)(Me, "BadgeSeq")
@@ -1775,11 +1986,11 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetValue(Me, "BadgeSeq", value)
             End Set
         End Property
-        Private Property IOrderDetailBadge_BadgeTypeCode As Global.CALNENIX.API.OrderInfo.IBadgeTypeCode Implements Global.CALNENIX.API.OrderInfo.IOrderDetailBadge.BadgeTypeCode
+        Private Property IOrderDetailBadge_BadgeTypeCode As Global.CALNENIX.API.WebInfo.IBadgeTypeCode Implements Global.CALNENIX.API.OrderInfo.IOrderDetailBadge.BadgeTypeCode
             Get
-                Return CType(S.Related(Me, "BadgeTypeCode", GetType(Global.CALNENIX.API.OrderInfo.IBadgeTypeCode)), Global.CALNENIX.API.OrderInfo.IBadgeTypeCode)
+                Return CType(S.Children(Me, "BadgeTypeCode", GetType(Global.CALNENIX.API.WebInfo.IBadgeTypeCode)), Global.CALNENIX.API.WebInfo.IBadgeTypeCode)
             End Get
-            Set(ByVal value As Global.CALNENIX.API.OrderInfo.IBadgeTypeCode)
+            Set(ByVal value As Global.CALNENIX.API.WebInfo.IBadgeTypeCode)
                 S.SetRelated(Me, "BadgeTypeCode", value)
             End Set
         End Property
@@ -1921,8 +2132,22 @@ Namespace CALNENIX.API.Generated.OrderInfo
         End Property
     End Class
 
+    <Serializable()>
     Partial Public Class OrderDetailBadges
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
         Implements Global.CALNENIX.API.OrderInfo.IOrderDetailBadges
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
         Private ReadOnly Property IOrderDetailBadges_Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderDetailBadge Implements Global.CALNENIX.API.OrderInfo.IOrderDetailBadges.Item
             Get
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.OrderInfo.IOrderDetailBadge)
@@ -1947,8 +2172,25 @@ Namespace CALNENIX.API.Generated.OrderInfo
         End Function
     End Class
 
+    <Serializable()>
     Partial Public Class OrderDetailCCInfo
+        Inherits Global.CALNENIX.API.Core.BusinessObject
         Implements Global.CALNENIX.API.OrderInfo.IOrderDetailCCInfo
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
         Private Property IOrderDetailCCInfo_CCAddress1 As String Implements Global.CALNENIX.API.OrderInfo.IOrderDetailCCInfo.CCAddress1
             Get
                 Return S.Value(Of String)(Me, "CCAddress1")
@@ -2029,6 +2271,14 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetValue(Me, "Cvv2Number", value)
             End Set
         End Property
+        Private Property IOrderDetailCCInfo_IsFilled As Boolean Implements Global.CALNENIX.API.OrderInfo.IOrderDetailCCInfo.IsFilled
+            Get
+                Return S.Value(Of Boolean)(Me, "IsFilled")
+            End Get
+            Set(ByVal value As Boolean)
+                S.SetValue(Me, "IsFilled", value)
+            End Set
+        End Property
         Private Property IOrderDetailCCInfo_OrderDetail As Global.CALNENIX.API.OrderInfo.IOrderDetail Implements Global.CALNENIX.API.OrderInfo.IOrderDetailCCInfo.OrderDetail
             Get
                 Return CType(S.Related(Me, "OrderDetail", GetType(Global.CALNENIX.API.OrderInfo.IOrderDetail)), Global.CALNENIX.API.OrderInfo.IOrderDetail)
@@ -2045,9 +2295,64 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetValue(Me, "ReceiptTypeCodeString", value)
             End Set
         End Property
+        Private Function IOrderDetailCCInfo_AddNew() As Global.CALNENIX.API.OrderInfo.IOrderDetailCCInfo Implements Global.CALNENIX.API.OrderInfo.IOrderDetailCCInfo.AddNew
+            Return Nothing
+        End Function
+        Private Sub IOrderDetailCCInfo_Remove(ByVal p0 As Global.CALNENIX.API.OrderInfo.IOrderDetailCCInfo) Implements Global.CALNENIX.API.OrderInfo.IOrderDetailCCInfo.Remove
+            
+        End Sub
+        Private Sub IOrderDetailCCInfo_RemoveAt(ByVal p0 As Integer) Implements Global.CALNENIX.API.OrderInfo.IOrderDetailCCInfo.RemoveAt
+            
+        End Sub
         Private Sub IOrderDetailCCInfo_RetrieveCreditCardOfRecord(ByVal p0 As Long, ByVal p1 As String, Optional ByVal p2 As Object = Nothing) Implements Global.CALNENIX.API.OrderInfo.IOrderDetailCCInfo.RetrieveCreditCardOfRecord
             
         End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class OrderDetailChildren
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
+        Implements Global.CALNENIX.API.OrderInfo.IOrderDetailChildren
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private ReadOnly Property IOrderDetailChildren_Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderDetailCCInfo Implements Global.CALNENIX.API.OrderInfo.IOrderDetailChildren.Item
+            Get
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.OrderInfo.IOrderDetailCCInfo)
+            End Get
+        End Property
+    End Class
+
+    <Serializable()>
+    Partial Public Class OrderDetailChildrens
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
+        Implements Global.CALNENIX.API.OrderInfo.IOrderDetailChildrens
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private ReadOnly Property IOrderDetailChildrens_Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderDetailChildren Implements Global.CALNENIX.API.OrderInfo.IOrderDetailChildrens.Item
+            Get
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.OrderInfo.IOrderDetailChildren)
+            End Get
+        End Property
     End Class
 
     <Serializable()>
@@ -2177,8 +2482,25 @@ Namespace CALNENIX.API.Generated.OrderInfo
         End Sub
     End Class
 
+    <Serializable()>
     Partial Public Class OrderDetailHotel
+        Inherits Global.CALNENIX.API.Core.BusinessObject
         Implements Global.CALNENIX.API.OrderInfo.IOrderDetailHotel
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
         Private Property IOrderDetailHotel_HotelReservationId As String Implements Global.CALNENIX.API.OrderInfo.IOrderDetailHotel.HotelReservationId
             Get
                 Return S.Value(Of String)(Me, "HotelReservationId")
@@ -2205,12 +2527,78 @@ Namespace CALNENIX.API.Generated.OrderInfo
         End Property
     End Class
 
+    <Serializable()>
     Partial Public Class OrderDetailHotels
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
         Implements Global.CALNENIX.API.OrderInfo.IOrderDetailHotels
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
         Private ReadOnly Property IOrderDetailHotels_Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderDetailHotel Implements Global.CALNENIX.API.OrderInfo.IOrderDetailHotels.Item
             Get
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.OrderInfo.IOrderDetailHotel)
             End Get
+        End Property
+    End Class
+
+    <Serializable()>
+    Partial Public Class OrderDetailSchema
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
+        Implements Global.CALNENIX.API.OrderInfo.IOrderDetailSchema
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private ReadOnly Property IOrderDetailSchema_Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderDetailSchemaItem Implements Global.CALNENIX.API.OrderInfo.IOrderDetailSchema.Item
+            Get
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.OrderInfo.IOrderDetailSchemaItem)
+            End Get
+        End Property
+    End Class
+
+    <Serializable()>
+    Partial Public Class OrderDetailSchemaItem
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.OrderInfo.IOrderDetailSchemaItem
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private Property IOrderDetailSchemaItem_IsReadOnly As Global.CALNENIX.API.OrderInfo.IIsReadOnly Implements Global.CALNENIX.API.OrderInfo.IOrderDetailSchemaItem.IsReadOnly
+            Get
+                Return CType(S.Related(Me, "IsReadOnly", GetType(Global.CALNENIX.API.OrderInfo.IIsReadOnly)), Global.CALNENIX.API.OrderInfo.IIsReadOnly)
+            End Get
+            Set(ByVal value As Global.CALNENIX.API.OrderInfo.IIsReadOnly)
+                S.SetRelated(Me, "IsReadOnly", value)
+            End Set
         End Property
     End Class
 
@@ -2256,8 +2644,25 @@ Namespace CALNENIX.API.Generated.OrderInfo
         End Property
     End Class
 
+    <Serializable()>
     Partial Public Class OrderFundRaisingDetail
+        Inherits Global.CALNENIX.API.Core.BusinessObject
         Implements Global.CALNENIX.API.OrderInfo.IOrderFundRaisingDetail
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
         Private Property IOrderFundRaisingDetail_AnonymousFlag As Boolean Implements Global.CALNENIX.API.OrderInfo.IOrderFundRaisingDetail.AnonymousFlag
             Get
                 Return S.Value(Of Boolean)(Me, "AnonymousFlag")
@@ -2468,8 +2873,22 @@ Namespace CALNENIX.API.Generated.OrderInfo
         End Property
     End Class
 
+    <Serializable()>
     Partial Public Class OrderFundRaisingDetails
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
         Implements Global.CALNENIX.API.OrderInfo.IOrderFundRaisingDetails
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
         Private ReadOnly Property IOrderFundRaisingDetails_Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderFundRaisingDetail Implements Global.CALNENIX.API.OrderInfo.IOrderFundRaisingDetails.Item
             Get
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.OrderInfo.IOrderFundRaisingDetail)
@@ -2495,11 +2914,11 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetValue(Me, "AddModOperatorAlias", value)
             End Set
         End Property
-        Private Property IOrderMaster_AmountDisplayMode As Object Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.AmountDisplayMode
+        Private Property IOrderMaster_AmountDisplayMode As Global.CALNENIX.Enumerations.OrderInfo.CurrencyToDisplay Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.AmountDisplayMode
             Get
-                Return S.Value(Of Object)(Me, "AmountDisplayMode")
+                Return S.Value(Of Global.CALNENIX.Enumerations.OrderInfo.CurrencyToDisplay)(Me, "AmountDisplayMode")
             End Get
-            Set(ByVal value As Object)
+            Set(ByVal value As Global.CALNENIX.Enumerations.OrderInfo.CurrencyToDisplay)
                 S.SetValue(Me, "AmountDisplayMode", value)
             End Set
         End Property
@@ -3072,8 +3491,25 @@ Namespace CALNENIX.API.Generated.OrderInfo
         End Sub
     End Class
 
+    <Serializable()>
     Partial Public Class OrderMembershipSubscription
+        Inherits Global.CALNENIX.API.Core.BusinessObject
         Implements Global.CALNENIX.API.OrderInfo.IOrderMembershipSubscription
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
         Private Property IOrderMembershipSubscription_OptedOut As Boolean Implements Global.CALNENIX.API.OrderInfo.IOrderMembershipSubscription.OptedOut
             Get
                 Return S.Value(Of Boolean)(Me, "OptedOut")
@@ -3110,8 +3546,22 @@ Namespace CALNENIX.API.Generated.OrderInfo
         End Function
     End Class
 
+    <Serializable()>
     Partial Public Class OrderMembershipSubscriptions
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
         Implements Global.CALNENIX.API.OrderInfo.IOrderMembershipSubscriptions
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
         Private ReadOnly Property IOrderMembershipSubscriptions_Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderMembershipSubscription Implements Global.CALNENIX.API.OrderInfo.IOrderMembershipSubscriptions.Item
             Get
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.OrderInfo.IOrderMembershipSubscription)
@@ -3125,8 +3575,25 @@ Namespace CALNENIX.API.Generated.OrderInfo
         End Sub
     End Class
 
+    <Serializable()>
     Partial Public Class OrderPaymentSchedule
+        Inherits Global.CALNENIX.API.Core.BusinessObject
         Implements Global.CALNENIX.API.OrderInfo.IOrderPaymentSchedule
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
         Private Property IOrderPaymentSchedule_ActualDueAmount As Decimal Implements Global.CALNENIX.API.OrderInfo.IOrderPaymentSchedule.ActualDueAmount
             Get
                 Return S.Value(Of Decimal)(Me, "ActualDueAmount")
@@ -3135,11 +3602,11 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetValue(Me, "ActualDueAmount", value)
             End Set
         End Property
-        Private Property IOrderPaymentSchedule_DueAmount As Object Implements Global.CALNENIX.API.OrderInfo.IOrderPaymentSchedule.DueAmount
+        Private Property IOrderPaymentSchedule_DueAmount As Decimal Implements Global.CALNENIX.API.OrderInfo.IOrderPaymentSchedule.DueAmount
             Get
-                Return S.Value(Of Object)(Me, "DueAmount")
+                Return S.Value(Of Decimal)(Me, "DueAmount")
             End Get
-            Set(ByVal value As Object)
+            Set(ByVal value As Decimal)
                 S.SetValue(Me, "DueAmount", value)
             End Set
         End Property
@@ -3161,13 +3628,48 @@ Namespace CALNENIX.API.Generated.OrderInfo
         End Property
     End Class
 
+    <Serializable()>
     Partial Public Class OrderPaymentSchedules
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
         Implements Global.CALNENIX.API.OrderInfo.IOrderPaymentSchedules
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
         Private ReadOnly Property IOrderPaymentSchedules_Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderPaymentSchedule Implements Global.CALNENIX.API.OrderInfo.IOrderPaymentSchedules.Item
             Get
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.OrderInfo.IOrderPaymentSchedule)
             End Get
         End Property
+    End Class
+
+    <Serializable()>
+    Partial Public Class OrderQuestion
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.OrderInfo.IOrderQuestion
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
     End Class
 
     <Serializable()>
@@ -3186,13 +3688,13 @@ Namespace CALNENIX.API.Generated.OrderInfo
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
-        Private ReadOnly Property IOrderQuestions_Item(ByVal index As Integer) As Global.CALNENIX.API.Core.IBusinessObject Implements Global.CALNENIX.API.OrderInfo.IOrderQuestions.Item
+        Private ReadOnly Property IOrderQuestions_Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderQuestion Implements Global.CALNENIX.API.OrderInfo.IOrderQuestions.Item
             Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.Core.IBusinessObject)
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.OrderInfo.IOrderQuestion)
             End Get
         End Property
-        Private Function IOrderQuestions_AddNew() As Global.CALNENIX.API.Core.IBusinessObject Implements Global.CALNENIX.API.OrderInfo.IOrderQuestions.AddNew
-            Return CType(S.AddNew(Me), Global.CALNENIX.API.Core.IBusinessObject)
+        Private Function IOrderQuestions_AddNew() As Global.CALNENIX.API.OrderInfo.IOrderQuestion Implements Global.CALNENIX.API.OrderInfo.IOrderQuestions.AddNew
+            Return CType(S.AddNew(Me), Global.CALNENIX.API.OrderInfo.IOrderQuestion)
         End Function
     End Class
 
@@ -3234,6 +3736,27 @@ Namespace CALNENIX.API.Generated.OrderInfo
     End Class
 
     <Serializable()>
+    Partial Public Class PreservedOrderDetail
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.OrderInfo.IPreservedOrderDetail
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
     Partial Public Class PreservedOrderDetails
         Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
         Implements Global.CALNENIX.API.OrderInfo.IPreservedOrderDetails
@@ -3249,14 +3772,11 @@ Namespace CALNENIX.API.Generated.OrderInfo
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
-        Private ReadOnly Property IPreservedOrderDetails_Item(ByVal index As Integer) As Global.CALNENIX.API.Core.IBusinessObject Implements Global.CALNENIX.API.OrderInfo.IPreservedOrderDetails.Item
+        Private ReadOnly Property IPreservedOrderDetails_Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IPreservedOrderDetail Implements Global.CALNENIX.API.OrderInfo.IPreservedOrderDetails.Item
             Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.Core.IBusinessObject)
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.OrderInfo.IPreservedOrderDetail)
             End Get
         End Property
-        Private Function IPreservedOrderDetails_Count() As Integer Implements Global.CALNENIX.API.OrderInfo.IPreservedOrderDetails.Count
-            Return Nothing
-        End Function
     End Class
 
     <Serializable()>
@@ -3411,8 +3931,47 @@ Namespace CALNENIX.API.Generated.OrderInfo
 
     <Serializable()>
     Partial Public Class ShipToCustomer
-        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
         Implements Global.CALNENIX.API.OrderInfo.IShipToCustomer
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private ReadOnly Property IShipToCustomer_Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IShipToCustomerItem Implements Global.CALNENIX.API.OrderInfo.IShipToCustomer.Item
+            Get
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.OrderInfo.IShipToCustomerItem)
+            End Get
+        End Property
+        Private Property IShipToCustomer_LastFirstName As String Implements Global.CALNENIX.API.OrderInfo.IShipToCustomer.LastFirstName
+            Get
+                Return S.Extra(Of String)(Me, "LastFirstName")
+            End Get
+            Set(ByVal value As String)
+                S.SetExtra(Me, "LastFirstName", value)
+            End Set
+        End Property
+        Private Property IShipToCustomer_LiveRelationships As Global.CALNENIX.API.CustomerInfo.ILiveRelationships Implements Global.CALNENIX.API.OrderInfo.IShipToCustomer.LiveRelationships
+            Get
+                Return CType(S.Children(Me, "LiveRelationships", GetType(Global.CALNENIX.API.CustomerInfo.ILiveRelationships)), Global.CALNENIX.API.CustomerInfo.ILiveRelationships)
+            End Get
+            Set(ByVal value As Global.CALNENIX.API.CustomerInfo.ILiveRelationships)
+                S.SetRelated(Me, "LiveRelationships", value)
+            End Set
+        End Property
+    End Class
+
+    <Serializable()>
+    Partial Public Class ShipToCustomerItem
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.OrderInfo.IShipToCustomerItem
         Public Sub New()
             MyBase.New()
         End Sub
@@ -3428,22 +3987,6 @@ Namespace CALNENIX.API.Generated.OrderInfo
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
-        Private Property IShipToCustomer_LastFirstName As String Implements Global.CALNENIX.API.OrderInfo.IShipToCustomer.LastFirstName
-            Get
-                Return S.Value(Of String)(Me, "LastFirstName")
-            End Get
-            Set(ByVal value As String)
-                S.SetValue(Me, "LastFirstName", value)
-            End Set
-        End Property
-        Private Property IShipToCustomer_LiveRelationships As Global.CALNENIX.API.CustomerInfo.ILiveRelationships Implements Global.CALNENIX.API.OrderInfo.IShipToCustomer.LiveRelationships
-            Get
-                Return CType(S.Children(Me, "LiveRelationships", GetType(Global.CALNENIX.API.CustomerInfo.ILiveRelationships)), Global.CALNENIX.API.CustomerInfo.ILiveRelationships)
-            End Get
-            Set(ByVal value As Global.CALNENIX.API.CustomerInfo.ILiveRelationships)
-                S.SetRelated(Me, "LiveRelationships", value)
-            End Set
-        End Property
     End Class
 
     <Serializable()>
@@ -3484,6 +4027,50 @@ Namespace CALNENIX.API.Generated.OrderInfo
         End Function
         Private Sub IUpdateableBenefitsOnSave_Remove(ByVal p0 As Object) Implements Global.CALNENIX.API.OrderInfo.IUpdateableBenefitsOnSave.Remove
             
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class ValidationIssuesForMe
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
+        Implements Global.CALNENIX.API.OrderInfo.IValidationIssuesForMe
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private ReadOnly Property IValidationIssuesForMe_Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IValidationIssuesForMeItem Implements Global.CALNENIX.API.OrderInfo.IValidationIssuesForMe.Item
+            Get
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.OrderInfo.IValidationIssuesForMeItem)
+            End Get
+        End Property
+    End Class
+
+    <Serializable()>
+    Partial Public Class ValidationIssuesForMeItem
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.OrderInfo.IValidationIssuesForMeItem
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
         End Sub
     End Class
 

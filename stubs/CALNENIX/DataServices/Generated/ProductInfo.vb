@@ -11,13 +11,18 @@ Namespace CALNENIX.API.ProductInfo
 
     Public Interface IDCDFiles
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.Core.IBusinessObject
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.WebInfo.IDCDFile
     End Interface
 
     Public Interface IDCDProduct
         Inherits Global.CALNENIX.API.Core.IBusinessObject
         Property DCDFiles As Global.CALNENIX.API.ProductInfo.IDCDFiles
         Property PreorderAvailableDate As Date
+    End Interface
+
+    Public Interface IDCDProducts
+        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.ProductInfo.IDCDProduct
     End Interface
 
     Public Interface IExhibitionProduct
@@ -86,7 +91,7 @@ Namespace CALNENIX.API.ProductInfo
         Inherits Global.CALNENIX.API.Core.IBusinessObject
         Property ActiveFlag As Boolean
         Property Description As String
-        Property DiscountPercentage As Object
+        Property DiscountPercentage As Decimal
         Property ProductClassCode As Global.CALNENIX.API.Core.ICode
         Property QuantityDiscountDisplayForOnlineCustomersFlag As Boolean
         Property QuantityFrom As Long
@@ -236,9 +241,14 @@ Namespace CALNENIX.API.ProductInfo
         Overloads Sub Fill(ByVal ParamArray keys As Object())
     End Interface
 
+    Public Interface IWebThankYouText
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
+        Property Text As String
+    End Interface
+
     Public Interface IWebThankYouTextList
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.Core.IBusinessObject
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.ProductInfo.IWebThankYouText
     End Interface
 
 End Namespace
@@ -345,9 +355,9 @@ Namespace CALNENIX.API.Generated.ProductInfo
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
-        Private ReadOnly Property IDCDFiles_Item(ByVal index As Integer) As Global.CALNENIX.API.Core.IBusinessObject Implements Global.CALNENIX.API.ProductInfo.IDCDFiles.Item
+        Private ReadOnly Property IDCDFiles_Item(ByVal index As Integer) As Global.CALNENIX.API.WebInfo.IDCDFile Implements Global.CALNENIX.API.ProductInfo.IDCDFiles.Item
             Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.Core.IBusinessObject)
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.WebInfo.IDCDFile)
             End Get
         End Property
     End Class
@@ -386,6 +396,29 @@ Namespace CALNENIX.API.Generated.ProductInfo
             Set(ByVal value As Date)
                 S.SetValue(Me, "PreorderAvailableDate", value)
             End Set
+        End Property
+    End Class
+
+    <Serializable()>
+    Partial Public Class DCDProducts
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
+        Implements Global.CALNENIX.API.ProductInfo.IDCDProducts
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private ReadOnly Property IDCDProducts_Item(ByVal index As Integer) As Global.CALNENIX.API.ProductInfo.IDCDProduct Implements Global.CALNENIX.API.ProductInfo.IDCDProducts.Item
+            Get
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.ProductInfo.IDCDProduct)
+            End Get
         End Property
     End Class
 
@@ -622,8 +655,25 @@ Namespace CALNENIX.API.Generated.ProductInfo
         End Property
     End Class
 
+    <Serializable()>
     Partial Public Class ProductComponent
+        Inherits Global.CALNENIX.API.Core.BusinessObject
         Implements Global.CALNENIX.API.ProductInfo.IProductComponent
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
         Private Property IProductComponent_ActiveFlag As Boolean Implements Global.CALNENIX.API.ProductInfo.IProductComponent.ActiveFlag
             Get
                 Return S.Value(Of Boolean)(Me, "ActiveFlag")
@@ -642,8 +692,22 @@ Namespace CALNENIX.API.Generated.ProductInfo
         End Property
     End Class
 
+    <Serializable()>
     Partial Public Class ProductComponents
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
         Implements Global.CALNENIX.API.ProductInfo.IProductComponents
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
         Private ReadOnly Property IProductComponents_Item(ByVal index As Integer) As Global.CALNENIX.API.ProductInfo.IProductComponent Implements Global.CALNENIX.API.ProductInfo.IProductComponents.Item
             Get
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.ProductInfo.IProductComponent)
@@ -686,11 +750,11 @@ Namespace CALNENIX.API.Generated.ProductInfo
                 S.SetValue(Me, "Description", value)
             End Set
         End Property
-        Private Property IProductDiscount_DiscountPercentage As Object Implements Global.CALNENIX.API.ProductInfo.IProductDiscount.DiscountPercentage
+        Private Property IProductDiscount_DiscountPercentage As Decimal Implements Global.CALNENIX.API.ProductInfo.IProductDiscount.DiscountPercentage
             Get
-                Return S.Value(Of Object)(Me, "DiscountPercentage")
+                Return S.Value(Of Decimal)(Me, "DiscountPercentage")
             End Get
-            Set(ByVal value As Object)
+            Set(ByVal value As Decimal)
                 S.SetValue(Me, "DiscountPercentage", value)
             End Set
         End Property
@@ -1438,6 +1502,35 @@ Namespace CALNENIX.API.Generated.ProductInfo
     End Class
 
     <Serializable()>
+    Partial Public Class WebThankYouText
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.ProductInfo.IWebThankYouText
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private Property IWebThankYouText_Text As String Implements Global.CALNENIX.API.ProductInfo.IWebThankYouText.Text
+            Get
+                Return S.Value(Of String)(Me, "Text")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "Text", value)
+            End Set
+        End Property
+    End Class
+
+    <Serializable()>
     Partial Public Class WebThankYouTextList
         Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
         Implements Global.CALNENIX.API.ProductInfo.IWebThankYouTextList
@@ -1453,9 +1546,9 @@ Namespace CALNENIX.API.Generated.ProductInfo
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
-        Private ReadOnly Property IWebThankYouTextList_Item(ByVal index As Integer) As Global.CALNENIX.API.Core.IBusinessObject Implements Global.CALNENIX.API.ProductInfo.IWebThankYouTextList.Item
+        Private ReadOnly Property IWebThankYouTextList_Item(ByVal index As Integer) As Global.CALNENIX.API.ProductInfo.IWebThankYouText Implements Global.CALNENIX.API.ProductInfo.IWebThankYouTextList.Item
             Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.Core.IBusinessObject)
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.ProductInfo.IWebThankYouText)
             End Get
         End Property
     End Class

@@ -4,6 +4,21 @@ Imports S = CALNENIX.StandIn.ObjectSupport
 
 Namespace CALNENIX.API.WebInfo
 
+    Public Interface IBadgeTypeCode
+        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.WebInfo.IBadgeTypeCodeItem
+        Property ValidateCode As Boolean
+    End Interface
+
+    Public Interface IBadgeTypeCodeItem
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
+    End Interface
+
+    Public Interface IDCDFile
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
+        Property ValidFrom As Date
+    End Interface
+
     Public Interface ISortProperties
         Inherits Global.CALNENIX.API.Core.IBusinessObject
         Sub Add(ByVal p0 As String, ByVal p1 As Object)
@@ -52,18 +67,18 @@ Namespace CALNENIX.API.WebInfo
         Property MaximumGroupListComparisonPrice As Decimal
         Property MaximumGroupMemberComparisonPrice As Decimal
         Property MeetingBadgeConfigMasterId As Long
-        Property MeetingCapacity As Object
+        Property MeetingCapacity As Integer
         Property MeetingEndDate As Date
         Property MeetingEndTime As Date
         Property MeetingLastRegistrationDate As Date
         Property MeetingLimitedSeatsThreshold As Integer
         Property MeetingLocation As String
-        Property MeetingRegistrations As Object
+        Property MeetingRegistrations As Integer
         Property MeetingStartDate As Date
         Property MeetingStartTime As Date
         Property MeetingTimeZone As String
-        Property MeetingWaitListCapacity As Object
-        Property MeetingWaitListRegistrations As Object
+        Property MeetingWaitListCapacity As Integer
+        Property MeetingWaitListRegistrations As Integer
         Property MemberComparisonPrice As Decimal
         Property MemberPrice As Decimal
         Property MemberSaleEndDate As Date
@@ -136,7 +151,7 @@ Namespace CALNENIX.API.WebInfo
         Property InTributeToDescription As String
         Property LabelName As String
         Property ListDonorAs As String
-        Property ListPrice As Object
+        Property ListPrice As Decimal
         Property LongName As String
         Property MarketCode As String
         Property MasterCustomerId As String
@@ -145,7 +160,7 @@ Namespace CALNENIX.API.WebInfo
         Property MaxBadges As Object
         Property MaxTickets As Object
         Property MbrSubBenefitFlag As Boolean
-        Property MemberPrice As Object
+        Property MemberPrice As Decimal
         Property MembersOnlyFlag As Boolean
         Property OptedOutFlag As Boolean
         Property OrderLineNumber As Integer
@@ -175,7 +190,7 @@ Namespace CALNENIX.API.WebInfo
         Property StartDate As Date
         Property SubCustomerId As Integer
         Property Subsystem As String
-        Property TotalOfYourPrice As Object
+        Property TotalOfYourPrice As Decimal
         Property TributeTypeCode As String
         Property UmbrellaOptionProductId As Long
         Property WebShoppingCartItemId As Long
@@ -187,7 +202,7 @@ Namespace CALNENIX.API.WebInfo
     Public Interface IWebShoppingCartItemBadge
         Inherits Global.CALNENIX.API.Core.IBusinessObject
         Property BadgeTypeCode As Global.CALNENIX.API.Core.ICode
-        Property BadgeTypeCodeString As Object()
+        Property BadgeTypeCodeString As String
         Property City As String
         Property CompanyName As String
         Property CountryCode As String
@@ -249,13 +264,94 @@ Namespace CALNENIX.API.WebInfo
         Function AddNew() As Global.CALNENIX.API.WebInfo.IWebShoppingCartItem
         Sub CopyTo(ByVal p0 As Object, ByVal p1 As Integer)
         Overloads Sub Fill(ByVal ParamArray keys As Object())
-        Sub Remove(ByVal p0 As Global.CALNENIX.API.WebInfo.IWebShoppingCartItem)
+        Sub Remove(ByVal p0 As Object)
         Overloads Function Save() As Nullable(Of Boolean)
     End Interface
 
 End Namespace
 
 Namespace CALNENIX.API.Generated.WebInfo
+
+    <Serializable()>
+    Partial Public Class BadgeTypeCode
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
+        Implements Global.CALNENIX.API.WebInfo.IBadgeTypeCode
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private ReadOnly Property IBadgeTypeCode_Item(ByVal index As Integer) As Global.CALNENIX.API.WebInfo.IBadgeTypeCodeItem Implements Global.CALNENIX.API.WebInfo.IBadgeTypeCode.Item
+            Get
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.WebInfo.IBadgeTypeCodeItem)
+            End Get
+        End Property
+        Private Property IBadgeTypeCode_ValidateCode As Boolean Implements Global.CALNENIX.API.WebInfo.IBadgeTypeCode.ValidateCode
+            Get
+                Return S.Extra(Of Boolean)(Me, "ValidateCode")
+            End Get
+            Set(ByVal value As Boolean)
+                S.SetExtra(Me, "ValidateCode", value)
+            End Set
+        End Property
+    End Class
+
+    <Serializable()>
+    Partial Public Class BadgeTypeCodeItem
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.WebInfo.IBadgeTypeCodeItem
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class DCDFile
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.WebInfo.IDCDFile
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private Property IDCDFile_ValidFrom As Date Implements Global.CALNENIX.API.WebInfo.IDCDFile.ValidFrom
+            Get
+                Return S.Value(Of Date)(Me, "ValidFrom")
+            End Get
+            Set(ByVal value As Date)
+                S.SetValue(Me, "ValidFrom", value)
+            End Set
+        End Property
+    End Class
 
     <Serializable()>
     Partial Public Class SortProperties
@@ -628,11 +724,11 @@ Namespace CALNENIX.API.Generated.WebInfo
                 S.SetValue(Me, "MeetingBadgeConfigMasterId", value)
             End Set
         End Property
-        Private Property ITmarWebProductView_MeetingCapacity As Object Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.MeetingCapacity
+        Private Property ITmarWebProductView_MeetingCapacity As Integer Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.MeetingCapacity
             Get
-                Return S.Value(Of Object)(Me, "MeetingCapacity")
+                Return S.Value(Of Integer)(Me, "MeetingCapacity")
             End Get
-            Set(ByVal value As Object)
+            Set(ByVal value As Integer)
                 S.SetValue(Me, "MeetingCapacity", value)
             End Set
         End Property
@@ -676,11 +772,11 @@ Namespace CALNENIX.API.Generated.WebInfo
                 S.SetValue(Me, "MeetingLocation", value)
             End Set
         End Property
-        Private Property ITmarWebProductView_MeetingRegistrations As Object Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.MeetingRegistrations
+        Private Property ITmarWebProductView_MeetingRegistrations As Integer Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.MeetingRegistrations
             Get
-                Return S.Value(Of Object)(Me, "MeetingRegistrations")
+                Return S.Value(Of Integer)(Me, "MeetingRegistrations")
             End Get
-            Set(ByVal value As Object)
+            Set(ByVal value As Integer)
                 S.SetValue(Me, "MeetingRegistrations", value)
             End Set
         End Property
@@ -708,19 +804,19 @@ Namespace CALNENIX.API.Generated.WebInfo
                 S.SetValue(Me, "MeetingTimeZone", value)
             End Set
         End Property
-        Private Property ITmarWebProductView_MeetingWaitListCapacity As Object Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.MeetingWaitListCapacity
+        Private Property ITmarWebProductView_MeetingWaitListCapacity As Integer Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.MeetingWaitListCapacity
             Get
-                Return S.Value(Of Object)(Me, "MeetingWaitListCapacity")
+                Return S.Value(Of Integer)(Me, "MeetingWaitListCapacity")
             End Get
-            Set(ByVal value As Object)
+            Set(ByVal value As Integer)
                 S.SetValue(Me, "MeetingWaitListCapacity", value)
             End Set
         End Property
-        Private Property ITmarWebProductView_MeetingWaitListRegistrations As Object Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.MeetingWaitListRegistrations
+        Private Property ITmarWebProductView_MeetingWaitListRegistrations As Integer Implements Global.CALNENIX.API.WebInfo.ITmarWebProductView.MeetingWaitListRegistrations
             Get
-                Return S.Value(Of Object)(Me, "MeetingWaitListRegistrations")
+                Return S.Value(Of Integer)(Me, "MeetingWaitListRegistrations")
             End Get
-            Set(ByVal value As Object)
+            Set(ByVal value As Integer)
                 S.SetValue(Me, "MeetingWaitListRegistrations", value)
             End Set
         End Property
@@ -1272,11 +1368,11 @@ Namespace CALNENIX.API.Generated.WebInfo
                 S.SetValue(Me, "ListDonorAs", value)
             End Set
         End Property
-        Private Property IWebShoppingCartItem_ListPrice As Object Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItem.ListPrice
+        Private Property IWebShoppingCartItem_ListPrice As Decimal Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItem.ListPrice
             Get
-                Return S.Value(Of Object)(Me, "ListPrice")
+                Return S.Value(Of Decimal)(Me, "ListPrice")
             End Get
-            Set(ByVal value As Object)
+            Set(ByVal value As Decimal)
                 S.SetValue(Me, "ListPrice", value)
             End Set
         End Property
@@ -1344,11 +1440,11 @@ Namespace CALNENIX.API.Generated.WebInfo
                 S.SetValue(Me, "MbrSubBenefitFlag", value)
             End Set
         End Property
-        Private Property IWebShoppingCartItem_MemberPrice As Object Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItem.MemberPrice
+        Private Property IWebShoppingCartItem_MemberPrice As Decimal Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItem.MemberPrice
             Get
-                Return S.Value(Of Object)(Me, "MemberPrice")
+                Return S.Value(Of Decimal)(Me, "MemberPrice")
             End Get
-            Set(ByVal value As Object)
+            Set(ByVal value As Decimal)
                 S.SetValue(Me, "MemberPrice", value)
             End Set
         End Property
@@ -1584,11 +1680,11 @@ Namespace CALNENIX.API.Generated.WebInfo
                 S.SetValue(Me, "Subsystem", value)
             End Set
         End Property
-        Private Property IWebShoppingCartItem_TotalOfYourPrice As Object Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItem.TotalOfYourPrice
+        Private Property IWebShoppingCartItem_TotalOfYourPrice As Decimal Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItem.TotalOfYourPrice
             Get
-                Return S.Value(Of Object)(Me, "TotalOfYourPrice")
+                Return S.Value(Of Decimal)(Me, "TotalOfYourPrice")
             End Get
-            Set(ByVal value As Object)
+            Set(ByVal value As Decimal)
                 S.SetValue(Me, "TotalOfYourPrice", value)
             End Set
         End Property
@@ -1669,11 +1765,11 @@ Namespace CALNENIX.API.Generated.WebInfo
                 S.SetValue(Me, "BadgeTypeCode", value)
             End Set
         End Property
-        Private Property IWebShoppingCartItemBadge_BadgeTypeCodeString As Object() Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItemBadge.BadgeTypeCodeString
+        Private Property IWebShoppingCartItemBadge_BadgeTypeCodeString As String Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItemBadge.BadgeTypeCodeString
             Get
-                Return S.Value(Of Object())(Me, "BadgeTypeCodeString")
+                Return S.Value(Of String)(Me, "BadgeTypeCodeString")
             End Get
-            Set(ByVal value As Object())
+            Set(ByVal value As String)
                 S.SetValue(Me, "BadgeTypeCodeString", value)
             End Set
         End Property
@@ -2042,7 +2138,7 @@ Namespace CALNENIX.API.Generated.WebInfo
         Private Sub IWebShoppingCartItems_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItems.Fill
             S.FillByKeys(Me, keys)
         End Sub
-        Private Sub IWebShoppingCartItems_Remove(ByVal p0 As Global.CALNENIX.API.WebInfo.IWebShoppingCartItem) Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItems.Remove
+        Private Sub IWebShoppingCartItems_Remove(ByVal p0 As Object) Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItems.Remove
             S.Remove(Me, p0)
         End Sub
         Private Function IWebShoppingCartItems_Save() As Nullable(Of Boolean) Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItems.Save
