@@ -70,9 +70,9 @@ Namespace CALNENIX.API.CachedApplicationData
             Return ApplicationOrganizationUnits(orgId, orgUnitId)
         End Function
 
-        Public ReadOnly Property ApplicationOrganizationUnit(ByVal orgId As String, ByVal orgUnitId As String) As IBusinessObject
+        Public ReadOnly Property ApplicationOrganizationUnit(ByVal orgId As String, ByVal orgUnitId As String) As IApplicationOrganizationUnit
             Get
-                Return CType(First(ApplicationOrganizationUnits(orgId, orgUnitId)), IBusinessObject)
+                Return CType(First(ApplicationOrganizationUnits(orgId, orgUnitId)), IApplicationOrganizationUnit)
             End Get
         End Property
 

@@ -37,6 +37,8 @@ Namespace CALNENIX.API.Core
         Function AddNew() As IBusinessObject
         Function FindObject(ByVal name As Object, Optional ByVal value As Object = Nothing) As IBusinessObject
         Sub Remove(ByVal item As IBusinessObject)
+        ''' <summary>Records that the collection is meant for reading only.</summary>
+        Sub SetCollectionReadOnly()
     End Interface
 
     Partial Public Class BusinessObjectCollection
@@ -66,6 +68,9 @@ Namespace CALNENIX.API.Core
         End Function
         Private Sub IBusinessObjectCollection_Remove(ByVal item As IBusinessObject) Implements IBusinessObjectCollection.Remove
             Remove(item)
+        End Sub
+        Private Sub IBusinessObjectCollection_SetCollectionReadOnly() Implements IBusinessObjectCollection.SetCollectionReadOnly
+            StandIn.ObjectSupport.SetExtra(Me, "ReadOnly", True)
         End Sub
     End Class
 

@@ -10,7 +10,7 @@ Namespace CALNENIX.API.AccountingInfo
         Property CurrencyCodeString As String
         Property PaymentHandlerString As String
         Property ReceiptTypeCodeString As String
-        Property ReceiptTypeInfo As Object
+        Property ReceiptTypeInfo As Global.CALNENIX.API.AccountingInfo.IARReceiptType
     End Interface
 
     Public Interface IARBatchDetails
@@ -206,12 +206,12 @@ Namespace CALNENIX.API.Generated.AccountingInfo
                 S.SetValue(Me, "ReceiptTypeCodeString", value)
             End Set
         End Property
-        Private Property IARBatchDetail_ReceiptTypeInfo As Object Implements Global.CALNENIX.API.AccountingInfo.IARBatchDetail.ReceiptTypeInfo
+        Private Property IARBatchDetail_ReceiptTypeInfo As Global.CALNENIX.API.AccountingInfo.IARReceiptType Implements Global.CALNENIX.API.AccountingInfo.IARBatchDetail.ReceiptTypeInfo
             Get
-                Return S.Value(Of Object)(Me, "ReceiptTypeInfo")
+                Return CType(S.Related(Me, "ReceiptTypeInfo", GetType(Global.CALNENIX.API.AccountingInfo.IARReceiptType)), Global.CALNENIX.API.AccountingInfo.IARReceiptType)
             End Get
-            Set(ByVal value As Object)
-                S.SetValue(Me, "ReceiptTypeInfo", value)
+            Set(ByVal value As Global.CALNENIX.API.AccountingInfo.IARReceiptType)
+                S.SetRelated(Me, "ReceiptTypeInfo", value)
             End Set
         End Property
     End Class

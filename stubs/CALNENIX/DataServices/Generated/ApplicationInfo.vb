@@ -97,6 +97,7 @@ Namespace CALNENIX.API.ApplicationInfo
         Property BillMePurchaseOrderRequiredFlag As Boolean
         Property OrderDomesticShipCountries As Global.CALNENIX.API.ApplicationInfo.IOrderDomesticShipCountrys
         Property SubAuditPersonalQuestion As String
+        Property UseFreeShippingFlag As Boolean
         Property WebDomesticShipViaString As String
         Property WebForeignShipViaString As String
         Function SetCurrentECommerceBatch() As Global.CALNENIX.API.AccountingInfo.IARBatches
@@ -559,6 +560,14 @@ Namespace CALNENIX.API.Generated.ApplicationInfo
             End Get
             Set(ByVal value As String)
                 S.SetValue(Me, "SubAuditPersonalQuestion", value)
+            End Set
+        End Property
+        Private Property IApplicationOrganizationUnit_UseFreeShippingFlag As Boolean Implements Global.CALNENIX.API.ApplicationInfo.IApplicationOrganizationUnit.UseFreeShippingFlag
+            Get
+                Return S.Value(Of Boolean)(Me, "UseFreeShippingFlag")
+            End Get
+            Set(ByVal value As Boolean)
+                S.SetValue(Me, "UseFreeShippingFlag", value)
             End Set
         End Property
         Private Property IApplicationOrganizationUnit_WebDomesticShipViaString As String Implements Global.CALNENIX.API.ApplicationInfo.IApplicationOrganizationUnit.WebDomesticShipViaString

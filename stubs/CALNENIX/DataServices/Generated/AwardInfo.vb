@@ -17,13 +17,17 @@ Namespace CALNENIX.API.AwardInfo
 
     Public Interface IAwardNomineeNomination
         Inherits Global.CALNENIX.API.Core.IBusinessObject
+        Property AwardNomineeId As String
         Property Documents As Global.CALNENIX.API.AwardInfo.IAwardNomineeDocuments
+        Property NominationFeeOrderLineNumber As Integer
+        Property NominationFeeOrderNumber As String
     End Interface
 
     Public Interface IAwardNomineeNominations
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.AwardInfo.IAwardNomineeNomination
         Overloads Sub Fill(ByVal ParamArray keys As Object())
+        Function First() As Global.CALNENIX.API.AwardInfo.IAwardNomineeNomination
         Sub Remove(ByVal p0 As Object)
         Overloads Function Save() As Boolean
     End Interface
@@ -88,7 +92,7 @@ Namespace CALNENIX.API.AwardInfo
 
     Public Interface IOrderDetailAwardNomination
         Inherits Global.CALNENIX.API.Core.IBusinessObject
-        Property AwardNomineeNominationId As String
+        Property AwardNomineeNominationId As Long
         Property IsNewObjectFlag As Boolean
         Property OrderLineNumber As Integer
         Property OrderNumber As String
@@ -184,12 +188,36 @@ Namespace CALNENIX.API.Generated.AwardInfo
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
+        Private Property IAwardNomineeNomination_AwardNomineeId As String Implements Global.CALNENIX.API.AwardInfo.IAwardNomineeNomination.AwardNomineeId
+            Get
+                Return S.Value(Of String)(Me, "AwardNomineeId")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "AwardNomineeId", value)
+            End Set
+        End Property
         Private Property IAwardNomineeNomination_Documents As Global.CALNENIX.API.AwardInfo.IAwardNomineeDocuments Implements Global.CALNENIX.API.AwardInfo.IAwardNomineeNomination.Documents
             Get
                 Return CType(S.Children(Me, "Documents", GetType(Global.CALNENIX.API.AwardInfo.IAwardNomineeDocuments)), Global.CALNENIX.API.AwardInfo.IAwardNomineeDocuments)
             End Get
             Set(ByVal value As Global.CALNENIX.API.AwardInfo.IAwardNomineeDocuments)
                 S.SetRelated(Me, "Documents", value)
+            End Set
+        End Property
+        Private Property IAwardNomineeNomination_NominationFeeOrderLineNumber As Integer Implements Global.CALNENIX.API.AwardInfo.IAwardNomineeNomination.NominationFeeOrderLineNumber
+            Get
+                Return S.Value(Of Integer)(Me, "NominationFeeOrderLineNumber")
+            End Get
+            Set(ByVal value As Integer)
+                S.SetValue(Me, "NominationFeeOrderLineNumber", value)
+            End Set
+        End Property
+        Private Property IAwardNomineeNomination_NominationFeeOrderNumber As String Implements Global.CALNENIX.API.AwardInfo.IAwardNomineeNomination.NominationFeeOrderNumber
+            Get
+                Return S.Value(Of String)(Me, "NominationFeeOrderNumber")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "NominationFeeOrderNumber", value)
             End Set
         End Property
     End Class
@@ -218,6 +246,9 @@ Namespace CALNENIX.API.Generated.AwardInfo
         Private Sub IAwardNomineeNominations_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.AwardInfo.IAwardNomineeNominations.Fill
             S.FillByKeys(Me, keys)
         End Sub
+        Private Function IAwardNomineeNominations_First() As Global.CALNENIX.API.AwardInfo.IAwardNomineeNomination Implements Global.CALNENIX.API.AwardInfo.IAwardNomineeNominations.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.AwardInfo.IAwardNomineeNomination)
+        End Function
         Private Sub IAwardNomineeNominations_Remove(ByVal p0 As Object) Implements Global.CALNENIX.API.AwardInfo.IAwardNomineeNominations.Remove
             S.Remove(Me, p0)
         End Sub
@@ -553,11 +584,11 @@ Namespace CALNENIX.API.Generated.OrderInfo
 
     Partial Public Class OrderDetailAwardNomination
         Implements Global.CALNENIX.API.AwardInfo.IOrderDetailAwardNomination
-        Private Property IOrderDetailAwardNomination_AwardNomineeNominationId As String Implements Global.CALNENIX.API.AwardInfo.IOrderDetailAwardNomination.AwardNomineeNominationId
+        Private Property IOrderDetailAwardNomination_AwardNomineeNominationId As Long Implements Global.CALNENIX.API.AwardInfo.IOrderDetailAwardNomination.AwardNomineeNominationId
             Get
-                Return S.Value(Of String)(Me, "AwardNomineeNominationId")
+                Return S.Value(Of Long)(Me, "AwardNomineeNominationId")
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Long)
                 S.SetValue(Me, "AwardNomineeNominationId", value)
             End Set
         End Property

@@ -169,7 +169,7 @@ Namespace CALNENIX.API.CustomerInfo
         Function DeleteCreditCardOfRecord(ByVal p0 As Long) As Boolean
         Function DeleteCustomerAddress(ByVal p0 As Long, ByVal p1 As String) As Boolean
         Function DeleteRelatedDocument(ByVal p0 As Long) As Boolean
-        Function GetAddressDetailArray(ByVal p0 As Long) As Object
+        Function GetAddressDetailArray(ByVal p0 As Long) As Global.CALNENIX.API.Core.IBusinessObject()
         Function GetInvolvementInfo(ByVal p0 As Boolean) As Global.System.Data.DataSet
         Function GetPotentialOneClickDuplicateCustomer() As String
         Function GetSSOLoginManager() As Global.CALNENIX.SSOLoginManager
@@ -249,7 +249,7 @@ Namespace CALNENIX.API.CustomerInfo
         Property MailStop As String
         Property ManualBadStatusFlag As Boolean
         Property PersonalLine As String
-        Property PrioritySeq As Nullable(Of Integer)
+        Property PrioritySeq As Integer
         Property RecurFlag As Boolean
         Property SeasonalEndDate As Date
         Property SeasonalStartDate As Date
@@ -1545,7 +1545,7 @@ Namespace CALNENIX.API.Generated.CustomerInfo
         Private Function ICustomer_DeleteRelatedDocument(ByVal p0 As Long) As Boolean Implements Global.CALNENIX.API.CustomerInfo.ICustomer.DeleteRelatedDocument
             Return Nothing
         End Function
-        Private Function ICustomer_GetAddressDetailArray(ByVal p0 As Long) As Object Implements Global.CALNENIX.API.CustomerInfo.ICustomer.GetAddressDetailArray
+        Private Function ICustomer_GetAddressDetailArray(ByVal p0 As Long) As Global.CALNENIX.API.Core.IBusinessObject() Implements Global.CALNENIX.API.CustomerInfo.ICustomer.GetAddressDetailArray
             Return Nothing
         End Function
         Private Function ICustomer_GetInvolvementInfo(ByVal p0 As Boolean) As Global.System.Data.DataSet Implements Global.CALNENIX.API.CustomerInfo.ICustomer.GetInvolvementInfo
@@ -2075,11 +2075,11 @@ Namespace CALNENIX.API.Generated.CustomerInfo
                 S.SetValue(Me, "PersonalLine", value)
             End Set
         End Property
-        Private Property ICustomerAddressDetail_PrioritySeq As Nullable(Of Integer) Implements Global.CALNENIX.API.CustomerInfo.ICustomerAddressDetail.PrioritySeq
+        Private Property ICustomerAddressDetail_PrioritySeq As Integer Implements Global.CALNENIX.API.CustomerInfo.ICustomerAddressDetail.PrioritySeq
             Get
-                Return S.Value(Of Nullable(Of Integer))(Me, "PrioritySeq")
+                Return S.Value(Of Integer)(Me, "PrioritySeq")
             End Get
-            Set(ByVal value As Nullable(Of Integer))
+            Set(ByVal value As Integer)
                 S.SetValue(Me, "PrioritySeq", value)
             End Set
         End Property

@@ -319,7 +319,7 @@ Namespace CALNENIX.API.OrderInfo
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderDetail
         Function AddNew() As Global.CALNENIX.API.OrderInfo.IOrderDetail
         Overloads Sub Fill(ByVal ParamArray keys As Object())
-        Function FindAll(ByVal p0 As String, ByVal p1 As Object) As Object
+        Function FindAll(ByVal p0 As String, ByVal p1 As Object) As Global.CALNENIX.API.Core.IBusinessObject()
         Function FindObject(ByVal p0 As String, ByVal p1 As Object) As Global.CALNENIX.API.OrderInfo.IOrderDetail
         Sub Refresh(ByVal p0 As Boolean)
         Sub Remove(ByVal p0 As Global.CALNENIX.API.OrderInfo.IOrderDetail)
@@ -426,7 +426,7 @@ Namespace CALNENIX.API.OrderInfo
         Property TotalWebBillMeNowOrderAmount As Decimal
         Property ValidationIssues As Global.CALNENIX.API.Core.Validation.IIssuesCollection
         Sub AddComponent(ByVal p0 As Long, ByVal p1 As Object)
-        Function AddProduct(ByVal p0 As Long, Optional ByVal p1 As Object = Nothing, Optional ByVal p2 As Object = Nothing) As Object
+        Function AddProduct(ByVal p0 As Long, Optional ByVal p1 As Object = Nothing, Optional ByVal p2 As Object = Nothing) As Global.CALNENIX.API.OrderInfo.IOrderDetail()
         Function AddSubProduct(ByVal p0 As Long, ByVal p1 As Integer) As Boolean
         Function AutoAdjust() As Boolean
         Sub CancelOrder(ByVal p0 As Integer)
@@ -498,8 +498,8 @@ Namespace CALNENIX.API.OrderInfo
 
     Public Interface IOrderQuestions
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderQuestion
-        Function AddNew() As Global.CALNENIX.API.OrderInfo.IOrderQuestion
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.ApplicationInfo.IApplicationQuestionAnswer
+        Function AddNew() As Global.CALNENIX.API.ApplicationInfo.IApplicationQuestionAnswer
     End Interface
 
     Public Interface IParentDetail
@@ -2615,7 +2615,7 @@ Namespace CALNENIX.API.Generated.OrderInfo
         Private Sub IOrderDetails_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.OrderInfo.IOrderDetails.Fill
             S.FillByKeys(Me, keys)
         End Sub
-        Private Function IOrderDetails_FindAll(ByVal p0 As String, ByVal p1 As Object) As Object Implements Global.CALNENIX.API.OrderInfo.IOrderDetails.FindAll
+        Private Function IOrderDetails_FindAll(ByVal p0 As String, ByVal p1 As Object) As Global.CALNENIX.API.Core.IBusinessObject() Implements Global.CALNENIX.API.OrderInfo.IOrderDetails.FindAll
             Return Nothing
         End Function
         Private Function IOrderDetails_FindObject(ByVal p0 As String, ByVal p1 As Object) As Global.CALNENIX.API.OrderInfo.IOrderDetail Implements Global.CALNENIX.API.OrderInfo.IOrderDetails.FindObject
@@ -3348,7 +3348,7 @@ Namespace CALNENIX.API.Generated.OrderInfo
         Private Sub IOrderMaster_AddComponent(ByVal p0 As Long, ByVal p1 As Object) Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.AddComponent
             
         End Sub
-        Private Function IOrderMaster_AddProduct(ByVal p0 As Long, Optional ByVal p1 As Object = Nothing, Optional ByVal p2 As Object = Nothing) As Object Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.AddProduct
+        Private Function IOrderMaster_AddProduct(ByVal p0 As Long, Optional ByVal p1 As Object = Nothing, Optional ByVal p2 As Object = Nothing) As Global.CALNENIX.API.OrderInfo.IOrderDetail() Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.AddProduct
             Return Nothing
         End Function
         Private Function IOrderMaster_AddSubProduct(ByVal p0 As Long, ByVal p1 As Integer) As Boolean Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.AddSubProduct
@@ -3688,13 +3688,13 @@ Namespace CALNENIX.API.Generated.OrderInfo
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
-        Private ReadOnly Property IOrderQuestions_Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderQuestion Implements Global.CALNENIX.API.OrderInfo.IOrderQuestions.Item
+        Private ReadOnly Property IOrderQuestions_Item(ByVal index As Integer) As Global.CALNENIX.API.ApplicationInfo.IApplicationQuestionAnswer Implements Global.CALNENIX.API.OrderInfo.IOrderQuestions.Item
             Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.OrderInfo.IOrderQuestion)
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.ApplicationInfo.IApplicationQuestionAnswer)
             End Get
         End Property
-        Private Function IOrderQuestions_AddNew() As Global.CALNENIX.API.OrderInfo.IOrderQuestion Implements Global.CALNENIX.API.OrderInfo.IOrderQuestions.AddNew
-            Return CType(S.AddNew(Me), Global.CALNENIX.API.OrderInfo.IOrderQuestion)
+        Private Function IOrderQuestions_AddNew() As Global.CALNENIX.API.ApplicationInfo.IApplicationQuestionAnswer Implements Global.CALNENIX.API.OrderInfo.IOrderQuestions.AddNew
+            Return CType(S.AddNew(Me), Global.CALNENIX.API.ApplicationInfo.IApplicationQuestionAnswer)
         End Function
     End Class
 

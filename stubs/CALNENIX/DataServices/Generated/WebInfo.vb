@@ -142,6 +142,7 @@ Namespace CALNENIX.API.WebInfo
         Property AnonymousFlag As Boolean
         Property AnonymousUserId As String
         Property AppealCode As String
+        Property AwardNomineeNominationId As Long
         Property CartItemQuestionnaires As Global.CALNENIX.API.WebInfo.IWebShoppingCartItemQuestionnaires
         Property CurrencyCode As String
         Property CurrencyLockCode As String
@@ -264,6 +265,7 @@ Namespace CALNENIX.API.WebInfo
         Function AddNew() As Global.CALNENIX.API.WebInfo.IWebShoppingCartItem
         Sub CopyTo(ByVal p0 As Object, ByVal p1 As Integer)
         Overloads Sub Fill(ByVal ParamArray keys As Object())
+        Function First() As Global.CALNENIX.API.WebInfo.IWebShoppingCartItem
         Sub Remove(ByVal p0 As Object)
         Overloads Function Save() As Nullable(Of Boolean)
     End Interface
@@ -1296,6 +1298,14 @@ Namespace CALNENIX.API.Generated.WebInfo
                 S.SetValue(Me, "AppealCode", value)
             End Set
         End Property
+        Private Property IWebShoppingCartItem_AwardNomineeNominationId As Long Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItem.AwardNomineeNominationId
+            Get
+                Return S.Value(Of Long)(Me, "AwardNomineeNominationId")
+            End Get
+            Set(ByVal value As Long)
+                S.SetValue(Me, "AwardNomineeNominationId", value)
+            End Set
+        End Property
         Private Property IWebShoppingCartItem_CartItemQuestionnaires As Global.CALNENIX.API.WebInfo.IWebShoppingCartItemQuestionnaires Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItem.CartItemQuestionnaires
             Get
                 Return CType(S.Children(Me, "CartItemQuestionnaires", GetType(Global.CALNENIX.API.WebInfo.IWebShoppingCartItemQuestionnaires)), Global.CALNENIX.API.WebInfo.IWebShoppingCartItemQuestionnaires)
@@ -2138,6 +2148,9 @@ Namespace CALNENIX.API.Generated.WebInfo
         Private Sub IWebShoppingCartItems_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItems.Fill
             S.FillByKeys(Me, keys)
         End Sub
+        Private Function IWebShoppingCartItems_First() As Global.CALNENIX.API.WebInfo.IWebShoppingCartItem Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItems.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.WebInfo.IWebShoppingCartItem)
+        End Function
         Private Sub IWebShoppingCartItems_Remove(ByVal p0 As Object) Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItems.Remove
             S.Remove(Me, p0)
         End Sub
