@@ -51,3 +51,8 @@ namespace Milerel.Logging.Facade { internal enum ServiceUsingMarker { } }
 namespace Milerel.Persistence.Util { internal enum ServiceUsingMarker { } }
 namespace Milerel.ServiceClient.WcfClients { internal enum ServiceUsingMarker { } }
 namespace Milerel.SqlObjects.Generic { internal enum ServiceUsingMarker { } }
+namespace Milerel.DataServices.EF.Model.OBNORA.Customization { internal enum ServiceUsingMarker { } }
+namespace Milerel.DataServices.EF.Model.OBNORA.Reference { internal enum ServiceUsingMarker { } }
+namespace Milerel.DataServices.EF.Model.OBNORA.Activity { internal enum ServiceUsingMarker { } }
+namespace Milerel.DataServices.EF.Model.OBNORA.ComplexTypes { internal enum ServiceUsingMarker { } }
+namespace Milerel.DataServices.EF.Model.OBNORA.EntityModel { internal enum ServiceUsingMarker { } }

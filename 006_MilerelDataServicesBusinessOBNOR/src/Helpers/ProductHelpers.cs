@@ -12,6 +12,7 @@ using Milerel.DataServices.Common.Exceptions;
 using Milerel.DataServices.Common.Helpers;
 using Milerel.DataServices.Common.MilerelAPIIntegration;
 using Milerel.DataServices.EF.Model.OBNORA.DataModel;
+using ProductComponent = Milerel.DataServices.EF.Model.OBNORA.DataModel.ProductComponent;
 using Milerel.Logging;
 using CALNENIX;
 using CALNENIX.API;

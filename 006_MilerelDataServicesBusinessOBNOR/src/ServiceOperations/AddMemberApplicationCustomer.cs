@@ -1,7 +1,6 @@
 using System;
 
 using Milerel.DataServices.EF.Model.OBNORA.DataModel;
-using Milerel.DataServices.Business.OBNORA.Component;
 using Milerel.DataServices.EF.Model.OBNORA.Customization;
 
 using Milerel.DataServices.EF.Model.OBNORA.Customization;

@@ -1,7 +1,6 @@
 using System;
 
 using Milerel.DataServices.EF.Model.OBNORA.DataModel;
-using Milerel.DataServices.Business.OBNORA.Component;
 using Milerel.DataServices.EF.Model.OBNORA.Reference;
 using Milerel.DataServices.Common.Interfaces;
 using Milerel.DataServices.EF.Model.OBNORA.Customization;

@@ -11,7 +11,6 @@ using Milerel.DataServices.Business.Base.Helpers;
 using CALNENIX.API.CustomerInfo;
 using CALNENIX.Enumerations;
 using CALNENIX.API.Core.Validation;
-using EntityConversionHelper;
 
 namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
 {

@@ -1,6 +1,5 @@
 using System;
 using CALNENIX;
-using CALNENIX = CALNENIX.Global;
 
 using Milerel.Logging;
 using Milerel.Core;

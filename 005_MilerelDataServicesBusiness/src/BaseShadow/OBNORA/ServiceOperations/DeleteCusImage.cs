@@ -12,7 +12,6 @@ using CALNENIX.API.ApplicationInfo;
 using CALNENIX.Enumerations;
 using CALNENIX.Server.BusinessMessages.FileUploadDownload;
 using CALNENIX.ThirdPartyInterfaces;
-using ErrorControl;
 using Milerel.Logging;
 using System.Data.Services;
 

@@ -10,7 +10,6 @@ using CALNENIX.API.CustomerInfo;
 using CALNENIX.Enumerations;
 using CALNENIX.Server.BusinessMessages.FileUploadDownload;
 using CALNENIX.ThirdPartyInterfaces;
-using ErrorControl;
 using Milerel.Logging;
 using System.Data.Services;
 

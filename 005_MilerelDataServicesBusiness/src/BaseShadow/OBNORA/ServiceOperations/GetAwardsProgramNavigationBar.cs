@@ -1,4 +1,5 @@
 using System.Linq;
+using System.Data.Objects.DataClasses;
 using System.Collections.Generic;
 using Milerel.DataServices.Business.Base;
 using Milerel.DataServices.Common.Interfaces;

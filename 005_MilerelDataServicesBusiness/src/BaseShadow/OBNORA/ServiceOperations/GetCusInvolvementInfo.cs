@@ -10,7 +10,6 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
     using Milerel.DataServices.Business.Base;
     using CALNENIX.API.CustomerInfo;
     using CALNENIX.Configuration;
-    using Milerel.DataServices.Business.Base.DataTableExports;
     using CALNENIX.API.ApplicationInfo;
     using System.Configuration;
     using System.Globalization;

@@ -14,7 +14,6 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
     using CALNENIX.API.WebInfo;
     using CALNENIX.API.CachedApplicationData;		
 	using static CALNENIX.Global;
-	using System.Linq.Dynamic;
 	using System.Collections.Generic;
     using System.Data;
 	using CALNENIX.API.CoreData;

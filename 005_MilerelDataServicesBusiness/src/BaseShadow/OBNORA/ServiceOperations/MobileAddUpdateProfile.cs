@@ -10,7 +10,6 @@ using CALNENIX.API.CachedApplicationData;
 using System.Collections.Generic;
 using System.Linq;
 using Milerel.DataServices.Business.Base.Helpers;
-using Milerel.DataServices.EF.Model.StateProvider;
 using Milerel.Logging;
 using Milerel.DataServices.Serialization;
 using CALNENIX.API.ApplicationInfo;

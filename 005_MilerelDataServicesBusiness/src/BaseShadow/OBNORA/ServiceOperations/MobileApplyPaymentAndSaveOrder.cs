@@ -1,7 +1,6 @@
 using System;
 using System.Linq;
 using Milerel.DataServices.Business.Base.Helpers;
-using Milerel.DataServices.Business.Base.Services;
 using Milerel.DataServices.Common.Interfaces;
 using Milerel.DataServices.EF.Model.OBNORA.DataModel;
 using CALNENIX.API.OrderInfo;

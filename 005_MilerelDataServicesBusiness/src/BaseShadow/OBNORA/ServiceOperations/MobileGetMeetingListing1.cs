@@ -1,4 +1,3 @@
-using Microsoft.Http;
 using Milerel.DataServices.Business.Base.DTOs;
 using Milerel.DataServices.Business.Base.Helpers;
 using Milerel.DataServices.Common.Interfaces;

@@ -22,9 +22,7 @@ using CALNENIX.DALFactory;
 using CALNENIX.API.CachedApplicationData;
 using CALNENIX.Data.DALS.API;
 using System.Security.Cryptography;
-using Microsoft.Http.Security.Signature;
 using System.Data.Objects;
-using Microsoft.Http;
 using Milerel.DataServices.Common;
 
 namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations

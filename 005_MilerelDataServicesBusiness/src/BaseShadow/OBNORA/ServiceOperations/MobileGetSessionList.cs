@@ -20,7 +20,7 @@ using Milerel.DataServices.Common.Interfaces;
 using Milerel.DataServices.Common.MessageContracts;
 using Milerel.DataServices.Business;
 using Milerel.DataServices.Business.Base;
-using Milerel.DataServices.Business.Base.EntityCollection;
+using System.Data.Objects.DataClasses;
 using Milerel.DataServices.Business.Base.Helpers;
 using Milerel.DataServices.EF.Model.OBNORA;
 using Milerel.DataServices.EF.Model.OBNORA.DataModel;

@@ -9,7 +9,7 @@ using CALNENIX.API.Base;
 
 using Milerel.DataServices.Business;
 using Milerel.DataServices.Business.Base;
-using Milerel.DataServices.Business.Base.EntityCollection;
+using System.Data.Objects.DataClasses;
 using Milerel.DataServices.Business.Base.Helpers;
 using Milerel.DataServices.Common;
 using Milerel.DataServices.Common.Interfaces;

@@ -11,7 +11,7 @@ using System.Data;
 
 using Milerel.DataServices.Business;
 using Milerel.DataServices.Business.Base;
-using Milerel.DataServices.Business.Base.EntityCollection;
+using System.Data.Objects.DataClasses;
 using Milerel.DataServices.Business.Base.Helpers;
 using Milerel.DataServices.Common;
 using Milerel.DataServices.Common.Interfaces;

@@ -3,7 +3,6 @@ using DS = Milerel.DataServices.Common.Interfaces;
 using Milerel.Logging;
 using P5_Extensions = Milerel.DataServices.Business.Base.Helpers;
 using P5_Serialization = Milerel.DataServices.Serialization;
-using CALNENIX = CALNENIX.Global;
 using Sql = CALNENIX.SqlObjects;
 using Milerel.Persistence;
 using System;
@@ -48,7 +47,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                                        input.SubCustomerID, input.ProductID,
                                        input.StartIndex, input.ItemsPerPage, input.SearchTerm, isStaff);
 
-                Sql.IQueryResult result = CALNENIX.App.Execute(req);
+                Sql.IQueryResult result = CALNENIX.Global.App.Execute(req);
 
                 if (result.Success == true && result.DataSet != null && result.DataSet.Tables.Count > 0)
                 {

@@ -1,9 +1,7 @@
-using EF = Milerel.DataServices.EF.Model.OBNORA.DataModel;
 using DS = Milerel.DataServices.Common.Interfaces;
 using Milerel.Logging;
 using P5_Extensions = Milerel.DataServices.Business.Base.Helpers;
 using P5_Serialization = Milerel.DataServices.Serialization;
-using CALNENIX = CALNENIX.Global;
 using SSO = Milerel.DataServices.Business.Base.MilerelSSO;
 using Sql = CALNENIX.SqlObjects;
 using Api = CALNENIX.API.Core;
@@ -20,6 +18,7 @@ using CALNENIX.SqlObjects;
 
 namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
 {
+    using EF = Milerel.DataServices.EF.Model.OBNORA.DataModel;
     class MobileValidateUserCredentials : IServiceOperationManager
     {
         private static Logger _logger = LogManager.GetCurrentClassLogger();
@@ -405,7 +404,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
 
                 qryRequest = new QueryRequest(spRequest);
 
-                qResults = CALNENIX.App.Execute(qryRequest);
+                qResults = CALNENIX.Global.App.Execute(qryRequest);
             }
             catch (Exception ex)
             {
@@ -436,7 +435,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
 
                 qryRequest = new QueryRequest(spRequest);
 
-                qResults = CALNENIX.App.Execute(qryRequest);
+                qResults = CALNENIX.Global.App.Execute(qryRequest);
             }
 
             catch(Exception ex)
@@ -464,7 +463,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                 
                 qryRequest = new QueryRequest(spRequest);
 
-                CALNENIX.App.Execute(qryRequest);
+                CALNENIX.Global.App.Execute(qryRequest);
             }
 
             catch(Exception ex)

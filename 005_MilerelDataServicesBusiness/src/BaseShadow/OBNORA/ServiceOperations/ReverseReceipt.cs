@@ -2,6 +2,7 @@ using Milerel.DataServices.Business.Base.Helpers;
 using Milerel.DataServices.Common.Interfaces;
 using Milerel.DataServices.Core.Provider;
 using Milerel.DataServices.EF.Model.OBNORA;
+using DataModel = Milerel.DataServices.EF.Model.OBNORA.DataModel;
 using CALNENIX;
 using CALNENIX.API.Core.Validation;
 using CALNENIX.Enumerations;

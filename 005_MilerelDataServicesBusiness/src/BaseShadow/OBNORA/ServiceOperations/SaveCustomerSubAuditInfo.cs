@@ -7,6 +7,7 @@ using Milerel.DataServices.Core.Provider;
 using Milerel.DataServices.Business.Base.Helpers;
 using Milerel.DataServices.Business.Base.Helpers.Helpers;
 using Milerel.DataServices.EF.Model.OBNORA;
+using DataModel = Milerel.DataServices.EF.Model.OBNORA.DataModel;
 using CALNENIX.API.CustomerInfo;
 using Milerel.Logging;
 

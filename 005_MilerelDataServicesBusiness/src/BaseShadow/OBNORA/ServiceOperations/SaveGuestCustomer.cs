@@ -1,9 +1,9 @@
 using Milerel.DataServices.Business.Base.Helpers;
 using Milerel.DataServices.Business.Base.Helpers.Helpers;
-using UserNameGeneratorNCL;
 using Milerel.DataServices.Common.Interfaces;
 using Milerel.DataServices.Core.Provider;
 using Milerel.DataServices.EF.Model.OBNORA;
+using DataModel = Milerel.DataServices.EF.Model.OBNORA.DataModel;
 using CALNENIX;
 using Milerel.DataServices.Common.Exceptions;
 using Milerel.Persistence;
