@@ -29,3 +29,26 @@ namespace Milerel.DataServices.Common.Exceptions
         public RuntimeException(string message, Exception inner) : base(message, inner) { }
     }
 }
+
+namespace Milerel.DataServices.Common.Exceptions
+{
+    /// <summary>Builds the faults a data-service operation throws back to its caller (HTTP 400).</summary>
+    public static class ExceptionManager
+    {
+        public static System.Data.Services.DataServiceException CreateException(string message)
+        {
+            return new System.Data.Services.DataServiceException(400, message);
+        }
+
+        /// <summary>The message lists a business-object collection's validation issues.</summary>
+        public static System.Data.Services.DataServiceException CreateValidationException(string message, IEnumerable validationIssues)
+        {
+            return new System.Data.Services.DataServiceException(400, "ValidationIssues", message, "en-US", new BusinessException(validationIssues));
+        }
+
+        public static System.Data.Services.DataServiceException CreateValidationIssueException(string message, string friendlyMessage)
+        {
+            return new System.Data.Services.DataServiceException(400, friendlyMessage, message, "en-US", null);
+        }
+    }
+}

@@ -1,4 +1,4 @@
-// Stand-in for the platform's helpers (Milerel.DataServices.Common.Helpers.Utils): the signed-in
+// Stand-in for the platform's helpers (Utils, ReflectionHelper, Constants): the signed-in
 // user's organisation, the operator name, the upload path and other settings come from the host's
 // appSettings; with a web request, the user comes from it.
 using System;
@@ -44,5 +44,33 @@ namespace Milerel.DataServices.Common.Helpers
         }
 
         public static void WriteToLog(string message, Exception ex = null) { _logger.ErrorException(message, ex); }
+    }
+}
+
+namespace Milerel.DataServices.Common.Helpers
+{
+    public static class ReflectionHelper
+    {
+        /// <summary>The name of the property a lambda such as x => x.Name reads.</summary>
+        public static string GetPropertyName<T, TProperty>(System.Linq.Expressions.Expression<Func<T, TProperty>> property)
+        {
+            var body = property.Body as System.Linq.Expressions.UnaryExpression;
+            var member = (System.Linq.Expressions.MemberExpression)(body != null ? body.Operand : property.Body);
+            return member.Member.Name;
+        }
+
+        /// <summary>The folder the running program's assemblies are in.</summary>
+        public static string GetBinFolderPath() { return AppDomain.CurrentDomain.BaseDirectory; }
+    }
+}
+
+namespace Milerel.DataServices.Common.CodeTable
+{
+    public static class Constants
+    {
+        public static class Characters
+        {
+            public const string Dash = "-";
+        }
     }
 }

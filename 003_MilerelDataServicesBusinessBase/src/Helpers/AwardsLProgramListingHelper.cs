@@ -109,7 +109,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
       else
       {
         _logger.Debug("Getting products pricing information from ApplicationDataCache.");
-        ITmarWebProductViewList productViewList = CachedApplicationData.ApplicationDataCache.get_GetWebEnabledProductsWithPriceFromCache(array, strArray, input.CurrencyCode, ProductHelpers.BaseCurrency, ProductHelpers.ListRateStructure, ProductHelpers.MemberRateStructure);
+        ITmarWebProductViewList productViewList = CALNENIX.API.CachedApplicationData.ApplicationDataCache.get_GetWebEnabledProductsWithPriceFromCache(array, strArray, input.CurrencyCode, ProductHelpers.BaseCurrency, ProductHelpers.ListRateStructure, ProductHelpers.MemberRateStructure);
         foreach (ITmarWebProductView productView in (System.Collections.IEnumerable) productViewList)
         {
           long productId = productView.ProductId;

@@ -893,8 +893,8 @@ namespace Milerel.DataServices.Business.Base.Helpers
             // read once per product there.
             return ContextCache.GetOrAdd<string>
             (
-                cacheKey: "Keywords_" + productId,
-                provider: () => GetKeywordsForProductFromDB(productId)
+                key: "Keywords_" + productId,
+                addFunc: () => GetKeywordsForProductFromDB(productId)
             );
         }
 
@@ -1271,8 +1271,8 @@ namespace Milerel.DataServices.Business.Base.Helpers
             // of the first call for a product decides the result for later calls.
             var relatedLinks = ContextCache.GetOrAdd<List<ProductRelatedLink>>
             (
-                    cacheKey: "RelatedLinksList_" + ProductId,
-                    provider: () => GetRelatedLinksListFromDB(ProductId, SubsystemCode)
+                    key: "RelatedLinksList_" + ProductId,
+                    addFunc: () => GetRelatedLinksListFromDB(ProductId, SubsystemCode)
             );
 
             if (relatedLinks == null) return null;
@@ -1332,8 +1332,8 @@ namespace Milerel.DataServices.Business.Base.Helpers
         {
             var relatedFiles = ContextCache.GetOrAdd<List<ProductRelatedFile>>
             (
-                    cacheKey: "RelatedFiles_" + ProductId,
-                    provider: () => GetRelatedFilesListFromDB(ProductId)
+                    key: "RelatedFiles_" + ProductId,
+                    addFunc: () => GetRelatedFilesListFromDB(ProductId)
             );
 
             if (relatedFiles == null) return null;
@@ -1388,8 +1388,8 @@ namespace Milerel.DataServices.Business.Base.Helpers
         {
             var relatedProducts = ContextCache.GetOrAdd<List<ProductRelation>>
             (
-               cacheKey: $"UpdateRelatedProducts_{productId}_{rateStructures}_{requestedCurrency}",
-               provider: () => UpdateRelatedProductsFromDB(productId, rateStructures, requestedCurrency)
+               key: $"UpdateRelatedProducts_{productId}_{rateStructures}_{requestedCurrency}",
+               addFunc: () => UpdateRelatedProductsFromDB(productId, rateStructures, requestedCurrency)
            );
 
             if (relatedProducts == null) return null;

@@ -953,8 +953,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
                     // still returned.
                     try
                     {
-                        IApplicationDataCache applicationDataCache = ApplicationDataCache;
-                        ITmarWebProductViewList meetingView = applicationDataCache.get_GetWebEnabledProductsWithPriceFromCache(detail.ProductId.ToString().Trim().Split(new char[] { ',' }, StringSplitOptions.RemoveEmptyEntries), ProductHelpers.ListRateStructure.Trim().Split(new char[] { ',' }, StringSplitOptions.RemoveEmptyEntries), ProductHelpers.BaseCurrency, ProductHelpers.BaseCurrency, ProductHelpers.ListRateStructure, ProductHelpers.MemberRateStructure);
+                        ITmarWebProductViewList meetingView = ApplicationDataCache.get_GetWebEnabledProductsWithPriceFromCache(detail.ProductId.ToString().Trim().Split(new char[] { ',' }, StringSplitOptions.RemoveEmptyEntries), ProductHelpers.ListRateStructure.Trim().Split(new char[] { ',' }, StringSplitOptions.RemoveEmptyEntries), ProductHelpers.BaseCurrency, ProductHelpers.BaseCurrency, ProductHelpers.ListRateStructure, ProductHelpers.MemberRateStructure);
                         if (meetingView != null && meetingView.Count > 0)
                         {
                             ITmarWebProductView item = meetingView[0];
