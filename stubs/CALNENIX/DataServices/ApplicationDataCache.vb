@@ -76,6 +76,60 @@ Namespace CALNENIX.API.CachedApplicationData
             End Get
         End Property
 
+        Public Function OrganizationUnit(ByVal orgId As String, ByVal orgUnitId As String) As IApplicationOrganizationUnit
+            Return ApplicationOrganizationUnit(orgId, orgUnitId)
+        End Function
+
+        ''' <summary>All countries (the ApplicationCountries table).</summary>
+        Public ReadOnly Property Countries As IApplicationCountries
+            Get
+                Return CType(Fill(GetType(IApplicationCountries)), IApplicationCountries)
+            End Get
+        End Property
+
+        Public ReadOnly Property Country(ByVal countryCode As String) As IApplicationCountry
+            Get
+                Return CType(First(Fill(GetType(IApplicationCountries), "CountryCode", countryCode)), IApplicationCountry)
+            End Get
+        End Property
+
+        ''' <summary>A rate structure of a unit: the RateStructures row (OrganizationId, OrganizationUnitId,
+        ''' RateStructure, Description).</summary>
+        Public ReadOnly Property RateStructure(ByVal orgId As String, ByVal orgUnitId As String, ByVal code As String) As RateStructureInfo
+            Get
+                Dim t As DataTable = StandIn.Database.Data.Tables("RateStructures")
+                If t Is Nothing Then Return Nothing
+                For Each r As DataRow In t.Rows
+                    If r.RowState <> DataRowState.Deleted AndAlso Convert.ToString(r("OrganizationId")) = orgId AndAlso Convert.ToString(r("OrganizationUnitId")) = orgUnitId AndAlso
+                       String.Equals(Convert.ToString(r("RateStructure")), code, StringComparison.OrdinalIgnoreCase) Then
+                        Return New RateStructureInfo With {.RateStructure = Convert.ToString(r("RateStructure")), .Description = If(t.Columns.Contains("Description"), Convert.ToString(r("Description")), "")}
+                    End If
+                Next
+                Return Nothing
+            End Get
+        End Property
+
+        ''' <summary>The package a rate code of a product includes: the RateCodePackageComponents row
+        ''' (ProductId, RateStructure, RateCode, PackageProductCode) as (rate structure, rate code, package).</summary>
+        Public ReadOnly Property RateCodePackageComponent(ByVal productId As Long, ByVal rateStructure As String, ByVal rateCode As String) As Tuple(Of String, String, String)
+            Get
+                Dim t As DataTable = StandIn.Database.Data.Tables("RateCodePackageComponents")
+                If t Is Nothing Then Return Nothing
+                For Each r As DataRow In t.Rows
+                    If r.RowState <> DataRowState.Deleted AndAlso Convert.ToString(r("ProductId")) = CStr(productId) AndAlso
+                       String.Equals(Convert.ToString(r("RateStructure")), rateStructure, StringComparison.OrdinalIgnoreCase) AndAlso
+                       String.Equals(Convert.ToString(r("RateCode")), rateCode, StringComparison.OrdinalIgnoreCase) Then
+                        Return Tuple.Create(rateStructure, rateCode, Convert.ToString(r("PackageProductCode")))
+                    End If
+                Next
+                Return Nothing
+            End Get
+        End Property
+
+        ''' <summary>Nothing is cached, so there is nothing to drop.</summary>
+        Public Sub DeleteFromWebProductCache(ByVal productId As Object)
+        End Sub
+
         ''' <summary>The customer linked to an organization unit (its LinkMasterCustomerId / LinkSubCustomerId).</summary>
         Public ReadOnly Property ApplicationOrganizationUnitLinkCustomer(ByVal orgId As String, ByVal orgUnitId As String) As API.CustomerInfo.ICustomer
             Get
@@ -182,6 +236,12 @@ Namespace CALNENIX.API.CachedApplicationData
             Next
             Return list
         End Function
+        Public ReadOnly Property LoadProductPricesFromCache(ByVal productId As String, ByVal rateStructure As String) As List(Of YourPriceItem)
+            Get
+                Return LoadProductPricesFromCacheByCurrency(productId, rateStructure, Nothing, Nothing)
+            End Get
+        End Property
+
         Public Function get_LoadProductPricesFromCacheByCurrency(ByVal productId As String, ByVal rateStructure As String, ByVal baseCurrency As String, ByVal requestedCurrency As String) As List(Of YourPriceItem)
             Return LoadProductPricesFromCacheByCurrency(productId, rateStructure, baseCurrency, requestedCurrency)
         End Function
@@ -247,6 +307,7 @@ Namespace CALNENIX.API.CachedApplicationData
 
     <Serializable()> Public Class RateStructureInfo
         Public Property RateStructure As String
+        Public Property Description As String
     End Class
 
     <Serializable()> Public Class YourPriceItem

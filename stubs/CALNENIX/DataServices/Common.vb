@@ -1,4 +1,4 @@
-' Stand-in: the platform's small helpers that the data services call (CALNENIX.Common, CALNENIX.Utilities).
+' Stand-in: the platform's small helpers that the data services call (CALNENIX.Common).
 Imports System.Data
 
 Namespace CALNENIX.Common
@@ -28,19 +28,6 @@ Namespace CALNENIX.Common
         End Function
     End Class
 
-    ''' <summary>Stored secrets: the stand-in keeps them as plain text, so Decrypt gives the text back.</summary>
-    Public NotInheritable Class Encryption
-        Private Sub New()
-        End Sub
-        Public Shared Function Decrypt(ByVal value As String) As String
-            Return value
-        End Function
-    End Class
-
-End Namespace
-
-Namespace CALNENIX.Utilities
-
     Public NotInheritable Class Utilities
         Private Sub New()
         End Sub
@@ -52,4 +39,14 @@ Namespace CALNENIX.Utilities
         End Function
     End Class
 
+    ''' <summary>Stored secrets: the stand-in keeps them as plain text, so Decrypt gives the text back.</summary>
+    Public NotInheritable Class Encryption
+        Private Sub New()
+        End Sub
+        Public Shared Function Decrypt(ByVal value As String) As String
+            Return value
+        End Function
+    End Class
+
 End Namespace
+

@@ -10,6 +10,11 @@ Namespace CALNENIX.API.Core
         Sub SetPropertyValue(ByVal name As String, ByVal value As Object)
         Sub SetPropertyValue(ByVal info As IPropertyInfo, ByVal value As Object, ByVal flags As ValuePropogationFlags)
         ReadOnly Property Schema As ISchema
+        ReadOnly Property IsNewObjectFlag As Boolean
+        ''' <summary>The item's key values joined by '|'.</summary>
+        ReadOnly Property UniqueKey As String
+        ''' <summary>Whether a property of this item may not be written.</summary>
+        Property [ReadOnly](ByVal name As String) As Boolean
     End Interface
 
     Partial Public Class BusinessObject
@@ -22,6 +27,25 @@ Namespace CALNENIX.API.Core
         Private Sub IBusinessObject_SetPropertyValue(ByVal info As IPropertyInfo, ByVal value As Object, ByVal flags As ValuePropogationFlags) Implements IBusinessObject.SetPropertyValue
             StandIn.ObjectSupport.SetValue(Me, info.Name, value)
         End Sub
+        Private ReadOnly Property IBusinessObject_IsNewObjectFlag As Boolean Implements IBusinessObject.IsNewObjectFlag
+            Get
+                Return StandIn.ObjectSupport.IsNew(Me)
+            End Get
+        End Property
+        Private ReadOnly Property IBusinessObject_UniqueKey As String Implements IBusinessObject.UniqueKey
+            Get
+                If Row Is Nothing Then Return ""
+                Return String.Join("|", StandIn.ObjectSupport.KeyColumns(Row.Table.TableName).Select(Function(k) Convert.ToString(ColumnValue(k))))
+            End Get
+        End Property
+        Private Property IBusinessObject_ReadOnly(ByVal name As String) As Boolean Implements IBusinessObject.ReadOnly
+            Get
+                Return StandIn.ObjectSupport.Extra(Of Boolean)(Me, StandIn.ObjectSupport.Key("ReadOnly", name))
+            End Get
+            Set(value As Boolean)
+                StandIn.ObjectSupport.SetExtra(Me, StandIn.ObjectSupport.Key("ReadOnly", name), value)
+            End Set
+        End Property
         Private ReadOnly Property IBusinessObject_Schema As ISchema Implements IBusinessObject.Schema
             Get
                 Return Schema
@@ -126,12 +150,32 @@ Namespace CALNENIX.API.Core
 
     Partial Public Interface ICodeList
         Function Contains(ByVal code As String) As Boolean
+        ''' <summary>The list's first member (Nothing for an empty list).</summary>
+        ReadOnly Property DefaultCode As ICodeListMember
     End Interface
 
     Partial Public Class CodeList
         Private Function ICodeList_Contains(ByVal code As String) As Boolean Implements ICodeList.Contains
             Return Item(code) IsNot Nothing
         End Function
+        Private ReadOnly Property ICodeList_DefaultCode As ICodeListMember Implements ICodeList.DefaultCode
+            Get
+                Return Me.Cast(Of ICodeListMember)().FirstOrDefault()
+            End Get
+        End Property
+    End Class
+
+    Partial Public Interface ISchema
+        ''' <summary>The property info of this name (Nothing when the schema has none).</summary>
+        Default ReadOnly Property Item(ByVal name As String) As IPropertyInfo
+    End Interface
+
+    Partial Public Class Schema
+        Private ReadOnly Property ISchema_Item(ByVal name As String) As IPropertyInfo Implements ISchema.Item
+            Get
+                Return PropertyInfoList(name)
+            End Get
+        End Property
     End Class
 
     ''' <summary>When a property may not be written.</summary>

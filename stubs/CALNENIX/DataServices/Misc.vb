@@ -24,6 +24,35 @@ Namespace CALNENIX.API.Core
         Public Property ShowInResults As Boolean = True
     End Class
 
+    ''' <summary>The rows a search found: the target collection's items as a table.</summary>
+    <Serializable()> Public Class SearchResults
+        Private ReadOnly _search As SearchObject
+        Public Sub New(ByVal search As SearchObject)
+            _search = search
+        End Sub
+        Public ReadOnly Property Collection As IBusinessObjectCollection
+            Get
+                Return _search.Target
+            End Get
+        End Property
+        Public ReadOnly Property Count As Integer
+            Get
+                Return If(_search.Target Is Nothing, 0, _search.Target.Count)
+            End Get
+        End Property
+        Public ReadOnly Property Table As DataTable
+            Get
+                Dim rows = If(_search.Target Is Nothing, New List(Of BusinessObject), _search.Target.Cast(Of Object)().OfType(Of BusinessObject)().Where(Function(b) b.Row IsNot Nothing).ToList())
+                If rows.Count = 0 Then Return New DataTable("Results")
+                Dim t As DataTable = rows(0).Row.Table.Clone()
+                For Each b As BusinessObject In rows
+                    t.ImportRow(b.Row)
+                Next
+                Return t
+            End Get
+        End Property
+    End Class
+
     ''' <summary>A search over a collection: each query parameter (a "Class.Property" name is taken by its
     ''' property name) must equal its value.</summary>
     <Serializable()> Public Class SearchObject
@@ -34,11 +63,7 @@ Namespace CALNENIX.API.Core
         Public Property OrganizationUnitId As String
         Public Property Target As IBusinessObjectCollection
         Public ReadOnly Property Parameters As New SearchParameterList
-        Public ReadOnly Property Results As IBusinessObjectCollection
-            Get
-                Return Target
-            End Get
-        End Property
+        Public ReadOnly Property Results As New SearchResults(Me)
         Public Sub ApplyTo(ByVal filter As Filter)
             filter.Reset()
             For Each p As SearchProperty In Parameters

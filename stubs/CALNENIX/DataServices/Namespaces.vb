@@ -331,6 +331,11 @@ Namespace CALNENIX.Types.Security
         None
     End Enum
 End Namespace
+Namespace CALNENIX.Utilities
+    Friend Enum DataServicesUsingMarker
+        None
+    End Enum
+End Namespace
 Namespace CALNENIX.VAF
     Friend Enum DataServicesUsingMarker
         None

@@ -18,7 +18,7 @@ Namespace CALNENIX.SqlObjects
     <Serializable()> Public Class StoredProcedureParameterItem
         Public Property Name As String
         Public Property Value As Object
-        Public Property Direction As ParameterDirection = ParameterDirection.Input
+        Public Property Direction As StoredProcedureParameterDirection = StoredProcedureParameterDirection.Input
         Public Property DbType As DbType = DbType.String
         Public Sub New()
         End Sub
@@ -26,11 +26,16 @@ Namespace CALNENIX.SqlObjects
             Me.Name = name : Me.Value = value
         End Sub
         Public Sub New(ByVal name As String, ByVal value As Object, ByVal direction As ParameterDirection)
-            Me.Name = name : Me.Value = value : Me.Direction = direction
+            Me.Name = name : Me.Value = value : Me.Direction = CType(CInt(direction), StoredProcedureParameterDirection)
         End Sub
         Public Sub New(ByVal name As String, ByVal value As Object, ByVal direction As StoredProcedureParameterDirection)
-            Me.New(name, value, CType(CInt(direction), ParameterDirection))
+            Me.Name = name : Me.Value = value : Me.Direction = direction
         End Sub
+        Public ReadOnly Property IsInput As Boolean
+            Get
+                Return Direction = StoredProcedureParameterDirection.Input OrElse Direction = StoredProcedureParameterDirection.InputOutput
+            End Get
+        End Property
     End Class
 
     <Serializable()> Public Class StoredProcedureParameterItemCollection
@@ -47,6 +52,8 @@ Namespace CALNENIX.SqlObjects
 
     Public Interface IBaseRequest
         Property RequestName As String
+        ''' <summary>The request as SQL text (for messages; the stand-in database does not run it).</summary>
+        ReadOnly Property SQL As String
     End Interface
 
     Public Interface IStoredProcedureRequest
@@ -72,6 +79,11 @@ Namespace CALNENIX.SqlObjects
             End Set
         End Property
         Public ReadOnly Property InvocationParameters As New StoredProcedureParameterItemCollection Implements IStoredProcedureRequest.InvocationParameters
+        Public ReadOnly Property SQL As String Implements IBaseRequest.SQL
+            Get
+                Return "EXEC " & StoredProcedureName & " " & String.Join(", ", InvocationParameters.Select(Function(p) p.Name & " = " & Common.Functions.QuoteString(p.Value)))
+            End Get
+        End Property
     End Class
 
     ''' <summary>A column value of an insert or update request: table, column, parameter name, value.</summary>
@@ -94,6 +106,11 @@ Namespace CALNENIX.SqlObjects
         Public Sub New(ByVal tableName As String)
             Me.TableName = tableName
         End Sub
+        Public ReadOnly Property SQL As String Implements IBaseRequest.SQL
+            Get
+                Return "INSERT INTO " & TableName
+            End Get
+        End Property
         Public Property TableName As String
         Public Property RequestName As String Implements IBaseRequest.RequestName
         ''' <summary>The column values of the new row.</summary>
@@ -105,6 +122,11 @@ Namespace CALNENIX.SqlObjects
         Public Sub New(ByVal tableName As String)
             Me.TableName = tableName
         End Sub
+        Public ReadOnly Property SQL As String Implements IBaseRequest.SQL
+            Get
+                Return "UPDATE " & TableName
+            End Get
+        End Property
         Public Property TableName As String
         Public Property RequestName As String Implements IBaseRequest.RequestName
         ''' <summary>The new column values.</summary>
@@ -181,6 +203,11 @@ Namespace CALNENIX.DataAccess
         Public Property RequestName As String Implements SqlObjects.IBaseRequest.RequestName
         Public Property Sql As String
         Public Property Parameters As Object
+        Private ReadOnly Property IBaseRequest_SQL As String Implements SqlObjects.IBaseRequest.SQL
+            Get
+                Return Sql
+            End Get
+        End Property
     End Class
 
     <Serializable()> Public Class RequestSet
@@ -264,13 +291,13 @@ Namespace CALNENIX.StandIn
             Select Case True
                 Case TypeOf request Is SqlObjects.IStoredProcedureRequest
                     Dim sp As SqlObjects.IStoredProcedureRequest = CType(request, SqlObjects.IStoredProcedureRequest)
-                    Dim inputs = sp.InvocationParameters.Where(Function(p) p.Direction = ParameterDirection.Input OrElse p.Direction = ParameterDirection.InputOutput).
+                    Dim inputs = sp.InvocationParameters.Where(Function(p) p.IsInput).
                         Select(Function(p) New KeyValuePair(Of String, Object)(p.Name, p.Value))
                     res.DataSet = Answer(sp.StoredProcedureName, inputs)
                     If Not Database.Data.Tables.Contains(sp.StoredProcedureName) Then res.ValidationMessages.Add("No data for procedure " & sp.StoredProcedureName & ".")
                     ' output parameters take the column of the same name of the first row
                     For Each p As SqlObjects.StoredProcedureParameterItem In sp.InvocationParameters
-                        If p.Direction = ParameterDirection.Input Then Continue For
+                        If p.Direction = SqlObjects.StoredProcedureParameterDirection.Input Then Continue For
                         Dim t As DataTable = If(res.DataSet.Tables.Count > 0, res.DataSet.Tables(0), Nothing)
                         If t IsNot Nothing AndAlso t.Rows.Count > 0 AndAlso Column(t, p.Name) IsNot Nothing Then p.Value = t.Rows(0)(Column(t, p.Name))
                         res.OutputParameters.Add(p)

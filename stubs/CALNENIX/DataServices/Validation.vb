@@ -11,6 +11,7 @@ Namespace CALNENIX.API.Core.Validation
         ''' <summary>Whether an issue with this key is in the collection.</summary>
         Overloads Function Contains(ByVal key As String) As Boolean
         Default Overloads ReadOnly Property Item(ByVal key As String) As IIssue
+        Overloads Function Remove(ByVal key As String) As Boolean
     End Interface
 
     Partial Public Class IssuesCollection
@@ -20,6 +21,10 @@ Namespace CALNENIX.API.Core.Validation
         End Function
         Private Function IIssuesCollection_Contains(ByVal key As String) As Boolean Implements IIssuesCollection.Contains
             Return Me.Any(Function(i) i.Key = key)
+        End Function
+        Private Function IIssuesCollection_Remove(ByVal key As String) As Boolean Implements IIssuesCollection.Remove
+            Dim i As IIssue = Me.FirstOrDefault(Function(x) x.Key = key)
+            Return i IsNot Nothing AndAlso Remove(i)
         End Function
         Private ReadOnly Property IIssuesCollection_Item(ByVal key As String) As IIssue Implements IIssuesCollection.Item
             Get
@@ -88,12 +93,26 @@ Namespace CALNENIX.API.Core.Validation
     End Class
 
     <Serializable()> Public Class IssueResponseCollection
-        Inherits System.Collections.ObjectModel.Collection(Of IssueResponse)
+        Inherits CollectionBase
         Public Property SelectedResponse As IssueResponse
+        Public Sub Add(ByVal response As IssueResponse)
+            List.Add(response)
+        End Sub
+        Default Public ReadOnly Property Item(ByVal index As Integer) As IssueResponse
+            Get
+                Return CType(List(index), IssueResponse)
+            End Get
+        End Property
+        ''' <summary>The offered response with this standard value (Nothing when it is not offered).</summary>
+        Default Public ReadOnly Property Item(ByVal response As StandardResponseEnum) As IssueResponse
+            Get
+                Return List.Cast(Of IssueResponse)().FirstOrDefault(Function(r) r.Value = response.ToString())
+            End Get
+        End Property
         ''' <summary>The response taken when the caller picks none: the first offered.</summary>
         Public ReadOnly Property DefaultResponse As IssueResponse
             Get
-                Return If(Count > 0, Me(0), Nothing)
+                Return If(Count > 0, Item(0), Nothing)
             End Get
         End Property
     End Class

@@ -32,6 +32,7 @@ Namespace CALNENIX.API.ApplicationInfo
 
     Public Interface IApplicationCountry
         Inherits Global.CALNENIX.API.Core.IBusinessObject
+        Property CountryDescription As String
         Property PhoneCountryCode As String
     End Interface
 
@@ -95,6 +96,7 @@ Namespace CALNENIX.API.ApplicationInfo
     Public Interface IApplicationOrganizationUnit
         Inherits Global.CALNENIX.API.Core.IBusinessObject
         Property BillMePurchaseOrderRequiredFlag As Boolean
+        Property CurrencyCodeString As String
         Property OrderDomesticShipCountries As Global.CALNENIX.API.ApplicationInfo.IOrderDomesticShipCountrys
         Property SubAuditPersonalQuestion As String
         Property UseFreeShippingFlag As Boolean
@@ -283,6 +285,14 @@ Namespace CALNENIX.API.Generated.ApplicationInfo
 
     Partial Public Class ApplicationCountry
         Implements Global.CALNENIX.API.ApplicationInfo.IApplicationCountry
+        Private Property IApplicationCountry_CountryDescription As String Implements Global.CALNENIX.API.ApplicationInfo.IApplicationCountry.CountryDescription
+            Get
+                Return S.Value(Of String)(Me, "CountryDescription")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "CountryDescription", value)
+            End Set
+        End Property
         Private Property IApplicationCountry_PhoneCountryCode As String Implements Global.CALNENIX.API.ApplicationInfo.IApplicationCountry.PhoneCountryCode
             Get
                 Return S.Value(Of String)(Me, "PhoneCountryCode")
@@ -544,6 +554,14 @@ Namespace CALNENIX.API.Generated.ApplicationInfo
             End Get
             Set(ByVal value As Boolean)
                 S.SetValue(Me, "BillMePurchaseOrderRequiredFlag", value)
+            End Set
+        End Property
+        Private Property IApplicationOrganizationUnit_CurrencyCodeString As String Implements Global.CALNENIX.API.ApplicationInfo.IApplicationOrganizationUnit.CurrencyCodeString
+            Get
+                Return S.Value(Of String)(Me, "CurrencyCodeString")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "CurrencyCodeString", value)
             End Set
         End Property
         Private Property IApplicationOrganizationUnit_OrderDomesticShipCountries As Global.CALNENIX.API.ApplicationInfo.IOrderDomesticShipCountrys Implements Global.CALNENIX.API.ApplicationInfo.IApplicationOrganizationUnit.OrderDomesticShipCountries

@@ -123,7 +123,7 @@ Namespace CALNENIX.API.CustomerInfo
         Property EthnicityCodeString As String
         Property FederalTaxId As String
         Property FirstName As String
-        Property GDPRConsentOptInOptOut As Global.CALNENIX.API.CustomerInfo.IGDPRConsentOptInOptOut
+        Property GDPRConsentOptInOptOut As Global.CALNENIX.API.ApplicationInfo.IApplicationGdprMasterConsentOptInOptOuts
         Property GenderCodeString As String
         Property GuestCheckoutFlag As Boolean
         Property ImageId As Long
@@ -438,7 +438,6 @@ Namespace CALNENIX.API.CustomerInfo
     Public Interface IGDPRConsentOptInOptOut
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.IGDPRConsentOptInOptOutItem
-        Function AddNew() As Global.CALNENIX.API.CustomerInfo.IGDPRConsentOptInOptOutItem
     End Interface
 
     Public Interface IGDPRConsentOptInOptOutItem
@@ -1207,11 +1206,11 @@ Namespace CALNENIX.API.Generated.CustomerInfo
                 S.SetValue(Me, "FirstName", value)
             End Set
         End Property
-        Private Property ICustomer_GDPRConsentOptInOptOut As Global.CALNENIX.API.CustomerInfo.IGDPRConsentOptInOptOut Implements Global.CALNENIX.API.CustomerInfo.ICustomer.GDPRConsentOptInOptOut
+        Private Property ICustomer_GDPRConsentOptInOptOut As Global.CALNENIX.API.ApplicationInfo.IApplicationGdprMasterConsentOptInOptOuts Implements Global.CALNENIX.API.CustomerInfo.ICustomer.GDPRConsentOptInOptOut
             Get
-                Return CType(S.Children(Me, "GDPRConsentOptInOptOut", GetType(Global.CALNENIX.API.CustomerInfo.IGDPRConsentOptInOptOut)), Global.CALNENIX.API.CustomerInfo.IGDPRConsentOptInOptOut)
+                Return CType(S.Children(Me, "GDPRConsentOptInOptOut", GetType(Global.CALNENIX.API.ApplicationInfo.IApplicationGdprMasterConsentOptInOptOuts)), Global.CALNENIX.API.ApplicationInfo.IApplicationGdprMasterConsentOptInOptOuts)
             End Get
-            Set(ByVal value As Global.CALNENIX.API.CustomerInfo.IGDPRConsentOptInOptOut)
+            Set(ByVal value As Global.CALNENIX.API.ApplicationInfo.IApplicationGdprMasterConsentOptInOptOuts)
                 S.SetRelated(Me, "GDPRConsentOptInOptOut", value)
             End Set
         End Property
@@ -3194,9 +3193,6 @@ Namespace CALNENIX.API.Generated.CustomerInfo
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.IGDPRConsentOptInOptOutItem)
             End Get
         End Property
-        Private Function IGDPRConsentOptInOptOut_AddNew() As Global.CALNENIX.API.CustomerInfo.IGDPRConsentOptInOptOutItem Implements Global.CALNENIX.API.CustomerInfo.IGDPRConsentOptInOptOut.AddNew
-            Return CType(S.AddNew(Me), Global.CALNENIX.API.CustomerInfo.IGDPRConsentOptInOptOutItem)
-        End Function
     End Class
 
     <Serializable()>

@@ -211,7 +211,7 @@ Namespace CALNENIX.API.OrderInfo
     Public Interface IOrderDetailBadge
         Inherits Global.CALNENIX.API.Core.IBusinessObject
         Property BadgeSeq As Long
-        Property BadgeTypeCode As Global.CALNENIX.API.WebInfo.IBadgeTypeCode
+        Property BadgeTypeCode As Global.CALNENIX.API.Core.ICode
         Property BadgeTypeCodeString As String
         Property City As String
         Property CompanyName As String
@@ -1986,12 +1986,12 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetValue(Me, "BadgeSeq", value)
             End Set
         End Property
-        Private Property IOrderDetailBadge_BadgeTypeCode As Global.CALNENIX.API.WebInfo.IBadgeTypeCode Implements Global.CALNENIX.API.OrderInfo.IOrderDetailBadge.BadgeTypeCode
+        Private Property IOrderDetailBadge_BadgeTypeCode As Global.CALNENIX.API.Core.ICode Implements Global.CALNENIX.API.OrderInfo.IOrderDetailBadge.BadgeTypeCode
             Get
-                Return CType(S.Children(Me, "BadgeTypeCode", GetType(Global.CALNENIX.API.WebInfo.IBadgeTypeCode)), Global.CALNENIX.API.WebInfo.IBadgeTypeCode)
+                Return S.Code(Me, "BadgeTypeCode")
             End Get
-            Set(ByVal value As Global.CALNENIX.API.WebInfo.IBadgeTypeCode)
-                S.SetRelated(Me, "BadgeTypeCode", value)
+            Set(ByVal value As Global.CALNENIX.API.Core.ICode)
+                S.SetValue(Me, "BadgeTypeCode", value)
             End Set
         End Property
         Private Property IOrderDetailBadge_BadgeTypeCodeString As String Implements Global.CALNENIX.API.OrderInfo.IOrderDetailBadge.BadgeTypeCodeString

@@ -7,7 +7,6 @@ Namespace CALNENIX.API.WebInfo
     Public Interface IBadgeTypeCode
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.WebInfo.IBadgeTypeCodeItem
-        Property ValidateCode As Boolean
     End Interface
 
     Public Interface IBadgeTypeCodeItem
@@ -294,14 +293,6 @@ Namespace CALNENIX.API.Generated.WebInfo
             Get
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.WebInfo.IBadgeTypeCodeItem)
             End Get
-        End Property
-        Private Property IBadgeTypeCode_ValidateCode As Boolean Implements Global.CALNENIX.API.WebInfo.IBadgeTypeCode.ValidateCode
-            Get
-                Return S.Extra(Of Boolean)(Me, "ValidateCode")
-            End Get
-            Set(ByVal value As Boolean)
-                S.SetExtra(Me, "ValidateCode", value)
-            End Set
         End Property
     End Class
 
