@@ -126,6 +126,17 @@ Namespace CALNENIX.API.Core
         Public Property Sql As String
     End Class
 
+    Partial Public Interface ICode
+        ''' <summary>True when the code is empty or one of its list's codes.</summary>
+        Function ValidateCode() As Boolean
+    End Interface
+
+    Partial Public Class AppCode
+        Private Function ICode_ValidateCode() As Boolean Implements ICode.ValidateCode
+            Return String.IsNullOrEmpty(Code) OrElse List Is Nothing OrElse List(Code) IsNot Nothing
+        End Function
+    End Class
+
     ''' <summary>A code given by its value alone.</summary>
     <Serializable()> Public Class Code
         Implements ICode
@@ -143,6 +154,9 @@ Namespace CALNENIX.API.Core
                 Return Nothing
             End Get
         End Property
+        Public Function ValidateCode() As Boolean Implements ICode.ValidateCode
+            Return True
+        End Function
         Public Overrides Function ToString() As String
             Return Code
         End Function
@@ -150,17 +164,18 @@ Namespace CALNENIX.API.Core
 
     Partial Public Interface ICodeList
         Function Contains(ByVal code As String) As Boolean
-        ''' <summary>The list's first member (Nothing for an empty list).</summary>
-        ReadOnly Property DefaultCode As ICodeListMember
+        ''' <summary>The code of the list's first member ("" for an empty list).</summary>
+        ReadOnly Property DefaultCode As String
     End Interface
 
     Partial Public Class CodeList
         Private Function ICodeList_Contains(ByVal code As String) As Boolean Implements ICodeList.Contains
             Return Item(code) IsNot Nothing
         End Function
-        Private ReadOnly Property ICodeList_DefaultCode As ICodeListMember Implements ICodeList.DefaultCode
+        Private ReadOnly Property ICodeList_DefaultCode As String Implements ICodeList.DefaultCode
             Get
-                Return Me.Cast(Of ICodeListMember)().FirstOrDefault()
+                Dim m As ICodeListMember = Me.Cast(Of ICodeListMember)().FirstOrDefault()
+                Return If(m Is Nothing, "", m.Code)
             End Get
         End Property
     End Class

@@ -64,6 +64,16 @@ Namespace CALNENIX.StandIn
             Return Nothing
         End Function
 
+        ''' <summary>A list the item holds (made on first use).</summary>
+        Public Function Held(Of T As New)(ByVal o As Object, ByVal key As String) As T
+            Dim v As Object = Nothing
+            If Not State(o).Extra.TryGetValue(key, v) OrElse v Is Nothing Then
+                v = New T
+                State(o).Extra(key) = v
+            End If
+            Return CType(v, T)
+        End Function
+
         Public Sub SetExtra(ByVal o As Object, ByVal key As String, ByVal value As Object)
             State(o).Extra(key) = value
         End Sub
@@ -103,6 +113,9 @@ Namespace CALNENIX.StandIn
                     Return _list
                 End Get
             End Property
+            Public Function ValidateCode() As Boolean Implements ICode.ValidateCode
+                Return String.IsNullOrEmpty(Code) OrElse List.Count = 0 OrElse List(Code) IsNot Nothing
+            End Function
             Public Overrides Function ToString() As String
                 Return Code
             End Function

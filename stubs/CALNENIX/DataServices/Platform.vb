@@ -21,6 +21,11 @@ Namespace CALNENIX.API.Core
                 Return Flag("MultipleConcurrentEmployers")
             End Get
         End Property
+        Public ReadOnly Property CommitteeMemberRepresentsEmployer As Boolean
+            Get
+                Return Flag("CommitteeMemberRepresentsEmployer")
+            End Get
+        End Property
     End Class
 
 End Namespace

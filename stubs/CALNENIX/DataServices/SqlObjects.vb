@@ -8,17 +8,20 @@ Imports System.Data
 
 Namespace CALNENIX.SqlObjects
 
-    Public Enum StoredProcedureParameterDirection
-        Input = 1
-        Output = 2
-        InputOutput = 3
-        ReturnValue = 6
-    End Enum
+    ''' <summary>Parameter directions, as the numbers of System.Data.ParameterDirection.</summary>
+    Public NotInheritable Class StoredProcedureParameterDirection
+        Private Sub New()
+        End Sub
+        Public Const Input As Integer = 1
+        Public Const Output As Integer = 2
+        Public Const InputOutput As Integer = 3
+        Public Const ReturnValue As Integer = 6
+    End Class
 
     <Serializable()> Public Class StoredProcedureParameterItem
         Public Property Name As String
         Public Property Value As Object
-        Public Property Direction As StoredProcedureParameterDirection = StoredProcedureParameterDirection.Input
+        Public Property Direction As Integer = StoredProcedureParameterDirection.Input
         Public Property DbType As DbType = DbType.String
         Public Sub New()
         End Sub
@@ -26,9 +29,9 @@ Namespace CALNENIX.SqlObjects
             Me.Name = name : Me.Value = value
         End Sub
         Public Sub New(ByVal name As String, ByVal value As Object, ByVal direction As ParameterDirection)
-            Me.Name = name : Me.Value = value : Me.Direction = CType(CInt(direction), StoredProcedureParameterDirection)
+            Me.Name = name : Me.Value = value : Me.Direction = CInt(direction)
         End Sub
-        Public Sub New(ByVal name As String, ByVal value As Object, ByVal direction As StoredProcedureParameterDirection)
+        Public Sub New(ByVal name As String, ByVal value As Object, ByVal direction As Integer)
             Me.Name = name : Me.Value = value : Me.Direction = direction
         End Sub
         Public ReadOnly Property IsInput As Boolean

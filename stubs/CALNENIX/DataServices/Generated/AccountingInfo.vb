@@ -32,6 +32,7 @@ Namespace CALNENIX.API.AccountingInfo
 
     Public Interface IARReceipt
         Inherits Global.CALNENIX.API.Core.IBusinessObject
+        Shadows ReadOnly Property Container As Global.CALNENIX.API.AccountingInfo.IARReceipts
         Property ActualAmount As Decimal
         Property AddCCToOrderLine As Boolean
         Property BankAccountNumber As String
@@ -301,6 +302,11 @@ Namespace CALNENIX.API.Generated.AccountingInfo
 
     Partial Public Class ARReceipt
         Implements Global.CALNENIX.API.AccountingInfo.IARReceipt
+        Private ReadOnly Property IARReceipt_Container As Global.CALNENIX.API.AccountingInfo.IARReceipts Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.Container
+            Get
+                Return TryCast(MyBase.Container, Global.CALNENIX.API.AccountingInfo.IARReceipts)
+            End Get
+        End Property
         Private Property IARReceipt_ActualAmount As Decimal Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.ActualAmount
             Get
                 Return S.Value(Of Decimal)(Me, "ActualAmount")

@@ -9,7 +9,7 @@ Namespace CALNENIX.API.MembershipInfo
         Property EffectiveBeginDate As Date
         Property EffectiveEndDate As Date
         Property SubProductId As Long
-        Property SubscriptionProduct As Global.CALNENIX.API.SubscriptionInfo.ISubscriptionProduct
+        Property SubscriptionProduct As Global.CALNENIX.API.ProductInfo.IProduct
     End Interface
 
     Public Interface IMembershipRateSubscriptions
@@ -48,11 +48,11 @@ Namespace CALNENIX.API.Generated.MembershipInfo
                 S.SetValue(Me, "SubProductId", value)
             End Set
         End Property
-        Private Property IMembershipRateSubscription_SubscriptionProduct As Global.CALNENIX.API.SubscriptionInfo.ISubscriptionProduct Implements Global.CALNENIX.API.MembershipInfo.IMembershipRateSubscription.SubscriptionProduct
+        Private Property IMembershipRateSubscription_SubscriptionProduct As Global.CALNENIX.API.ProductInfo.IProduct Implements Global.CALNENIX.API.MembershipInfo.IMembershipRateSubscription.SubscriptionProduct
             Get
-                Return CType(S.Related(Me, "SubscriptionProduct", GetType(Global.CALNENIX.API.SubscriptionInfo.ISubscriptionProduct)), Global.CALNENIX.API.SubscriptionInfo.ISubscriptionProduct)
+                Return CType(S.Related(Me, "SubscriptionProduct", GetType(Global.CALNENIX.API.ProductInfo.IProduct)), Global.CALNENIX.API.ProductInfo.IProduct)
             End Get
-            Set(ByVal value As Global.CALNENIX.API.SubscriptionInfo.ISubscriptionProduct)
+            Set(ByVal value As Global.CALNENIX.API.ProductInfo.IProduct)
                 S.SetRelated(Me, "SubscriptionProduct", value)
             End Set
         End Property

@@ -40,17 +40,6 @@ Namespace CALNENIX.API.OrderInfo
 
     Public Interface IDCDFileDetail
         Inherits Global.CALNENIX.API.Core.IBusinessObject
-        Property AccessDownloadFlag As Boolean
-        Property AccessViewFlag As Boolean
-        Property ContentSourceCodeString As String
-        Property ContentTypeCodeString As String
-        Property CopyrightText As String
-        Property DisplayCopyrightAccessFlag As Boolean
-        Property DocumentTitle As String
-        Property DownloadsAllowed As Long
-        Property LimitedDownloadsFlag As Boolean
-        Property ValidFrom As Date
-        Property ValidTo As Date
     End Interface
 
     Public Interface IDCDFileDetails
@@ -84,6 +73,7 @@ Namespace CALNENIX.API.OrderInfo
 
     Public Interface IOrderDetail
         Inherits Global.CALNENIX.API.Core.IBusinessObject
+        Shadows ReadOnly Property Container As Global.CALNENIX.API.OrderInfo.IOrderDetails
         Property ActualAdjustment As Decimal
         Property ActualExtendedAmount As Decimal
         Property ActualFreeShipAmount As Integer
@@ -193,7 +183,7 @@ Namespace CALNENIX.API.OrderInfo
         Property ShipViaCodeString As String
         Property Subsystem As String
         Property TotalFinalBalance As Decimal
-        Property UpdateableBenefitsOnSave As Global.CALNENIX.API.OrderInfo.IUpdateableBenefitsOnSave
+        Property UpdateableBenefitsOnSave As Global.System.Collections.Generic.List(Of System.Tuple(Of Long, Boolean, Boolean))
         Property ValidationIssues As Global.CALNENIX.API.Core.Validation.IIssuesCollection
         Property ValidationIssuesForMe As Global.CALNENIX.API.Core.Validation.IIssuesCollection
         Property WebShoppingCartItemId As Long
@@ -274,7 +264,7 @@ Namespace CALNENIX.API.OrderInfo
 
     Public Interface IOrderDetailECDInfo
         Inherits Global.CALNENIX.API.Core.IBusinessObject
-        Property DCDFileDetails As Global.CALNENIX.API.OrderInfo.IDCDFileDetails
+        Property DCDFileDetails As Global.CALNENIX.API.DigitalContentDeliveryInfo.IDigitalContentDeliverySetupList
         Property DownloadCount As Long
         Property DownloadUntilDate As Date
         Property FileId As Long
@@ -370,6 +360,7 @@ Namespace CALNENIX.API.OrderInfo
 
     Public Interface IOrderMaster
         Inherits Global.CALNENIX.API.Core.IBusinessObject
+        Shadows ReadOnly Property Container As Global.CALNENIX.API.OrderInfo.IOrderMasters
         Property AddModOperatorAlias As Object
         Property AmountDisplayMode As Global.CALNENIX.Enumerations.OrderInfo.CurrencyToDisplay
         Property AutoCancel As Boolean
@@ -555,11 +546,7 @@ Namespace CALNENIX.API.OrderInfo
 
     Public Interface IUpdateableBenefitsOnSave
         Inherits Global.CALNENIX.API.Core.IBusinessObject
-        Property Count As Integer
-        Sub Add(ByVal p0 As Object)
-        Sub Clear()
         Function FirstOrDefault(ByVal p0 As Object) As Object
-        Sub Remove(ByVal p0 As Object)
     End Interface
 
     Public Interface IValidationIssuesForMe
@@ -807,94 +794,6 @@ Namespace CALNENIX.API.Generated.OrderInfo
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
-        Private Property IDCDFileDetail_AccessDownloadFlag As Boolean Implements Global.CALNENIX.API.OrderInfo.IDCDFileDetail.AccessDownloadFlag
-            Get
-                Return S.Value(Of Boolean)(Me, "AccessDownloadFlag")
-            End Get
-            Set(ByVal value As Boolean)
-                S.SetValue(Me, "AccessDownloadFlag", value)
-            End Set
-        End Property
-        Private Property IDCDFileDetail_AccessViewFlag As Boolean Implements Global.CALNENIX.API.OrderInfo.IDCDFileDetail.AccessViewFlag
-            Get
-                Return S.Value(Of Boolean)(Me, "AccessViewFlag")
-            End Get
-            Set(ByVal value As Boolean)
-                S.SetValue(Me, "AccessViewFlag", value)
-            End Set
-        End Property
-        Private Property IDCDFileDetail_ContentSourceCodeString As String Implements Global.CALNENIX.API.OrderInfo.IDCDFileDetail.ContentSourceCodeString
-            Get
-                Return S.Value(Of String)(Me, "ContentSourceCodeString")
-            End Get
-            Set(ByVal value As String)
-                S.SetValue(Me, "ContentSourceCodeString", value)
-            End Set
-        End Property
-        Private Property IDCDFileDetail_ContentTypeCodeString As String Implements Global.CALNENIX.API.OrderInfo.IDCDFileDetail.ContentTypeCodeString
-            Get
-                Return S.Value(Of String)(Me, "ContentTypeCodeString")
-            End Get
-            Set(ByVal value As String)
-                S.SetValue(Me, "ContentTypeCodeString", value)
-            End Set
-        End Property
-        Private Property IDCDFileDetail_CopyrightText As String Implements Global.CALNENIX.API.OrderInfo.IDCDFileDetail.CopyrightText
-            Get
-                Return S.Value(Of String)(Me, "CopyrightText")
-            End Get
-            Set(ByVal value As String)
-                S.SetValue(Me, "CopyrightText", value)
-            End Set
-        End Property
-        Private Property IDCDFileDetail_DisplayCopyrightAccessFlag As Boolean Implements Global.CALNENIX.API.OrderInfo.IDCDFileDetail.DisplayCopyrightAccessFlag
-            Get
-                Return S.Value(Of Boolean)(Me, "DisplayCopyrightAccessFlag")
-            End Get
-            Set(ByVal value As Boolean)
-                S.SetValue(Me, "DisplayCopyrightAccessFlag", value)
-            End Set
-        End Property
-        Private Property IDCDFileDetail_DocumentTitle As String Implements Global.CALNENIX.API.OrderInfo.IDCDFileDetail.DocumentTitle
-            Get
-                Return S.Value(Of String)(Me, "DocumentTitle")
-            End Get
-            Set(ByVal value As String)
-                S.SetValue(Me, "DocumentTitle", value)
-            End Set
-        End Property
-        Private Property IDCDFileDetail_DownloadsAllowed As Long Implements Global.CALNENIX.API.OrderInfo.IDCDFileDetail.DownloadsAllowed
-            Get
-                Return S.Value(Of Long)(Me, "DownloadsAllowed")
-            End Get
-            Set(ByVal value As Long)
-                S.SetValue(Me, "DownloadsAllowed", value)
-            End Set
-        End Property
-        Private Property IDCDFileDetail_LimitedDownloadsFlag As Boolean Implements Global.CALNENIX.API.OrderInfo.IDCDFileDetail.LimitedDownloadsFlag
-            Get
-                Return S.Value(Of Boolean)(Me, "LimitedDownloadsFlag")
-            End Get
-            Set(ByVal value As Boolean)
-                S.SetValue(Me, "LimitedDownloadsFlag", value)
-            End Set
-        End Property
-        Private Property IDCDFileDetail_ValidFrom As Date Implements Global.CALNENIX.API.OrderInfo.IDCDFileDetail.ValidFrom
-            Get
-                Return S.Value(Of Date)(Me, "ValidFrom")
-            End Get
-            Set(ByVal value As Date)
-                S.SetValue(Me, "ValidFrom", value)
-            End Set
-        End Property
-        Private Property IDCDFileDetail_ValidTo As Date Implements Global.CALNENIX.API.OrderInfo.IDCDFileDetail.ValidTo
-            Get
-                Return S.Value(Of Date)(Me, "ValidTo")
-            End Get
-            Set(ByVal value As Date)
-                S.SetValue(Me, "ValidTo", value)
-            End Set
-        End Property
     End Class
 
     <Serializable()>
@@ -1024,6 +923,11 @@ Namespace CALNENIX.API.Generated.OrderInfo
 
     Partial Public Class OrderDetail
         Implements Global.CALNENIX.API.OrderInfo.IOrderDetail
+        Private ReadOnly Property IOrderDetail_Container As Global.CALNENIX.API.OrderInfo.IOrderDetails Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.Container
+            Get
+                Return TryCast(MyBase.Container, Global.CALNENIX.API.OrderInfo.IOrderDetails)
+            End Get
+        End Property
         Private Property IOrderDetail_ActualAdjustment As Decimal Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.ActualAdjustment
             Get
                 Return S.Value(Of Decimal)(Me, "ActualAdjustment")
@@ -1895,12 +1799,12 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetValue(Me, "TotalFinalBalance", value)
             End Set
         End Property
-        Private Property IOrderDetail_UpdateableBenefitsOnSave As Global.CALNENIX.API.OrderInfo.IUpdateableBenefitsOnSave Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.UpdateableBenefitsOnSave
+        Private Property IOrderDetail_UpdateableBenefitsOnSave As Global.System.Collections.Generic.List(Of System.Tuple(Of Long, Boolean, Boolean)) Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.UpdateableBenefitsOnSave
             Get
-                Return CType(S.Related(Me, "UpdateableBenefitsOnSave", GetType(Global.CALNENIX.API.OrderInfo.IUpdateableBenefitsOnSave)), Global.CALNENIX.API.OrderInfo.IUpdateableBenefitsOnSave)
+                Return S.Held(Of Global.System.Collections.Generic.List(Of System.Tuple(Of Long, Boolean, Boolean)))(Me, "UpdateableBenefitsOnSave")
             End Get
-            Set(ByVal value As Global.CALNENIX.API.OrderInfo.IUpdateableBenefitsOnSave)
-                S.SetRelated(Me, "UpdateableBenefitsOnSave", value)
+            Set(ByVal value As Global.System.Collections.Generic.List(Of System.Tuple(Of Long, Boolean, Boolean)))
+                S.SetExtra(Me, "UpdateableBenefitsOnSave", value)
             End Set
         End Property
         Private Property IOrderDetail_ValidationIssues As Global.CALNENIX.API.Core.Validation.IIssuesCollection Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.ValidationIssues
@@ -2374,11 +2278,11 @@ Namespace CALNENIX.API.Generated.OrderInfo
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
-        Private Property IOrderDetailECDInfo_DCDFileDetails As Global.CALNENIX.API.OrderInfo.IDCDFileDetails Implements Global.CALNENIX.API.OrderInfo.IOrderDetailECDInfo.DCDFileDetails
+        Private Property IOrderDetailECDInfo_DCDFileDetails As Global.CALNENIX.API.DigitalContentDeliveryInfo.IDigitalContentDeliverySetupList Implements Global.CALNENIX.API.OrderInfo.IOrderDetailECDInfo.DCDFileDetails
             Get
-                Return CType(S.Children(Me, "DCDFileDetails", GetType(Global.CALNENIX.API.OrderInfo.IDCDFileDetails)), Global.CALNENIX.API.OrderInfo.IDCDFileDetails)
+                Return CType(S.Children(Me, "DCDFileDetails", GetType(Global.CALNENIX.API.DigitalContentDeliveryInfo.IDigitalContentDeliverySetupList)), Global.CALNENIX.API.DigitalContentDeliveryInfo.IDigitalContentDeliverySetupList)
             End Get
-            Set(ByVal value As Global.CALNENIX.API.OrderInfo.IDCDFileDetails)
+            Set(ByVal value As Global.CALNENIX.API.DigitalContentDeliveryInfo.IDigitalContentDeliverySetupList)
                 S.SetRelated(Me, "DCDFileDetails", value)
             End Set
         End Property
@@ -2906,6 +2810,11 @@ Namespace CALNENIX.API.Generated.OrderInfo
 
     Partial Public Class OrderMaster
         Implements Global.CALNENIX.API.OrderInfo.IOrderMaster
+        Private ReadOnly Property IOrderMaster_Container As Global.CALNENIX.API.OrderInfo.IOrderMasters Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.Container
+            Get
+                Return TryCast(MyBase.Container, Global.CALNENIX.API.OrderInfo.IOrderMasters)
+            End Get
+        End Property
         Private Property IOrderMaster_AddModOperatorAlias As Object Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.AddModOperatorAlias
             Get
                 Return S.Value(Of Object)(Me, "AddModOperatorAlias")
@@ -4008,26 +3917,9 @@ Namespace CALNENIX.API.Generated.OrderInfo
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
-        Private Property IUpdateableBenefitsOnSave_Count As Integer Implements Global.CALNENIX.API.OrderInfo.IUpdateableBenefitsOnSave.Count
-            Get
-                Return S.Value(Of Integer)(Me, "Count")
-            End Get
-            Set(ByVal value As Integer)
-                S.SetValue(Me, "Count", value)
-            End Set
-        End Property
-        Private Sub IUpdateableBenefitsOnSave_Add(ByVal p0 As Object) Implements Global.CALNENIX.API.OrderInfo.IUpdateableBenefitsOnSave.Add
-            
-        End Sub
-        Private Sub IUpdateableBenefitsOnSave_Clear() Implements Global.CALNENIX.API.OrderInfo.IUpdateableBenefitsOnSave.Clear
-            
-        End Sub
         Private Function IUpdateableBenefitsOnSave_FirstOrDefault(ByVal p0 As Object) As Object Implements Global.CALNENIX.API.OrderInfo.IUpdateableBenefitsOnSave.FirstOrDefault
             Return Nothing
         End Function
-        Private Sub IUpdateableBenefitsOnSave_Remove(ByVal p0 As Object) Implements Global.CALNENIX.API.OrderInfo.IUpdateableBenefitsOnSave.Remove
-            
-        End Sub
     End Class
 
     <Serializable()>

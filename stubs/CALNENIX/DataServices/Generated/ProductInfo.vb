@@ -154,7 +154,7 @@ Namespace CALNENIX.API.ProductInfo
     Public Interface IProductRateCode
         Inherits Global.CALNENIX.API.Core.IBusinessObject
         Property EcommerceFlag As Boolean
-        Property MembershipRateSubscriptions As Object
+        Property MembershipRateSubscriptions As Global.CALNENIX.API.MembershipInfo.IMembershipRateSubscriptions
         Property NumberOfUnits As Integer
         Property RateCodeString As String
         Property RateStructureString As String
@@ -1068,12 +1068,12 @@ Namespace CALNENIX.API.Generated.ProductInfo
                 S.SetValue(Me, "EcommerceFlag", value)
             End Set
         End Property
-        Private Property IProductRateCode_MembershipRateSubscriptions As Object Implements Global.CALNENIX.API.ProductInfo.IProductRateCode.MembershipRateSubscriptions
+        Private Property IProductRateCode_MembershipRateSubscriptions As Global.CALNENIX.API.MembershipInfo.IMembershipRateSubscriptions Implements Global.CALNENIX.API.ProductInfo.IProductRateCode.MembershipRateSubscriptions
             Get
-                Return S.Value(Of Object)(Me, "MembershipRateSubscriptions")
+                Return CType(S.Children(Me, "MembershipRateSubscriptions", GetType(Global.CALNENIX.API.MembershipInfo.IMembershipRateSubscriptions)), Global.CALNENIX.API.MembershipInfo.IMembershipRateSubscriptions)
             End Get
-            Set(ByVal value As Object)
-                S.SetValue(Me, "MembershipRateSubscriptions", value)
+            Set(ByVal value As Global.CALNENIX.API.MembershipInfo.IMembershipRateSubscriptions)
+                S.SetRelated(Me, "MembershipRateSubscriptions", value)
             End Set
         End Property
         Private Property IProductRateCode_NumberOfUnits As Integer Implements Global.CALNENIX.API.ProductInfo.IProductRateCode.NumberOfUnits

@@ -9,7 +9,6 @@ Namespace CALNENIX.API.SubscriptionInfo
         Property DigitalEditionFlag As Boolean
         Property PrintEditionFlag As Boolean
         Property ProductId As Integer
-        Property ShortName As String
     End Interface
 
 End Namespace
@@ -57,14 +56,6 @@ Namespace CALNENIX.API.Generated.SubscriptionInfo
             End Get
             Set(ByVal value As Integer)
                 S.SetValue(Me, "ProductId", value)
-            End Set
-        End Property
-        Private Property ISubscriptionProduct_ShortName As String Implements Global.CALNENIX.API.SubscriptionInfo.ISubscriptionProduct.ShortName
-            Get
-                Return S.Value(Of String)(Me, "ShortName")
-            End Get
-            Set(ByVal value As String)
-                S.SetValue(Me, "ShortName", value)
             End Set
         End Property
     End Class
