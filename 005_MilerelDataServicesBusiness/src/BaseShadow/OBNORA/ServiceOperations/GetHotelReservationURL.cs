@@ -9,7 +9,6 @@ using System;
 using System.Linq;
 using CALNENIX.API.CachedApplicationData;
 using CALNENIX.API.ProductInfo;
-using OrderDetail = Milerel.DataServices.EF.Model.OBNORA.DataModel.OrderDetail;
 
 namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
 {

@@ -7,6 +7,7 @@ using CALNENIX.SqlObjects;
 using System.Data.Services;
 using Milerel.Logging;
 using Milerel.DataServices.Business.Base.Helpers;
+using Milerel.DataServices.Business.OBNORA.Helpers;
 using Milerel.DataServices.EF.Model.OBNORA.DataModel;
 
 namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations

@@ -2,6 +2,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
 {
     using Common.Interfaces;
     using Milerel.DataServices.Business.Base.Helpers;
+    using Milerel.DataServices.Business.OBNORA.Helpers;
     using Milerel.DataServices.EF.Model.OBNORA.DataModel;
     using Persistence;
     using CALNENIX.API.ProductSearch;
