@@ -205,7 +205,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                                 {
                                     string sCodeCategory        = sCode[0];
                                     string sCodeSubCategory     = sCode[1];
-                                    IApplicationCodes codes     = ApplicationDataCache.ApplicationCodes[sCodeCategory, sCodeSubCategory];
+                                    IApplicationCodes codes     = ApplicationDataCache.ApplicationCodes(sCodeCategory, sCodeSubCategory);
 
                                     returnValue = (from ptrItem in codes.Cast<IApplicationCode>()
                                                    where ptrItem.ActiveFlag && ptrItem.AvailableToWebFlag

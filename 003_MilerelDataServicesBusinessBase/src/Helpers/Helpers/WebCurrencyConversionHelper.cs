@@ -93,7 +93,7 @@ namespace Milerel.DataServices.Business.Base.Helpers.Helpers
                 if (_userCurrency != null)
                     return _userCurrency.CurrencyCode;
 
-                _userCurrency = CALNENIX.API.CachedApplicationData.ApplicationDataCache.Currency[UserCurrencyCode];
+                _userCurrency = CALNENIX.API.CachedApplicationData.ApplicationDataCache.Currency(UserCurrencyCode);
                 if (_userCurrency != null)
                     return _userCurrency.CurrencyCode;
                 // An accepted code that is missing from the cached currency table yields an empty
@@ -112,7 +112,7 @@ namespace Milerel.DataServices.Business.Base.Helpers.Helpers
                 if (_userCurrency != null)
                     return _userCurrency.CurrencySymbol;
 
-                _userCurrency = CALNENIX.API.CachedApplicationData.ApplicationDataCache.Currency[UserCurrencyCode];
+                _userCurrency = CALNENIX.API.CachedApplicationData.ApplicationDataCache.Currency(UserCurrencyCode);
                 if (_userCurrency != null)
                     return _userCurrency.CurrencySymbol;
                 // An empty symbol here lets FormatAmountValue print the bare number.
