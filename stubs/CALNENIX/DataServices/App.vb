@@ -34,6 +34,15 @@ Namespace CALNENIX
             Return App.GetCollection(OrgId, OrgUnitId, collectionInterface)
         End Function
 
+        ''' <summary>Runs each request; one result per request.</summary>
+        Public Function Execute(ByVal requests As QueryRequestCollection) As QueryResultCollection
+            Dim results As New QueryResultCollection
+            For Each r As IQueryRequest In requests
+                results.Add(App.Execute(r))
+            Next
+            Return results
+        End Function
+
         Public Function GetDataSet(ByVal requests As DataAccess.RequestSet) As DataSet
             Return App.GetData(requests).Unpack()
         End Function
@@ -155,14 +164,15 @@ Namespace CALNENIX
     ''' <summary>The open financial batch of an organization unit: rows of the table FinancialBatches
     ''' (OrganizationId, OrganizationUnitId, BatchId).</summary>
     Public Class FinancialBatchList
-        Default Public ReadOnly Property Item(ByVal orgId As String, ByVal orgUnitId As String) As FinancialBatch
+        Default Public ReadOnly Property Item(ByVal orgId As String, ByVal orgUnitId As String) As OpenBatchInformation
             Get
                 Dim t As DataTable = StandIn.Database.Data.Tables("FinancialBatches")
                 If t Is Nothing Then Return Nothing
                 For Each r As DataRow In t.Rows
                     If r.RowState <> DataRowState.Deleted AndAlso String.Equals(Convert.ToString(r("OrganizationId")), orgId, StringComparison.OrdinalIgnoreCase) AndAlso
                        String.Equals(Convert.ToString(r("OrganizationUnitId")), orgUnitId, StringComparison.OrdinalIgnoreCase) Then
-                        Return New FinancialBatch With {.BatchId = Convert.ToString(r("BatchId"))}
+                        Return New OpenBatchInformation With {.BatchId = Convert.ToString(r("BatchId")),
+                                                        .BatchDate = If(t.Columns.Contains("BatchDate") AndAlso Not r.IsNull("BatchDate"), CDate(r("BatchDate")), Date.Today)}
                     End If
                 Next
                 Return Nothing
@@ -173,8 +183,9 @@ Namespace CALNENIX
         End Function
     End Class
 
-    Public Class FinancialBatch
+    Public Class OpenBatchInformation
         Public Property BatchId As String
+        Public Property BatchDate As Date
     End Class
 
     Public Class MilerelDataContext

@@ -46,6 +46,9 @@ Namespace CALNENIX.Common
         Public Shared Function Decrypt(ByVal value As String) As String
             Return value
         End Function
+        Public Shared Function Encrypt(ByVal value As Object) As String
+            Return Convert.ToString(value)
+        End Function
     End Class
 
 End Namespace

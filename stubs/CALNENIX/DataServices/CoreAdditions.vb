@@ -59,10 +59,15 @@ Namespace CALNENIX.API.Core
         ''' <summary>The operator recorded as adding or changing the rows on save.</summary>
         Property AddModOperatorAlias As String
         Function AddNew() As IBusinessObject
+        ''' <summary>Fill with the collection's filter (the options only tune the platform's loading).</summary>
+        Sub Fill(ByVal fillChildren As Boolean, ByVal fillIndexOnly As Boolean, Optional ByVal refreshData As Boolean = False)
         Function FindObject(ByVal name As Object, Optional ByVal value As Object = Nothing) As IBusinessObject
         Sub Remove(ByVal item As IBusinessObject)
         ''' <summary>Records that the collection is meant for reading only.</summary>
         Sub SetCollectionReadOnly()
+        Sub RemoveAt(ByVal index As Integer)
+        ''' <summary>Whether the collection holds its rows; setting False makes the next read fill it again.</summary>
+        Property IsFilled As Boolean
     End Interface
 
     Partial Public Class BusinessObjectCollection
@@ -84,6 +89,9 @@ Namespace CALNENIX.API.Core
                 StandIn.ObjectSupport.SetExtra(Me, "AddModOperatorAlias", value)
             End Set
         End Property
+        Private Sub IBusinessObjectCollection_Fill(ByVal fillChildren As Boolean, ByVal fillIndexOnly As Boolean, Optional ByVal refreshData As Boolean = False) Implements IBusinessObjectCollection.Fill
+            Fill()
+        End Sub
         Private Function IBusinessObjectCollection_AddNew() As IBusinessObject Implements IBusinessObjectCollection.AddNew
             Return StandIn.ObjectSupport.AddNew(Me)
         End Function
@@ -93,6 +101,18 @@ Namespace CALNENIX.API.Core
         Private Sub IBusinessObjectCollection_Remove(ByVal item As IBusinessObject) Implements IBusinessObjectCollection.Remove
             Remove(item)
         End Sub
+        Private Sub IBusinessObjectCollection_RemoveAt(ByVal index As Integer) Implements IBusinessObjectCollection.RemoveAt
+            Remove(Item(index))
+        End Sub
+        Private Property IBusinessObjectCollection_IsFilled As Boolean Implements IBusinessObjectCollection.IsFilled
+            Get
+                Return StandIn.ObjectSupport.Extra(Of Boolean)(Me, "IsFilled")
+            End Get
+            Set(value As Boolean)
+                StandIn.ObjectSupport.SetExtra(Me, "IsFilled", value)
+                If Not value Then Fill()
+            End Set
+        End Property
         Private Sub IBusinessObjectCollection_SetCollectionReadOnly() Implements IBusinessObjectCollection.SetCollectionReadOnly
             StandIn.ObjectSupport.SetExtra(Me, "ReadOnly", True)
         End Sub
@@ -127,14 +147,39 @@ Namespace CALNENIX.API.Core
     End Class
 
     Partial Public Interface ICode
-        ''' <summary>True when the code is empty or one of its list's codes.</summary>
-        Function ValidateCode() As Boolean
+        ''' <summary>Whether the code is to be checked against its list.</summary>
+        Property ValidateCode As Boolean
     End Interface
 
     Partial Public Class AppCode
-        Private Function ICode_ValidateCode() As Boolean Implements ICode.ValidateCode
-            Return String.IsNullOrEmpty(Code) OrElse List Is Nothing OrElse List(Code) IsNot Nothing
-        End Function
+        Private _validateCode As Boolean = True
+        Private Property ICode_ValidateCode As Boolean Implements ICode.ValidateCode
+            Get
+                Return _validateCode
+            End Get
+            Set(value As Boolean)
+                _validateCode = value
+            End Set
+        End Property
+    End Class
+
+    ''' <summary>An item's child lists by name: the collection of the item's property of that name.</summary>
+    Public Class ChildCollections
+        Private ReadOnly _owner As BusinessObject
+        Public Sub New(ByVal owner As BusinessObject)
+            _owner = owner
+        End Sub
+        Default Public ReadOnly Property Item(ByVal name As String) As IBusinessObjectCollection
+            Get
+                Return StandIn.ObjectSupport.ChildrenByName(_owner, name)
+            End Get
+        End Property
+    End Class
+
+    ''' <summary>One code of a list: its code and description.</summary>
+    <Serializable()> Public Class CodeEntry
+        Public Property Code As String
+        Public Property Description As String
     End Class
 
     ''' <summary>A code given by its value alone.</summary>
@@ -154,21 +199,25 @@ Namespace CALNENIX.API.Core
                 Return Nothing
             End Get
         End Property
-        Public Function ValidateCode() As Boolean Implements ICode.ValidateCode
-            Return True
-        End Function
+        Public Property ValidateCode As Boolean = True Implements ICode.ValidateCode
         Public Overrides Function ToString() As String
             Return Code
         End Function
     End Class
 
     Partial Public Interface ICodeList
+        Default ReadOnly Property Item(ByVal index As Integer) As ICodeListMember
         Function Contains(ByVal code As String) As Boolean
         ''' <summary>The code of the list's first member ("" for an empty list).</summary>
         ReadOnly Property DefaultCode As String
     End Interface
 
     Partial Public Class CodeList
+        Private ReadOnly Property ICodeList_ItemAt(ByVal index As Integer) As ICodeListMember Implements ICodeList.Item
+            Get
+                Return Me.Cast(Of ICodeListMember)().ElementAt(index)
+            End Get
+        End Property
         Private Function ICodeList_Contains(ByVal code As String) As Boolean Implements ICodeList.Contains
             Return Item(code) IsNot Nothing
         End Function

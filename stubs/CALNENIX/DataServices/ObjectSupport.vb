@@ -113,13 +113,29 @@ Namespace CALNENIX.StandIn
                     Return _list
                 End Get
             End Property
-            Public Function ValidateCode() As Boolean Implements ICode.ValidateCode
-                Return String.IsNullOrEmpty(Code) OrElse List.Count = 0 OrElse List(Code) IsNot Nothing
-            End Function
+            Public Property ValidateCode As Boolean = True Implements ICode.ValidateCode
             Public Overrides Function ToString() As String
                 Return Code
             End Function
         End Class
+
+        ''' <summary>The codes a code-list property holds: its column's comma-separated codes, each with the
+        ''' description of the ApplicationCodes row whose Type is the column name.</summary>
+        Public Function CodeEntries(ByVal bo As BusinessObject, ByVal column As String) As List(Of CodeEntry)
+            Dim list As New List(Of CodeEntry)
+            Dim codes As String = Convert.ToString(bo.ColumnValue(column))
+            If String.IsNullOrEmpty(codes) Then Return list
+            Dim c As IBusinessObjectCollection = [Global].App.GetCollection(Nothing, Nothing, GetType(API.ApplicationInfo.IApplicationCodes))
+            If c IsNot Nothing Then
+                c.Filter.Add("Type", column)
+                c.Fill()
+            End If
+            For Each code As String In codes.Split(","c).Select(Function(x) x.Trim()).Where(Function(x) x <> "")
+                Dim row As IBusinessObject = If(c Is Nothing, Nothing, FindObject(CType(c, BusinessObjectCollection), "Code", code))
+                list.Add(New CodeEntry With {.Code = code, .Description = If(row Is Nothing, "", Convert.ToString(row.Getter("Description")))})
+            Next
+            Return list
+        End Function
 
         Public Function Issues(ByVal o As Object) As IssuesCollection
             Dim c As BusinessObjectCollection = TryCast(o, BusinessObjectCollection)
@@ -174,6 +190,31 @@ Namespace CALNENIX.StandIn
             Next
             If c.Filter.Count > 0 Then c.Fill()
             st.Related(name) = c
+            Return c
+        End Function
+
+        ''' <summary>The child list of this name: the item's interface property of that name gives its
+        ''' collection interface (or, for an item property, the collection of that item's class).</summary>
+        Public Function ChildrenByName(ByVal bo As BusinessObject, ByVal name As String) As IBusinessObjectCollection
+            Dim st As ItemState = State(bo)
+            Dim o As Object = Nothing
+            If st.Related.TryGetValue("Children:" & name, o) Then Return CType(o, IBusinessObjectCollection)
+            Dim p As Reflection.PropertyInfo = bo.GetType().GetInterfaces().Select(Function(i) i.GetProperty(name)).FirstOrDefault(Function(x) x IsNot Nothing)
+            Dim c As IBusinessObjectCollection = Nothing
+            If p IsNot Nothing AndAlso GetType(IBusinessObjectCollection).IsAssignableFrom(p.PropertyType) Then
+                c = Children(bo, name, p.PropertyType)
+            ElseIf p IsNot Nothing Then
+                Dim bc As BusinessObjectCollection = CollectionFor(p.PropertyType, bo)
+                If bc IsNot Nothing Then
+                    bc.ParentObject = bo
+                    For Each k As String In KeyColumns(TableOf(bo))
+                        bc.Filter.Add(k, bo.ColumnValue(k))
+                    Next
+                    If bc.Filter.Count > 0 Then bc.Fill()
+                End If
+                c = bc
+            End If
+            st.Related("Children:" & name) = c
             Return c
         End Function
 

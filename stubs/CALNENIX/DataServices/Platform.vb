@@ -114,3 +114,56 @@ Namespace CALNENIX.API.Base.AccountingInfo
     End Class
 
 End Namespace
+
+Namespace CALNENIX.API.CustomerInfo
+
+    ''' <summary>Names the customer layer registers.</summary>
+    Public NotInheritable Class CustomerInfoApIStrings
+        Public Const APIString_Customers As String = "Customers"
+        Public Const APIString_CustomerAuditDefaults As String = "CustomerAuditDefaults"
+    End Class
+
+    Public NotInheritable Class CustomerAuditFields
+        Public Const MasterCustomerId As String = "MasterCustomerId"
+        Public Const SubCustomerId As String = "SubCustomerId"
+    End Class
+
+End Namespace
+
+Namespace CALNENIX.API.WebInfo
+
+    Public NotInheritable Class BusinessObjects
+        Public Const WebShoppingCartItems As String = "WebShoppingCartItems"
+    End Class
+
+    Public NotInheritable Class TMARSubsystemCode
+        Public Const MeetingSubsystemCode As String = "MTG"
+    End Class
+
+End Namespace
+
+Namespace CALNENIX
+
+    ''' <summary>The cache loader stand-in: a cache item needs a refresh when its monitored file
+    ''' ("&lt;Caching.MonitoredBaseFolder.Value&gt;/&lt;key&gt;.cache") was written after the loader last saw it.</summary>
+    Public NotInheritable Class CacheLoader
+        Private Sub New()
+        End Sub
+        Private Shared ReadOnly _seen As New Dictionary(Of String, Date)(StringComparer.OrdinalIgnoreCase)
+
+        Private Shared Function GetCacheItemRefreshRequiredStatus(ByVal key As String) As Boolean
+            Dim folder As String = ConfigurationManager.AppSettings("Caching.MonitoredBaseFolder.Value")
+            If String.IsNullOrEmpty(folder) OrElse String.IsNullOrEmpty(key) Then Return False
+            Dim file As String = folder.TrimEnd("/"c) & "/" & key & ".cache"
+            If Not IO.File.Exists(file) Then Return False
+            Dim written As Date = IO.File.GetLastWriteTimeUtc(file)
+            SyncLock _seen
+                Dim last As Date
+                Dim known As Boolean = _seen.TryGetValue(key, last)
+                _seen(key) = written
+                Return Not known OrElse written > last
+            End SyncLock
+        End Function
+    End Class
+
+End Namespace

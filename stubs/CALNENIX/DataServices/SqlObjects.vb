@@ -157,6 +157,10 @@ Namespace CALNENIX.SqlObjects
         Inherits System.Collections.ObjectModel.Collection(Of IQueryRequest)
     End Class
 
+    <Serializable()> Public Class QueryResultCollection
+        Inherits System.Collections.ObjectModel.Collection(Of IQueryResult)
+    End Class
+
     Public Interface IQueryResult
         ReadOnly Property Success As Boolean
         ReadOnly Property DataSet As DataSet

@@ -17,6 +17,7 @@ Namespace CALNENIX.API.AccountingInfo
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.AccountingInfo.IARBatchDetail
         Overloads Sub Fill(ByVal ParamArray keys As Object())
+        Function First() As Global.CALNENIX.API.AccountingInfo.IARBatchDetail
     End Interface
 
     Public Interface IARBatche
@@ -28,6 +29,7 @@ Namespace CALNENIX.API.AccountingInfo
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.AccountingInfo.IARBatche
         Shadows ReadOnly Property ValidationIssues As Global.CALNENIX.API.Core.Validation.IIssuesCollection
+        Function First() As Global.CALNENIX.API.AccountingInfo.IARBatche
     End Interface
 
     Public Interface IARReceipt
@@ -116,6 +118,7 @@ Namespace CALNENIX.API.AccountingInfo
         Function AddNew() As Global.CALNENIX.API.AccountingInfo.IARReceipt
         Sub CreateReceiptForUnsavedOrder(ByVal p0 As Global.CALNENIX.API.OrderInfo.IOrderMasters, ByVal p1 As String, ByVal p2 As Decimal, ByVal p3 As Boolean, ByVal p4 As Boolean, ByVal p5 As Boolean, ByVal p6 As Long, Optional ByVal p7 As String = Nothing, Optional ByVal p8 As String = Nothing)
         Overloads Sub Fill(ByVal ParamArray keys As Object())
+        Function First() As Global.CALNENIX.API.AccountingInfo.IARReceipt
         Overloads Function Save() As Boolean
         Function SetCreditCardOfRecordForWeb(ByVal p0 As Long) As Boolean
     End Interface
@@ -126,7 +129,7 @@ Namespace CALNENIX.API.AccountingInfo
         Property BaseAmount As Decimal
         Property BillMasterCustomerId As String
         Property BillSubCustomerId As Integer
-        Property Children As Global.CALNENIX.API.OrderInfo.IOrderDetailChildren
+        Property Children As Global.CALNENIX.API.Core.ChildCollections
         Property InvoiceNumber As String
         Property OrderLineNumber As Integer
         Property OrderNumber As String
@@ -137,6 +140,7 @@ Namespace CALNENIX.API.AccountingInfo
     Public Interface IARTransactions
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.AccountingInfo.IARTransaction
+        Function First() As Global.CALNENIX.API.AccountingInfo.IARTransaction
         Sub RemoveAt(ByVal p0 As Integer)
     End Interface
 
@@ -146,9 +150,14 @@ Namespace CALNENIX.API.AccountingInfo
         Property CCSettledFlag As Boolean
         Property Details As Global.CALNENIX.API.OrderInfo.IOrderDetails
         Property [ReadOnly](ByVal p0 As String) As Boolean
+        Function First() As Global.CALNENIX.API.AccountingInfo.IBatchInfoItem
     End Interface
 
     Public Interface IBatchInfoItem
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
+    End Interface
+
+    Public Interface IOrderDetailChildren
         Inherits Global.CALNENIX.API.Core.IBusinessObject
     End Interface
 
@@ -241,6 +250,9 @@ Namespace CALNENIX.API.Generated.AccountingInfo
         Private Sub IARBatchDetails_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.AccountingInfo.IARBatchDetails.Fill
             S.FillByKeys(Me, keys)
         End Sub
+        Private Function IARBatchDetails_First() As Global.CALNENIX.API.AccountingInfo.IARBatchDetail Implements Global.CALNENIX.API.AccountingInfo.IARBatchDetails.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.AccountingInfo.IARBatchDetail)
+        End Function
     End Class
 
     <Serializable()>
@@ -298,6 +310,9 @@ Namespace CALNENIX.API.Generated.AccountingInfo
                 Return MyBase.ValidationIssues
             End Get
         End Property
+        Private Function IARBatches_First() As Global.CALNENIX.API.AccountingInfo.IARBatche Implements Global.CALNENIX.API.AccountingInfo.IARBatches.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.AccountingInfo.IARBatche)
+        End Function
     End Class
 
     Partial Public Class ARReceipt
@@ -855,6 +870,9 @@ Namespace CALNENIX.API.Generated.AccountingInfo
         Private Sub IARReceipts_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.AccountingInfo.IARReceipts.Fill
             S.FillByKeys(Me, keys)
         End Sub
+        Private Function IARReceipts_First() As Global.CALNENIX.API.AccountingInfo.IARReceipt Implements Global.CALNENIX.API.AccountingInfo.IARReceipts.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.AccountingInfo.IARReceipt)
+        End Function
         Private Function IARReceipts_Save() As Boolean Implements Global.CALNENIX.API.AccountingInfo.IARReceipts.Save
             Return S.Save(Me)
         End Function
@@ -914,12 +932,11 @@ Namespace CALNENIX.API.Generated.AccountingInfo
                 S.SetValue(Me, "BillSubCustomerId", value)
             End Set
         End Property
-        Private Property IARTransaction_Children As Global.CALNENIX.API.OrderInfo.IOrderDetailChildren Implements Global.CALNENIX.API.AccountingInfo.IARTransaction.Children
+        Private Property IARTransaction_Children As Global.CALNENIX.API.Core.ChildCollections Implements Global.CALNENIX.API.AccountingInfo.IARTransaction.Children
             Get
-                Return CType(S.Children(Me, "Children", GetType(Global.CALNENIX.API.OrderInfo.IOrderDetailChildren)), Global.CALNENIX.API.OrderInfo.IOrderDetailChildren)
+                Return New Global.CALNENIX.API.Core.ChildCollections(Me)
             End Get
-            Set(ByVal value As Global.CALNENIX.API.OrderInfo.IOrderDetailChildren)
-                S.SetRelated(Me, "Children", value)
+            Set(ByVal value As Global.CALNENIX.API.Core.ChildCollections)
             End Set
         End Property
         Private Property IARTransaction_InvoiceNumber As String Implements Global.CALNENIX.API.AccountingInfo.IARTransaction.InvoiceNumber
@@ -985,6 +1002,9 @@ Namespace CALNENIX.API.Generated.AccountingInfo
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.AccountingInfo.IARTransaction)
             End Get
         End Property
+        Private Function IARTransactions_First() As Global.CALNENIX.API.AccountingInfo.IARTransaction Implements Global.CALNENIX.API.AccountingInfo.IARTransactions.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.AccountingInfo.IARTransaction)
+        End Function
         Private Sub IARTransactions_RemoveAt(ByVal p0 As Integer) Implements Global.CALNENIX.API.AccountingInfo.IARTransactions.RemoveAt
             S.RemoveAt(Me, p0)
         End Sub
@@ -1035,12 +1055,36 @@ Namespace CALNENIX.API.Generated.AccountingInfo
                 S.SetExtra(Me, S.Key("ReadOnly", p0), value)
             End Set
         End Property
+        Private Function IBatchInfo_First() As Global.CALNENIX.API.AccountingInfo.IBatchInfoItem Implements Global.CALNENIX.API.AccountingInfo.IBatchInfo.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.AccountingInfo.IBatchInfoItem)
+        End Function
     End Class
 
     <Serializable()>
     Partial Public Class BatchInfoItem
         Inherits Global.CALNENIX.API.Core.BusinessObject
         Implements Global.CALNENIX.API.AccountingInfo.IBatchInfoItem
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class OrderDetailChildren
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.AccountingInfo.IOrderDetailChildren
         Public Sub New()
             MyBase.New()
         End Sub

@@ -22,12 +22,14 @@ Namespace CALNENIX.API.ApplicationInfo
     Public Interface IApplicationCodes
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.ApplicationInfo.IApplicationCode
+        Function First() As Global.CALNENIX.API.ApplicationInfo.IApplicationCode
     End Interface
 
     Public Interface IApplicationCountries
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.ApplicationInfo.IApplicationCountry
         Function FindObject(ByVal p0 As String, ByVal p1 As String) As Global.CALNENIX.API.ApplicationInfo.IApplicationCountry
+        Function First() As Global.CALNENIX.API.ApplicationInfo.IApplicationCountry
     End Interface
 
     Public Interface IApplicationCountry
@@ -39,6 +41,7 @@ Namespace CALNENIX.API.ApplicationInfo
     Public Interface IApplicationCurrencies
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.ApplicationInfo.IApplicationCurrency
+        Function First() As Global.CALNENIX.API.ApplicationInfo.IApplicationCurrency
     End Interface
 
     Public Interface IApplicationCurrency
@@ -55,6 +58,7 @@ Namespace CALNENIX.API.ApplicationInfo
     Public Interface IApplicationExchangeRates
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.ApplicationInfo.IApplicationExchangeRate
+        Function First() As Global.CALNENIX.API.ApplicationInfo.IApplicationExchangeRate
     End Interface
 
     Public Interface IApplicationGdprMasterConsentOptInOptOut
@@ -73,6 +77,7 @@ Namespace CALNENIX.API.ApplicationInfo
         Shadows ReadOnly Property ValidationIssues As Global.CALNENIX.API.Core.Validation.IIssuesCollection
         Function AddNew() As Global.CALNENIX.API.ApplicationInfo.IApplicationGdprMasterConsentOptInOptOut
         Overloads Sub Fill(ByVal ParamArray keys As Object())
+        Function First() As Global.CALNENIX.API.ApplicationInfo.IApplicationGdprMasterConsentOptInOptOut
     End Interface
 
     Public Interface IApplicationImage
@@ -83,6 +88,7 @@ Namespace CALNENIX.API.ApplicationInfo
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.ApplicationInfo.IApplicationImage
         Overloads Sub Fill(ByVal ParamArray keys As Object())
+        Function First() As Global.CALNENIX.API.ApplicationInfo.IApplicationImage
         Sub Remove(ByVal p0 As Global.CALNENIX.API.ApplicationInfo.IApplicationImages())
         Overloads Function Save() As Boolean
     End Interface
@@ -108,6 +114,7 @@ Namespace CALNENIX.API.ApplicationInfo
     Public Interface IApplicationOrganizationUnits
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.ApplicationInfo.IApplicationOrganizationUnit
+        Function First() As Global.CALNENIX.API.ApplicationInfo.IApplicationOrganizationUnit
     End Interface
 
     Public Interface IApplicationParameter
@@ -119,6 +126,7 @@ Namespace CALNENIX.API.ApplicationInfo
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.ApplicationInfo.IApplicationParameter
         Overloads Sub Fill(ByVal ParamArray keys As Object())
+        Function First() As Global.CALNENIX.API.ApplicationInfo.IApplicationParameter
     End Interface
 
     Public Interface IApplicationQuestionAnswer
@@ -159,11 +167,13 @@ Namespace CALNENIX.API.ApplicationInfo
     Public Interface IApplicationSubcodes
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.ApplicationInfo.IApplicationSubcode
+        Function First() As Global.CALNENIX.API.ApplicationInfo.IApplicationSubcode
     End Interface
 
     Public Interface IOrderDomesticShipCountrys
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderDomesticShipCountry
+        Function First() As Global.CALNENIX.API.OrderInfo.IOrderDomesticShipCountry
     End Interface
 
 End Namespace
@@ -269,6 +279,9 @@ Namespace CALNENIX.API.Generated.ApplicationInfo
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.ApplicationInfo.IApplicationCode)
             End Get
         End Property
+        Private Function IApplicationCodes_First() As Global.CALNENIX.API.ApplicationInfo.IApplicationCode Implements Global.CALNENIX.API.ApplicationInfo.IApplicationCodes.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.ApplicationInfo.IApplicationCode)
+        End Function
     End Class
 
     Partial Public Class ApplicationCountries
@@ -280,6 +293,9 @@ Namespace CALNENIX.API.Generated.ApplicationInfo
         End Property
         Private Function IApplicationCountries_FindObject(ByVal p0 As String, ByVal p1 As String) As Global.CALNENIX.API.ApplicationInfo.IApplicationCountry Implements Global.CALNENIX.API.ApplicationInfo.IApplicationCountries.FindObject
             Return CType(S.FindObject(Me, p0, p1), Global.CALNENIX.API.ApplicationInfo.IApplicationCountry)
+        End Function
+        Private Function IApplicationCountries_First() As Global.CALNENIX.API.ApplicationInfo.IApplicationCountry Implements Global.CALNENIX.API.ApplicationInfo.IApplicationCountries.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.ApplicationInfo.IApplicationCountry)
         End Function
     End Class
 
@@ -310,6 +326,9 @@ Namespace CALNENIX.API.Generated.ApplicationInfo
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.ApplicationInfo.IApplicationCurrency)
             End Get
         End Property
+        Private Function IApplicationCurrencies_First() As Global.CALNENIX.API.ApplicationInfo.IApplicationCurrency Implements Global.CALNENIX.API.ApplicationInfo.IApplicationCurrencies.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.ApplicationInfo.IApplicationCurrency)
+        End Function
     End Class
 
     Partial Public Class ApplicationCurrency
@@ -351,6 +370,9 @@ Namespace CALNENIX.API.Generated.ApplicationInfo
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.ApplicationInfo.IApplicationExchangeRate)
             End Get
         End Property
+        Private Function IApplicationExchangeRates_First() As Global.CALNENIX.API.ApplicationInfo.IApplicationExchangeRate Implements Global.CALNENIX.API.ApplicationInfo.IApplicationExchangeRates.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.ApplicationInfo.IApplicationExchangeRate)
+        End Function
     End Class
 
     <Serializable()>
@@ -454,6 +476,9 @@ Namespace CALNENIX.API.Generated.ApplicationInfo
         Private Sub IApplicationGdprMasterConsentOptInOptOuts_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.ApplicationInfo.IApplicationGdprMasterConsentOptInOptOuts.Fill
             S.FillByKeys(Me, keys)
         End Sub
+        Private Function IApplicationGdprMasterConsentOptInOptOuts_First() As Global.CALNENIX.API.ApplicationInfo.IApplicationGdprMasterConsentOptInOptOut Implements Global.CALNENIX.API.ApplicationInfo.IApplicationGdprMasterConsentOptInOptOuts.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.ApplicationInfo.IApplicationGdprMasterConsentOptInOptOut)
+        End Function
     End Class
 
     <Serializable()>
@@ -501,6 +526,9 @@ Namespace CALNENIX.API.Generated.ApplicationInfo
         Private Sub IApplicationImages_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.ApplicationInfo.IApplicationImages.Fill
             S.FillByKeys(Me, keys)
         End Sub
+        Private Function IApplicationImages_First() As Global.CALNENIX.API.ApplicationInfo.IApplicationImage Implements Global.CALNENIX.API.ApplicationInfo.IApplicationImages.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.ApplicationInfo.IApplicationImage)
+        End Function
         Private Sub IApplicationImages_Remove(ByVal p0 As Global.CALNENIX.API.ApplicationInfo.IApplicationImages()) Implements Global.CALNENIX.API.ApplicationInfo.IApplicationImages.Remove
             S.Remove(Me, p0)
         End Sub
@@ -630,6 +658,9 @@ Namespace CALNENIX.API.Generated.ApplicationInfo
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.ApplicationInfo.IApplicationOrganizationUnit)
             End Get
         End Property
+        Private Function IApplicationOrganizationUnits_First() As Global.CALNENIX.API.ApplicationInfo.IApplicationOrganizationUnit Implements Global.CALNENIX.API.ApplicationInfo.IApplicationOrganizationUnits.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.ApplicationInfo.IApplicationOrganizationUnit)
+        End Function
     End Class
 
     <Serializable()>
@@ -685,6 +716,9 @@ Namespace CALNENIX.API.Generated.ApplicationInfo
         Private Sub IApplicationParameters_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.ApplicationInfo.IApplicationParameters.Fill
             S.FillByKeys(Me, keys)
         End Sub
+        Private Function IApplicationParameters_First() As Global.CALNENIX.API.ApplicationInfo.IApplicationParameter Implements Global.CALNENIX.API.ApplicationInfo.IApplicationParameters.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.ApplicationInfo.IApplicationParameter)
+        End Function
     End Class
 
     Partial Public Class ApplicationQuestionAnswer
@@ -890,6 +924,9 @@ Namespace CALNENIX.API.Generated.ApplicationInfo
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.ApplicationInfo.IApplicationSubcode)
             End Get
         End Property
+        Private Function IApplicationSubcodes_First() As Global.CALNENIX.API.ApplicationInfo.IApplicationSubcode Implements Global.CALNENIX.API.ApplicationInfo.IApplicationSubcodes.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.ApplicationInfo.IApplicationSubcode)
+        End Function
     End Class
 
     <Serializable()>
@@ -913,6 +950,9 @@ Namespace CALNENIX.API.Generated.ApplicationInfo
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.OrderInfo.IOrderDomesticShipCountry)
             End Get
         End Property
+        Private Function IOrderDomesticShipCountrys_First() As Global.CALNENIX.API.OrderInfo.IOrderDomesticShipCountry Implements Global.CALNENIX.API.ApplicationInfo.IOrderDomesticShipCountrys.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.OrderInfo.IOrderDomesticShipCountry)
+        End Function
     End Class
 
 End Namespace

@@ -4,6 +4,14 @@ Imports S = CALNENIX.StandIn.ObjectSupport
 
 Namespace CALNENIX.API.AwardInfo
 
+    Public Interface IAwardNominee
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
+        Property Nominations As Global.CALNENIX.API.AwardInfo.IAwardNomineeNominations
+        Property NomineeLastFirstName As String
+        Property NomineeRecognitions As Global.CALNENIX.API.AwardInfo.INomineeRecognitions
+        Property Reviewers As Global.CALNENIX.API.AwardInfo.IReviewers
+    End Interface
+
     Public Interface IAwardNomineeDocument
         Inherits Global.CALNENIX.API.Core.IBusinessObject
         Property AwardNomineeDocumentId As Long
@@ -12,6 +20,7 @@ Namespace CALNENIX.API.AwardInfo
     Public Interface IAwardNomineeDocuments
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.AwardInfo.IAwardNomineeDocument
+        Function First() As Global.CALNENIX.API.AwardInfo.IAwardNomineeDocument
         Sub Remove(ByVal p0 As Global.CALNENIX.API.AwardInfo.IAwardNomineeDocument)
     End Interface
 
@@ -34,8 +43,9 @@ Namespace CALNENIX.API.AwardInfo
 
     Public Interface IAwardNominees
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IAwardNominee
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.AwardInfo.IAwardNominee
         Overloads Sub Fill(ByVal ParamArray keys As Object())
+        Function First() As Global.CALNENIX.API.AwardInfo.IAwardNominee
         Sub Remove(ByVal p0 As Object)
     End Interface
 
@@ -49,6 +59,7 @@ Namespace CALNENIX.API.AwardInfo
     Public Interface IAwardProgramConditions
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.AwardInfo.IAwardProgramCondition
+        Function First() As Global.CALNENIX.API.AwardInfo.IAwardProgramCondition
     End Interface
 
     Public Interface IAwardProgramFile
@@ -56,20 +67,21 @@ Namespace CALNENIX.API.AwardInfo
         Property FileDescription As String
         Property FileName As String
         Property ResourceInfo As Global.CALNENIX.API.AwardInfo.IResourceInfo
-        Property SortOrder As Object
+        Property SortOrder As Integer
     End Interface
 
     Public Interface IAwardProgramFiles
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.AwardInfo.IAwardProgramFile
         Overloads Sub Fill(ByVal ParamArray keys As Object())
+        Function First() As Global.CALNENIX.API.AwardInfo.IAwardProgramFile
     End Interface
 
     Public Interface IAwardProgramLink
         Inherits Global.CALNENIX.API.Core.IBusinessObject
         Property Description As String
         Property DisplayLabel As String
-        Property SortOrder As Object
+        Property SortOrder As Integer
         Property UrlPath As String
     End Interface
 
@@ -77,17 +89,29 @@ Namespace CALNENIX.API.AwardInfo
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.AwardInfo.IAwardProgramLink
         Overloads Sub Fill(ByVal ParamArray keys As Object())
+        Function First() As Global.CALNENIX.API.AwardInfo.IAwardProgramLink
     End Interface
 
     Public Interface IAwardProgramSponsor
         Inherits Global.CALNENIX.API.Core.IBusinessObject
-        Property AwardId As String
+        Property AwardId As Long
         Property SponsorLabelName As String
     End Interface
 
     Public Interface IAwardProgramSponsors
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.AwardInfo.IAwardProgramSponsor
+        Function First() As Global.CALNENIX.API.AwardInfo.IAwardProgramSponsor
+    End Interface
+
+    Public Interface INomineeRecognition
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
+    End Interface
+
+    Public Interface INomineeRecognitions
+        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.AwardInfo.INomineeRecognition
+        Function First() As Global.CALNENIX.API.AwardInfo.INomineeRecognition
     End Interface
 
     Public Interface IOrderDetailAwardNomination
@@ -102,6 +126,7 @@ Namespace CALNENIX.API.AwardInfo
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.AwardInfo.IOrderDetailAwardNomination
         Function AddNew() As Global.CALNENIX.API.AwardInfo.IOrderDetailAwardNomination
+        Function First() As Global.CALNENIX.API.AwardInfo.IOrderDetailAwardNomination
     End Interface
 
     Public Interface IResourceInfo
@@ -110,9 +135,72 @@ Namespace CALNENIX.API.AwardInfo
         Property UserFriendlyName As String
     End Interface
 
+    Public Interface IReviewer
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
+    End Interface
+
+    Public Interface IReviewers
+        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.AwardInfo.IReviewer
+        Function First() As Global.CALNENIX.API.AwardInfo.IReviewer
+    End Interface
+
 End Namespace
 
 Namespace CALNENIX.API.Generated.AwardInfo
+
+    <Serializable()>
+    Partial Public Class AwardNominee
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.AwardInfo.IAwardNominee
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private Property IAwardNominee_Nominations As Global.CALNENIX.API.AwardInfo.IAwardNomineeNominations Implements Global.CALNENIX.API.AwardInfo.IAwardNominee.Nominations
+            Get
+                Return CType(S.Children(Me, "Nominations", GetType(Global.CALNENIX.API.AwardInfo.IAwardNomineeNominations)), Global.CALNENIX.API.AwardInfo.IAwardNomineeNominations)
+            End Get
+            Set(ByVal value As Global.CALNENIX.API.AwardInfo.IAwardNomineeNominations)
+                S.SetRelated(Me, "Nominations", value)
+            End Set
+        End Property
+        Private Property IAwardNominee_NomineeLastFirstName As String Implements Global.CALNENIX.API.AwardInfo.IAwardNominee.NomineeLastFirstName
+            Get
+                Return S.Value(Of String)(Me, "NomineeLastFirstName")
+            End Get
+            Set(ByVal value As String)
+                S.SetValue(Me, "NomineeLastFirstName", value)
+            End Set
+        End Property
+        Private Property IAwardNominee_NomineeRecognitions As Global.CALNENIX.API.AwardInfo.INomineeRecognitions Implements Global.CALNENIX.API.AwardInfo.IAwardNominee.NomineeRecognitions
+            Get
+                Return CType(S.Children(Me, "NomineeRecognitions", GetType(Global.CALNENIX.API.AwardInfo.INomineeRecognitions)), Global.CALNENIX.API.AwardInfo.INomineeRecognitions)
+            End Get
+            Set(ByVal value As Global.CALNENIX.API.AwardInfo.INomineeRecognitions)
+                S.SetRelated(Me, "NomineeRecognitions", value)
+            End Set
+        End Property
+        Private Property IAwardNominee_Reviewers As Global.CALNENIX.API.AwardInfo.IReviewers Implements Global.CALNENIX.API.AwardInfo.IAwardNominee.Reviewers
+            Get
+                Return CType(S.Children(Me, "Reviewers", GetType(Global.CALNENIX.API.AwardInfo.IReviewers)), Global.CALNENIX.API.AwardInfo.IReviewers)
+            End Get
+            Set(ByVal value As Global.CALNENIX.API.AwardInfo.IReviewers)
+                S.SetRelated(Me, "Reviewers", value)
+            End Set
+        End Property
+    End Class
 
     <Serializable()>
     Partial Public Class AwardNomineeDocument
@@ -164,6 +252,9 @@ Namespace CALNENIX.API.Generated.AwardInfo
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.AwardInfo.IAwardNomineeDocument)
             End Get
         End Property
+        Private Function IAwardNomineeDocuments_First() As Global.CALNENIX.API.AwardInfo.IAwardNomineeDocument Implements Global.CALNENIX.API.AwardInfo.IAwardNomineeDocuments.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.AwardInfo.IAwardNomineeDocument)
+        End Function
         Private Sub IAwardNomineeDocuments_Remove(ByVal p0 As Global.CALNENIX.API.AwardInfo.IAwardNomineeDocument) Implements Global.CALNENIX.API.AwardInfo.IAwardNomineeDocuments.Remove
             S.Remove(Me, p0)
         End Sub
@@ -273,14 +364,17 @@ Namespace CALNENIX.API.Generated.AwardInfo
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
-        Private ReadOnly Property IAwardNominees_Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IAwardNominee Implements Global.CALNENIX.API.AwardInfo.IAwardNominees.Item
+        Private ReadOnly Property IAwardNominees_Item(ByVal index As Integer) As Global.CALNENIX.API.AwardInfo.IAwardNominee Implements Global.CALNENIX.API.AwardInfo.IAwardNominees.Item
             Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.OrderInfo.IAwardNominee)
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.AwardInfo.IAwardNominee)
             End Get
         End Property
         Private Sub IAwardNominees_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.AwardInfo.IAwardNominees.Fill
             S.FillByKeys(Me, keys)
         End Sub
+        Private Function IAwardNominees_First() As Global.CALNENIX.API.AwardInfo.IAwardNominee Implements Global.CALNENIX.API.AwardInfo.IAwardNominees.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.AwardInfo.IAwardNominee)
+        End Function
         Private Sub IAwardNominees_Remove(ByVal p0 As Object) Implements Global.CALNENIX.API.AwardInfo.IAwardNominees.Remove
             S.Remove(Me, p0)
         End Sub
@@ -352,6 +446,9 @@ Namespace CALNENIX.API.Generated.AwardInfo
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.AwardInfo.IAwardProgramCondition)
             End Get
         End Property
+        Private Function IAwardProgramConditions_First() As Global.CALNENIX.API.AwardInfo.IAwardProgramCondition Implements Global.CALNENIX.API.AwardInfo.IAwardProgramConditions.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.AwardInfo.IAwardProgramCondition)
+        End Function
     End Class
 
     <Serializable()>
@@ -397,11 +494,11 @@ Namespace CALNENIX.API.Generated.AwardInfo
                 S.SetRelated(Me, "ResourceInfo", value)
             End Set
         End Property
-        Private Property IAwardProgramFile_SortOrder As Object Implements Global.CALNENIX.API.AwardInfo.IAwardProgramFile.SortOrder
+        Private Property IAwardProgramFile_SortOrder As Integer Implements Global.CALNENIX.API.AwardInfo.IAwardProgramFile.SortOrder
             Get
-                Return S.Value(Of Object)(Me, "SortOrder")
+                Return S.Value(Of Integer)(Me, "SortOrder")
             End Get
-            Set(ByVal value As Object)
+            Set(ByVal value As Integer)
                 S.SetValue(Me, "SortOrder", value)
             End Set
         End Property
@@ -431,6 +528,9 @@ Namespace CALNENIX.API.Generated.AwardInfo
         Private Sub IAwardProgramFiles_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.AwardInfo.IAwardProgramFiles.Fill
             S.FillByKeys(Me, keys)
         End Sub
+        Private Function IAwardProgramFiles_First() As Global.CALNENIX.API.AwardInfo.IAwardProgramFile Implements Global.CALNENIX.API.AwardInfo.IAwardProgramFiles.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.AwardInfo.IAwardProgramFile)
+        End Function
     End Class
 
     <Serializable()>
@@ -468,11 +568,11 @@ Namespace CALNENIX.API.Generated.AwardInfo
                 S.SetValue(Me, "DisplayLabel", value)
             End Set
         End Property
-        Private Property IAwardProgramLink_SortOrder As Object Implements Global.CALNENIX.API.AwardInfo.IAwardProgramLink.SortOrder
+        Private Property IAwardProgramLink_SortOrder As Integer Implements Global.CALNENIX.API.AwardInfo.IAwardProgramLink.SortOrder
             Get
-                Return S.Value(Of Object)(Me, "SortOrder")
+                Return S.Value(Of Integer)(Me, "SortOrder")
             End Get
-            Set(ByVal value As Object)
+            Set(ByVal value As Integer)
                 S.SetValue(Me, "SortOrder", value)
             End Set
         End Property
@@ -510,15 +610,18 @@ Namespace CALNENIX.API.Generated.AwardInfo
         Private Sub IAwardProgramLinks_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.AwardInfo.IAwardProgramLinks.Fill
             S.FillByKeys(Me, keys)
         End Sub
+        Private Function IAwardProgramLinks_First() As Global.CALNENIX.API.AwardInfo.IAwardProgramLink Implements Global.CALNENIX.API.AwardInfo.IAwardProgramLinks.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.AwardInfo.IAwardProgramLink)
+        End Function
     End Class
 
     Partial Public Class AwardProgramSponsor
         Implements Global.CALNENIX.API.AwardInfo.IAwardProgramSponsor
-        Private Property IAwardProgramSponsor_AwardId As String Implements Global.CALNENIX.API.AwardInfo.IAwardProgramSponsor.AwardId
+        Private Property IAwardProgramSponsor_AwardId As Long Implements Global.CALNENIX.API.AwardInfo.IAwardProgramSponsor.AwardId
             Get
-                Return S.Value(Of String)(Me, "AwardId")
+                Return S.Value(Of Long)(Me, "AwardId")
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Long)
                 S.SetValue(Me, "AwardId", value)
             End Set
         End Property
@@ -539,6 +642,56 @@ Namespace CALNENIX.API.Generated.AwardInfo
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.AwardInfo.IAwardProgramSponsor)
             End Get
         End Property
+        Private Function IAwardProgramSponsors_First() As Global.CALNENIX.API.AwardInfo.IAwardProgramSponsor Implements Global.CALNENIX.API.AwardInfo.IAwardProgramSponsors.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.AwardInfo.IAwardProgramSponsor)
+        End Function
+    End Class
+
+    <Serializable()>
+    Partial Public Class NomineeRecognition
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.AwardInfo.INomineeRecognition
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class NomineeRecognitions
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
+        Implements Global.CALNENIX.API.AwardInfo.INomineeRecognitions
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private ReadOnly Property INomineeRecognitions_Item(ByVal index As Integer) As Global.CALNENIX.API.AwardInfo.INomineeRecognition Implements Global.CALNENIX.API.AwardInfo.INomineeRecognitions.Item
+            Get
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.AwardInfo.INomineeRecognition)
+            End Get
+        End Property
+        Private Function INomineeRecognitions_First() As Global.CALNENIX.API.AwardInfo.INomineeRecognition Implements Global.CALNENIX.API.AwardInfo.INomineeRecognitions.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.AwardInfo.INomineeRecognition)
+        End Function
     End Class
 
     <Serializable()>
@@ -576,6 +729,53 @@ Namespace CALNENIX.API.Generated.AwardInfo
                 S.SetValue(Me, "UserFriendlyName", value)
             End Set
         End Property
+    End Class
+
+    <Serializable()>
+    Partial Public Class Reviewer
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.AwardInfo.IReviewer
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class Reviewers
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
+        Implements Global.CALNENIX.API.AwardInfo.IReviewers
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+        Private ReadOnly Property IReviewers_Item(ByVal index As Integer) As Global.CALNENIX.API.AwardInfo.IReviewer Implements Global.CALNENIX.API.AwardInfo.IReviewers.Item
+            Get
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.AwardInfo.IReviewer)
+            End Get
+        End Property
+        Private Function IReviewers_First() As Global.CALNENIX.API.AwardInfo.IReviewer Implements Global.CALNENIX.API.AwardInfo.IReviewers.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.AwardInfo.IReviewer)
+        End Function
     End Class
 
 End Namespace
@@ -627,6 +827,9 @@ Namespace CALNENIX.API.Generated.OrderInfo
         End Property
         Private Function IOrderDetailAwardNominations_AddNew() As Global.CALNENIX.API.AwardInfo.IOrderDetailAwardNomination Implements Global.CALNENIX.API.AwardInfo.IOrderDetailAwardNominations.AddNew
             Return CType(S.AddNew(Me), Global.CALNENIX.API.AwardInfo.IOrderDetailAwardNomination)
+        End Function
+        Private Function IOrderDetailAwardNominations_First() As Global.CALNENIX.API.AwardInfo.IOrderDetailAwardNomination Implements Global.CALNENIX.API.AwardInfo.IOrderDetailAwardNominations.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.AwardInfo.IOrderDetailAwardNomination)
         End Function
     End Class
 

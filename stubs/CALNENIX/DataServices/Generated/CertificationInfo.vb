@@ -22,6 +22,7 @@ Namespace CALNENIX.API.CertificationInfo
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CertificationInfo.ICertificationCustomerCertification
         Overloads Sub Fill(ByVal ParamArray keys As Object())
+        Function First() As Global.CALNENIX.API.CertificationInfo.ICertificationCustomerCertification
     End Interface
 
     Public Interface ICertificationCustomerRequirement
@@ -45,11 +46,13 @@ Namespace CALNENIX.API.CertificationInfo
     Public Interface ICertificationCustomerRequirementDetails
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CertificationInfo.ICertificationCustomerRequirementDetail
+        Function First() As Global.CALNENIX.API.CertificationInfo.ICertificationCustomerRequirementDetail
     End Interface
 
     Public Interface ICertificationCustomerRequirements
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CertificationInfo.ICertificationCustomerRequirement
+        Function First() As Global.CALNENIX.API.CertificationInfo.ICertificationCustomerRequirement
     End Interface
 
 End Namespace
@@ -150,6 +153,9 @@ Namespace CALNENIX.API.Generated.CertificationInfo
         Private Sub ICertificationCustomerCertifications_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.CertificationInfo.ICertificationCustomerCertifications.Fill
             S.FillByKeys(Me, keys)
         End Sub
+        Private Function ICertificationCustomerCertifications_First() As Global.CALNENIX.API.CertificationInfo.ICertificationCustomerCertification Implements Global.CALNENIX.API.CertificationInfo.ICertificationCustomerCertifications.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.CertificationInfo.ICertificationCustomerCertification)
+        End Function
     End Class
 
     <Serializable()>
@@ -295,6 +301,9 @@ Namespace CALNENIX.API.Generated.CertificationInfo
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.CertificationInfo.ICertificationCustomerRequirementDetail)
             End Get
         End Property
+        Private Function ICertificationCustomerRequirementDetails_First() As Global.CALNENIX.API.CertificationInfo.ICertificationCustomerRequirementDetail Implements Global.CALNENIX.API.CertificationInfo.ICertificationCustomerRequirementDetails.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.CertificationInfo.ICertificationCustomerRequirementDetail)
+        End Function
     End Class
 
     <Serializable()>
@@ -318,6 +327,9 @@ Namespace CALNENIX.API.Generated.CertificationInfo
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.CertificationInfo.ICertificationCustomerRequirement)
             End Get
         End Property
+        Private Function ICertificationCustomerRequirements_First() As Global.CALNENIX.API.CertificationInfo.ICertificationCustomerRequirement Implements Global.CALNENIX.API.CertificationInfo.ICertificationCustomerRequirements.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.CertificationInfo.ICertificationCustomerRequirement)
+        End Function
     End Class
 
 End Namespace

@@ -25,6 +25,7 @@ Namespace CALNENIX.API.CommitteeInfo
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CommitteeInfo.ICommitteeMember
         Shadows ReadOnly Property ValidationIssues As Global.CALNENIX.API.Core.Validation.IIssuesCollection
         Function AddNew() As Global.CALNENIX.API.CommitteeInfo.ICommitteeMember
+        Function First() As Global.CALNENIX.API.CommitteeInfo.ICommitteeMember
     End Interface
 
 End Namespace
@@ -145,6 +146,9 @@ Namespace CALNENIX.API.Generated.CommitteeInfo
         End Property
         Private Function ICommitteeMembers_AddNew() As Global.CALNENIX.API.CommitteeInfo.ICommitteeMember Implements Global.CALNENIX.API.CommitteeInfo.ICommitteeMembers.AddNew
             Return CType(S.AddNew(Me), Global.CALNENIX.API.CommitteeInfo.ICommitteeMember)
+        End Function
+        Private Function ICommitteeMembers_First() As Global.CALNENIX.API.CommitteeInfo.ICommitteeMember Implements Global.CALNENIX.API.CommitteeInfo.ICommitteeMembers.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.CommitteeInfo.ICommitteeMember)
         End Function
     End Class
 

@@ -7,6 +7,7 @@ Namespace CALNENIX.API.CustomerInfo
     Public Interface IActivityCode
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.IActivityCodeItem
+        Function First() As Global.CALNENIX.API.CustomerInfo.IActivityCodeItem
     End Interface
 
     Public Interface IActivityCodeItem
@@ -16,6 +17,7 @@ Namespace CALNENIX.API.CustomerInfo
     Public Interface IAddressStatusCode
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.IAddressStatusCodeItem
+        Function First() As Global.CALNENIX.API.CustomerInfo.IAddressStatusCodeItem
     End Interface
 
     Public Interface IAddressStatusCodeItem
@@ -25,6 +27,7 @@ Namespace CALNENIX.API.CustomerInfo
     Public Interface IAddressTypeCode
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.IAddressTypeCodeItem
+        Function First() As Global.CALNENIX.API.CustomerInfo.IAddressTypeCodeItem
     End Interface
 
     Public Interface IAddressTypeCodeItem
@@ -40,6 +43,7 @@ Namespace CALNENIX.API.CustomerInfo
     Public Interface ICallTopicCode
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ICallTopicCodeItem
+        Function First() As Global.CALNENIX.API.CustomerInfo.ICallTopicCodeItem
     End Interface
 
     Public Interface ICallTopicCodeItem
@@ -49,6 +53,7 @@ Namespace CALNENIX.API.CustomerInfo
     Public Interface ICallTopicSubcode
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ICallTopicSubcodeItem
+        Function First() As Global.CALNENIX.API.CustomerInfo.ICallTopicSubcodeItem
     End Interface
 
     Public Interface ICallTopicSubcodeItem
@@ -58,6 +63,7 @@ Namespace CALNENIX.API.CustomerInfo
     Public Interface ICallTypeCode
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ICallTypeCodeItem
+        Function First() As Global.CALNENIX.API.CustomerInfo.ICallTypeCodeItem
     End Interface
 
     Public Interface ICallTypeCodeItem
@@ -67,6 +73,7 @@ Namespace CALNENIX.API.CustomerInfo
     Public Interface ICommLocationCode
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ICommLocationCodeItem
+        Function First() As Global.CALNENIX.API.CustomerInfo.ICommLocationCodeItem
     End Interface
 
     Public Interface ICommLocationCodeItem
@@ -76,6 +83,7 @@ Namespace CALNENIX.API.CustomerInfo
     Public Interface ICommTypeCode
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ICommTypeCodeItem
+        Function First() As Global.CALNENIX.API.CustomerInfo.ICommTypeCodeItem
     End Interface
 
     Public Interface ICommTypeCodeItem
@@ -85,6 +93,7 @@ Namespace CALNENIX.API.CustomerInfo
     Public Interface ICountryCode
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ICountryCodeItem
+        Function First() As Global.CALNENIX.API.CustomerInfo.ICountryCodeItem
     End Interface
 
     Public Interface ICountryCodeItem
@@ -143,7 +152,7 @@ Namespace CALNENIX.API.CustomerInfo
         Property Nickname As String
         Property OriginalSourceCode As Global.CALNENIX.API.Core.ICode
         Property OriginalSourceCodeString As String
-        Property PreferredCommMethodCodeList As Object
+        Property PreferredCommMethodCodeList As Global.System.Collections.Generic.List(Of CALNENIX.API.Core.CodeEntry)
         Property PrimaryAddress As Global.CALNENIX.API.CustomerInfo.IPrimaryAddress
         Property PrimaryEmailAddress As String
         Property PrimaryEmailRecord As Global.CALNENIX.API.CustomerInfo.IPrimaryEmailRecord
@@ -159,7 +168,7 @@ Namespace CALNENIX.API.CustomerInfo
         Property SSOCustomerToken As String
         Property SSOCustomerTokenNeeded As Boolean
         Property SSONewCustomerChoosePassword As Boolean
-        Property SourceRow As Global.CALNENIX.API.CustomerInfo.ISourceRow
+        Property SourceRow As Global.System.Data.DataRow
         Property SubCustomerId As Integer
         Property WebPassword As String
         Property WebUserID As String
@@ -182,7 +191,8 @@ Namespace CALNENIX.API.CustomerInfo
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ICustomerActivity
         Function AddNew() As Global.CALNENIX.API.CustomerInfo.ICustomerActivity
         Overloads Sub Fill(ByVal ParamArray keys As Object())
-        Overloads Sub Save()
+        Function First() As Global.CALNENIX.API.CustomerInfo.ICustomerActivity
+        Overloads Function Save() As Boolean
     End Interface
 
     Public Interface ICustomerActivity
@@ -265,13 +275,15 @@ Namespace CALNENIX.API.CustomerInfo
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ICustomerAddressDetail
         Overloads Sub Fill(ByVal ParamArray keys As Object())
         Function FindObject(ByVal p0 As Object, Optional ByVal p1 As Nullable(Of Long) = Nothing) As Global.CALNENIX.API.CustomerInfo.ICustomerAddressDetail
-        Overloads Function Save() As Nullable(Of Boolean)
+        Function First() As Global.CALNENIX.API.CustomerInfo.ICustomerAddressDetail
+        Overloads Function Save() As Boolean
     End Interface
 
     Public Interface ICustomerAddresses
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ICustomerAddress
         Sub Add(ByVal p0 As Global.CALNENIX.API.CustomerInfo.ICustomerAddress)
+        Function First() As Global.CALNENIX.API.CustomerInfo.ICustomerAddress
         Sub Validate()
     End Interface
 
@@ -295,6 +307,7 @@ Namespace CALNENIX.API.CustomerInfo
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ICustomerAuditDefault
         Function AddNew() As Global.CALNENIX.API.CustomerInfo.ICustomerAuditDefault
         Overloads Sub Fill(ByVal ParamArray keys As Object())
+        Function First() As Global.CALNENIX.API.CustomerInfo.ICustomerAuditDefault
         Overloads Function Save() As Boolean
     End Interface
 
@@ -328,6 +341,7 @@ Namespace CALNENIX.API.CustomerInfo
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ICustomerCommunication
         Function AddNew() As Global.CALNENIX.API.CustomerInfo.ICustomerCommunication
         Function FindObject(ByVal p0 As Global.System.Collections.Specialized.ListDictionary) As Global.CALNENIX.API.CustomerInfo.ICustomerCommunication
+        Function First() As Global.CALNENIX.API.CustomerInfo.ICustomerCommunication
         Sub Remove(ByVal p0 As Global.CALNENIX.API.CustomerInfo.ICustomerCommunication)
     End Interface
 
@@ -356,8 +370,9 @@ Namespace CALNENIX.API.CustomerInfo
         Property EnableIncrementalDataLoad As Boolean
         Function AddNew() As Global.CALNENIX.API.CustomerInfo.ICustomerCreditCard
         Overloads Sub Fill(ByVal ParamArray keys As Object())
+        Function First() As Global.CALNENIX.API.CustomerInfo.ICustomerCreditCard
         Sub RemoveAt(ByVal p0 As Integer)
-        Overloads Function Save() As Nullable(Of Boolean)
+        Overloads Function Save() As Boolean
     End Interface
 
     Public Interface ICustomerPhoneStructure
@@ -370,6 +385,7 @@ Namespace CALNENIX.API.CustomerInfo
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ICustomerPhoneStructure
         Function FindObject(ByVal p0 As String, ByVal p1 As String) As Global.CALNENIX.API.CustomerInfo.ICustomerPhoneStructure
+        Function First() As Global.CALNENIX.API.CustomerInfo.ICustomerPhoneStructure
     End Interface
 
     Public Interface ICustomerRelationship
@@ -394,6 +410,7 @@ Namespace CALNENIX.API.CustomerInfo
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ICustomerRelationship
         Function AddNew() As Global.CALNENIX.API.CustomerInfo.ICustomerRelationship
         Overloads Sub Fill(ByVal ParamArray keys As Object())
+        Function First() As Global.CALNENIX.API.CustomerInfo.ICustomerRelationship
     End Interface
 
     Public Interface ICustomerSegmentControl
@@ -422,6 +439,7 @@ Namespace CALNENIX.API.CustomerInfo
         Shadows ReadOnly Property ValidationIssues As Global.CALNENIX.API.Core.Validation.IIssuesCollection
         Function AddNew() As Global.CALNENIX.API.CustomerInfo.ICustomerSegmentControl
         Overloads Sub Fill(ByVal ParamArray keys As Object())
+        Function First() As Global.CALNENIX.API.CustomerInfo.ICustomerSegmentControl
     End Interface
 
     Public Interface ICustomers
@@ -431,6 +449,7 @@ Namespace CALNENIX.API.CustomerInfo
         Property AddModOperatorAlias As String
         Function AddNew() As Global.CALNENIX.API.CustomerInfo.ICustomer
         Overloads Sub Fill(ByVal ParamArray keys As Object())
+        Function First() As Global.CALNENIX.API.CustomerInfo.ICustomer
         Overloads Function Save() As Boolean
         Sub Validate()
     End Interface
@@ -438,6 +457,7 @@ Namespace CALNENIX.API.CustomerInfo
     Public Interface IGDPRConsentOptInOptOut
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.IGDPRConsentOptInOptOutItem
+        Function First() As Global.CALNENIX.API.CustomerInfo.IGDPRConsentOptInOptOutItem
     End Interface
 
     Public Interface IGDPRConsentOptInOptOutItem
@@ -450,6 +470,7 @@ Namespace CALNENIX.API.CustomerInfo
     Public Interface IList
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.Core.IBusinessObject
+        Function First() As Global.CALNENIX.API.Core.IBusinessObject
     End Interface
 
     Public Interface ILiveRelationship
@@ -459,11 +480,13 @@ Namespace CALNENIX.API.CustomerInfo
     Public Interface ILiveRelationships
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ILiveRelationship
+        Function First() As Global.CALNENIX.API.CustomerInfo.ILiveRelationship
     End Interface
 
     Public Interface IOriginalSourceCode
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.IOriginalSourceCodeItem
+        Function First() As Global.CALNENIX.API.CustomerInfo.IOriginalSourceCodeItem
     End Interface
 
     Public Interface IOriginalSourceCodeItem
@@ -496,11 +519,13 @@ Namespace CALNENIX.API.CustomerInfo
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.IResponse
         Property SelectedResponse As Object
+        Function First() As Global.CALNENIX.API.CustomerInfo.IResponse
     End Interface
 
     Public Interface ISourceRow
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ISourceRowItem
+        Function First() As Global.CALNENIX.API.CustomerInfo.ISourceRowItem
     End Interface
 
     Public Interface ISourceRowItem
@@ -510,6 +535,7 @@ Namespace CALNENIX.API.CustomerInfo
     Public Interface IStaffUserId
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.IStaffUserIdItem
+        Function First() As Global.CALNENIX.API.CustomerInfo.IStaffUserIdItem
     End Interface
 
     Public Interface IStaffUserIdItem
@@ -519,6 +545,7 @@ Namespace CALNENIX.API.CustomerInfo
     Public Interface ISubsystem
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ISubsystemItem
+        Function First() As Global.CALNENIX.API.CustomerInfo.ISubsystemItem
     End Interface
 
     Public Interface ISubsystemItem
@@ -535,6 +562,7 @@ Namespace CALNENIX.API.CustomerInfo
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.IValidationIssue
         Sub Add(ByVal p0 As Object)
+        Function First() As Global.CALNENIX.API.CustomerInfo.IValidationIssue
         Sub Remove(ByVal p0 As String)
     End Interface
 
@@ -563,6 +591,9 @@ Namespace CALNENIX.API.Generated.CustomerInfo
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.IActivityCodeItem)
             End Get
         End Property
+        Private Function IActivityCode_First() As Global.CALNENIX.API.CustomerInfo.IActivityCodeItem Implements Global.CALNENIX.API.CustomerInfo.IActivityCode.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.CustomerInfo.IActivityCodeItem)
+        End Function
     End Class
 
     <Serializable()>
@@ -607,6 +638,9 @@ Namespace CALNENIX.API.Generated.CustomerInfo
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.IAddressStatusCodeItem)
             End Get
         End Property
+        Private Function IAddressStatusCode_First() As Global.CALNENIX.API.CustomerInfo.IAddressStatusCodeItem Implements Global.CALNENIX.API.CustomerInfo.IAddressStatusCode.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.CustomerInfo.IAddressStatusCodeItem)
+        End Function
     End Class
 
     <Serializable()>
@@ -651,6 +685,9 @@ Namespace CALNENIX.API.Generated.CustomerInfo
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.IAddressTypeCodeItem)
             End Get
         End Property
+        Private Function IAddressTypeCode_First() As Global.CALNENIX.API.CustomerInfo.IAddressTypeCodeItem Implements Global.CALNENIX.API.CustomerInfo.IAddressTypeCode.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.CustomerInfo.IAddressTypeCodeItem)
+        End Function
     End Class
 
     <Serializable()>
@@ -732,6 +769,9 @@ Namespace CALNENIX.API.Generated.CustomerInfo
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.ICallTopicCodeItem)
             End Get
         End Property
+        Private Function ICallTopicCode_First() As Global.CALNENIX.API.CustomerInfo.ICallTopicCodeItem Implements Global.CALNENIX.API.CustomerInfo.ICallTopicCode.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.CustomerInfo.ICallTopicCodeItem)
+        End Function
     End Class
 
     <Serializable()>
@@ -776,6 +816,9 @@ Namespace CALNENIX.API.Generated.CustomerInfo
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.ICallTopicSubcodeItem)
             End Get
         End Property
+        Private Function ICallTopicSubcode_First() As Global.CALNENIX.API.CustomerInfo.ICallTopicSubcodeItem Implements Global.CALNENIX.API.CustomerInfo.ICallTopicSubcode.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.CustomerInfo.ICallTopicSubcodeItem)
+        End Function
     End Class
 
     <Serializable()>
@@ -820,6 +863,9 @@ Namespace CALNENIX.API.Generated.CustomerInfo
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.ICallTypeCodeItem)
             End Get
         End Property
+        Private Function ICallTypeCode_First() As Global.CALNENIX.API.CustomerInfo.ICallTypeCodeItem Implements Global.CALNENIX.API.CustomerInfo.ICallTypeCode.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.CustomerInfo.ICallTypeCodeItem)
+        End Function
     End Class
 
     <Serializable()>
@@ -864,6 +910,9 @@ Namespace CALNENIX.API.Generated.CustomerInfo
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.ICommLocationCodeItem)
             End Get
         End Property
+        Private Function ICommLocationCode_First() As Global.CALNENIX.API.CustomerInfo.ICommLocationCodeItem Implements Global.CALNENIX.API.CustomerInfo.ICommLocationCode.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.CustomerInfo.ICommLocationCodeItem)
+        End Function
     End Class
 
     <Serializable()>
@@ -908,6 +957,9 @@ Namespace CALNENIX.API.Generated.CustomerInfo
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.ICommTypeCodeItem)
             End Get
         End Property
+        Private Function ICommTypeCode_First() As Global.CALNENIX.API.CustomerInfo.ICommTypeCodeItem Implements Global.CALNENIX.API.CustomerInfo.ICommTypeCode.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.CustomerInfo.ICommTypeCodeItem)
+        End Function
     End Class
 
     <Serializable()>
@@ -952,6 +1004,9 @@ Namespace CALNENIX.API.Generated.CustomerInfo
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.ICountryCodeItem)
             End Get
         End Property
+        Private Function ICountryCode_First() As Global.CALNENIX.API.CustomerInfo.ICountryCodeItem Implements Global.CALNENIX.API.CustomerInfo.ICountryCode.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.CustomerInfo.ICountryCodeItem)
+        End Function
     End Class
 
     <Serializable()>
@@ -1366,12 +1421,12 @@ Namespace CALNENIX.API.Generated.CustomerInfo
                 S.SetValue(Me, "OriginalSourceCodeString", value)
             End Set
         End Property
-        Private Property ICustomer_PreferredCommMethodCodeList As Object Implements Global.CALNENIX.API.CustomerInfo.ICustomer.PreferredCommMethodCodeList
+        Private Property ICustomer_PreferredCommMethodCodeList As Global.System.Collections.Generic.List(Of CALNENIX.API.Core.CodeEntry) Implements Global.CALNENIX.API.CustomerInfo.ICustomer.PreferredCommMethodCodeList
             Get
-                Return S.Value(Of Object)(Me, "PreferredCommMethodCodeList")
+                Return S.CodeEntries(Me, "PreferredCommMethodCode")
             End Get
-            Set(ByVal value As Object)
-                S.SetValue(Me, "PreferredCommMethodCodeList", value)
+            Set(ByVal value As Global.System.Collections.Generic.List(Of CALNENIX.API.Core.CodeEntry))
+                S.SetExtra(Me, "PreferredCommMethodCodeList", value)
             End Set
         End Property
         Private Property ICustomer_PrimaryAddress As Global.CALNENIX.API.CustomerInfo.IPrimaryAddress Implements Global.CALNENIX.API.CustomerInfo.ICustomer.PrimaryAddress
@@ -1494,12 +1549,11 @@ Namespace CALNENIX.API.Generated.CustomerInfo
                 S.SetValue(Me, "SSONewCustomerChoosePassword", value)
             End Set
         End Property
-        Private Property ICustomer_SourceRow As Global.CALNENIX.API.CustomerInfo.ISourceRow Implements Global.CALNENIX.API.CustomerInfo.ICustomer.SourceRow
+        Private Property ICustomer_SourceRow As Global.System.Data.DataRow Implements Global.CALNENIX.API.CustomerInfo.ICustomer.SourceRow
             Get
-                Return CType(S.Children(Me, "SourceRow", GetType(Global.CALNENIX.API.CustomerInfo.ISourceRow)), Global.CALNENIX.API.CustomerInfo.ISourceRow)
+                Return Me.Row
             End Get
-            Set(ByVal value As Global.CALNENIX.API.CustomerInfo.ISourceRow)
-                S.SetRelated(Me, "SourceRow", value)
+            Set(ByVal value As Global.System.Data.DataRow)
             End Set
         End Property
         Private Property ICustomer_SubCustomerId As Integer Implements Global.CALNENIX.API.CustomerInfo.ICustomer.SubCustomerId
@@ -1577,9 +1631,12 @@ Namespace CALNENIX.API.Generated.CustomerInfo
         Private Sub ICustomerActivities_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.CustomerInfo.ICustomerActivities.Fill
             S.FillByKeys(Me, keys)
         End Sub
-        Private Sub ICustomerActivities_Save() Implements Global.CALNENIX.API.CustomerInfo.ICustomerActivities.Save
-            S.Save(Me)
-        End Sub
+        Private Function ICustomerActivities_First() As Global.CALNENIX.API.CustomerInfo.ICustomerActivity Implements Global.CALNENIX.API.CustomerInfo.ICustomerActivities.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.CustomerInfo.ICustomerActivity)
+        End Function
+        Private Function ICustomerActivities_Save() As Boolean Implements Global.CALNENIX.API.CustomerInfo.ICustomerActivities.Save
+            Return S.Save(Me)
+        End Function
     End Class
 
     <Serializable()>
@@ -2160,7 +2217,10 @@ Namespace CALNENIX.API.Generated.CustomerInfo
         Private Function ICustomerAddressDetails_FindObject(ByVal p0 As Object, Optional ByVal p1 As Nullable(Of Long) = Nothing) As Global.CALNENIX.API.CustomerInfo.ICustomerAddressDetail Implements Global.CALNENIX.API.CustomerInfo.ICustomerAddressDetails.FindObject
             Return CType(S.FindObject(Me, p0, p1), Global.CALNENIX.API.CustomerInfo.ICustomerAddressDetail)
         End Function
-        Private Function ICustomerAddressDetails_Save() As Nullable(Of Boolean) Implements Global.CALNENIX.API.CustomerInfo.ICustomerAddressDetails.Save
+        Private Function ICustomerAddressDetails_First() As Global.CALNENIX.API.CustomerInfo.ICustomerAddressDetail Implements Global.CALNENIX.API.CustomerInfo.ICustomerAddressDetails.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.CustomerInfo.ICustomerAddressDetail)
+        End Function
+        Private Function ICustomerAddressDetails_Save() As Boolean Implements Global.CALNENIX.API.CustomerInfo.ICustomerAddressDetails.Save
             Return S.Save(Me)
         End Function
     End Class
@@ -2189,6 +2249,9 @@ Namespace CALNENIX.API.Generated.CustomerInfo
         Private Sub ICustomerAddresses_Add(ByVal p0 As Global.CALNENIX.API.CustomerInfo.ICustomerAddress) Implements Global.CALNENIX.API.CustomerInfo.ICustomerAddresses.Add
             
         End Sub
+        Private Function ICustomerAddresses_First() As Global.CALNENIX.API.CustomerInfo.ICustomerAddress Implements Global.CALNENIX.API.CustomerInfo.ICustomerAddresses.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.CustomerInfo.ICustomerAddress)
+        End Function
         Private Sub ICustomerAddresses_Validate() Implements Global.CALNENIX.API.CustomerInfo.ICustomerAddresses.Validate
             S.IsValid(Me)
         End Sub
@@ -2330,6 +2393,9 @@ Namespace CALNENIX.API.Generated.CustomerInfo
         Private Sub ICustomerAuditDefaults_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.CustomerInfo.ICustomerAuditDefaults.Fill
             S.FillByKeys(Me, keys)
         End Sub
+        Private Function ICustomerAuditDefaults_First() As Global.CALNENIX.API.CustomerInfo.ICustomerAuditDefault Implements Global.CALNENIX.API.CustomerInfo.ICustomerAuditDefaults.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.CustomerInfo.ICustomerAuditDefault)
+        End Function
         Private Function ICustomerAuditDefaults_Save() As Boolean Implements Global.CALNENIX.API.CustomerInfo.ICustomerAuditDefaults.Save
             Return S.Save(Me)
         End Function
@@ -2550,6 +2616,9 @@ Namespace CALNENIX.API.Generated.CustomerInfo
         Private Function ICustomerCommunications_FindObject(ByVal p0 As Global.System.Collections.Specialized.ListDictionary) As Global.CALNENIX.API.CustomerInfo.ICustomerCommunication Implements Global.CALNENIX.API.CustomerInfo.ICustomerCommunications.FindObject
             Return CType(S.FindObject(Me, p0), Global.CALNENIX.API.CustomerInfo.ICustomerCommunication)
         End Function
+        Private Function ICustomerCommunications_First() As Global.CALNENIX.API.CustomerInfo.ICustomerCommunication Implements Global.CALNENIX.API.CustomerInfo.ICustomerCommunications.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.CustomerInfo.ICustomerCommunication)
+        End Function
         Private Sub ICustomerCommunications_Remove(ByVal p0 As Global.CALNENIX.API.CustomerInfo.ICustomerCommunication) Implements Global.CALNENIX.API.CustomerInfo.ICustomerCommunications.Remove
             S.Remove(Me, p0)
         End Sub
@@ -2730,10 +2799,13 @@ Namespace CALNENIX.API.Generated.CustomerInfo
         Private Sub ICustomerCreditCards_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.CustomerInfo.ICustomerCreditCards.Fill
             S.FillByKeys(Me, keys)
         End Sub
+        Private Function ICustomerCreditCards_First() As Global.CALNENIX.API.CustomerInfo.ICustomerCreditCard Implements Global.CALNENIX.API.CustomerInfo.ICustomerCreditCards.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.CustomerInfo.ICustomerCreditCard)
+        End Function
         Private Sub ICustomerCreditCards_RemoveAt(ByVal p0 As Integer) Implements Global.CALNENIX.API.CustomerInfo.ICustomerCreditCards.RemoveAt
             S.RemoveAt(Me, p0)
         End Sub
-        Private Function ICustomerCreditCards_Save() As Nullable(Of Boolean) Implements Global.CALNENIX.API.CustomerInfo.ICustomerCreditCards.Save
+        Private Function ICustomerCreditCards_Save() As Boolean Implements Global.CALNENIX.API.CustomerInfo.ICustomerCreditCards.Save
             Return S.Save(Me)
         End Function
     End Class
@@ -2798,6 +2870,9 @@ Namespace CALNENIX.API.Generated.CustomerInfo
         End Property
         Private Function ICustomerPhoneStructures_FindObject(ByVal p0 As String, ByVal p1 As String) As Global.CALNENIX.API.CustomerInfo.ICustomerPhoneStructure Implements Global.CALNENIX.API.CustomerInfo.ICustomerPhoneStructures.FindObject
             Return CType(S.FindObject(Me, p0, p1), Global.CALNENIX.API.CustomerInfo.ICustomerPhoneStructure)
+        End Function
+        Private Function ICustomerPhoneStructures_First() As Global.CALNENIX.API.CustomerInfo.ICustomerPhoneStructure Implements Global.CALNENIX.API.CustomerInfo.ICustomerPhoneStructures.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.CustomerInfo.ICustomerPhoneStructure)
         End Function
     End Class
 
@@ -2953,6 +3028,9 @@ Namespace CALNENIX.API.Generated.CustomerInfo
         Private Sub ICustomerRelationships_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.CustomerInfo.ICustomerRelationships.Fill
             S.FillByKeys(Me, keys)
         End Sub
+        Private Function ICustomerRelationships_First() As Global.CALNENIX.API.CustomerInfo.ICustomerRelationship Implements Global.CALNENIX.API.CustomerInfo.ICustomerRelationships.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.CustomerInfo.ICustomerRelationship)
+        End Function
     End Class
 
     <Serializable()>
@@ -3136,6 +3214,9 @@ Namespace CALNENIX.API.Generated.CustomerInfo
         Private Sub ICustomerSegmentControls_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.CustomerInfo.ICustomerSegmentControls.Fill
             S.FillByKeys(Me, keys)
         End Sub
+        Private Function ICustomerSegmentControls_First() As Global.CALNENIX.API.CustomerInfo.ICustomerSegmentControl Implements Global.CALNENIX.API.CustomerInfo.ICustomerSegmentControls.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.CustomerInfo.ICustomerSegmentControl)
+        End Function
     End Class
 
     Partial Public Class Customers
@@ -3164,6 +3245,9 @@ Namespace CALNENIX.API.Generated.CustomerInfo
         Private Sub ICustomers_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.CustomerInfo.ICustomers.Fill
             S.FillByKeys(Me, keys)
         End Sub
+        Private Function ICustomers_First() As Global.CALNENIX.API.CustomerInfo.ICustomer Implements Global.CALNENIX.API.CustomerInfo.ICustomers.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.CustomerInfo.ICustomer)
+        End Function
         Private Function ICustomers_Save() As Boolean Implements Global.CALNENIX.API.CustomerInfo.ICustomers.Save
             Return S.Save(Me)
         End Function
@@ -3193,6 +3277,9 @@ Namespace CALNENIX.API.Generated.CustomerInfo
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.IGDPRConsentOptInOptOutItem)
             End Get
         End Property
+        Private Function IGDPRConsentOptInOptOut_First() As Global.CALNENIX.API.CustomerInfo.IGDPRConsentOptInOptOutItem Implements Global.CALNENIX.API.CustomerInfo.IGDPRConsentOptInOptOut.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.CustomerInfo.IGDPRConsentOptInOptOutItem)
+        End Function
     End Class
 
     <Serializable()>
@@ -3261,6 +3348,9 @@ Namespace CALNENIX.API.Generated.CustomerInfo
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.Core.IBusinessObject)
             End Get
         End Property
+        Private Function IList_First() As Global.CALNENIX.API.Core.IBusinessObject Implements Global.CALNENIX.API.CustomerInfo.IList.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.Core.IBusinessObject)
+        End Function
     End Class
 
     <Serializable()>
@@ -3305,6 +3395,9 @@ Namespace CALNENIX.API.Generated.CustomerInfo
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.ILiveRelationship)
             End Get
         End Property
+        Private Function ILiveRelationships_First() As Global.CALNENIX.API.CustomerInfo.ILiveRelationship Implements Global.CALNENIX.API.CustomerInfo.ILiveRelationships.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.CustomerInfo.ILiveRelationship)
+        End Function
     End Class
 
     <Serializable()>
@@ -3328,6 +3421,9 @@ Namespace CALNENIX.API.Generated.CustomerInfo
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.IOriginalSourceCodeItem)
             End Get
         End Property
+        Private Function IOriginalSourceCode_First() As Global.CALNENIX.API.CustomerInfo.IOriginalSourceCodeItem Implements Global.CALNENIX.API.CustomerInfo.IOriginalSourceCode.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.CustomerInfo.IOriginalSourceCodeItem)
+        End Function
     End Class
 
     <Serializable()>
@@ -3512,6 +3608,9 @@ Namespace CALNENIX.API.Generated.CustomerInfo
                 S.SetExtra(Me, "SelectedResponse", value)
             End Set
         End Property
+        Private Function IResponses_First() As Global.CALNENIX.API.CustomerInfo.IResponse Implements Global.CALNENIX.API.CustomerInfo.IResponses.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.CustomerInfo.IResponse)
+        End Function
     End Class
 
     <Serializable()>
@@ -3535,6 +3634,9 @@ Namespace CALNENIX.API.Generated.CustomerInfo
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.ISourceRowItem)
             End Get
         End Property
+        Private Function ISourceRow_First() As Global.CALNENIX.API.CustomerInfo.ISourceRowItem Implements Global.CALNENIX.API.CustomerInfo.ISourceRow.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.CustomerInfo.ISourceRowItem)
+        End Function
     End Class
 
     <Serializable()>
@@ -3579,6 +3681,9 @@ Namespace CALNENIX.API.Generated.CustomerInfo
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.IStaffUserIdItem)
             End Get
         End Property
+        Private Function IStaffUserId_First() As Global.CALNENIX.API.CustomerInfo.IStaffUserIdItem Implements Global.CALNENIX.API.CustomerInfo.IStaffUserId.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.CustomerInfo.IStaffUserIdItem)
+        End Function
     End Class
 
     <Serializable()>
@@ -3623,6 +3728,9 @@ Namespace CALNENIX.API.Generated.CustomerInfo
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.ISubsystemItem)
             End Get
         End Property
+        Private Function ISubsystem_First() As Global.CALNENIX.API.CustomerInfo.ISubsystemItem Implements Global.CALNENIX.API.CustomerInfo.ISubsystem.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.CustomerInfo.ISubsystemItem)
+        End Function
     End Class
 
     <Serializable()>
@@ -3707,6 +3815,9 @@ Namespace CALNENIX.API.Generated.CustomerInfo
         Private Sub IValidationIssues_Add(ByVal p0 As Object) Implements Global.CALNENIX.API.CustomerInfo.IValidationIssues.Add
             
         End Sub
+        Private Function IValidationIssues_First() As Global.CALNENIX.API.CustomerInfo.IValidationIssue Implements Global.CALNENIX.API.CustomerInfo.IValidationIssues.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.CustomerInfo.IValidationIssue)
+        End Function
         Private Sub IValidationIssues_Remove(ByVal p0 As String) Implements Global.CALNENIX.API.CustomerInfo.IValidationIssues.Remove
             S.Remove(Me, p0)
         End Sub

@@ -34,6 +34,7 @@ Namespace CALNENIX.API.DigitalContentDeliveryInfo
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.DigitalContentDeliveryInfo.IDigitalContentDeliverySetup
         Overloads Sub Fill(ByVal ParamArray keys As Object())
+        Function First() As Global.CALNENIX.API.DigitalContentDeliveryInfo.IDigitalContentDeliverySetup
     End Interface
 
 End Namespace
@@ -261,6 +262,9 @@ Namespace CALNENIX.API.Generated.DigitalContentDeliveryInfo
         Private Sub IDigitalContentDeliverySetupList_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.DigitalContentDeliveryInfo.IDigitalContentDeliverySetupList.Fill
             S.FillByKeys(Me, keys)
         End Sub
+        Private Function IDigitalContentDeliverySetupList_First() As Global.CALNENIX.API.DigitalContentDeliveryInfo.IDigitalContentDeliverySetup Implements Global.CALNENIX.API.DigitalContentDeliveryInfo.IDigitalContentDeliverySetupList.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.DigitalContentDeliveryInfo.IDigitalContentDeliverySetup)
+        End Function
     End Class
 
 End Namespace

@@ -16,6 +16,7 @@ Namespace CALNENIX.API.MembershipInfo
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.MembershipInfo.IMembershipRateSubscription
         Function FindObject(ByVal p0 As String, ByVal p1 As Object) As Global.CALNENIX.API.MembershipInfo.IMembershipRateSubscription
+        Function First() As Global.CALNENIX.API.MembershipInfo.IMembershipRateSubscription
     End Interface
 
 End Namespace
@@ -67,6 +68,9 @@ Namespace CALNENIX.API.Generated.MembershipInfo
         End Property
         Private Function IMembershipRateSubscriptions_FindObject(ByVal p0 As String, ByVal p1 As Object) As Global.CALNENIX.API.MembershipInfo.IMembershipRateSubscription Implements Global.CALNENIX.API.MembershipInfo.IMembershipRateSubscriptions.FindObject
             Return CType(S.FindObject(Me, p0, p1), Global.CALNENIX.API.MembershipInfo.IMembershipRateSubscription)
+        End Function
+        Private Function IMembershipRateSubscriptions_First() As Global.CALNENIX.API.MembershipInfo.IMembershipRateSubscription Implements Global.CALNENIX.API.MembershipInfo.IMembershipRateSubscriptions.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.MembershipInfo.IMembershipRateSubscription)
         End Function
     End Class
 

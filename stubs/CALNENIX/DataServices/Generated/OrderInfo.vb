@@ -8,15 +8,11 @@ Namespace CALNENIX.API.OrderInfo
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IAppealInfoItem
         Property Premiums As Global.CALNENIX.API.OrderInfo.IFundRaisingAppealPremiums
+        Function First() As Global.CALNENIX.API.OrderInfo.IAppealInfoItem
     End Interface
 
     Public Interface IAppealInfoItem
         Inherits Global.CALNENIX.API.Core.IBusinessObject
-    End Interface
-
-    Public Interface IAwardNominee
-        Inherits Global.CALNENIX.API.Core.IBusinessObject
-        Property NomineeLastFirstName As String
     End Interface
 
     Public Interface IBillAddressDetailInfo
@@ -45,6 +41,7 @@ Namespace CALNENIX.API.OrderInfo
     Public Interface IDCDFileDetails
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IDCDFileDetail
+        Function First() As Global.CALNENIX.API.OrderInfo.IDCDFileDetail
     End Interface
 
     Public Interface IDCDInfo
@@ -54,6 +51,7 @@ Namespace CALNENIX.API.OrderInfo
     Public Interface IDCDInfoList
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IDCDInfo
+        Function First() As Global.CALNENIX.API.OrderInfo.IDCDInfo
     End Interface
 
     Public Interface IEmployerCustomer
@@ -64,6 +62,7 @@ Namespace CALNENIX.API.OrderInfo
     Public Interface IFundRaisingAppealPremiums
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.FundRaisingInfo.IFundRaisingAppealPremium
+        Function First() As Global.CALNENIX.API.FundRaisingInfo.IFundRaisingAppealPremium
     End Interface
 
     Public Interface IIsReadOnly
@@ -85,7 +84,7 @@ Namespace CALNENIX.API.OrderInfo
         Property AppealInfo As Global.CALNENIX.API.OrderInfo.IAppealInfo
         Property AssessSpaceReductionFee As Boolean
         Property AutoPayMethodCodeString As String
-        Property AwardNominee As Global.CALNENIX.API.OrderInfo.IAwardNominee
+        Property AwardNominee As Global.CALNENIX.API.AwardInfo.IAwardNominee
         Property Badges As Global.CALNENIX.API.OrderInfo.IOrderDetailBadges
         Property BaseCouponAmount As Decimal
         Property BaseShipAmount As Decimal
@@ -102,7 +101,7 @@ Namespace CALNENIX.API.OrderInfo
         Property Campaign As String
         Property CampaignInfo As Global.CALNENIX.API.Core.ICode
         Property CanCreateHotelReservationBridge As Boolean
-        Property Children As Global.CALNENIX.API.OrderInfo.IOrderDetailChildren
+        Property Children As Global.CALNENIX.API.Core.ChildCollections
         Property ComponentQuantity As Integer
         Property Coupon As Global.CALNENIX.API.Core.ICode
         Property CouponCode As String
@@ -227,6 +226,7 @@ Namespace CALNENIX.API.OrderInfo
         Shadows ReadOnly Property ValidationIssues As Global.CALNENIX.API.Core.Validation.IIssuesCollection
         Function AddNew() As Global.CALNENIX.API.OrderInfo.IOrderDetailBadge
         Overloads Sub Fill(ByVal ParamArray keys As Object())
+        Function First() As Global.CALNENIX.API.OrderInfo.IOrderDetailBadge
         Sub RemoveAll()
         Overloads Function Save() As Boolean
     End Interface
@@ -243,23 +243,15 @@ Namespace CALNENIX.API.OrderInfo
         Property CCState As String
         Property CustomerCreditCardProfileId As Long
         Property Cvv2Number As String
-        Property IsFilled As Boolean
         Property OrderDetail As Global.CALNENIX.API.OrderInfo.IOrderDetail
         Property ReceiptTypeCodeString As String
-        Function AddNew() As Global.CALNENIX.API.OrderInfo.IOrderDetailCCInfo
-        Sub Remove(ByVal p0 As Global.CALNENIX.API.OrderInfo.IOrderDetailCCInfo)
-        Sub RemoveAt(ByVal p0 As Integer)
         Sub RetrieveCreditCardOfRecord(ByVal p0 As Long, ByVal p1 As String, Optional ByVal p2 As Object = Nothing)
-    End Interface
-
-    Public Interface IOrderDetailChildren
-        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderDetailCCInfo
     End Interface
 
     Public Interface IOrderDetailChildrens
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderDetailChildren
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.AccountingInfo.IOrderDetailChildren
+        Function First() As Global.CALNENIX.API.AccountingInfo.IOrderDetailChildren
     End Interface
 
     Public Interface IOrderDetailECDInfo
@@ -280,6 +272,7 @@ Namespace CALNENIX.API.OrderInfo
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderDetailECDInfo
         Overloads Sub Fill(ByVal ParamArray keys As Object())
+        Function First() As Global.CALNENIX.API.OrderInfo.IOrderDetailECDInfo
     End Interface
 
     Public Interface IOrderDetailHotel
@@ -292,11 +285,13 @@ Namespace CALNENIX.API.OrderInfo
     Public Interface IOrderDetailHotels
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderDetailHotel
+        Function First() As Global.CALNENIX.API.OrderInfo.IOrderDetailHotel
     End Interface
 
     Public Interface IOrderDetailSchema
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderDetailSchemaItem
+        Function First() As Global.CALNENIX.API.OrderInfo.IOrderDetailSchemaItem
     End Interface
 
     Public Interface IOrderDetailSchemaItem
@@ -311,9 +306,10 @@ Namespace CALNENIX.API.OrderInfo
         Overloads Sub Fill(ByVal ParamArray keys As Object())
         Function FindAll(ByVal p0 As String, ByVal p1 As Object) As Global.CALNENIX.API.Core.IBusinessObject()
         Function FindObject(ByVal p0 As String, ByVal p1 As Object) As Global.CALNENIX.API.OrderInfo.IOrderDetail
+        Function First() As Global.CALNENIX.API.OrderInfo.IOrderDetail
         Sub Refresh(ByVal p0 As Boolean)
         Sub Remove(ByVal p0 As Global.CALNENIX.API.OrderInfo.IOrderDetail)
-        Overloads Sub Save()
+        Overloads Function Save() As Boolean
     End Interface
 
     Public Interface IOrderDomesticShipCountry
@@ -356,12 +352,13 @@ Namespace CALNENIX.API.OrderInfo
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderFundRaisingDetail
         Shadows ReadOnly Property ValidationIssues As Global.CALNENIX.API.Core.Validation.IIssuesCollection
         Overloads Sub Fill(ByVal ParamArray keys As Object())
+        Function First() As Global.CALNENIX.API.OrderInfo.IOrderFundRaisingDetail
     End Interface
 
     Public Interface IOrderMaster
         Inherits Global.CALNENIX.API.Core.IBusinessObject
         Shadows ReadOnly Property Container As Global.CALNENIX.API.OrderInfo.IOrderMasters
-        Property AddModOperatorAlias As Object
+        Property AddModOperatorAlias As String
         Property AmountDisplayMode As Global.CALNENIX.Enumerations.OrderInfo.CurrencyToDisplay
         Property AutoCancel As Boolean
         Property BillAddressDetailInfo As Global.CALNENIX.API.CustomerInfo.ICustomerAddressDetail
@@ -447,6 +444,7 @@ Namespace CALNENIX.API.OrderInfo
         Function CreateNewOrder(ByVal p0 As Object, ByVal p1 As Object, ByVal p2 As Integer, ByVal p3 As Object, Optional ByVal p4 As Object = Nothing, Optional ByVal p5 As Object = Nothing, Optional ByVal p6 As Integer = Nothing, Optional ByVal p7 As String = Nothing, Optional ByVal p8 As Integer = Nothing) As Global.CALNENIX.API.OrderInfo.IOrderMaster
         Sub Dispose()
         Overloads Sub Fill(ByVal ParamArray keys As Object())
+        Function First() As Global.CALNENIX.API.OrderInfo.IOrderMaster
         Sub GetOrder(ByVal p0 As String)
         Function IsValid() As Boolean
         Sub Refresh(ByVal p0 As Boolean)
@@ -468,6 +466,7 @@ Namespace CALNENIX.API.OrderInfo
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderMembershipSubscription
         Sub DeleteTransferedUnfulfilledSubscription()
         Overloads Sub Fill(ByVal ParamArray keys As Object())
+        Function First() As Global.CALNENIX.API.OrderInfo.IOrderMembershipSubscription
     End Interface
 
     Public Interface IOrderPaymentSchedule
@@ -481,6 +480,7 @@ Namespace CALNENIX.API.OrderInfo
     Public Interface IOrderPaymentSchedules
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderPaymentSchedule
+        Function First() As Global.CALNENIX.API.OrderInfo.IOrderPaymentSchedule
     End Interface
 
     Public Interface IOrderQuestion
@@ -491,6 +491,7 @@ Namespace CALNENIX.API.OrderInfo
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.ApplicationInfo.IApplicationQuestionAnswer
         Function AddNew() As Global.CALNENIX.API.ApplicationInfo.IApplicationQuestionAnswer
+        Function First() As Global.CALNENIX.API.ApplicationInfo.IApplicationQuestionAnswer
     End Interface
 
     Public Interface IParentDetail
@@ -506,6 +507,7 @@ Namespace CALNENIX.API.OrderInfo
     Public Interface IPreservedOrderDetails
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IPreservedOrderDetail
+        Function First() As Global.CALNENIX.API.OrderInfo.IPreservedOrderDetail
     End Interface
 
     Public Interface IProductDiscountList
@@ -513,6 +515,7 @@ Namespace CALNENIX.API.OrderInfo
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.ProductInfo.IProductDiscount
         Property Description As String
         Property MarketCode As String
+        Function First() As Global.CALNENIX.API.ProductInfo.IProductDiscount
     End Interface
 
     Public Interface IRateCodeItem
@@ -538,6 +541,7 @@ Namespace CALNENIX.API.OrderInfo
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IShipToCustomerItem
         Property LastFirstName As String
         Property LiveRelationships As Global.CALNENIX.API.CustomerInfo.ILiveRelationships
+        Function First() As Global.CALNENIX.API.OrderInfo.IShipToCustomerItem
     End Interface
 
     Public Interface IShipToCustomerItem
@@ -552,6 +556,7 @@ Namespace CALNENIX.API.OrderInfo
     Public Interface IValidationIssuesForMe
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IValidationIssuesForMeItem
+        Function First() As Global.CALNENIX.API.OrderInfo.IValidationIssuesForMeItem
     End Interface
 
     Public Interface IValidationIssuesForMeItem
@@ -569,6 +574,9 @@ Namespace CALNENIX.API.Generated.FundRaisingInfo
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.FundRaisingInfo.IFundRaisingAppealPremium)
             End Get
         End Property
+        Private Function IFundRaisingAppealPremiums_First() As Global.CALNENIX.API.FundRaisingInfo.IFundRaisingAppealPremium Implements Global.CALNENIX.API.OrderInfo.IFundRaisingAppealPremiums.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.FundRaisingInfo.IFundRaisingAppealPremium)
+        End Function
     End Class
 
 End Namespace
@@ -604,6 +612,9 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetRelated(Me, "Premiums", value)
             End Set
         End Property
+        Private Function IAppealInfo_First() As Global.CALNENIX.API.OrderInfo.IAppealInfoItem Implements Global.CALNENIX.API.OrderInfo.IAppealInfo.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.OrderInfo.IAppealInfoItem)
+        End Function
     End Class
 
     <Serializable()>
@@ -625,35 +636,6 @@ Namespace CALNENIX.API.Generated.OrderInfo
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
-    End Class
-
-    <Serializable()>
-    Partial Public Class AwardNominee
-        Inherits Global.CALNENIX.API.Core.BusinessObject
-        Implements Global.CALNENIX.API.OrderInfo.IAwardNominee
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-        Private Property IAwardNominee_NomineeLastFirstName As String Implements Global.CALNENIX.API.OrderInfo.IAwardNominee.NomineeLastFirstName
-            Get
-                Return S.Value(Of String)(Me, "NomineeLastFirstName")
-            End Get
-            Set(ByVal value As String)
-                S.SetValue(Me, "NomineeLastFirstName", value)
-            End Set
-        End Property
     End Class
 
     <Serializable()>
@@ -817,6 +799,9 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.OrderInfo.IDCDFileDetail)
             End Get
         End Property
+        Private Function IDCDFileDetails_First() As Global.CALNENIX.API.OrderInfo.IDCDFileDetail Implements Global.CALNENIX.API.OrderInfo.IDCDFileDetails.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.OrderInfo.IDCDFileDetail)
+        End Function
     End Class
 
     <Serializable()>
@@ -861,6 +846,9 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.OrderInfo.IDCDInfo)
             End Get
         End Property
+        Private Function IDCDInfoList_First() As Global.CALNENIX.API.OrderInfo.IDCDInfo Implements Global.CALNENIX.API.OrderInfo.IDCDInfoList.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.OrderInfo.IDCDInfo)
+        End Function
     End Class
 
     <Serializable()>
@@ -1016,11 +1004,11 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetValue(Me, "AutoPayMethodCodeString", value)
             End Set
         End Property
-        Private Property IOrderDetail_AwardNominee As Global.CALNENIX.API.OrderInfo.IAwardNominee Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.AwardNominee
+        Private Property IOrderDetail_AwardNominee As Global.CALNENIX.API.AwardInfo.IAwardNominee Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.AwardNominee
             Get
-                Return CType(S.Related(Me, "AwardNominee", GetType(Global.CALNENIX.API.OrderInfo.IAwardNominee)), Global.CALNENIX.API.OrderInfo.IAwardNominee)
+                Return CType(S.Related(Me, "AwardNominee", GetType(Global.CALNENIX.API.AwardInfo.IAwardNominee)), Global.CALNENIX.API.AwardInfo.IAwardNominee)
             End Get
-            Set(ByVal value As Global.CALNENIX.API.OrderInfo.IAwardNominee)
+            Set(ByVal value As Global.CALNENIX.API.AwardInfo.IAwardNominee)
                 S.SetRelated(Me, "AwardNominee", value)
             End Set
         End Property
@@ -1152,12 +1140,11 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetValue(Me, "CanCreateHotelReservationBridge", value)
             End Set
         End Property
-        Private Property IOrderDetail_Children As Global.CALNENIX.API.OrderInfo.IOrderDetailChildren Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.Children
+        Private Property IOrderDetail_Children As Global.CALNENIX.API.Core.ChildCollections Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.Children
             Get
-                Return CType(S.Children(Me, "Children", GetType(Global.CALNENIX.API.OrderInfo.IOrderDetailChildren)), Global.CALNENIX.API.OrderInfo.IOrderDetailChildren)
+                Return New Global.CALNENIX.API.Core.ChildCollections(Me)
             End Get
-            Set(ByVal value As Global.CALNENIX.API.OrderInfo.IOrderDetailChildren)
-                S.SetRelated(Me, "Children", value)
+            Set(ByVal value As Global.CALNENIX.API.Core.ChildCollections)
             End Set
         End Property
         Private Property IOrderDetail_ComponentQuantity As Integer Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.ComponentQuantity
@@ -2068,6 +2055,9 @@ Namespace CALNENIX.API.Generated.OrderInfo
         Private Sub IOrderDetailBadges_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.OrderInfo.IOrderDetailBadges.Fill
             S.FillByKeys(Me, keys)
         End Sub
+        Private Function IOrderDetailBadges_First() As Global.CALNENIX.API.OrderInfo.IOrderDetailBadge Implements Global.CALNENIX.API.OrderInfo.IOrderDetailBadges.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.OrderInfo.IOrderDetailBadge)
+        End Function
         Private Sub IOrderDetailBadges_RemoveAll() Implements Global.CALNENIX.API.OrderInfo.IOrderDetailBadges.RemoveAll
             S.RemoveAll(Me)
         End Sub
@@ -2175,14 +2165,6 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetValue(Me, "Cvv2Number", value)
             End Set
         End Property
-        Private Property IOrderDetailCCInfo_IsFilled As Boolean Implements Global.CALNENIX.API.OrderInfo.IOrderDetailCCInfo.IsFilled
-            Get
-                Return S.Value(Of Boolean)(Me, "IsFilled")
-            End Get
-            Set(ByVal value As Boolean)
-                S.SetValue(Me, "IsFilled", value)
-            End Set
-        End Property
         Private Property IOrderDetailCCInfo_OrderDetail As Global.CALNENIX.API.OrderInfo.IOrderDetail Implements Global.CALNENIX.API.OrderInfo.IOrderDetailCCInfo.OrderDetail
             Get
                 Return CType(S.Related(Me, "OrderDetail", GetType(Global.CALNENIX.API.OrderInfo.IOrderDetail)), Global.CALNENIX.API.OrderInfo.IOrderDetail)
@@ -2199,41 +2181,9 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetValue(Me, "ReceiptTypeCodeString", value)
             End Set
         End Property
-        Private Function IOrderDetailCCInfo_AddNew() As Global.CALNENIX.API.OrderInfo.IOrderDetailCCInfo Implements Global.CALNENIX.API.OrderInfo.IOrderDetailCCInfo.AddNew
-            Return Nothing
-        End Function
-        Private Sub IOrderDetailCCInfo_Remove(ByVal p0 As Global.CALNENIX.API.OrderInfo.IOrderDetailCCInfo) Implements Global.CALNENIX.API.OrderInfo.IOrderDetailCCInfo.Remove
-            
-        End Sub
-        Private Sub IOrderDetailCCInfo_RemoveAt(ByVal p0 As Integer) Implements Global.CALNENIX.API.OrderInfo.IOrderDetailCCInfo.RemoveAt
-            
-        End Sub
         Private Sub IOrderDetailCCInfo_RetrieveCreditCardOfRecord(ByVal p0 As Long, ByVal p1 As String, Optional ByVal p2 As Object = Nothing) Implements Global.CALNENIX.API.OrderInfo.IOrderDetailCCInfo.RetrieveCreditCardOfRecord
             
         End Sub
-    End Class
-
-    <Serializable()>
-    Partial Public Class OrderDetailChildren
-        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
-        Implements Global.CALNENIX.API.OrderInfo.IOrderDetailChildren
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
-            MyBase.New(OrgId, OrgUnitId)
-        End Sub
-        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
-            MyBase.New(Name, ParentObject)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-        Private ReadOnly Property IOrderDetailChildren_Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderDetailCCInfo Implements Global.CALNENIX.API.OrderInfo.IOrderDetailChildren.Item
-            Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.OrderInfo.IOrderDetailCCInfo)
-            End Get
-        End Property
     End Class
 
     <Serializable()>
@@ -2252,11 +2202,14 @@ Namespace CALNENIX.API.Generated.OrderInfo
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
-        Private ReadOnly Property IOrderDetailChildrens_Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderDetailChildren Implements Global.CALNENIX.API.OrderInfo.IOrderDetailChildrens.Item
+        Private ReadOnly Property IOrderDetailChildrens_Item(ByVal index As Integer) As Global.CALNENIX.API.AccountingInfo.IOrderDetailChildren Implements Global.CALNENIX.API.OrderInfo.IOrderDetailChildrens.Item
             Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.OrderInfo.IOrderDetailChildren)
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.AccountingInfo.IOrderDetailChildren)
             End Get
         End Property
+        Private Function IOrderDetailChildrens_First() As Global.CALNENIX.API.AccountingInfo.IOrderDetailChildren Implements Global.CALNENIX.API.OrderInfo.IOrderDetailChildrens.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.AccountingInfo.IOrderDetailChildren)
+        End Function
     End Class
 
     <Serializable()>
@@ -2384,6 +2337,9 @@ Namespace CALNENIX.API.Generated.OrderInfo
         Private Sub IOrderDetailECDInfoList_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.OrderInfo.IOrderDetailECDInfoList.Fill
             S.FillByKeys(Me, keys)
         End Sub
+        Private Function IOrderDetailECDInfoList_First() As Global.CALNENIX.API.OrderInfo.IOrderDetailECDInfo Implements Global.CALNENIX.API.OrderInfo.IOrderDetailECDInfoList.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.OrderInfo.IOrderDetailECDInfo)
+        End Function
     End Class
 
     <Serializable()>
@@ -2452,6 +2408,9 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.OrderInfo.IOrderDetailHotel)
             End Get
         End Property
+        Private Function IOrderDetailHotels_First() As Global.CALNENIX.API.OrderInfo.IOrderDetailHotel Implements Global.CALNENIX.API.OrderInfo.IOrderDetailHotels.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.OrderInfo.IOrderDetailHotel)
+        End Function
     End Class
 
     <Serializable()>
@@ -2475,6 +2434,9 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.OrderInfo.IOrderDetailSchemaItem)
             End Get
         End Property
+        Private Function IOrderDetailSchema_First() As Global.CALNENIX.API.OrderInfo.IOrderDetailSchemaItem Implements Global.CALNENIX.API.OrderInfo.IOrderDetailSchema.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.OrderInfo.IOrderDetailSchemaItem)
+        End Function
     End Class
 
     <Serializable()>
@@ -2525,15 +2487,18 @@ Namespace CALNENIX.API.Generated.OrderInfo
         Private Function IOrderDetails_FindObject(ByVal p0 As String, ByVal p1 As Object) As Global.CALNENIX.API.OrderInfo.IOrderDetail Implements Global.CALNENIX.API.OrderInfo.IOrderDetails.FindObject
             Return CType(S.FindObject(Me, p0, p1), Global.CALNENIX.API.OrderInfo.IOrderDetail)
         End Function
+        Private Function IOrderDetails_First() As Global.CALNENIX.API.OrderInfo.IOrderDetail Implements Global.CALNENIX.API.OrderInfo.IOrderDetails.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.OrderInfo.IOrderDetail)
+        End Function
         Private Sub IOrderDetails_Refresh(ByVal p0 As Boolean) Implements Global.CALNENIX.API.OrderInfo.IOrderDetails.Refresh
             S.Refresh(Me)
         End Sub
         Private Sub IOrderDetails_Remove(ByVal p0 As Global.CALNENIX.API.OrderInfo.IOrderDetail) Implements Global.CALNENIX.API.OrderInfo.IOrderDetails.Remove
             S.Remove(Me, p0)
         End Sub
-        Private Sub IOrderDetails_Save() Implements Global.CALNENIX.API.OrderInfo.IOrderDetails.Save
-            S.Save(Me)
-        End Sub
+        Private Function IOrderDetails_Save() As Boolean Implements Global.CALNENIX.API.OrderInfo.IOrderDetails.Save
+            Return S.Save(Me)
+        End Function
     End Class
 
     Partial Public Class OrderDomesticShipCountry
@@ -2806,6 +2771,9 @@ Namespace CALNENIX.API.Generated.OrderInfo
         Private Sub IOrderFundRaisingDetails_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.OrderInfo.IOrderFundRaisingDetails.Fill
             S.FillByKeys(Me, keys)
         End Sub
+        Private Function IOrderFundRaisingDetails_First() As Global.CALNENIX.API.OrderInfo.IOrderFundRaisingDetail Implements Global.CALNENIX.API.OrderInfo.IOrderFundRaisingDetails.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.OrderInfo.IOrderFundRaisingDetail)
+        End Function
     End Class
 
     Partial Public Class OrderMaster
@@ -2815,11 +2783,11 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 Return TryCast(MyBase.Container, Global.CALNENIX.API.OrderInfo.IOrderMasters)
             End Get
         End Property
-        Private Property IOrderMaster_AddModOperatorAlias As Object Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.AddModOperatorAlias
+        Private Property IOrderMaster_AddModOperatorAlias As String Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.AddModOperatorAlias
             Get
-                Return S.Value(Of Object)(Me, "AddModOperatorAlias")
+                Return S.Value(Of String)(Me, "AddModOperatorAlias")
             End Get
-            Set(ByVal value As Object)
+            Set(ByVal value As String)
                 S.SetValue(Me, "AddModOperatorAlias", value)
             End Set
         End Property
@@ -3383,6 +3351,9 @@ Namespace CALNENIX.API.Generated.OrderInfo
         Private Sub IOrderMasters_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.OrderInfo.IOrderMasters.Fill
             S.FillByKeys(Me, keys)
         End Sub
+        Private Function IOrderMasters_First() As Global.CALNENIX.API.OrderInfo.IOrderMaster Implements Global.CALNENIX.API.OrderInfo.IOrderMasters.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.OrderInfo.IOrderMaster)
+        End Function
         Private Sub IOrderMasters_GetOrder(ByVal p0 As String) Implements Global.CALNENIX.API.OrderInfo.IOrderMasters.GetOrder
             
         End Sub
@@ -3482,6 +3453,9 @@ Namespace CALNENIX.API.Generated.OrderInfo
         Private Sub IOrderMembershipSubscriptions_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.OrderInfo.IOrderMembershipSubscriptions.Fill
             S.FillByKeys(Me, keys)
         End Sub
+        Private Function IOrderMembershipSubscriptions_First() As Global.CALNENIX.API.OrderInfo.IOrderMembershipSubscription Implements Global.CALNENIX.API.OrderInfo.IOrderMembershipSubscriptions.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.OrderInfo.IOrderMembershipSubscription)
+        End Function
     End Class
 
     <Serializable()>
@@ -3558,6 +3532,9 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.OrderInfo.IOrderPaymentSchedule)
             End Get
         End Property
+        Private Function IOrderPaymentSchedules_First() As Global.CALNENIX.API.OrderInfo.IOrderPaymentSchedule Implements Global.CALNENIX.API.OrderInfo.IOrderPaymentSchedules.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.OrderInfo.IOrderPaymentSchedule)
+        End Function
     End Class
 
     <Serializable()>
@@ -3604,6 +3581,9 @@ Namespace CALNENIX.API.Generated.OrderInfo
         End Property
         Private Function IOrderQuestions_AddNew() As Global.CALNENIX.API.ApplicationInfo.IApplicationQuestionAnswer Implements Global.CALNENIX.API.OrderInfo.IOrderQuestions.AddNew
             Return CType(S.AddNew(Me), Global.CALNENIX.API.ApplicationInfo.IApplicationQuestionAnswer)
+        End Function
+        Private Function IOrderQuestions_First() As Global.CALNENIX.API.ApplicationInfo.IApplicationQuestionAnswer Implements Global.CALNENIX.API.OrderInfo.IOrderQuestions.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.ApplicationInfo.IApplicationQuestionAnswer)
         End Function
     End Class
 
@@ -3686,6 +3666,9 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.OrderInfo.IPreservedOrderDetail)
             End Get
         End Property
+        Private Function IPreservedOrderDetails_First() As Global.CALNENIX.API.OrderInfo.IPreservedOrderDetail Implements Global.CALNENIX.API.OrderInfo.IPreservedOrderDetails.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.OrderInfo.IPreservedOrderDetail)
+        End Function
     End Class
 
     <Serializable()>
@@ -3725,6 +3708,9 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetExtra(Me, "MarketCode", value)
             End Set
         End Property
+        Private Function IProductDiscountList_First() As Global.CALNENIX.API.ProductInfo.IProductDiscount Implements Global.CALNENIX.API.OrderInfo.IProductDiscountList.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.ProductInfo.IProductDiscount)
+        End Function
     End Class
 
     <Serializable()>
@@ -3875,6 +3861,9 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetRelated(Me, "LiveRelationships", value)
             End Set
         End Property
+        Private Function IShipToCustomer_First() As Global.CALNENIX.API.OrderInfo.IShipToCustomerItem Implements Global.CALNENIX.API.OrderInfo.IShipToCustomer.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.OrderInfo.IShipToCustomerItem)
+        End Function
     End Class
 
     <Serializable()>
@@ -3943,6 +3932,9 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.OrderInfo.IValidationIssuesForMeItem)
             End Get
         End Property
+        Private Function IValidationIssuesForMe_First() As Global.CALNENIX.API.OrderInfo.IValidationIssuesForMeItem Implements Global.CALNENIX.API.OrderInfo.IValidationIssuesForMe.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.OrderInfo.IValidationIssuesForMeItem)
+        End Function
     End Class
 
     <Serializable()>

@@ -12,6 +12,7 @@ Namespace CALNENIX.API.ProductInfo
     Public Interface IDCDFiles
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.WebInfo.IDCDFile
+        Function First() As Global.CALNENIX.API.WebInfo.IDCDFile
     End Interface
 
     Public Interface IDCDProduct
@@ -23,6 +24,7 @@ Namespace CALNENIX.API.ProductInfo
     Public Interface IDCDProducts
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.ProductInfo.IDCDProduct
+        Function First() As Global.CALNENIX.API.ProductInfo.IDCDProduct
     End Interface
 
     Public Interface IExhibitionProduct
@@ -85,6 +87,7 @@ Namespace CALNENIX.API.ProductInfo
     Public Interface IProductComponents
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.ProductInfo.IProductComponent
+        Function First() As Global.CALNENIX.API.ProductInfo.IProductComponent
     End Interface
 
     Public Interface IProductDiscount
@@ -109,6 +112,7 @@ Namespace CALNENIX.API.ProductInfo
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.ProductInfo.IProductEducationCE
         Overloads Sub Fill(ByVal ParamArray keys As Object())
+        Function First() As Global.CALNENIX.API.ProductInfo.IProductEducationCE
     End Interface
 
     Public Interface IProductKeyword
@@ -120,6 +124,7 @@ Namespace CALNENIX.API.ProductInfo
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.ProductInfo.IProductKeyword
         Overloads Sub Fill(ByVal ParamArray keys As Object())
+        Function First() As Global.CALNENIX.API.ProductInfo.IProductKeyword
     End Interface
 
     Public Interface IProductOption
@@ -134,6 +139,7 @@ Namespace CALNENIX.API.ProductInfo
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.ProductInfo.IProductOption
         Overloads Sub Fill(ByVal ParamArray keys As Object())
+        Function First() As Global.CALNENIX.API.ProductInfo.IProductOption
     End Interface
 
     Public Interface IProductPricing
@@ -149,6 +155,7 @@ Namespace CALNENIX.API.ProductInfo
     Public Interface IProductPricingList
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.ProductInfo.IProductPricing
+        Function First() As Global.CALNENIX.API.ProductInfo.IProductPricing
     End Interface
 
     Public Interface IProductRateCode
@@ -164,6 +171,7 @@ Namespace CALNENIX.API.ProductInfo
     Public Interface IProductRateCodes
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.ProductInfo.IProductRateCode
+        Function First() As Global.CALNENIX.API.ProductInfo.IProductRateCode
     End Interface
 
     Public Interface IProductRelation
@@ -181,6 +189,7 @@ Namespace CALNENIX.API.ProductInfo
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.ProductInfo.IProductRelation
         Overloads Sub Fill(ByVal ParamArray keys As Object())
+        Function First() As Global.CALNENIX.API.ProductInfo.IProductRelation
     End Interface
 
     Public Interface IProductSEOMetadata
@@ -193,6 +202,7 @@ Namespace CALNENIX.API.ProductInfo
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.ProductInfo.IProductSEOMetadata
         Overloads Sub Fill(ByVal ParamArray keys As Object())
+        Function First() As Global.CALNENIX.API.ProductInfo.IProductSEOMetadata
     End Interface
 
     Public Interface IProductStarRating
@@ -214,6 +224,7 @@ Namespace CALNENIX.API.ProductInfo
         Shadows ReadOnly Property ValidationIssues As Global.CALNENIX.API.Core.Validation.IIssuesCollection
         Function AddNew() As Global.CALNENIX.API.ProductInfo.IProductStarRating
         Overloads Sub Fill(ByVal ParamArray keys As Object())
+        Function First() As Global.CALNENIX.API.ProductInfo.IProductStarRating
     End Interface
 
     Public Interface IProductWebControl
@@ -228,6 +239,7 @@ Namespace CALNENIX.API.ProductInfo
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.ProductInfo.IProduct
         Overloads Sub Fill(ByVal ParamArray keys As Object())
+        Function First() As Global.CALNENIX.API.ProductInfo.IProduct
     End Interface
 
     Public Interface IRateStructure
@@ -239,6 +251,7 @@ Namespace CALNENIX.API.ProductInfo
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.ProductInfo.IRateStructure
         Overloads Sub Fill(ByVal ParamArray keys As Object())
+        Function First() As Global.CALNENIX.API.ProductInfo.IRateStructure
     End Interface
 
     Public Interface IWebThankYouText
@@ -249,6 +262,7 @@ Namespace CALNENIX.API.ProductInfo
     Public Interface IWebThankYouTextList
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.ProductInfo.IWebThankYouText
+        Function First() As Global.CALNENIX.API.ProductInfo.IWebThankYouText
     End Interface
 
 End Namespace
@@ -360,6 +374,9 @@ Namespace CALNENIX.API.Generated.ProductInfo
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.WebInfo.IDCDFile)
             End Get
         End Property
+        Private Function IDCDFiles_First() As Global.CALNENIX.API.WebInfo.IDCDFile Implements Global.CALNENIX.API.ProductInfo.IDCDFiles.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.WebInfo.IDCDFile)
+        End Function
     End Class
 
     <Serializable()>
@@ -420,6 +437,9 @@ Namespace CALNENIX.API.Generated.ProductInfo
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.ProductInfo.IDCDProduct)
             End Get
         End Property
+        Private Function IDCDProducts_First() As Global.CALNENIX.API.ProductInfo.IDCDProduct Implements Global.CALNENIX.API.ProductInfo.IDCDProducts.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.ProductInfo.IDCDProduct)
+        End Function
     End Class
 
     <Serializable()>
@@ -713,6 +733,9 @@ Namespace CALNENIX.API.Generated.ProductInfo
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.ProductInfo.IProductComponent)
             End Get
         End Property
+        Private Function IProductComponents_First() As Global.CALNENIX.API.ProductInfo.IProductComponent Implements Global.CALNENIX.API.ProductInfo.IProductComponents.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.ProductInfo.IProductComponent)
+        End Function
     End Class
 
     <Serializable()>
@@ -830,6 +853,9 @@ Namespace CALNENIX.API.Generated.ProductInfo
         Private Sub IProductEducationCEs_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.ProductInfo.IProductEducationCEs.Fill
             S.FillByKeys(Me, keys)
         End Sub
+        Private Function IProductEducationCEs_First() As Global.CALNENIX.API.ProductInfo.IProductEducationCE Implements Global.CALNENIX.API.ProductInfo.IProductEducationCEs.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.ProductInfo.IProductEducationCE)
+        End Function
     End Class
 
     <Serializable()>
@@ -885,6 +911,9 @@ Namespace CALNENIX.API.Generated.ProductInfo
         Private Sub IProductKeywords_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.ProductInfo.IProductKeywords.Fill
             S.FillByKeys(Me, keys)
         End Sub
+        Private Function IProductKeywords_First() As Global.CALNENIX.API.ProductInfo.IProductKeyword Implements Global.CALNENIX.API.ProductInfo.IProductKeywords.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.ProductInfo.IProductKeyword)
+        End Function
     End Class
 
     <Serializable()>
@@ -964,6 +993,9 @@ Namespace CALNENIX.API.Generated.ProductInfo
         Private Sub IProductOptions_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.ProductInfo.IProductOptions.Fill
             S.FillByKeys(Me, keys)
         End Sub
+        Private Function IProductOptions_First() As Global.CALNENIX.API.ProductInfo.IProductOption Implements Global.CALNENIX.API.ProductInfo.IProductOptions.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.ProductInfo.IProductOption)
+        End Function
     End Class
 
     <Serializable()>
@@ -1056,6 +1088,9 @@ Namespace CALNENIX.API.Generated.ProductInfo
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.ProductInfo.IProductPricing)
             End Get
         End Property
+        Private Function IProductPricingList_First() As Global.CALNENIX.API.ProductInfo.IProductPricing Implements Global.CALNENIX.API.ProductInfo.IProductPricingList.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.ProductInfo.IProductPricing)
+        End Function
     End Class
 
     Partial Public Class ProductRateCode
@@ -1117,6 +1152,9 @@ Namespace CALNENIX.API.Generated.ProductInfo
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.ProductInfo.IProductRateCode)
             End Get
         End Property
+        Private Function IProductRateCodes_First() As Global.CALNENIX.API.ProductInfo.IProductRateCode Implements Global.CALNENIX.API.ProductInfo.IProductRateCodes.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.ProductInfo.IProductRateCode)
+        End Function
     End Class
 
     <Serializable()>
@@ -1220,6 +1258,9 @@ Namespace CALNENIX.API.Generated.ProductInfo
         Private Sub IProductRelations_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.ProductInfo.IProductRelations.Fill
             S.FillByKeys(Me, keys)
         End Sub
+        Private Function IProductRelations_First() As Global.CALNENIX.API.ProductInfo.IProductRelation Implements Global.CALNENIX.API.ProductInfo.IProductRelations.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.ProductInfo.IProductRelation)
+        End Function
     End Class
 
     <Serializable()>
@@ -1283,6 +1324,9 @@ Namespace CALNENIX.API.Generated.ProductInfo
         Private Sub IProductSEOMetadataList_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.ProductInfo.IProductSEOMetadataList.Fill
             S.FillByKeys(Me, keys)
         End Sub
+        Private Function IProductSEOMetadataList_First() As Global.CALNENIX.API.ProductInfo.IProductSEOMetadata Implements Global.CALNENIX.API.ProductInfo.IProductSEOMetadataList.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.ProductInfo.IProductSEOMetadata)
+        End Function
     End Class
 
     <Serializable()>
@@ -1410,6 +1454,9 @@ Namespace CALNENIX.API.Generated.ProductInfo
         Private Sub IProductStarRatings_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.ProductInfo.IProductStarRatings.Fill
             S.FillByKeys(Me, keys)
         End Sub
+        Private Function IProductStarRatings_First() As Global.CALNENIX.API.ProductInfo.IProductStarRating Implements Global.CALNENIX.API.ProductInfo.IProductStarRatings.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.ProductInfo.IProductStarRating)
+        End Function
     End Class
 
     <Serializable()>
@@ -1475,6 +1522,9 @@ Namespace CALNENIX.API.Generated.ProductInfo
         Private Sub IProducts_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.ProductInfo.IProducts.Fill
             S.FillByKeys(Me, keys)
         End Sub
+        Private Function IProducts_First() As Global.CALNENIX.API.ProductInfo.IProduct Implements Global.CALNENIX.API.ProductInfo.IProducts.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.ProductInfo.IProduct)
+        End Function
     End Class
 
     Partial Public Class RateStructure
@@ -1499,6 +1549,9 @@ Namespace CALNENIX.API.Generated.ProductInfo
         Private Sub IRateStructures_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.ProductInfo.IRateStructures.Fill
             S.FillByKeys(Me, keys)
         End Sub
+        Private Function IRateStructures_First() As Global.CALNENIX.API.ProductInfo.IRateStructure Implements Global.CALNENIX.API.ProductInfo.IRateStructures.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.ProductInfo.IRateStructure)
+        End Function
     End Class
 
     <Serializable()>
@@ -1551,6 +1604,9 @@ Namespace CALNENIX.API.Generated.ProductInfo
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.ProductInfo.IWebThankYouText)
             End Get
         End Property
+        Private Function IWebThankYouTextList_First() As Global.CALNENIX.API.ProductInfo.IWebThankYouText Implements Global.CALNENIX.API.ProductInfo.IWebThankYouTextList.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.ProductInfo.IWebThankYouText)
+        End Function
     End Class
 
 End Namespace

@@ -7,6 +7,7 @@ Namespace CALNENIX.API.WebInfo
     Public Interface IBadgeTypeCode
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.WebInfo.IBadgeTypeCodeItem
+        Function First() As Global.CALNENIX.API.WebInfo.IBadgeTypeCodeItem
     End Interface
 
     Public Interface IBadgeTypeCodeItem
@@ -130,6 +131,7 @@ Namespace CALNENIX.API.WebInfo
     Public Interface ITmarWebProductViewList
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.WebInfo.ITmarWebProductView
+        Function First() As Global.CALNENIX.API.WebInfo.ITmarWebProductView
     End Interface
 
     Public Interface IWebShoppingCartItem
@@ -214,13 +216,14 @@ Namespace CALNENIX.API.WebInfo
         Property PostalCode As String
         Property RateCodeDescription As String
         Property State As String
-        Property WebShoppingCartItemId As String
+        Property WebShoppingCartItemId As Long
     End Interface
 
     Public Interface IWebShoppingCartItemBadges
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.WebInfo.IWebShoppingCartItemBadge
         Function AddNew() As Global.CALNENIX.API.WebInfo.IWebShoppingCartItemBadge
+        Function First() As Global.CALNENIX.API.WebInfo.IWebShoppingCartItemBadge
     End Interface
 
     Public Interface IWebShoppingCartItemQuestionnaire
@@ -234,18 +237,19 @@ Namespace CALNENIX.API.WebInfo
         Property QuestionResponseSeq As Integer
         Property QuestionText As String
         Property UniqueId As Long
-        Property WebShoppingCartItemId As String
+        Property WebShoppingCartItemId As Long
     End Interface
 
     Public Interface IWebShoppingCartItemQuestionnaires
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.WebInfo.IWebShoppingCartItemQuestionnaire
         Function AddNew() As Global.CALNENIX.API.WebInfo.IWebShoppingCartItemQuestionnaire
+        Function First() As Global.CALNENIX.API.WebInfo.IWebShoppingCartItemQuestionnaire
     End Interface
 
     Public Interface IWebShoppingCartItemWorkflow
         Inherits Global.CALNENIX.API.Core.IBusinessObject
-        Property WebShoppingCartItemId As Integer
+        Property WebShoppingCartItemId As Long
         Property WorkflowId As String
     End Interface
 
@@ -253,6 +257,7 @@ Namespace CALNENIX.API.WebInfo
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.WebInfo.IWebShoppingCartItemWorkflow
         Overloads Sub Fill(ByVal ParamArray keys As Object())
+        Function First() As Global.CALNENIX.API.WebInfo.IWebShoppingCartItemWorkflow
     End Interface
 
     Public Interface IWebShoppingCartItems
@@ -266,7 +271,7 @@ Namespace CALNENIX.API.WebInfo
         Overloads Sub Fill(ByVal ParamArray keys As Object())
         Function First() As Global.CALNENIX.API.WebInfo.IWebShoppingCartItem
         Sub Remove(ByVal p0 As Object)
-        Overloads Function Save() As Nullable(Of Boolean)
+        Overloads Function Save() As Boolean
     End Interface
 
 End Namespace
@@ -294,6 +299,9 @@ Namespace CALNENIX.API.Generated.WebInfo
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.WebInfo.IBadgeTypeCodeItem)
             End Get
         End Property
+        Private Function IBadgeTypeCode_First() As Global.CALNENIX.API.WebInfo.IBadgeTypeCodeItem Implements Global.CALNENIX.API.WebInfo.IBadgeTypeCode.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.WebInfo.IBadgeTypeCodeItem)
+        End Function
     End Class
 
     <Serializable()>
@@ -1212,6 +1220,9 @@ Namespace CALNENIX.API.Generated.WebInfo
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.WebInfo.ITmarWebProductView)
             End Get
         End Property
+        Private Function ITmarWebProductViewList_First() As Global.CALNENIX.API.WebInfo.ITmarWebProductView Implements Global.CALNENIX.API.WebInfo.ITmarWebProductViewList.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.WebInfo.ITmarWebProductView)
+        End Function
     End Class
 
     <Serializable()>
@@ -1862,11 +1873,11 @@ Namespace CALNENIX.API.Generated.WebInfo
                 S.SetValue(Me, "State", value)
             End Set
         End Property
-        Private Property IWebShoppingCartItemBadge_WebShoppingCartItemId As String Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItemBadge.WebShoppingCartItemId
+        Private Property IWebShoppingCartItemBadge_WebShoppingCartItemId As Long Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItemBadge.WebShoppingCartItemId
             Get
-                Return S.Value(Of String)(Me, "WebShoppingCartItemId")
+                Return S.Value(Of Long)(Me, "WebShoppingCartItemId")
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Long)
                 S.SetValue(Me, "WebShoppingCartItemId", value)
             End Set
         End Property
@@ -1895,6 +1906,9 @@ Namespace CALNENIX.API.Generated.WebInfo
         End Property
         Private Function IWebShoppingCartItemBadges_AddNew() As Global.CALNENIX.API.WebInfo.IWebShoppingCartItemBadge Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItemBadges.AddNew
             Return CType(S.AddNew(Me), Global.CALNENIX.API.WebInfo.IWebShoppingCartItemBadge)
+        End Function
+        Private Function IWebShoppingCartItemBadges_First() As Global.CALNENIX.API.WebInfo.IWebShoppingCartItemBadge Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItemBadges.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.WebInfo.IWebShoppingCartItemBadge)
         End Function
     End Class
 
@@ -1989,11 +2003,11 @@ Namespace CALNENIX.API.Generated.WebInfo
                 S.SetValue(Me, "UniqueId", value)
             End Set
         End Property
-        Private Property IWebShoppingCartItemQuestionnaire_WebShoppingCartItemId As String Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItemQuestionnaire.WebShoppingCartItemId
+        Private Property IWebShoppingCartItemQuestionnaire_WebShoppingCartItemId As Long Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItemQuestionnaire.WebShoppingCartItemId
             Get
-                Return S.Value(Of String)(Me, "WebShoppingCartItemId")
+                Return S.Value(Of Long)(Me, "WebShoppingCartItemId")
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Long)
                 S.SetValue(Me, "WebShoppingCartItemId", value)
             End Set
         End Property
@@ -2023,6 +2037,9 @@ Namespace CALNENIX.API.Generated.WebInfo
         Private Function IWebShoppingCartItemQuestionnaires_AddNew() As Global.CALNENIX.API.WebInfo.IWebShoppingCartItemQuestionnaire Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItemQuestionnaires.AddNew
             Return CType(S.AddNew(Me), Global.CALNENIX.API.WebInfo.IWebShoppingCartItemQuestionnaire)
         End Function
+        Private Function IWebShoppingCartItemQuestionnaires_First() As Global.CALNENIX.API.WebInfo.IWebShoppingCartItemQuestionnaire Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItemQuestionnaires.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.WebInfo.IWebShoppingCartItemQuestionnaire)
+        End Function
     End Class
 
     <Serializable()>
@@ -2044,11 +2061,11 @@ Namespace CALNENIX.API.Generated.WebInfo
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
-        Private Property IWebShoppingCartItemWorkflow_WebShoppingCartItemId As Integer Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItemWorkflow.WebShoppingCartItemId
+        Private Property IWebShoppingCartItemWorkflow_WebShoppingCartItemId As Long Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItemWorkflow.WebShoppingCartItemId
             Get
-                Return S.Value(Of Integer)(Me, "WebShoppingCartItemId")
+                Return S.Value(Of Long)(Me, "WebShoppingCartItemId")
             End Get
-            Set(ByVal value As Integer)
+            Set(ByVal value As Long)
                 S.SetValue(Me, "WebShoppingCartItemId", value)
             End Set
         End Property
@@ -2086,6 +2103,9 @@ Namespace CALNENIX.API.Generated.WebInfo
         Private Sub IWebShoppingCartItemWorkflows_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItemWorkflows.Fill
             S.FillByKeys(Me, keys)
         End Sub
+        Private Function IWebShoppingCartItemWorkflows_First() As Global.CALNENIX.API.WebInfo.IWebShoppingCartItemWorkflow Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItemWorkflows.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.WebInfo.IWebShoppingCartItemWorkflow)
+        End Function
     End Class
 
     <Serializable()>
@@ -2145,7 +2165,7 @@ Namespace CALNENIX.API.Generated.WebInfo
         Private Sub IWebShoppingCartItems_Remove(ByVal p0 As Object) Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItems.Remove
             S.Remove(Me, p0)
         End Sub
-        Private Function IWebShoppingCartItems_Save() As Nullable(Of Boolean) Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItems.Save
+        Private Function IWebShoppingCartItems_Save() As Boolean Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItems.Save
             Return S.Save(Me)
         End Function
     End Class
