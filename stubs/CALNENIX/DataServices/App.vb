@@ -62,7 +62,7 @@ Namespace CALNENIX
         Public Function GetCollection(ByVal OrgId As String, ByVal OrgUnitId As String, ByVal collectionInterface As Type) As IBusinessObjectCollection
             Dim t As Type = If(collectionInterface.IsInterface, GetAPITypeForInterface(collectionInterface), GetAPITypeForClass(collectionInterface.FullName))
             If t Is Nothing Then Return Nothing
-            Return CType(Activator.CreateInstance(t, New Object() {OrgId, OrgUnitId}), IBusinessObjectCollection)
+            Return CType(t.GetConstructor(New Type() {GetType(String), GetType(String)}).Invoke(New Object() {OrgId, OrgUnitId}), IBusinessObjectCollection)
         End Function
 
         Public Function Execute(ByVal request As IBaseRequest) As IQueryResult

@@ -53,7 +53,7 @@ Namespace CALNENIX.API.CachedApplicationData
         End Class
 
         Public Function ApplicationOrganization(ByVal orgId As String) As IApplicationOrganization
-            Dim c As IBusinessObjectCollection = [Global].App.GetCollection(Nothing, Nothing, NamespaceEnum.ApplicationInfo, "ApplicationOrganizations")
+            Dim c As IBusinessObjectCollection = [Global].App.GetCollection(If(orgId, ""), "", NamespaceEnum.ApplicationInfo, "ApplicationOrganizations")
             If c Is Nothing Then Return Nothing
             c.Filter.Add("OrganizationId", orgId)
             c.Fill()

@@ -1,5 +1,9 @@
 ' Stand-in: the business methods of the order objects that the data services call, doing their plain
-' work on the stand-in database (status codes: "A" active, "C" cancelled).
+' work on the stand-in database (status codes: "A" active, "C" cancelled). Products are the rows of the
+' table Products (ProductId, Subsystem, ProductCode, ShortName, ...), their prices the rows of
+' ProductPrices (ProductId, RateStructure, RateCode, Price); financial batches the rows of ARBatches
+' (BatchId, OrganizationId, OrganizationUnitId, BatchStatusCode; "C" closed) with their ARBatchDetails.
+Imports System.Data
 Imports CALNENIX.API.Core
 Imports CALNENIX.API.Core.Validation
 Imports CALNENIX.API.OrderInfo
@@ -50,6 +54,98 @@ Namespace CALNENIX.StandIn
                 Next
             End If
         End Sub
+
+        ''' <summary>Adds a line for the product (quantity 1, active): its subsystem, code and name from
+        ''' Products, its price from ProductPrices for the order's or the first listed rate structure and
+        ''' rate code. An unknown product is refused with an issue on the order.</summary>
+        Public Function OrderMaster_AddProduct(ByVal om As BusinessObject, ByVal productId As Long, Optional ByVal shipMasterCustomerId As Object = Nothing, Optional ByVal shipSubCustomerId As Object = Nothing) As IOrderDetail()
+            Dim line As IOrderDetail = AddLine(om, productId, Nothing)
+            If line Is Nothing Then Return New IOrderDetail() {}
+            If shipMasterCustomerId IsNot Nothing Then line.Setter("ShipMasterCustomerId", shipMasterCustomerId)
+            If shipSubCustomerId IsNot Nothing Then line.Setter("ShipSubCustomerId", shipSubCustomerId)
+            Return New IOrderDetail() {line}
+        End Function
+
+        ''' <summary>Adds a line for the product that belongs to the line given (RelatedLineNumber).</summary>
+        Public Function OrderMaster_AddSubProduct(ByVal om As BusinessObject, ByVal productId As Long, ByVal parentLineNumber As Integer) As Boolean
+            Dim details As BusinessObjectCollection = CType(CType(om, IOrderMaster).Details, BusinessObjectCollection)
+            If FindObject(details, "OrderLineNumber", parentLineNumber) Is Nothing Then
+                AddIssue(om, "RelatedLineNumber", "Order has no line " & parentLineNumber & ".")
+                Return False
+            End If
+            Return AddLine(om, productId, parentLineNumber) IsNot Nothing
+        End Function
+
+        Private Function AddLine(ByVal om As BusinessObject, ByVal productId As Long, ByVal parentLineNumber As Object) As IOrderDetail
+            Dim product As DataRow = FirstRow("Products", "ProductId", productId)
+            If product Is Nothing Then
+                AddIssue(om, "ProductId", "Product " & productId & " does not exist.")
+                Return Nothing
+            End If
+            Dim details As BusinessObjectCollection = CType(CType(om, IOrderMaster).Details, BusinessObjectCollection)
+            Dim line As IBusinessObject = AddNew(details)
+            line.Setter("ProductId", productId)
+            For Each c As String In New String() {"Subsystem", "ProductCode", "ProductTypeCode"}
+                If product.Table.Columns.Contains(c) Then line.Setter(c, product(c))
+            Next
+            line.Setter("LineStatusCode", "A")
+            line.Setter("OrderQuantity", 1)
+            If parentLineNumber IsNot Nothing Then line.Setter("RelatedLineNumber", parentLineNumber)
+            line.Setter("CycleBeginDate", Date.Today)
+            line.Setter("CycleEndDate", Date.Today.AddYears(1).AddDays(-1))
+            Dim price As DataRow = PriceRow(productId, Value(Of String)(om, "RateStructure"), Nothing)
+            If price IsNot Nothing Then
+                line.Setter("RateStructure", price("RateStructure"))
+                line.Setter("RateCode", price("RateCode"))
+                line.Setter("ActualUnitPrice", price("Price"))
+                line.Setter("ActualTotalAmount", price("Price"))
+            Else
+                line.Setter("ActualUnitPrice", 0D)
+                line.Setter("ActualTotalAmount", 0D)
+            End If
+            Return CType(line, IOrderDetail)
+        End Function
+
+        ''' <summary>The price row of a product for a rate structure and rate code (the first listed when
+        ''' they are not given).</summary>
+        Public Function PriceRow(ByVal productId As Long, ByVal rateStructure As String, ByVal rateCode As String) As DataRow
+            Dim t As DataTable = Database.Data.Tables("ProductPrices")
+            If t Is Nothing Then Return Nothing
+            Dim rows = t.Rows.Cast(Of DataRow)().Where(Function(r) r.RowState <> DataRowState.Deleted AndAlso System.Convert.ToString(r("ProductId")) = CStr(productId)).ToList()
+            Dim pick = rows.Where(Function(r) (String.IsNullOrEmpty(rateStructure) OrElse String.Equals(System.Convert.ToString(r("RateStructure")), rateStructure, StringComparison.OrdinalIgnoreCase)) AndAlso
+                                             (String.IsNullOrEmpty(rateCode) OrElse String.Equals(System.Convert.ToString(r("RateCode")), rateCode, StringComparison.OrdinalIgnoreCase))).FirstOrDefault()
+            Return If(pick, rows.FirstOrDefault())
+        End Function
+
+        Private Function FirstRow(ByVal table As String, ByVal column As String, ByVal value As Object) As DataRow
+            Dim t As DataTable = Database.Data.Tables(table)
+            If t Is Nothing OrElse Not t.Columns.Contains(column) Then Return Nothing
+            Return t.Rows.Cast(Of DataRow)().FirstOrDefault(Function(r) r.RowState <> DataRowState.Deleted AndAlso System.Convert.ToString(r(column)) = System.Convert.ToString(value))
+        End Function
+
+        ''' <summary>The order's balance: the total of its active lines.</summary>
+        Public Function OrderMaster_OrderBalance_Get(ByVal om As BusinessObject) As Decimal
+            Dim total As Decimal = 0D
+            For Each d As IBusinessObject In CType(om, IOrderMaster).Details
+                If String.Equals(ConvertTo(Of String)(d.Getter("LineStatusCode")), "C", StringComparison.OrdinalIgnoreCase) Then Continue For
+                total += ConvertTo(Of Decimal)(d.Getter("ActualTotalAmount"))
+            Next
+            Return total
+        End Function
+
+        ''' <summary>The unit's open e-commerce batch (ARBatches of the organization unit not closed); an issue
+        ''' on the returned collection when there is none.</summary>
+        Public Function ApplicationOrganizationUnit_SetCurrentECommerceBatch(ByVal unit As BusinessObject) As API.AccountingInfo.IARBatches
+            Dim c As BusinessObjectCollection = CType([Global].App.GetCollection(Nothing, Nothing, GetType(API.AccountingInfo.IARBatches)), BusinessObjectCollection)
+            c.Filter.Add("OrganizationId", unit.Getter("OrganizationId"))
+            c.Filter.Add("OrganizationUnitId", unit.Getter("OrganizationUnitId"))
+            c.Fill()
+            For Each b As IBusinessObject In c.Items.ToList()
+                If String.Equals(ConvertTo(Of String)(b.Getter("BatchStatusCode")), "C", StringComparison.OrdinalIgnoreCase) Then c.Items.Remove(b)
+            Next
+            If c.Count = 0 Then c.ValidationIssues.Add(New Issue("ECommerceBatch", "No open e-commerce batch for " & ConvertTo(Of String)(unit.Getter("OrganizationUnitId")) & ".", CALNENIX.API.Core.Validation.IssueSeverityEnum.Error))
+            Return CType(c, API.AccountingInfo.IARBatches)
+        End Function
 
     End Module
 

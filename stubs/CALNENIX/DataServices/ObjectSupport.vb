@@ -29,8 +29,17 @@ Namespace CALNENIX.StandIn
         ''' <summary>The property's value as T: Nothing (and DBNull) give T's default; a code gives its code.
         ''' A "...CodeString" property reads the column of its "...Code" property.</summary>
         Public Function Value(Of T)(ByVal bo As BusinessObject, ByVal name As String) As T
+            If Not IsColumn(bo, ColumnName(name)) Then Return Extra(Of T)(bo, name)
             Dim v As Object = bo.Getter(ColumnName(name))
             Return ConvertTo(Of T)(v)
+        End Function
+
+        ''' <summary>Whether a property is stored in the item's row: its table (as the database file defines
+        ''' it) has the column, or the table has no columns yet and takes new ones.</summary>
+        Private Function IsColumn(ByVal bo As BusinessObject, ByVal column As String) As Boolean
+            If bo.Row Is Nothing Then Return True
+            Dim t As DataTable = bo.Row.Table
+            Return t.Columns.Count = 0 OrElse t.Columns.Contains(column) OrElse bo.PropertyInfo(column) IsNot Nothing
         End Function
 
         Public Function ConvertTo(Of T)(ByVal v As Object) As T
@@ -49,8 +58,9 @@ Namespace CALNENIX.StandIn
             Return name
         End Function
 
+        ''' <summary>Writes the property's column; a property the table has no column for is kept with the item.</summary>
         Public Sub SetValue(ByVal bo As BusinessObject, ByVal name As String, ByVal value As Object, ByVal ParamArray rest As Object())
-            bo.Setter(ColumnName(name), value)
+            If IsColumn(bo, ColumnName(name)) Then bo.Setter(ColumnName(name), value) Else SetExtra(bo, name, value)
         End Sub
 
         ''' <summary>The key of a parameterized property's value: its name and arguments.</summary>
@@ -183,7 +193,7 @@ Namespace CALNENIX.StandIn
             If st.Related.TryGetValue(name, o) AndAlso o IsNot Nothing Then Return CType(o, IBusinessObjectCollection)
             Dim t As Type = [Global].App.GetAPITypeForInterface(collectionInterface)
             If t Is Nothing Then Return Nothing
-            Dim c As BusinessObjectCollection = CType(Activator.CreateInstance(t, New Object() {name, CType(bo, IBusinessObject)}), BusinessObjectCollection)
+            Dim c As BusinessObjectCollection = CType(t.GetConstructor(New Type() {GetType(String), GetType(IBusinessObject)}).Invoke(New Object() {name, CType(bo, IBusinessObject)}), BusinessObjectCollection)
             If bo Is Nothing Then st.Related(name) = c : Return c
             For Each k As String In KeyColumns(TableOf(bo))
                 c.Filter.Add(k, bo.ColumnValue(k))
@@ -273,7 +283,7 @@ Namespace CALNENIX.StandIn
                     Dim oc As BusinessObjectCollection = TryCast(owner, BusinessObjectCollection)
                     If oc Is Nothing AndAlso TypeOf owner Is BusinessObject Then oc = TryCast(CType(owner, BusinessObject).Container, BusinessObjectCollection)
                     If oc IsNot Nothing Then org = oc.OrganizationId : unit = oc.OrganizationUnitId
-                    Return CType(Activator.CreateInstance(ct, New Object() {org, unit}), BusinessObjectCollection)
+                    Return CType(ct.GetConstructor(New Type() {GetType(String), GetType(String)}).Invoke(New Object() {org, unit}), BusinessObjectCollection)
                 End If
             Next
             Return Nothing
@@ -283,9 +293,30 @@ Namespace CALNENIX.StandIn
 
         Public Function AddNew(ByVal c As BusinessObjectCollection) As IBusinessObject
             Dim item As IBusinessObject = c.BaseCreateNew()
+            Dim bo As BusinessObject = TryCast(item, BusinessObject)
+            If bo IsNot Nothing AndAlso bo.Row IsNot Nothing Then NumberNewRow(bo.Row)
             c.Add(item)
             Return item
         End Function
+
+        ''' <summary>Gives a new row the key values it lacks: for each empty key column, one more than the
+        ''' largest value among the rows that share its other key values (numbers kept as text where the
+        ''' column is text).</summary>
+        Private Sub NumberNewRow(ByVal row As DataRow)
+            Dim t As DataTable = row.Table
+            For Each k As DataColumn In t.PrimaryKey
+                If Not row.IsNull(k) Then Continue For
+                Dim others As DataColumn() = t.PrimaryKey.Where(Function(o) o IsNot k).ToArray()
+                Dim max As Long = 0
+                For Each r As DataRow In t.Rows
+                    If r.RowState = DataRowState.Deleted OrElse r.IsNull(k) Then Continue For
+                    If Not others.All(Function(o) Object.Equals(r(o), row(o))) Then Continue For
+                    Dim n As Long
+                    If Long.TryParse(Convert.ToString(r(k), Globalization.CultureInfo.InvariantCulture), n) Then max = Math.Max(max, n)
+                Next
+                row(k) = System.Convert.ChangeType(max + 1, k.DataType, Globalization.CultureInfo.InvariantCulture)
+            Next
+        End Sub
 
         ''' <summary>Fill by key values: the values are matched, in order, with the table's key columns;
         ''' without values the collection's own filter is used.</summary>

@@ -633,7 +633,7 @@ Namespace CALNENIX.API.Generated.ApplicationInfo
             End Set
         End Property
         Private Function IApplicationOrganizationUnit_SetCurrentECommerceBatch() As Global.CALNENIX.API.AccountingInfo.IARBatches Implements Global.CALNENIX.API.ApplicationInfo.IApplicationOrganizationUnit.SetCurrentECommerceBatch
-            Return Nothing
+            Return S.ApplicationOrganizationUnit_SetCurrentECommerceBatch(Me)
         End Function
     End Class
 

@@ -3033,10 +3033,9 @@ Namespace CALNENIX.API.Generated.OrderInfo
         End Property
         Private Property IOrderMaster_OrderBalance As Decimal Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.OrderBalance
             Get
-                Return S.Value(Of Decimal)(Me, "OrderBalance")
+                Return S.OrderMaster_OrderBalance_Get(Me)
             End Get
             Set(ByVal value As Decimal)
-                S.SetValue(Me, "OrderBalance", value)
             End Set
         End Property
         Private Property IOrderMaster_OrderMethodCode As Global.CALNENIX.API.Core.ICode Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.OrderMethodCode
@@ -3226,10 +3225,10 @@ Namespace CALNENIX.API.Generated.OrderInfo
             
         End Sub
         Private Function IOrderMaster_AddProduct(ByVal p0 As Long, Optional ByVal p1 As Object = Nothing, Optional ByVal p2 As Object = Nothing) As Global.CALNENIX.API.OrderInfo.IOrderDetail() Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.AddProduct
-            Return Nothing
+            Return S.OrderMaster_AddProduct(Me, p0, p1, p2)
         End Function
         Private Function IOrderMaster_AddSubProduct(ByVal p0 As Long, ByVal p1 As Integer) As Boolean Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.AddSubProduct
-            Return Nothing
+            Return S.OrderMaster_AddSubProduct(Me, p0, p1)
         End Function
         Private Function IOrderMaster_AutoAdjust() As Boolean Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.AutoAdjust
             Return Nothing
