@@ -153,6 +153,14 @@ Namespace CALNENIX.API.Base.CustomerInfo
         End Sub
     End Class
 
+    ''' <summary>Job titles on the customer's addresses were changed with the customer's.</summary>
+    <Serializable()> Public Class UpdateJobTitleOnAddressesIssue
+        Inherits Issue
+        Public Sub New(ByVal key As String, ByVal message As String)
+            MyBase.New(key, message, Global.CALNENIX.API.Core.Validation.IssueSeverityEnum.Question)
+        End Sub
+    End Class
+
     <Serializable()> Public Class DuplicateCustomerMatchesFoundIssue
         Inherits Issue
         ''' <summary>firstCustomer: the first match as "MasterCustomerId-SubCustomerId".</summary>
@@ -222,9 +230,18 @@ Namespace CALNENIX
         Public Property Body As String
         Public Property IsBodyHtml As Boolean
         Public Property Attachment As Object
+        ''' <summary>Writes the message; a missing folder setting or a write failure raises SendEMailFailureException.</summary>
         Public Function Send() As Boolean
             Dim folder As String = ConfigurationManager.AppSettings("CALNENIX.MailFolder")
-            If String.IsNullOrEmpty(folder) Then Throw New InvalidOperationException("The appSetting CALNENIX.MailFolder names no folder for mail.")
+            If String.IsNullOrEmpty(folder) Then Throw New Exceptions.EmailAndFax.SendEMailFailureException("The appSetting CALNENIX.MailFolder names no folder for mail.")
+            Try
+                Return Write(folder)
+            Catch ex As IO.IOException
+                Throw New Exceptions.EmailAndFax.SendEMailFailureException(ex.Message, ex)
+            End Try
+        End Function
+
+        Private Function Write(ByVal folder As String) As Boolean
             IO.Directory.CreateDirectory(folder)
             Dim text As New Text.StringBuilder
             text.AppendLine("From: " & FromName & " <" & FromEmail & ">")
@@ -240,6 +257,20 @@ Namespace CALNENIX
             IO.File.WriteAllText(IO.Path.Combine(folder, Date.Now.ToString("yyyyMMddHHmmssfff") & "-" & Guid.NewGuid().ToString("N").Substring(0, 8) & ".eml"), text.ToString())
             Return True
         End Function
+    End Class
+
+End Namespace
+
+Namespace CALNENIX.Exceptions.EmailAndFax
+
+    <Serializable()> Public Class SendEMailFailureException
+        Inherits Exception
+        Public Sub New(ByVal message As String)
+            MyBase.New(message)
+        End Sub
+        Public Sub New(ByVal message As String, ByVal inner As Exception)
+            MyBase.New(message, inner)
+        End Sub
     End Class
 
 End Namespace

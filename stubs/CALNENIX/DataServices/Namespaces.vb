@@ -251,16 +251,6 @@ Namespace CALNENIX.Driver
         None
     End Enum
 End Namespace
-Namespace CALNENIX.Exceptions
-    Friend Enum DataServicesUsingMarker
-        None
-    End Enum
-End Namespace
-Namespace CALNENIX.Exceptions.EmailAndFax
-    Friend Enum DataServicesUsingMarker
-        None
-    End Enum
-End Namespace
 Namespace CALNENIX.JobManagement
     Friend Enum DataServicesUsingMarker
         None

@@ -157,10 +157,6 @@ Namespace CALNENIX.API.AccountingInfo
         Inherits Global.CALNENIX.API.Core.IBusinessObject
     End Interface
 
-    Public Interface IOrderDetailChildren
-        Inherits Global.CALNENIX.API.Core.IBusinessObject
-    End Interface
-
 End Namespace
 
 Namespace CALNENIX.API.Generated.AccountingInfo
@@ -1064,27 +1060,6 @@ Namespace CALNENIX.API.Generated.AccountingInfo
     Partial Public Class BatchInfoItem
         Inherits Global.CALNENIX.API.Core.BusinessObject
         Implements Global.CALNENIX.API.AccountingInfo.IBatchInfoItem
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-    End Class
-
-    <Serializable()>
-    Partial Public Class OrderDetailChildren
-        Inherits Global.CALNENIX.API.Core.BusinessObject
-        Implements Global.CALNENIX.API.AccountingInfo.IOrderDetailChildren
         Public Sub New()
             MyBase.New()
         End Sub

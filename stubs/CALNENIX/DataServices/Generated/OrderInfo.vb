@@ -161,7 +161,7 @@ Namespace CALNENIX.API.OrderInfo
         Property ProductDiscountList As Global.CALNENIX.API.OrderInfo.IProductDiscountList
         Property ProductId As Long
         Property ProductTypeCodeString As String
-        Property Productbooth As String
+        Property Productbooth As Global.CALNENIX.API.ExhibitionInfo.IExhibitionProductBooth
         Property QuestionnaireExist As Boolean
         Property RateCode As Global.CALNENIX.API.Core.ICode
         Property RateCodeItem As Global.CALNENIX.API.OrderInfo.IRateCodeItem
@@ -248,10 +248,14 @@ Namespace CALNENIX.API.OrderInfo
         Sub RetrieveCreditCardOfRecord(ByVal p0 As Long, ByVal p1 As String, Optional ByVal p2 As Object = Nothing)
     End Interface
 
+    Public Interface IOrderDetailChildren
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
+    End Interface
+
     Public Interface IOrderDetailChildrens
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.AccountingInfo.IOrderDetailChildren
-        Function First() As Global.CALNENIX.API.AccountingInfo.IOrderDetailChildren
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderDetailChildren
+        Function First() As Global.CALNENIX.API.OrderInfo.IOrderDetailChildren
     End Interface
 
     Public Interface IOrderDetailECDInfo
@@ -398,7 +402,7 @@ Namespace CALNENIX.API.OrderInfo
         Property OrganizationUnitId As String
         Property OriginalOrderNumber As String
         Property PONumber As String
-        Property PreservedOrderDetails As Global.CALNENIX.API.OrderInfo.IPreservedOrderDetails
+        Property PreservedOrderDetails As Global.System.Collections.Generic.List(Of CALNENIX.API.OrderInfo.IOrderDetail)
         Property QualifiedForFreeShipping As Boolean
         Property RateStructureString As String
         Property ShipAddressDetailInfo As Global.CALNENIX.API.CustomerInfo.ICustomerAddressDetail
@@ -1619,12 +1623,12 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetValue(Me, "ProductTypeCodeString", value)
             End Set
         End Property
-        Private Property IOrderDetail_Productbooth As String Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.Productbooth
+        Private Property IOrderDetail_Productbooth As Global.CALNENIX.API.ExhibitionInfo.IExhibitionProductBooth Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.Productbooth
             Get
-                Return S.Value(Of String)(Me, "Productbooth")
+                Return CType(S.Related(Me, "Productbooth", GetType(Global.CALNENIX.API.ExhibitionInfo.IExhibitionProductBooth)), Global.CALNENIX.API.ExhibitionInfo.IExhibitionProductBooth)
             End Get
-            Set(ByVal value As String)
-                S.SetValue(Me, "Productbooth", value)
+            Set(ByVal value As Global.CALNENIX.API.ExhibitionInfo.IExhibitionProductBooth)
+                S.SetRelated(Me, "Productbooth", value)
             End Set
         End Property
         Private Property IOrderDetail_QuestionnaireExist As Boolean Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.QuestionnaireExist
@@ -2187,6 +2191,27 @@ Namespace CALNENIX.API.Generated.OrderInfo
     End Class
 
     <Serializable()>
+    Partial Public Class OrderDetailChildren
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.OrderInfo.IOrderDetailChildren
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
     Partial Public Class OrderDetailChildrens
         Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
         Implements Global.CALNENIX.API.OrderInfo.IOrderDetailChildrens
@@ -2202,13 +2227,13 @@ Namespace CALNENIX.API.Generated.OrderInfo
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
-        Private ReadOnly Property IOrderDetailChildrens_Item(ByVal index As Integer) As Global.CALNENIX.API.AccountingInfo.IOrderDetailChildren Implements Global.CALNENIX.API.OrderInfo.IOrderDetailChildrens.Item
+        Private ReadOnly Property IOrderDetailChildrens_Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderDetailChildren Implements Global.CALNENIX.API.OrderInfo.IOrderDetailChildrens.Item
             Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.AccountingInfo.IOrderDetailChildren)
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.OrderInfo.IOrderDetailChildren)
             End Get
         End Property
-        Private Function IOrderDetailChildrens_First() As Global.CALNENIX.API.AccountingInfo.IOrderDetailChildren Implements Global.CALNENIX.API.OrderInfo.IOrderDetailChildrens.First
-            Return CType(S.FirstItem(Me), Global.CALNENIX.API.AccountingInfo.IOrderDetailChildren)
+        Private Function IOrderDetailChildrens_First() As Global.CALNENIX.API.OrderInfo.IOrderDetailChildren Implements Global.CALNENIX.API.OrderInfo.IOrderDetailChildrens.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.OrderInfo.IOrderDetailChildren)
         End Function
     End Class
 
@@ -3102,12 +3127,12 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetValue(Me, "PONumber", value)
             End Set
         End Property
-        Private Property IOrderMaster_PreservedOrderDetails As Global.CALNENIX.API.OrderInfo.IPreservedOrderDetails Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.PreservedOrderDetails
+        Private Property IOrderMaster_PreservedOrderDetails As Global.System.Collections.Generic.List(Of CALNENIX.API.OrderInfo.IOrderDetail) Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.PreservedOrderDetails
             Get
-                Return CType(S.Children(Me, "PreservedOrderDetails", GetType(Global.CALNENIX.API.OrderInfo.IPreservedOrderDetails)), Global.CALNENIX.API.OrderInfo.IPreservedOrderDetails)
+                Return S.Held(Of Global.System.Collections.Generic.List(Of CALNENIX.API.OrderInfo.IOrderDetail))(Me, "PreservedOrderDetails")
             End Get
-            Set(ByVal value As Global.CALNENIX.API.OrderInfo.IPreservedOrderDetails)
-                S.SetRelated(Me, "PreservedOrderDetails", value)
+            Set(ByVal value As Global.System.Collections.Generic.List(Of CALNENIX.API.OrderInfo.IOrderDetail))
+                S.SetExtra(Me, "PreservedOrderDetails", value)
             End Set
         End Property
         Private Property IOrderMaster_QualifiedForFreeShipping As Boolean Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.QualifiedForFreeShipping

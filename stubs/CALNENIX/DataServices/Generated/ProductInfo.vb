@@ -117,7 +117,7 @@ Namespace CALNENIX.API.ProductInfo
 
     Public Interface IProductKeyword
         Inherits Global.CALNENIX.API.Core.IBusinessObject
-        Property Keyword As Object
+        Property Keyword As String
     End Interface
 
     Public Interface IProductKeywords
@@ -877,11 +877,11 @@ Namespace CALNENIX.API.Generated.ProductInfo
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
-        Private Property IProductKeyword_Keyword As Object Implements Global.CALNENIX.API.ProductInfo.IProductKeyword.Keyword
+        Private Property IProductKeyword_Keyword As String Implements Global.CALNENIX.API.ProductInfo.IProductKeyword.Keyword
             Get
-                Return S.Value(Of Object)(Me, "Keyword")
+                Return S.Value(Of String)(Me, "Keyword")
             End Get
-            Set(ByVal value As Object)
+            Set(ByVal value As String)
                 S.SetValue(Me, "Keyword", value)
             End Set
         End Property
