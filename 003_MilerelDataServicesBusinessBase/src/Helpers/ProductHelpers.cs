@@ -35,7 +35,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
     using Milerel.DataServices.Business.OBNORA.Helpers;
     #endregion
 
-    public class ProductHelpers
+    public partial class ProductHelpers
     {
         #region Private Fields
         private static Logger _logger = LogManager.GetCurrentClassLogger();

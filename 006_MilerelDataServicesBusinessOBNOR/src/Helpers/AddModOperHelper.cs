@@ -2,6 +2,7 @@ using Milerel.DataServices.Common.Interfaces;
 using System;
 using System.Linq;
 using System.Reflection;
+using PropertyInfo = System.Reflection.PropertyInfo;
 using System.Runtime.Serialization.Json;
 using CALNENIX.API.Core;
 namespace Milerel.DataServices.Business.OBNORA.Helpers

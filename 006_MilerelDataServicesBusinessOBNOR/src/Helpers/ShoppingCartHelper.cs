@@ -39,6 +39,7 @@ using Milerel.ApplicationManager.ApplicationFramework;
 
 using Milerel.DataServices.Business.OBNORA.Helpers;
 using Milerel.DataServices.Common.Exceptions;
+using CALNENIX.Enumerations;
 
 namespace Milerel.DataServices.Business.OBNORA.Helpers
 {

@@ -13,6 +13,7 @@ using CALNENIX.API.ContactsMgmt;
 using System.Collections;
 using Milerel.DataServices.EF.Model.OBNORA.DataModel;
 using System.Data.Objects.DataClasses;
+using System.ComponentModel;
 
 using Milerel.Logging;
 

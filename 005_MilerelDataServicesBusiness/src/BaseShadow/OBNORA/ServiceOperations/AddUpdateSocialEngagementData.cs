@@ -7,6 +7,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
 	using Milerel.DataServices.Common.Interfaces;
 	using Milerel.DataServices.Business.Base;
 	using CALNENIX.SqlObjects;
+	using StoredProcedureRequest = CALNENIX.SqlObjects.StoredProcedureRequest;
 	using Milerel.DataServices.EF.Model.OBNORA.DataModel;
 	using Milerel.DataServices.Business.Base.Helpers;
 	using CALNENIX;

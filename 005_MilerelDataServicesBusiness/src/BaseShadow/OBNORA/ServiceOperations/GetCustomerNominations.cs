@@ -11,6 +11,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
     using CALNENIX.API.CachedApplicationData;
     using CALNENIX.API.WebInfo;
     using CALNENIX.SqlObjects;
+    using StoredProcedureRequest = CALNENIX.SqlObjects.StoredProcedureRequest;
 
     /// <summary>
     /// Returns one page of a customer's award nominations, the total count, and each award

@@ -8,6 +8,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
     using Milerel.DataServices.Common.Interfaces;
     using Milerel.DataServices.Common.EFGenerator;
     using CALNENIX.SqlObjects;
+    using StoredProcedureRequest = CALNENIX.SqlObjects.StoredProcedureRequest;
     using Milerel.Persistence;
     using Milerel.DataServices.EF.Model.OBNORA.DataModel;
     using Milerel.DataServices.Business.Base.Helpers;

@@ -15,10 +15,10 @@ using CALNENIX.SqlObjects;
 using System.Data.OleDb;
 using CALNENIX.Server.CDQP.Messages;
 using CALNENIX.ThirdPartyInterfaces.CDQP;
-using StoredProcedureRequest = Milerel.DataServices.EF.Model.OBNORA.DataModel.StoredProcedureRequest;
 
 namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
 {
+    using StoredProcedureRequest = Milerel.DataServices.EF.Model.OBNORA.DataModel.StoredProcedureRequest;
     internal class GetMemberDirectorySearch : IServiceOperationManager
     {
         public class SearchResultItem {

@@ -11,6 +11,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
     using System;
     using CALNENIX;
     using CALNENIX.SqlObjects;
+    using StoredProcedureRequest = CALNENIX.SqlObjects.StoredProcedureRequest;
     using System.Data.Objects.DataClasses;
     using Milerel.Logging;
 
