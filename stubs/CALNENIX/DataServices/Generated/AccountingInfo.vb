@@ -157,6 +157,10 @@ Namespace CALNENIX.API.AccountingInfo
         Inherits Global.CALNENIX.API.Core.IBusinessObject
     End Interface
 
+    Public Interface IOrderDetailChildren
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
+    End Interface
+
 End Namespace
 
 Namespace CALNENIX.API.Generated.AccountingInfo
@@ -769,13 +773,13 @@ Namespace CALNENIX.API.Generated.AccountingInfo
             
         End Sub
         Private Sub IARReceipt_ApplyCash(ByVal p0 As Decimal, Optional ByVal p1 As String = Nothing, Optional ByVal p2 As Integer = Nothing, Optional ByVal p3 As Boolean = Nothing) Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.ApplyCash
-            
+            S.ARReceipt_ApplyCash(Me, p0, p1, p2, p3)
         End Sub
         Private Function IARReceipt_AuthorizeCreditCard() As Boolean Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.AuthorizeCreditCard
-            Return Nothing
+            Return S.ARReceipt_AuthorizeCreditCard(Me)
         End Function
         Private Function IARReceipt_AuthorizeCreditCardAndSave() As Boolean Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.AuthorizeCreditCardAndSave
-            Return Nothing
+            Return S.ARReceipt_AuthorizeCreditCardAndSave(Me)
         End Function
         Private Function IARReceipt_CreateReceiptTransferLineLevel(ByVal p0 As String, ByVal p1 As Integer, ByVal p2 As String, ByVal p3 As Integer, ByVal p4 As Decimal) As Nullable(Of Boolean) Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.CreateReceiptTransferLineLevel
             Return Nothing
@@ -787,7 +791,7 @@ Namespace CALNENIX.API.Generated.AccountingInfo
             
         End Sub
         Private Function IARReceipt_RetrieveCreditCardOfRecord(Optional ByVal p0 As Long = Nothing) As String Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.RetrieveCreditCardOfRecord
-            Return Nothing
+            Return S.ARReceipt_RetrieveCreditCardOfRecord(Me, p0)
         End Function
         Private Function IARReceipt_ReverseReceiptAndSave(ByVal p0 As Object, ByVal p1 As String) As String Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.ReverseReceiptAndSave
             Return Nothing
@@ -833,7 +837,7 @@ Namespace CALNENIX.API.Generated.AccountingInfo
             End Set
         End Property
         Private Function IARReceiptType_IsCreditCardNumberValidForReceiptType(ByVal p0 As String) As Boolean Implements Global.CALNENIX.API.AccountingInfo.IARReceiptType.IsCreditCardNumberValidForReceiptType
-            Return Nothing
+            Return S.ARReceiptType_IsCreditCardNumberValidForReceiptType(Me, p0)
         End Function
     End Class
 
@@ -1060,6 +1064,27 @@ Namespace CALNENIX.API.Generated.AccountingInfo
     Partial Public Class BatchInfoItem
         Inherits Global.CALNENIX.API.Core.BusinessObject
         Implements Global.CALNENIX.API.AccountingInfo.IBatchInfoItem
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
+    Partial Public Class OrderDetailChildren
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.AccountingInfo.IOrderDetailChildren
         Public Sub New()
             MyBase.New()
         End Sub

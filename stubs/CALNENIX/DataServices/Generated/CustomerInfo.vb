@@ -1581,40 +1581,40 @@ Namespace CALNENIX.API.Generated.CustomerInfo
             End Set
         End Property
         Private Function ICustomer_AddCreditCardOfRecord(ByVal p0 As Global.CALNENIX.API.CustomerInfo.ICreditCard) As Boolean Implements Global.CALNENIX.API.CustomerInfo.ICustomer.AddCreditCardOfRecord
-            Return Nothing
+            Return S.Customer_AddCreditCardOfRecord(Me, p0)
         End Function
         Private Function ICustomer_CreateDefaultAddress() As Global.CALNENIX.API.CustomerInfo.ICustomerAddressDetail Implements Global.CALNENIX.API.CustomerInfo.ICustomer.CreateDefaultAddress
-            Return Nothing
+            Return S.Customer_CreateDefaultAddress(Me)
         End Function
         Private Function ICustomer_CreateRelationship(ByVal p0 As String, ByVal p1 As Integer, ByVal p2 As String, ByVal p3 As String, ByVal p4 As String, ByVal p5 As Object, ByVal p6 As Boolean) As Global.CALNENIX.API.CustomerInfo.ICustomerRelationship Implements Global.CALNENIX.API.CustomerInfo.ICustomer.CreateRelationship
             Return Nothing
         End Function
         Private Function ICustomer_DeleteCreditCardOfRecord(ByVal p0 As Long) As Boolean Implements Global.CALNENIX.API.CustomerInfo.ICustomer.DeleteCreditCardOfRecord
-            Return Nothing
+            Return S.Customer_DeleteCreditCardOfRecord(Me, p0)
         End Function
         Private Function ICustomer_DeleteCustomerAddress(ByVal p0 As Long, ByVal p1 As String) As Boolean Implements Global.CALNENIX.API.CustomerInfo.ICustomer.DeleteCustomerAddress
-            Return Nothing
+            Return S.Customer_DeleteCustomerAddress(Me, p0, p1)
         End Function
         Private Function ICustomer_DeleteRelatedDocument(ByVal p0 As Long) As Boolean Implements Global.CALNENIX.API.CustomerInfo.ICustomer.DeleteRelatedDocument
-            Return Nothing
+            Return S.Customer_DeleteRelatedDocument(Me, p0)
         End Function
         Private Function ICustomer_GetAddressDetailArray(ByVal p0 As Long) As Global.CALNENIX.API.Core.IBusinessObject() Implements Global.CALNENIX.API.CustomerInfo.ICustomer.GetAddressDetailArray
-            Return Nothing
+            Return S.Customer_GetAddressDetailArray(Me, p0)
         End Function
         Private Function ICustomer_GetInvolvementInfo(ByVal p0 As Boolean) As Global.System.Data.DataSet Implements Global.CALNENIX.API.CustomerInfo.ICustomer.GetInvolvementInfo
-            Return Nothing
+            Return S.Customer_GetInvolvementInfo(Me, p0)
         End Function
         Private Function ICustomer_GetPotentialOneClickDuplicateCustomer() As String Implements Global.CALNENIX.API.CustomerInfo.ICustomer.GetPotentialOneClickDuplicateCustomer
             Return Nothing
         End Function
         Private Function ICustomer_GetSSOLoginManager() As Global.CALNENIX.SSOLoginManager Implements Global.CALNENIX.API.CustomerInfo.ICustomer.GetSSOLoginManager
-            Return Nothing
+            Return S.Customer_GetSSOLoginManager(Me)
         End Function
         Private Function ICustomer_ReplaceCreditCard(ByVal p0 As Long, ByVal p1 As Global.CALNENIX.API.CustomerInfo.ICreditCard) As Boolean Implements Global.CALNENIX.API.CustomerInfo.ICustomer.ReplaceCreditCard
-            Return Nothing
+            Return S.Customer_ReplaceCreditCard(Me, p0, p1)
         End Function
         Private Function ICustomer_UpdateCreditCardOfRecord(ByVal p0 As Long, ByVal p1 As Global.CALNENIX.API.CustomerInfo.ICreditCard) As Boolean Implements Global.CALNENIX.API.CustomerInfo.ICustomer.UpdateCreditCardOfRecord
-            Return Nothing
+            Return S.Customer_UpdateCreditCardOfRecord(Me, p0, p1)
         End Function
     End Class
 
@@ -2183,10 +2183,10 @@ Namespace CALNENIX.API.Generated.CustomerInfo
             
         End Sub
         Private Function ICustomerAddressDetail_MakeAddressBad() As Boolean Implements Global.CALNENIX.API.CustomerInfo.ICustomerAddressDetail.MakeAddressBad
-            Return Nothing
+            Return S.CustomerAddressDetail_MakeAddressBad(Me)
         End Function
         Private Sub ICustomerAddressDetail_MakeAddressPrimary() Implements Global.CALNENIX.API.CustomerInfo.ICustomerAddressDetail.MakeAddressPrimary
-            
+            S.CustomerAddressDetail_MakeAddressPrimary(Me)
         End Sub
     End Class
 

@@ -248,14 +248,10 @@ Namespace CALNENIX.API.OrderInfo
         Sub RetrieveCreditCardOfRecord(ByVal p0 As Long, ByVal p1 As String, Optional ByVal p2 As Object = Nothing)
     End Interface
 
-    Public Interface IOrderDetailChildren
-        Inherits Global.CALNENIX.API.Core.IBusinessObject
-    End Interface
-
     Public Interface IOrderDetailChildrens
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderDetailChildren
-        Function First() As Global.CALNENIX.API.OrderInfo.IOrderDetailChildren
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.AccountingInfo.IOrderDetailChildren
+        Function First() As Global.CALNENIX.API.AccountingInfo.IOrderDetailChildren
     End Interface
 
     Public Interface IOrderDetailECDInfo
@@ -1838,7 +1834,7 @@ Namespace CALNENIX.API.Generated.OrderInfo
             
         End Sub
         Private Sub IOrderDetail_CreatePaymentSchedule(ByVal p0 As Object, ByVal p1 As Date, Optional ByVal p2 As Object = Nothing, Optional ByVal p3 As Integer = Nothing) Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.CreatePaymentSchedule
-            
+            S.OrderDetail_CreatePaymentSchedule(Me, p0, p1, p2, p3)
         End Sub
         Private Function IOrderDetail_GetPropertyValue(ByVal p0 As String) As Object Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.GetPropertyValue
             Return Me.Getter(p0)
@@ -2191,27 +2187,6 @@ Namespace CALNENIX.API.Generated.OrderInfo
     End Class
 
     <Serializable()>
-    Partial Public Class OrderDetailChildren
-        Inherits Global.CALNENIX.API.Core.BusinessObject
-        Implements Global.CALNENIX.API.OrderInfo.IOrderDetailChildren
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-    End Class
-
-    <Serializable()>
     Partial Public Class OrderDetailChildrens
         Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
         Implements Global.CALNENIX.API.OrderInfo.IOrderDetailChildrens
@@ -2227,13 +2202,13 @@ Namespace CALNENIX.API.Generated.OrderInfo
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
-        Private ReadOnly Property IOrderDetailChildrens_Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderDetailChildren Implements Global.CALNENIX.API.OrderInfo.IOrderDetailChildrens.Item
+        Private ReadOnly Property IOrderDetailChildrens_Item(ByVal index As Integer) As Global.CALNENIX.API.AccountingInfo.IOrderDetailChildren Implements Global.CALNENIX.API.OrderInfo.IOrderDetailChildrens.Item
             Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.OrderInfo.IOrderDetailChildren)
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.AccountingInfo.IOrderDetailChildren)
             End Get
         End Property
-        Private Function IOrderDetailChildrens_First() As Global.CALNENIX.API.OrderInfo.IOrderDetailChildren Implements Global.CALNENIX.API.OrderInfo.IOrderDetailChildrens.First
-            Return CType(S.FirstItem(Me), Global.CALNENIX.API.OrderInfo.IOrderDetailChildren)
+        Private Function IOrderDetailChildrens_First() As Global.CALNENIX.API.AccountingInfo.IOrderDetailChildren Implements Global.CALNENIX.API.OrderInfo.IOrderDetailChildrens.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.AccountingInfo.IOrderDetailChildren)
         End Function
     End Class
 
@@ -2507,7 +2482,7 @@ Namespace CALNENIX.API.Generated.OrderInfo
             S.FillByKeys(Me, keys)
         End Sub
         Private Function IOrderDetails_FindAll(ByVal p0 As String, ByVal p1 As Object) As Global.CALNENIX.API.Core.IBusinessObject() Implements Global.CALNENIX.API.OrderInfo.IOrderDetails.FindAll
-            Return Nothing
+            Return S.OrderDetails_FindAll(Me, p0, p1)
         End Function
         Private Function IOrderDetails_FindObject(ByVal p0 As String, ByVal p1 As Object) As Global.CALNENIX.API.OrderInfo.IOrderDetail Implements Global.CALNENIX.API.OrderInfo.IOrderDetails.FindObject
             Return CType(S.FindObject(Me, p0, p1), Global.CALNENIX.API.OrderInfo.IOrderDetail)
@@ -3247,7 +3222,7 @@ Namespace CALNENIX.API.Generated.OrderInfo
             End Set
         End Property
         Private Sub IOrderMaster_AddComponent(ByVal p0 As Long, ByVal p1 As Object) Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.AddComponent
-            
+            S.OrderMaster_AddComponent(Me, p0, p1)
         End Sub
         Private Function IOrderMaster_AddProduct(ByVal p0 As Long, Optional ByVal p1 As Object = Nothing, Optional ByVal p2 As Object = Nothing) As Global.CALNENIX.API.OrderInfo.IOrderDetail() Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.AddProduct
             Return S.OrderMaster_AddProduct(Me, p0, p1, p2)
@@ -3271,13 +3246,13 @@ Namespace CALNENIX.API.Generated.OrderInfo
             Return Nothing
         End Function
         Private Sub IOrderMaster_RemoveDirtyOrderLines() Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.RemoveDirtyOrderLines
-            
+            S.OrderMaster_RemoveDirtyOrderLines(Me)
         End Sub
         Private Sub IOrderMaster_SetPrimaryEmployerAsBillTo(ByVal p0 As Boolean) Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.SetPrimaryEmployerAsBillTo
-            
+            S.OrderMaster_SetPrimaryEmployerAsBillTo(Me, p0)
         End Sub
         Private Sub IOrderMaster_SetShoppingCartShippingLocation(ByVal p0 As String, ByVal p1 As String) Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.SetShoppingCartShippingLocation
-            
+            S.OrderMaster_SetShoppingCartShippingLocation(Me, p0, p1)
         End Sub
         Private Sub IOrderMaster_UseOnlyNewLinesForWebBillMeNow(ByVal p0 As Boolean) Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.UseOnlyNewLinesForWebBillMeNow
             
@@ -3379,7 +3354,7 @@ Namespace CALNENIX.API.Generated.OrderInfo
             Return CType(S.FirstItem(Me), Global.CALNENIX.API.OrderInfo.IOrderMaster)
         End Function
         Private Sub IOrderMasters_GetOrder(ByVal p0 As String) Implements Global.CALNENIX.API.OrderInfo.IOrderMasters.GetOrder
-            
+            S.OrderMasters_GetOrder(Me, p0)
         End Sub
         Private Function IOrderMasters_IsValid() As Boolean Implements Global.CALNENIX.API.OrderInfo.IOrderMasters.IsValid
             Return S.IsValid(Me)

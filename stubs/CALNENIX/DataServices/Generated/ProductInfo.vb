@@ -349,7 +349,7 @@ Namespace CALNENIX.API.Generated.ProductInfo
             MyBase.New(info, context)
         End Sub
         Private Function IBooths_FindAll(ByVal p0 As Global.System.Collections.Specialized.ListDictionary) As Global.CALNENIX.API.Core.IBusinessObject() Implements Global.CALNENIX.API.ProductInfo.IBooths.FindAll
-            Return Nothing
+            Return S.Booths_FindAll(Me, p0)
         End Function
     End Class
 

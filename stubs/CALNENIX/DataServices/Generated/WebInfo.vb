@@ -2154,7 +2154,7 @@ Namespace CALNENIX.API.Generated.WebInfo
             Return CType(S.AddNew(Me), Global.CALNENIX.API.WebInfo.IWebShoppingCartItem)
         End Function
         Private Sub IWebShoppingCartItems_CopyTo(ByVal p0 As Object, ByVal p1 As Integer) Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItems.CopyTo
-            
+            S.WebShoppingCartItems_CopyTo(Me, p0, p1)
         End Sub
         Private Sub IWebShoppingCartItems_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItems.Fill
             S.FillByKeys(Me, keys)

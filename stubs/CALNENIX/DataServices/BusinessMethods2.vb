@@ -1,0 +1,233 @@
+' Stand-in: further business methods the data services call (receipts and cards, customers and their
+' addresses, order lines and collections), each doing its plain work on the stand-in database. Cards are
+' authorized by the card processor stand-in (CCProcessingInterface.CardProcessor), which declines unless
+' the caller has switched it to approve.
+Imports System.Data
+Imports CALNENIX.API.Core
+Imports CALNENIX.API.Core.CCProcessingInterface
+Imports CALNENIX.API.Core.Validation
+
+Namespace CALNENIX.StandIn
+
+    Partial Friend Module ObjectSupport
+
+        ' ---------------------------------------------------------------- receipts and cards
+
+        ''' <summary>Authorizes the receipt's amount on its card; on approval the authorization code is
+        ''' stored (CCAuthorization), on decline an issue is added.</summary>
+        Public Function ARReceipt_AuthorizeCreditCard(ByVal receipt As BusinessObject) As Boolean
+            Dim code As String = CardProcessor.Authorize(Value(Of String)(receipt, "CCReferenceDecrypted"), Value(Of Decimal)(receipt, "ActualAmount"))
+            If code Is Nothing Then
+                AddIssue(receipt, "CCAuthorization", "The card was declined.")
+                Return False
+            End If
+            SetValue(receipt, "CCAuthorization", code)
+            Return True
+        End Function
+
+        Public Function ARReceipt_AuthorizeCreditCardAndSave(ByVal receipt As BusinessObject) As Boolean
+            If Not ARReceipt_AuthorizeCreditCard(receipt) Then Return False
+            Dim c As BusinessObjectCollection = TryCast(receipt.Container, BusinessObjectCollection)
+            Return c Is Nothing OrElse c.Save()
+        End Function
+
+        ''' <summary>Records a cash amount on the receipt.</summary>
+        Public Sub ARReceipt_ApplyCash(ByVal receipt As BusinessObject, ByVal amount As Decimal, Optional ByVal orderNumber As String = Nothing, Optional ByVal lineNumber As Integer = 0, Optional ByVal flag As Boolean = False)
+            SetValue(receipt, "ActualAmount", amount)
+            If orderNumber IsNot Nothing Then SetValue(receipt, "XferOrderNumberTo", orderNumber)
+        End Sub
+
+        ''' <summary>The card of record of the receipt's customer (CustomerCreditCards row of the profile id)
+        ''' copied to the receipt; its masked number, or "" when there is none.</summary>
+        Public Function ARReceipt_RetrieveCreditCardOfRecord(ByVal receipt As BusinessObject, Optional ByVal profileId As Long = 0) As String
+            Dim row As DataRow = CardOfRecord(Value(Of String)(receipt, "MasterCustomerId"), Value(Of Integer)(receipt, "SubCustomerId"), profileId)
+            If row Is Nothing Then Return ""
+            For Each c As String In New String() {"CCReferenceDecrypted", "CCName", "CCExpirationDate", "CCAddress1", "CCCity", "CCState", "CCPostalCode", "CCCountryCode"}
+                If row.Table.Columns.Contains(c) Then SetValue(receipt, c, If(row.IsNull(c), Nothing, row(c)))
+            Next
+            Return Masked(System.Convert.ToString(row("CCReferenceDecrypted")))
+        End Function
+
+        Public Function ARReceiptType_IsCreditCardNumberValidForReceiptType(ByVal type As BusinessObject, ByVal cardNumber As String) As Boolean
+            Return CardProcessor.IsValidNumber(cardNumber)
+        End Function
+
+        Private Function CardOfRecord(ByVal masterCustomerId As String, ByVal subCustomerId As Integer, ByVal profileId As Long) As DataRow
+            Dim t As DataTable = Database.Data.Tables("CustomerCreditCards")
+            If t Is Nothing Then Return Nothing
+            Return t.Rows.Cast(Of DataRow)().FirstOrDefault(Function(r) r.RowState <> DataRowState.Deleted AndAlso
+                System.Convert.ToString(r("MasterCustomerId")) = masterCustomerId AndAlso System.Convert.ToString(r("SubCustomerId")) = CStr(subCustomerId) AndAlso
+                (profileId = 0 OrElse Not t.Columns.Contains("CustomerCreditCardProfileId") OrElse System.Convert.ToString(r("CustomerCreditCardProfileId")) = CStr(profileId)))
+        End Function
+
+        Private Function Masked(ByVal number As String) As String
+            If String.IsNullOrEmpty(number) OrElse number.Length <= 4 Then Return If(number, "")
+            Return New String("*"c, number.Length - 4) & number.Substring(number.Length - 4)
+        End Function
+
+        ' ---------------------------------------------------------------- customers
+
+        ''' <summary>Stores the card as the customer's card of record (a new CustomerCreditCards item).</summary>
+        Public Function Customer_AddCreditCardOfRecord(ByVal customer As BusinessObject, ByVal card As API.CustomerInfo.ICreditCard) As Boolean
+            Dim cards As IBusinessObjectCollection = ChildrenByName(customer, "CreditCards")
+            If cards Is Nothing OrElse card Is Nothing Then Return False
+            Dim item As IBusinessObject = cards.AddNew()
+            CopyCard(card, item)
+            Return True
+        End Function
+
+        Public Function Customer_UpdateCreditCardOfRecord(ByVal customer As BusinessObject, ByVal profileId As Long, ByVal card As API.CustomerInfo.ICreditCard) As Boolean
+            Dim item As IBusinessObject = CardItem(customer, profileId)
+            If item Is Nothing OrElse card Is Nothing Then Return False
+            CopyCard(card, item)
+            Return True
+        End Function
+
+        Public Function Customer_ReplaceCreditCard(ByVal customer As BusinessObject, ByVal profileId As Long, ByVal card As API.CustomerInfo.ICreditCard) As Boolean
+            Return Customer_UpdateCreditCardOfRecord(customer, profileId, card)
+        End Function
+
+        Public Function Customer_DeleteCreditCardOfRecord(ByVal customer As BusinessObject, ByVal profileId As Long) As Boolean
+            Dim item As IBusinessObject = CardItem(customer, profileId)
+            If item Is Nothing Then Return False
+            item.Container.Remove(item)
+            Return True
+        End Function
+
+        Private Function CardItem(ByVal customer As BusinessObject, ByVal profileId As Long) As IBusinessObject
+            Dim cards As IBusinessObjectCollection = ChildrenByName(customer, "CreditCards")
+            Return If(cards Is Nothing, Nothing, cards.FindObject("CustomerCreditCardProfileId", profileId))
+        End Function
+
+        Private Sub CopyCard(ByVal card As API.CustomerInfo.ICreditCard, ByVal item As IBusinessObject)
+            item.Setter("CCReferenceDecrypted", card.CardNumber)
+            item.Setter("CCName", card.NameOnCard)
+            item.Setter("CCExpirationDate", card.ExpirationDate)
+            item.Setter("CCAddress1", card.Address)
+            item.Setter("CCCity", card.City)
+            item.Setter("CCState", card.State)
+            item.Setter("CCPostalCode", card.Zip)
+            item.Setter("CCCountryCode", card.CountryCode)
+        End Sub
+
+        ''' <summary>A new address detail of the customer (its first one is primary).</summary>
+        Public Function Customer_CreateDefaultAddress(ByVal customer As BusinessObject) As API.CustomerInfo.ICustomerAddressDetail
+            Dim details As IBusinessObjectCollection = ChildrenByName(customer, "AddressDetails")
+            If details Is Nothing Then Return Nothing
+            Dim d As IBusinessObject = details.AddNew()
+            d.Setter("PrioritySeq", If(details.Count = 1, 0, details.Count - 1))
+            Return CType(d, API.CustomerInfo.ICustomerAddressDetail)
+        End Function
+
+        Public Function Customer_DeleteCustomerAddress(ByVal customer As BusinessObject, ByVal addressId As Long, Optional ByVal reason As String = Nothing) As Boolean
+            Dim details As IBusinessObjectCollection = ChildrenByName(customer, "AddressDetails")
+            Dim d As IBusinessObject = If(details Is Nothing, Nothing, details.FindObject("CustomerAddressId", addressId))
+            If d Is Nothing Then Return False
+            details.Remove(d)
+            Return True
+        End Function
+
+        Public Function Customer_GetAddressDetailArray(ByVal customer As BusinessObject, ByVal addressId As Long) As IBusinessObject()
+            Dim details As IBusinessObjectCollection = ChildrenByName(customer, "AddressDetails")
+            If details Is Nothing Then Return New IBusinessObject() {}
+            Return details.Cast(Of IBusinessObject)().Where(Function(d) System.Convert.ToString(d.Getter("CustomerAddressId")) = CStr(addressId)).ToArray()
+        End Function
+
+        Public Function Customer_DeleteRelatedDocument(ByVal customer As BusinessObject, ByVal documentId As Long) As Boolean
+            Dim docs As IBusinessObjectCollection = ChildrenByName(customer, "RelatedDocuments")
+            Dim d As IBusinessObject = If(docs Is Nothing, Nothing, docs.FindObject("CustomerRelatedDocumentId", documentId))
+            If d Is Nothing Then Return False
+            docs.Remove(d)
+            Return True
+        End Function
+
+        ''' <summary>The customer's involvement: the tables of the request "CUS_INVOLVEMENT" for the customer.</summary>
+        Public Function Customer_GetInvolvementInfo(ByVal customer As BusinessObject, ByVal activeOnly As Boolean) As DataSet
+            Return RequestAnswer.Answer("CUS_INVOLVEMENT", {New KeyValuePair(Of String, Object)("MasterCustomerId", customer.Getter("MasterCustomerId")),
+                                                             New KeyValuePair(Of String, Object)("SubCustomerId", customer.Getter("SubCustomerId"))})
+        End Function
+
+        Public Function Customer_GetSSOLoginManager(ByVal customer As BusinessObject) As SSOLoginManager
+            Return New SSOLoginManager(Nothing, Nothing, Nothing, Nothing, False)
+        End Function
+
+        Public Function CustomerAddressDetail_MakeAddressBad(ByVal detail As BusinessObject) As Boolean
+            SetValue(detail, "AddressStatusCode", "BAD")
+            Return True
+        End Function
+
+        ''' <summary>Makes this address the customer's primary one (priority 0), moving the others down.</summary>
+        Public Sub CustomerAddressDetail_MakeAddressPrimary(ByVal detail As BusinessObject)
+            Dim all As IBusinessObjectCollection = detail.Container
+            If all IsNot Nothing Then
+                For Each d As IBusinessObject In all
+                    If d IsNot detail AndAlso ConvertTo(Of Integer)(d.Getter("PrioritySeq")) = 0 Then d.Setter("PrioritySeq", 1)
+                Next
+            End If
+            SetValue(detail, "PrioritySeq", 0)
+        End Sub
+
+        ' ---------------------------------------------------------------- orders
+
+        Public Sub OrderMaster_AddComponent(ByVal om As BusinessObject, ByVal productId As Long, ByVal parentLineNumber As Object)
+            AddLine(om, productId, parentLineNumber)
+        End Sub
+
+        ''' <summary>Removes the lines added since the order was read.</summary>
+        Public Sub OrderMaster_RemoveDirtyOrderLines(ByVal om As BusinessObject)
+            Dim details As BusinessObjectCollection = CType(CType(om, API.OrderInfo.IOrderMaster).Details, BusinessObjectCollection)
+            For Each d As IBusinessObject In details.Items.ToList()
+                If IsNew(CType(d, BusinessObject)) Then details.Remove(d)
+            Next
+        End Sub
+
+        ''' <summary>Bills the order to the employer of its ship-to customer.</summary>
+        Public Sub OrderMaster_SetPrimaryEmployerAsBillTo(ByVal om As BusinessObject, ByVal billEmployer As Boolean)
+            If Not billEmployer Then Return
+            Dim employer As String = Value(Of String)(om, "EmployerMasterCustomerId")
+            If String.IsNullOrEmpty(employer) Then Return
+            SetValue(om, "BillMasterCustomerId", employer)
+            SetValue(om, "BillSubCustomerId", Value(Of Integer)(om, "EmployerSubCustomerId"))
+        End Sub
+
+        Public Sub OrderMaster_SetShoppingCartShippingLocation(ByVal om As BusinessObject, ByVal countryCode As String, ByVal state As String)
+            SetValue(om, "ShipCountryCode", countryCode)
+            SetValue(om, "ShipState", state)
+        End Sub
+
+        ''' <summary>Schedules a payment of the line: a new PaymentSchedules item, pending, due on the date.</summary>
+        Public Sub OrderDetail_CreatePaymentSchedule(ByVal detail As BusinessObject, ByVal amount As Object, ByVal dueDate As Date, Optional ByVal frequency As Object = Nothing, Optional ByVal count As Integer = 0)
+            Dim schedules As IBusinessObjectCollection = ChildrenByName(detail, "PaymentSchedules")
+            If schedules Is Nothing Then Return
+            Dim s As IBusinessObject = schedules.AddNew()
+            s.Setter("DueDate", dueDate)
+            s.Setter("DueAmount", ConvertTo(Of Decimal)(amount))
+            s.Setter("ActualDueAmount", ConvertTo(Of Decimal)(amount))
+            s.Setter("PaymentStatusCode", "PENDING")
+        End Sub
+
+        Public Function OrderDetails_FindAll(ByVal c As BusinessObjectCollection, ByVal name As String, ByVal value As Object) As IBusinessObject()
+            Return c.Cast(Of IBusinessObject)().Where(Function(i) String.Equals(System.Convert.ToString(ConvertTo(Of Object)(i.Getter(ColumnName(name)))), System.Convert.ToString(value), StringComparison.OrdinalIgnoreCase)).ToArray()
+        End Function
+
+        Public Function Booths_FindAll(ByVal booths As Object, ByVal values As Specialized.ListDictionary) As IBusinessObject()
+            Dim c As IEnumerable = TryCast(booths, IEnumerable)
+            If c Is Nothing Then Return New IBusinessObject() {}
+            Return c.Cast(Of IBusinessObject)().Where(Function(i) values.Cast(Of DictionaryEntry)().All(Function(e) String.Equals(System.Convert.ToString(ConvertTo(Of Object)(i.Getter(System.Convert.ToString(e.Key)))), System.Convert.ToString(e.Value), StringComparison.OrdinalIgnoreCase))).ToArray()
+        End Function
+
+        Public Sub OrderMasters_GetOrder(ByVal c As BusinessObjectCollection, ByVal orderNumber As String)
+            FillByKeys(c, New Object() {orderNumber})
+        End Sub
+
+        Public Sub WebShoppingCartItems_CopyTo(ByVal c As BusinessObjectCollection, ByVal target As Object, ByVal index As Integer)
+            Dim a As Array = CType(target, Array)
+            For Each item As Object In c
+                a.SetValue(item, index)
+                index += 1
+            Next
+        End Sub
+
+    End Module
+
+End Namespace
