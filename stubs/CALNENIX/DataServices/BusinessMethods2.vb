@@ -65,6 +65,38 @@ Namespace CALNENIX.StandIn
             Return New String("*"c, number.Length - 4) & number.Substring(number.Length - 4)
         End Function
 
+        ''' <summary>Reverses the receipt (status "R", the date and comment recorded) and saves it: "SUCCESS",
+        ''' or why it could not.</summary>
+        Public Function ARReceipt_ReverseReceiptAndSave(ByVal receipt As BusinessObject, ByVal onDate As Object, ByVal comment As String) As String
+            If String.Equals(Value(Of String)(receipt, "ReceiptStatusCode"), "R", StringComparison.OrdinalIgnoreCase) Then Return "Receipt " & Value(Of String)(receipt, "ReceiptNumber") & " is already reversed."
+            SetValue(receipt, "ReceiptStatusCode", "R")
+            SetValue(receipt, "ReversalDate", onDate)
+            SetValue(receipt, "Comments", comment)
+            Dim c As BusinessObjectCollection = TryCast(receipt.Container, BusinessObjectCollection)
+            If c IsNot Nothing AndAlso Not c.Save() Then Return String.Join(" ", c.ValidationIssues.Select(Function(i) i.Message))
+            Return "SUCCESS"
+        End Function
+
+        ''' <summary>A new receipt paying the first order of the collection: its bill-to customer, the amount,
+        ''' receipt type, currency and card number given.</summary>
+        Public Sub ARReceipts_CreateReceiptForUnsavedOrder(ByVal receipts As BusinessObjectCollection, ByVal orders As API.OrderInfo.IOrderMasters, ByVal receiptType As String, ByVal amount As Decimal,
+                                                          ByVal f1 As Boolean, ByVal f2 As Boolean, ByVal f3 As Boolean, ByVal profileId As Long, Optional ByVal currencyCode As String = Nothing, Optional ByVal cardNumber As String = Nothing)
+            Dim r As IBusinessObject = AddNew(receipts)
+            If orders IsNot Nothing AndAlso orders.Count > 0 Then
+                Dim om As IBusinessObject = orders(0)
+                r.Setter("MasterCustomerId", ConvertTo(Of Object)(om.Getter("BillMasterCustomerId")))
+                r.Setter("SubCustomerId", ConvertTo(Of Object)(om.Getter("BillSubCustomerId")))
+                r.Setter("XferOrderNumberTo", ConvertTo(Of Object)(om.Getter("OrderNumber")))
+                If currencyCode Is Nothing Then currencyCode = ConvertTo(Of String)(om.Getter("CurrencyCode"))
+            End If
+            r.Setter("ReceiptTypeCode", receiptType)
+            r.Setter("ActualAmount", amount)
+            r.Setter("CurrencyCode", currencyCode)
+            r.Setter("ReceiptDate", Date.Today)
+            If Not String.IsNullOrEmpty(cardNumber) Then r.Setter("CCReferenceDecrypted", cardNumber)
+            If profileId <> 0 AndAlso TypeOf r Is BusinessObject Then ARReceipt_RetrieveCreditCardOfRecord(CType(r, BusinessObject), profileId)
+        End Sub
+
         ' ---------------------------------------------------------------- customers
 
         ''' <summary>Stores the card as the customer's card of record (a new CustomerCreditCards item).</summary>
@@ -147,6 +179,23 @@ Namespace CALNENIX.StandIn
                                                              New KeyValuePair(Of String, Object)("SubCustomerId", customer.Getter("SubCustomerId"))})
         End Function
 
+        ''' <summary>A new relationship of the customer to another customer.</summary>
+        Public Function Customer_CreateRelationship(ByVal customer As BusinessObject, ByVal relatedMasterCustomerId As String, ByVal relatedSubCustomerId As Integer,
+                                                    ByVal relationshipType As String, ByVal relationshipCode As String, ByVal reciprocalCode As String, ByVal beginDate As Object, ByVal primaryFlag As Boolean) As API.CustomerInfo.ICustomerRelationship
+            Dim rels As IBusinessObjectCollection = ChildrenByName(customer, "Relationships")
+            If rels Is Nothing Then Return Nothing
+            Dim r As IBusinessObject = rels.AddNew()
+            r.Setter("RelatedMasterCustomerId", relatedMasterCustomerId)
+            r.Setter("RelatedSubCustomerId", relatedSubCustomerId)
+            r.Setter("RelationshipType", relationshipType)
+            r.Setter("RelationshipCode", relationshipCode)
+            r.Setter("ReciprocalCode", reciprocalCode)
+            r.Setter("BeginDate", If(beginDate, Date.Today))
+            r.Setter("PrimaryFlag", primaryFlag)
+            r.Setter("ActiveFlag", True)
+            Return CType(r, API.CustomerInfo.ICustomerRelationship)
+        End Function
+
         Public Function Customer_GetSSOLoginManager(ByVal customer As BusinessObject) As SSOLoginManager
             Return New SSOLoginManager(Nothing, Nothing, Nothing, Nothing, False)
         End Function
@@ -214,6 +263,27 @@ Namespace CALNENIX.StandIn
             Dim c As IEnumerable = TryCast(booths, IEnumerable)
             If c Is Nothing Then Return New IBusinessObject() {}
             Return c.Cast(Of IBusinessObject)().Where(Function(i) values.Cast(Of DictionaryEntry)().All(Function(e) String.Equals(System.Convert.ToString(ConvertTo(Of Object)(i.Getter(System.Convert.ToString(e.Key)))), System.Convert.ToString(e.Value), StringComparison.OrdinalIgnoreCase))).ToArray()
+        End Function
+
+        ''' <summary>A new order: (ship customer, sub id, ...rate structure, ..., bill customer, sub id), or
+        ''' (product, customer, sub id) which also adds the product's line.</summary>
+        Public Function OrderMasters_CreateNewOrder(ByVal c As BusinessObjectCollection, ByVal p0 As Object, ByVal p1 As Object, ByVal p2 As Integer, ByVal p3 As Object,
+                                                    Optional ByVal p4 As Object = Nothing, Optional ByVal p5 As Object = Nothing, Optional ByVal p6 As Integer = 0,
+                                                    Optional ByVal billMasterCustomerId As String = Nothing, Optional ByVal billSubCustomerId As Integer = 0) As API.OrderInfo.IOrderMaster
+            Dim om As BusinessObject = CType(AddNew(c), BusinessObject)
+            om.Setter("OrderDate", Date.Today)
+            om.Setter("OrderStatusCode", "A")
+            If TypeOf p0 Is String Then
+                om.Setter("ShipMasterCustomerId", p0) : om.Setter("ShipSubCustomerId", p1)
+                If p3 IsNot Nothing Then SetValue(om, "RateStructure", p3)
+                om.Setter("BillMasterCustomerId", If(billMasterCustomerId, p0))
+                om.Setter("BillSubCustomerId", If(billMasterCustomerId Is Nothing, p1, billSubCustomerId))
+            Else
+                om.Setter("ShipMasterCustomerId", p1) : om.Setter("ShipSubCustomerId", p2)
+                om.Setter("BillMasterCustomerId", p1) : om.Setter("BillSubCustomerId", p2)
+                AddLine(om, ConvertTo(Of Long)(p0), Nothing)
+            End If
+            Return CType(om, API.OrderInfo.IOrderMaster)
         End Function
 
         Public Sub OrderMasters_GetOrder(ByVal c As BusinessObjectCollection, ByVal orderNumber As String)

@@ -157,10 +157,6 @@ Namespace CALNENIX.API.AccountingInfo
         Inherits Global.CALNENIX.API.Core.IBusinessObject
     End Interface
 
-    Public Interface IOrderDetailChildren
-        Inherits Global.CALNENIX.API.Core.IBusinessObject
-    End Interface
-
 End Namespace
 
 Namespace CALNENIX.API.Generated.AccountingInfo
@@ -794,7 +790,7 @@ Namespace CALNENIX.API.Generated.AccountingInfo
             Return S.ARReceipt_RetrieveCreditCardOfRecord(Me, p0)
         End Function
         Private Function IARReceipt_ReverseReceiptAndSave(ByVal p0 As Object, ByVal p1 As String) As String Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.ReverseReceiptAndSave
-            Return Nothing
+            Return S.ARReceipt_ReverseReceiptAndSave(Me, p0, p1)
         End Function
         Private Sub IARReceipt_SaveCreditCardOfRecord() Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.SaveCreditCardOfRecord
             
@@ -865,7 +861,7 @@ Namespace CALNENIX.API.Generated.AccountingInfo
             Return CType(S.AddNew(Me), Global.CALNENIX.API.AccountingInfo.IARReceipt)
         End Function
         Private Sub IARReceipts_CreateReceiptForUnsavedOrder(ByVal p0 As Global.CALNENIX.API.OrderInfo.IOrderMasters, ByVal p1 As String, ByVal p2 As Decimal, ByVal p3 As Boolean, ByVal p4 As Boolean, ByVal p5 As Boolean, ByVal p6 As Long, Optional ByVal p7 As String = Nothing, Optional ByVal p8 As String = Nothing) Implements Global.CALNENIX.API.AccountingInfo.IARReceipts.CreateReceiptForUnsavedOrder
-            
+            S.ARReceipts_CreateReceiptForUnsavedOrder(Me, p0, p1, p2, p3, p4, p5, p6, p7, p8)
         End Sub
         Private Sub IARReceipts_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.AccountingInfo.IARReceipts.Fill
             S.FillByKeys(Me, keys)
@@ -1064,27 +1060,6 @@ Namespace CALNENIX.API.Generated.AccountingInfo
     Partial Public Class BatchInfoItem
         Inherits Global.CALNENIX.API.Core.BusinessObject
         Implements Global.CALNENIX.API.AccountingInfo.IBatchInfoItem
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-    End Class
-
-    <Serializable()>
-    Partial Public Class OrderDetailChildren
-        Inherits Global.CALNENIX.API.Core.BusinessObject
-        Implements Global.CALNENIX.API.AccountingInfo.IOrderDetailChildren
         Public Sub New()
             MyBase.New()
         End Sub

@@ -1587,7 +1587,7 @@ Namespace CALNENIX.API.Generated.CustomerInfo
             Return S.Customer_CreateDefaultAddress(Me)
         End Function
         Private Function ICustomer_CreateRelationship(ByVal p0 As String, ByVal p1 As Integer, ByVal p2 As String, ByVal p3 As String, ByVal p4 As String, ByVal p5 As Object, ByVal p6 As Boolean) As Global.CALNENIX.API.CustomerInfo.ICustomerRelationship Implements Global.CALNENIX.API.CustomerInfo.ICustomer.CreateRelationship
-            Return Nothing
+            Return S.Customer_CreateRelationship(Me, p0, p1, p2, p3, p4, p5, p6)
         End Function
         Private Function ICustomer_DeleteCreditCardOfRecord(ByVal p0 As Long) As Boolean Implements Global.CALNENIX.API.CustomerInfo.ICustomer.DeleteCreditCardOfRecord
             Return S.Customer_DeleteCreditCardOfRecord(Me, p0)

@@ -248,10 +248,14 @@ Namespace CALNENIX.API.OrderInfo
         Sub RetrieveCreditCardOfRecord(ByVal p0 As Long, ByVal p1 As String, Optional ByVal p2 As Object = Nothing)
     End Interface
 
+    Public Interface IOrderDetailChildren
+        Inherits Global.CALNENIX.API.Core.IBusinessObject
+    End Interface
+
     Public Interface IOrderDetailChildrens
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.AccountingInfo.IOrderDetailChildren
-        Function First() As Global.CALNENIX.API.AccountingInfo.IOrderDetailChildren
+        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderDetailChildren
+        Function First() As Global.CALNENIX.API.OrderInfo.IOrderDetailChildren
     End Interface
 
     Public Interface IOrderDetailECDInfo
@@ -2187,6 +2191,27 @@ Namespace CALNENIX.API.Generated.OrderInfo
     End Class
 
     <Serializable()>
+    Partial Public Class OrderDetailChildren
+        Inherits Global.CALNENIX.API.Core.BusinessObject
+        Implements Global.CALNENIX.API.OrderInfo.IOrderDetailChildren
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
+            MyBase.New(Container)
+        End Sub
+        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
+            MyBase.New(Container, Row)
+        End Sub
+        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
+            MyBase.New(Schema)
+        End Sub
+        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+        End Sub
+    End Class
+
+    <Serializable()>
     Partial Public Class OrderDetailChildrens
         Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
         Implements Global.CALNENIX.API.OrderInfo.IOrderDetailChildrens
@@ -2202,13 +2227,13 @@ Namespace CALNENIX.API.Generated.OrderInfo
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
-        Private ReadOnly Property IOrderDetailChildrens_Item(ByVal index As Integer) As Global.CALNENIX.API.AccountingInfo.IOrderDetailChildren Implements Global.CALNENIX.API.OrderInfo.IOrderDetailChildrens.Item
+        Private ReadOnly Property IOrderDetailChildrens_Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderDetailChildren Implements Global.CALNENIX.API.OrderInfo.IOrderDetailChildrens.Item
             Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.AccountingInfo.IOrderDetailChildren)
+                Return CType(MyBase.Item(index), Global.CALNENIX.API.OrderInfo.IOrderDetailChildren)
             End Get
         End Property
-        Private Function IOrderDetailChildrens_First() As Global.CALNENIX.API.AccountingInfo.IOrderDetailChildren Implements Global.CALNENIX.API.OrderInfo.IOrderDetailChildrens.First
-            Return CType(S.FirstItem(Me), Global.CALNENIX.API.AccountingInfo.IOrderDetailChildren)
+        Private Function IOrderDetailChildrens_First() As Global.CALNENIX.API.OrderInfo.IOrderDetailChildren Implements Global.CALNENIX.API.OrderInfo.IOrderDetailChildrens.First
+            Return CType(S.FirstItem(Me), Global.CALNENIX.API.OrderInfo.IOrderDetailChildren)
         End Function
     End Class
 
@@ -3342,7 +3367,7 @@ Namespace CALNENIX.API.Generated.OrderInfo
             Return CType(S.AddNew(Me), Global.CALNENIX.API.OrderInfo.IOrderMaster)
         End Function
         Private Function IOrderMasters_CreateNewOrder(ByVal p0 As Object, ByVal p1 As Object, ByVal p2 As Integer, ByVal p3 As Object, Optional ByVal p4 As Object = Nothing, Optional ByVal p5 As Object = Nothing, Optional ByVal p6 As Integer = Nothing, Optional ByVal p7 As String = Nothing, Optional ByVal p8 As Integer = Nothing) As Global.CALNENIX.API.OrderInfo.IOrderMaster Implements Global.CALNENIX.API.OrderInfo.IOrderMasters.CreateNewOrder
-            Return Nothing
+            Return S.OrderMasters_CreateNewOrder(Me, p0, p1, p2, p3, p4, p5, p6, p7, p8)
         End Function
         Private Sub IOrderMasters_Dispose() Implements Global.CALNENIX.API.OrderInfo.IOrderMasters.Dispose
             
