@@ -15,33 +15,10 @@ Namespace CALNENIX.API.OrderInfo
         Inherits Global.CALNENIX.API.Core.IBusinessObject
     End Interface
 
-    Public Interface IBillAddressDetailInfo
-        Inherits Global.CALNENIX.API.Core.IBusinessObject
-        Property AddressLabelWithoutAddressTypeCode As String
-        Property AddressStatusCodeString As String
-    End Interface
-
-    Public Interface IBillToCustomer
-        Inherits Global.CALNENIX.API.Core.IBusinessObject
-        Property FirstName As String
-        Property LabelName As String
-        Property LastFirstName As String
-    End Interface
-
     Public Interface ICurrencyInfo
         Inherits Global.CALNENIX.API.Core.IBusinessObject
         Property CurrencyCode As String
         Property CurrencySymbol As String
-    End Interface
-
-    Public Interface IDCDFileDetail
-        Inherits Global.CALNENIX.API.Core.IBusinessObject
-    End Interface
-
-    Public Interface IDCDFileDetails
-        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IDCDFileDetail
-        Function First() As Global.CALNENIX.API.OrderInfo.IDCDFileDetail
     End Interface
 
     Public Interface IDCDInfo
@@ -54,20 +31,10 @@ Namespace CALNENIX.API.OrderInfo
         Function First() As Global.CALNENIX.API.OrderInfo.IDCDInfo
     End Interface
 
-    Public Interface IEmployerCustomer
-        Inherits Global.CALNENIX.API.Core.IBusinessObject
-        Property LabelName As String
-    End Interface
-
     Public Interface IFundRaisingAppealPremiums
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.FundRaisingInfo.IFundRaisingAppealPremium
         Function First() As Global.CALNENIX.API.FundRaisingInfo.IFundRaisingAppealPremium
-    End Interface
-
-    Public Interface IIsReadOnly
-        Inherits Global.CALNENIX.API.Core.IBusinessObject
-        Property OnInsert As Boolean
     End Interface
 
     Public Interface IOrderDetail
@@ -290,17 +257,6 @@ Namespace CALNENIX.API.OrderInfo
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderDetailHotel
         Function First() As Global.CALNENIX.API.OrderInfo.IOrderDetailHotel
-    End Interface
-
-    Public Interface IOrderDetailSchema
-        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderDetailSchemaItem
-        Function First() As Global.CALNENIX.API.OrderInfo.IOrderDetailSchemaItem
-    End Interface
-
-    Public Interface IOrderDetailSchemaItem
-        Inherits Global.CALNENIX.API.Core.IBusinessObject
-        Property IsReadOnly As Global.CALNENIX.API.OrderInfo.IIsReadOnly
     End Interface
 
     Public Interface IOrderDetails
@@ -534,37 +490,9 @@ Namespace CALNENIX.API.OrderInfo
         Property FormattedAddress As String
     End Interface
 
-    Public Interface IShipAddressDetailInfo
-        Inherits Global.CALNENIX.API.Core.IBusinessObject
-        Property AddressLabelWithoutAddressTypeCode As String
-        Property AddressStatusCodeString As String
-    End Interface
-
-    Public Interface IShipToCustomer
-        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IShipToCustomerItem
-        Property LastFirstName As String
-        Property LiveRelationships As Global.CALNENIX.API.CustomerInfo.ILiveRelationships
-        Function First() As Global.CALNENIX.API.OrderInfo.IShipToCustomerItem
-    End Interface
-
-    Public Interface IShipToCustomerItem
-        Inherits Global.CALNENIX.API.Core.IBusinessObject
-    End Interface
-
     Public Interface IUpdateableBenefitsOnSave
         Inherits Global.CALNENIX.API.Core.IBusinessObject
         Function FirstOrDefault(ByVal p0 As Object) As Object
-    End Interface
-
-    Public Interface IValidationIssuesForMe
-        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IValidationIssuesForMeItem
-        Function First() As Global.CALNENIX.API.OrderInfo.IValidationIssuesForMeItem
-    End Interface
-
-    Public Interface IValidationIssuesForMeItem
-        Inherits Global.CALNENIX.API.Core.IBusinessObject
     End Interface
 
 End Namespace
@@ -643,88 +571,6 @@ Namespace CALNENIX.API.Generated.OrderInfo
     End Class
 
     <Serializable()>
-    Partial Public Class BillAddressDetailInfo
-        Inherits Global.CALNENIX.API.Core.BusinessObject
-        Implements Global.CALNENIX.API.OrderInfo.IBillAddressDetailInfo
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-        Private Property IBillAddressDetailInfo_AddressLabelWithoutAddressTypeCode As String Implements Global.CALNENIX.API.OrderInfo.IBillAddressDetailInfo.AddressLabelWithoutAddressTypeCode
-            Get
-                Return S.Value(Of String)(Me, "AddressLabelWithoutAddressTypeCode")
-            End Get
-            Set(ByVal value As String)
-                S.SetValue(Me, "AddressLabelWithoutAddressTypeCode", value)
-            End Set
-        End Property
-        Private Property IBillAddressDetailInfo_AddressStatusCodeString As String Implements Global.CALNENIX.API.OrderInfo.IBillAddressDetailInfo.AddressStatusCodeString
-            Get
-                Return S.Value(Of String)(Me, "AddressStatusCodeString")
-            End Get
-            Set(ByVal value As String)
-                S.SetValue(Me, "AddressStatusCodeString", value)
-            End Set
-        End Property
-    End Class
-
-    <Serializable()>
-    Partial Public Class BillToCustomer
-        Inherits Global.CALNENIX.API.Core.BusinessObject
-        Implements Global.CALNENIX.API.OrderInfo.IBillToCustomer
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-        Private Property IBillToCustomer_FirstName As String Implements Global.CALNENIX.API.OrderInfo.IBillToCustomer.FirstName
-            Get
-                Return S.Value(Of String)(Me, "FirstName")
-            End Get
-            Set(ByVal value As String)
-                S.SetValue(Me, "FirstName", value)
-            End Set
-        End Property
-        Private Property IBillToCustomer_LabelName As String Implements Global.CALNENIX.API.OrderInfo.IBillToCustomer.LabelName
-            Get
-                Return S.Value(Of String)(Me, "LabelName")
-            End Get
-            Set(ByVal value As String)
-                S.SetValue(Me, "LabelName", value)
-            End Set
-        End Property
-        Private Property IBillToCustomer_LastFirstName As String Implements Global.CALNENIX.API.OrderInfo.IBillToCustomer.LastFirstName
-            Get
-                Return S.Value(Of String)(Me, "LastFirstName")
-            End Get
-            Set(ByVal value As String)
-                S.SetValue(Me, "LastFirstName", value)
-            End Set
-        End Property
-    End Class
-
-    <Serializable()>
     Partial Public Class CurrencyInfo
         Inherits Global.CALNENIX.API.Core.BusinessObject
         Implements Global.CALNENIX.API.OrderInfo.ICurrencyInfo
@@ -759,53 +605,6 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 S.SetValue(Me, "CurrencySymbol", value)
             End Set
         End Property
-    End Class
-
-    <Serializable()>
-    Partial Public Class DCDFileDetail
-        Inherits Global.CALNENIX.API.Core.BusinessObject
-        Implements Global.CALNENIX.API.OrderInfo.IDCDFileDetail
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-    End Class
-
-    <Serializable()>
-    Partial Public Class DCDFileDetails
-        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
-        Implements Global.CALNENIX.API.OrderInfo.IDCDFileDetails
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
-            MyBase.New(OrgId, OrgUnitId)
-        End Sub
-        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
-            MyBase.New(Name, ParentObject)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-        Private ReadOnly Property IDCDFileDetails_Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IDCDFileDetail Implements Global.CALNENIX.API.OrderInfo.IDCDFileDetails.Item
-            Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.OrderInfo.IDCDFileDetail)
-            End Get
-        End Property
-        Private Function IDCDFileDetails_First() As Global.CALNENIX.API.OrderInfo.IDCDFileDetail Implements Global.CALNENIX.API.OrderInfo.IDCDFileDetails.First
-            Return CType(S.FirstItem(Me), Global.CALNENIX.API.OrderInfo.IDCDFileDetail)
-        End Function
     End Class
 
     <Serializable()>
@@ -853,64 +652,6 @@ Namespace CALNENIX.API.Generated.OrderInfo
         Private Function IDCDInfoList_First() As Global.CALNENIX.API.OrderInfo.IDCDInfo Implements Global.CALNENIX.API.OrderInfo.IDCDInfoList.First
             Return CType(S.FirstItem(Me), Global.CALNENIX.API.OrderInfo.IDCDInfo)
         End Function
-    End Class
-
-    <Serializable()>
-    Partial Public Class EmployerCustomer
-        Inherits Global.CALNENIX.API.Core.BusinessObject
-        Implements Global.CALNENIX.API.OrderInfo.IEmployerCustomer
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-        Private Property IEmployerCustomer_LabelName As String Implements Global.CALNENIX.API.OrderInfo.IEmployerCustomer.LabelName
-            Get
-                Return S.Value(Of String)(Me, "LabelName")
-            End Get
-            Set(ByVal value As String)
-                S.SetValue(Me, "LabelName", value)
-            End Set
-        End Property
-    End Class
-
-    <Serializable()>
-    Partial Public Class IsReadOnly
-        Inherits Global.CALNENIX.API.Core.BusinessObject
-        Implements Global.CALNENIX.API.OrderInfo.IIsReadOnly
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-        Private Property IIsReadOnly_OnInsert As Boolean Implements Global.CALNENIX.API.OrderInfo.IIsReadOnly.OnInsert
-            Get
-                Return S.Value(Of Boolean)(Me, "OnInsert")
-            End Get
-            Set(ByVal value As Boolean)
-                S.SetValue(Me, "OnInsert", value)
-            End Set
-        End Property
     End Class
 
     Partial Public Class OrderDetail
@@ -2438,61 +2179,6 @@ Namespace CALNENIX.API.Generated.OrderInfo
         End Function
     End Class
 
-    <Serializable()>
-    Partial Public Class OrderDetailSchema
-        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
-        Implements Global.CALNENIX.API.OrderInfo.IOrderDetailSchema
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
-            MyBase.New(OrgId, OrgUnitId)
-        End Sub
-        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
-            MyBase.New(Name, ParentObject)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-        Private ReadOnly Property IOrderDetailSchema_Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderDetailSchemaItem Implements Global.CALNENIX.API.OrderInfo.IOrderDetailSchema.Item
-            Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.OrderInfo.IOrderDetailSchemaItem)
-            End Get
-        End Property
-        Private Function IOrderDetailSchema_First() As Global.CALNENIX.API.OrderInfo.IOrderDetailSchemaItem Implements Global.CALNENIX.API.OrderInfo.IOrderDetailSchema.First
-            Return CType(S.FirstItem(Me), Global.CALNENIX.API.OrderInfo.IOrderDetailSchemaItem)
-        End Function
-    End Class
-
-    <Serializable()>
-    Partial Public Class OrderDetailSchemaItem
-        Inherits Global.CALNENIX.API.Core.BusinessObject
-        Implements Global.CALNENIX.API.OrderInfo.IOrderDetailSchemaItem
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-        Private Property IOrderDetailSchemaItem_IsReadOnly As Global.CALNENIX.API.OrderInfo.IIsReadOnly Implements Global.CALNENIX.API.OrderInfo.IOrderDetailSchemaItem.IsReadOnly
-            Get
-                Return CType(S.Related(Me, "IsReadOnly", GetType(Global.CALNENIX.API.OrderInfo.IIsReadOnly)), Global.CALNENIX.API.OrderInfo.IIsReadOnly)
-            End Get
-            Set(ByVal value As Global.CALNENIX.API.OrderInfo.IIsReadOnly)
-                S.SetRelated(Me, "IsReadOnly", value)
-            End Set
-        End Property
-    End Class
-
     Partial Public Class OrderDetails
         Implements Global.CALNENIX.API.OrderInfo.IOrderDetails
         Private ReadOnly Property IOrderDetails_Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderDetail Implements Global.CALNENIX.API.OrderInfo.IOrderDetails.Item
@@ -3812,106 +3498,6 @@ Namespace CALNENIX.API.Generated.OrderInfo
     End Class
 
     <Serializable()>
-    Partial Public Class ShipAddressDetailInfo
-        Inherits Global.CALNENIX.API.Core.BusinessObject
-        Implements Global.CALNENIX.API.OrderInfo.IShipAddressDetailInfo
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-        Private Property IShipAddressDetailInfo_AddressLabelWithoutAddressTypeCode As String Implements Global.CALNENIX.API.OrderInfo.IShipAddressDetailInfo.AddressLabelWithoutAddressTypeCode
-            Get
-                Return S.Value(Of String)(Me, "AddressLabelWithoutAddressTypeCode")
-            End Get
-            Set(ByVal value As String)
-                S.SetValue(Me, "AddressLabelWithoutAddressTypeCode", value)
-            End Set
-        End Property
-        Private Property IShipAddressDetailInfo_AddressStatusCodeString As String Implements Global.CALNENIX.API.OrderInfo.IShipAddressDetailInfo.AddressStatusCodeString
-            Get
-                Return S.Value(Of String)(Me, "AddressStatusCodeString")
-            End Get
-            Set(ByVal value As String)
-                S.SetValue(Me, "AddressStatusCodeString", value)
-            End Set
-        End Property
-    End Class
-
-    <Serializable()>
-    Partial Public Class ShipToCustomer
-        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
-        Implements Global.CALNENIX.API.OrderInfo.IShipToCustomer
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
-            MyBase.New(OrgId, OrgUnitId)
-        End Sub
-        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
-            MyBase.New(Name, ParentObject)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-        Private ReadOnly Property IShipToCustomer_Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IShipToCustomerItem Implements Global.CALNENIX.API.OrderInfo.IShipToCustomer.Item
-            Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.OrderInfo.IShipToCustomerItem)
-            End Get
-        End Property
-        Private Property IShipToCustomer_LastFirstName As String Implements Global.CALNENIX.API.OrderInfo.IShipToCustomer.LastFirstName
-            Get
-                Return S.Extra(Of String)(Me, "LastFirstName")
-            End Get
-            Set(ByVal value As String)
-                S.SetExtra(Me, "LastFirstName", value)
-            End Set
-        End Property
-        Private Property IShipToCustomer_LiveRelationships As Global.CALNENIX.API.CustomerInfo.ILiveRelationships Implements Global.CALNENIX.API.OrderInfo.IShipToCustomer.LiveRelationships
-            Get
-                Return CType(S.Children(Me, "LiveRelationships", GetType(Global.CALNENIX.API.CustomerInfo.ILiveRelationships)), Global.CALNENIX.API.CustomerInfo.ILiveRelationships)
-            End Get
-            Set(ByVal value As Global.CALNENIX.API.CustomerInfo.ILiveRelationships)
-                S.SetRelated(Me, "LiveRelationships", value)
-            End Set
-        End Property
-        Private Function IShipToCustomer_First() As Global.CALNENIX.API.OrderInfo.IShipToCustomerItem Implements Global.CALNENIX.API.OrderInfo.IShipToCustomer.First
-            Return CType(S.FirstItem(Me), Global.CALNENIX.API.OrderInfo.IShipToCustomerItem)
-        End Function
-    End Class
-
-    <Serializable()>
-    Partial Public Class ShipToCustomerItem
-        Inherits Global.CALNENIX.API.Core.BusinessObject
-        Implements Global.CALNENIX.API.OrderInfo.IShipToCustomerItem
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-    End Class
-
-    <Serializable()>
     Partial Public Class UpdateableBenefitsOnSave
         Inherits Global.CALNENIX.API.Core.BusinessObject
         Implements Global.CALNENIX.API.OrderInfo.IUpdateableBenefitsOnSave
@@ -3933,53 +3519,6 @@ Namespace CALNENIX.API.Generated.OrderInfo
         Private Function IUpdateableBenefitsOnSave_FirstOrDefault(ByVal p0 As Object) As Object Implements Global.CALNENIX.API.OrderInfo.IUpdateableBenefitsOnSave.FirstOrDefault
             Return Nothing
         End Function
-    End Class
-
-    <Serializable()>
-    Partial Public Class ValidationIssuesForMe
-        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
-        Implements Global.CALNENIX.API.OrderInfo.IValidationIssuesForMe
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
-            MyBase.New(OrgId, OrgUnitId)
-        End Sub
-        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
-            MyBase.New(Name, ParentObject)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-        Private ReadOnly Property IValidationIssuesForMe_Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IValidationIssuesForMeItem Implements Global.CALNENIX.API.OrderInfo.IValidationIssuesForMe.Item
-            Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.OrderInfo.IValidationIssuesForMeItem)
-            End Get
-        End Property
-        Private Function IValidationIssuesForMe_First() As Global.CALNENIX.API.OrderInfo.IValidationIssuesForMeItem Implements Global.CALNENIX.API.OrderInfo.IValidationIssuesForMe.First
-            Return CType(S.FirstItem(Me), Global.CALNENIX.API.OrderInfo.IValidationIssuesForMeItem)
-        End Function
-    End Class
-
-    <Serializable()>
-    Partial Public Class ValidationIssuesForMeItem
-        Inherits Global.CALNENIX.API.Core.BusinessObject
-        Implements Global.CALNENIX.API.OrderInfo.IValidationIssuesForMeItem
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
     End Class
 
 End Namespace

@@ -4,16 +4,6 @@ Imports S = CALNENIX.StandIn.ObjectSupport
 
 Namespace CALNENIX.API.WebInfo
 
-    Public Interface IBadgeTypeCode
-        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.WebInfo.IBadgeTypeCodeItem
-        Function First() As Global.CALNENIX.API.WebInfo.IBadgeTypeCodeItem
-    End Interface
-
-    Public Interface IBadgeTypeCodeItem
-        Inherits Global.CALNENIX.API.Core.IBusinessObject
-    End Interface
-
     Public Interface IDCDFile
         Inherits Global.CALNENIX.API.Core.IBusinessObject
         Property ValidFrom As Date
@@ -277,53 +267,6 @@ Namespace CALNENIX.API.WebInfo
 End Namespace
 
 Namespace CALNENIX.API.Generated.WebInfo
-
-    <Serializable()>
-    Partial Public Class BadgeTypeCode
-        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
-        Implements Global.CALNENIX.API.WebInfo.IBadgeTypeCode
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
-            MyBase.New(OrgId, OrgUnitId)
-        End Sub
-        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
-            MyBase.New(Name, ParentObject)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-        Private ReadOnly Property IBadgeTypeCode_Item(ByVal index As Integer) As Global.CALNENIX.API.WebInfo.IBadgeTypeCodeItem Implements Global.CALNENIX.API.WebInfo.IBadgeTypeCode.Item
-            Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.WebInfo.IBadgeTypeCodeItem)
-            End Get
-        End Property
-        Private Function IBadgeTypeCode_First() As Global.CALNENIX.API.WebInfo.IBadgeTypeCodeItem Implements Global.CALNENIX.API.WebInfo.IBadgeTypeCode.First
-            Return CType(S.FirstItem(Me), Global.CALNENIX.API.WebInfo.IBadgeTypeCodeItem)
-        End Function
-    End Class
-
-    <Serializable()>
-    Partial Public Class BadgeTypeCodeItem
-        Inherits Global.CALNENIX.API.Core.BusinessObject
-        Implements Global.CALNENIX.API.WebInfo.IBadgeTypeCodeItem
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-    End Class
 
     <Serializable()>
     Partial Public Class DCDFile
