@@ -236,11 +236,6 @@ Namespace CALNENIX.DALFactory
         None
     End Enum
 End Namespace
-Namespace CALNENIX.Data.DALS.API
-    Friend Enum DataServicesUsingMarker
-        None
-    End Enum
-End Namespace
 Namespace CALNENIX.DataAccess.Filters
     Friend Enum DataServicesUsingMarker
         None
