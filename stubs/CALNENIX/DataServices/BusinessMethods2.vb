@@ -97,6 +97,82 @@ Namespace CALNENIX.StandIn
             If profileId <> 0 AndAlso TypeOf r Is BusinessObject Then ARReceipt_RetrieveCreditCardOfRecord(CType(r, BusinessObject), profileId)
         End Sub
 
+        ''' <summary>Drops the receipt's transactions that pay nothing.</summary>
+        Public Sub ARReceipt_RemoveUnpaidRows(ByVal receipt As BusinessObject)
+            Dim trans As IBusinessObjectCollection = ChildrenByName(receipt, "Transactions")
+            If trans Is Nothing Then Return
+            For Each t As IBusinessObject In trans.Cast(Of IBusinessObject)().ToList()
+                If ConvertTo(Of Decimal)(t.Getter("ActualAmount")) = 0D Then trans.Remove(t)
+            Next
+        End Sub
+
+        ''' <summary>Keeps the receipt's card as its customer's card of record (a CustomerCreditCards row,
+        ''' replacing the customer's earlier one).</summary>
+        Public Sub ARReceipt_SaveCreditCardOfRecord(ByVal receipt As BusinessObject)
+            Dim mcid As String = Value(Of String)(receipt, "MasterCustomerId"), scid As Integer = Value(Of Integer)(receipt, "SubCustomerId")
+            Dim t As DataTable = Database.Data.Tables("CustomerCreditCards")
+            If t Is Nothing OrElse String.IsNullOrEmpty(mcid) Then Return
+            Dim row As DataRow = CardOfRecord(mcid, scid, 0)
+            If row Is Nothing Then
+                row = t.NewRow()
+                row("MasterCustomerId") = mcid : row("SubCustomerId") = scid
+                If t.Columns.Contains("CustomerCreditCardProfileId") Then NumberNewRowColumn(row, "CustomerCreditCardProfileId")
+                t.Rows.Add(row)
+            End If
+            For Each c As String In New String() {"CCReferenceDecrypted", "CCName", "CCExpirationDate", "CCAddress1", "CCCity", "CCState", "CCPostalCode", "CCCountryCode"}
+                If t.Columns.Contains(c) Then row(c) = If(ConvertTo(Of Object)(Value(Of Object)(receipt, c)), DBNull.Value)
+            Next
+            Database.Save()
+        End Sub
+
+        Private Sub NumberNewRowColumn(ByVal row As DataRow, ByVal column As String)
+            Dim max As Long = 0
+            For Each r As DataRow In row.Table.Rows
+                Dim n As Long
+                If r.RowState <> DataRowState.Deleted AndAlso Long.TryParse(System.Convert.ToString(r(column)), n) Then max = Math.Max(max, n)
+            Next
+            row(column) = System.Convert.ChangeType(max + 1, row.Table.Columns(column).DataType, Globalization.CultureInfo.InvariantCulture)
+        End Sub
+
+        ''' <summary>The first receipt takes the customer's card of record of this profile.</summary>
+        Public Function ARReceipts_SetCreditCardOfRecordForWeb(ByVal receipts As BusinessObjectCollection, ByVal profileId As Long) As Boolean
+            If receipts.Count = 0 Then Return False
+            Return ARReceipt_RetrieveCreditCardOfRecord(CType(receipts(0), BusinessObject), profileId) <> ""
+        End Function
+
+        ''' <summary>Moves payment from one order to another.</summary>
+        Public Function ARReceipt_CreateReceiptTransferOrderToOrder(ByVal receipt As BusinessObject, ByVal fromOrder As String, ByVal toOrder As String) As Boolean?
+            SetValue(receipt, "XferOrderNumberFrom", fromOrder)
+            SetValue(receipt, "XferOrderNumberTo", toOrder)
+            Return True
+        End Function
+
+        ''' <summary>Moves an amount from one order line to another.</summary>
+        Public Function ARReceipt_CreateReceiptTransferLineLevel(ByVal receipt As BusinessObject, ByVal fromOrder As String, ByVal fromLine As Integer, ByVal toOrder As String, ByVal toLine As Integer, ByVal amount As Decimal) As Boolean?
+            SetValue(receipt, "XferOrderNumberFrom", fromOrder) : SetValue(receipt, "XferOrderLineNumberFrom", fromLine)
+            SetValue(receipt, "XferOrderNumberTo", toOrder) : SetValue(receipt, "XferOrderLineNumberTo", toLine)
+            SetValue(receipt, "ActualAmount", amount)
+            Return True
+        End Function
+
+        ''' <summary>The order lines the receipt pays: kept with the receipt, their amounts added to its amount.</summary>
+        Public Sub ARReceipt_AddOrderLineToPayWithReceipt(ByVal receipt As BusinessObject, ByVal lines As Object, Optional ByVal amount As Object = Nothing)
+            Dim paid As List(Of Object) = Held(Of List(Of Object))(receipt, "LinesToPay")
+            If TypeOf lines Is IEnumerable AndAlso Not TypeOf lines Is String Then paid.AddRange(CType(lines, IEnumerable).Cast(Of Object)()) Else paid.Add(lines)
+            If amount IsNot Nothing Then SetValue(receipt, "ActualAmount", Value(Of Decimal)(receipt, "ActualAmount") + ConvertTo(Of Decimal)(amount))
+        End Sub
+
+        ''' <summary>The line's card information takes the customer's card of record of this profile.</summary>
+        Public Sub OrderDetailCCInfo_RetrieveCreditCardOfRecord(ByVal info As Object, ByVal profileId As Long, ByVal receiptType As String, Optional ByVal other As Object = Nothing)
+            Dim bo As BusinessObject = TryCast(info, BusinessObject)
+            If bo Is Nothing Then Return
+            Dim row As DataRow = CardOfRecord(Value(Of String)(bo, "MasterCustomerId"), Value(Of Integer)(bo, "SubCustomerId"), profileId)
+            If row Is Nothing Then Return
+            SetValue(bo, "CustomerCreditCardProfileId", profileId)
+            SetValue(bo, "ReceiptTypeCode", receiptType)
+            If row.Table.Columns.Contains("CCReferenceDecrypted") Then SetValue(bo, "CCReferenceDecrypted", row("CCReferenceDecrypted"))
+        End Sub
+
         ' ---------------------------------------------------------------- customers
 
         ''' <summary>Stores the card as the customer's card of record (a new CustomerCreditCards item).</summary>
@@ -217,6 +293,27 @@ Namespace CALNENIX.StandIn
         End Sub
 
         ' ---------------------------------------------------------------- orders
+
+        ''' <summary>No automatic adjustment applies to the stand-in's orders.</summary>
+        Public Function OrderMaster_AutoAdjust(ByVal om As BusinessObject) As Boolean
+            Return True
+        End Function
+
+        ''' <summary>Nothing to release: the order holds only rows of the in-memory database.</summary>
+        Public Sub OrderMaster_Dispose(ByVal om As BusinessObject)
+        End Sub
+
+        Public Sub OrderMasters_Dispose(ByVal c As BusinessObjectCollection)
+        End Sub
+
+        Public Sub OrderMaster_UseOnlyNewLinesForWebBillMeNow(ByVal om As BusinessObject, ByVal onlyNew As Boolean)
+            SetExtra(om, "UseOnlyNewLinesForWebBillMeNow", onlyNew)
+        End Sub
+
+        ''' <summary>A line ships free when its ship-via code is "FREE".</summary>
+        Public Function OrderDetail_IsFreeShipViaCode(ByVal detail As BusinessObject) As Boolean
+            Return String.Equals(Value(Of String)(detail, "ShipViaCode"), "FREE", StringComparison.OrdinalIgnoreCase)
+        End Function
 
         Public Sub OrderMaster_AddComponent(ByVal om As BusinessObject, ByVal productId As Long, ByVal parentLineNumber As Object)
             AddLine(om, productId, parentLineNumber)

@@ -766,7 +766,7 @@ Namespace CALNENIX.API.Generated.AccountingInfo
             End Set
         End Property
         Private Sub IARReceipt_AddOrderLineToPayWithReceipt(ByVal p0 As Object, Optional ByVal p1 As Object = Nothing) Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.AddOrderLineToPayWithReceipt
-            
+            S.ARReceipt_AddOrderLineToPayWithReceipt(Me, p0, p1)
         End Sub
         Private Sub IARReceipt_ApplyCash(ByVal p0 As Decimal, Optional ByVal p1 As String = Nothing, Optional ByVal p2 As Integer = Nothing, Optional ByVal p3 As Boolean = Nothing) Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.ApplyCash
             S.ARReceipt_ApplyCash(Me, p0, p1, p2, p3)
@@ -778,13 +778,13 @@ Namespace CALNENIX.API.Generated.AccountingInfo
             Return S.ARReceipt_AuthorizeCreditCardAndSave(Me)
         End Function
         Private Function IARReceipt_CreateReceiptTransferLineLevel(ByVal p0 As String, ByVal p1 As Integer, ByVal p2 As String, ByVal p3 As Integer, ByVal p4 As Decimal) As Nullable(Of Boolean) Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.CreateReceiptTransferLineLevel
-            Return Nothing
+            Return S.ARReceipt_CreateReceiptTransferLineLevel(Me, p0, p1, p2, p3, p4)
         End Function
         Private Function IARReceipt_CreateReceiptTransferOrderToOrder(ByVal p0 As String, ByVal p1 As String) As Nullable(Of Boolean) Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.CreateReceiptTransferOrderToOrder
-            Return Nothing
+            Return S.ARReceipt_CreateReceiptTransferOrderToOrder(Me, p0, p1)
         End Function
         Private Sub IARReceipt_RemoveUnpaidRows() Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.RemoveUnpaidRows
-            
+            S.ARReceipt_RemoveUnpaidRows(Me)
         End Sub
         Private Function IARReceipt_RetrieveCreditCardOfRecord(Optional ByVal p0 As Long = Nothing) As String Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.RetrieveCreditCardOfRecord
             Return S.ARReceipt_RetrieveCreditCardOfRecord(Me, p0)
@@ -793,7 +793,7 @@ Namespace CALNENIX.API.Generated.AccountingInfo
             Return S.ARReceipt_ReverseReceiptAndSave(Me, p0, p1)
         End Function
         Private Sub IARReceipt_SaveCreditCardOfRecord() Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.SaveCreditCardOfRecord
-            
+            S.ARReceipt_SaveCreditCardOfRecord(Me)
         End Sub
     End Class
 
@@ -873,7 +873,7 @@ Namespace CALNENIX.API.Generated.AccountingInfo
             Return S.Save(Me)
         End Function
         Private Function IARReceipts_SetCreditCardOfRecordForWeb(ByVal p0 As Long) As Boolean Implements Global.CALNENIX.API.AccountingInfo.IARReceipts.SetCreditCardOfRecordForWeb
-            Return Nothing
+            Return S.ARReceipts_SetCreditCardOfRecordForWeb(Me, p0)
         End Function
     End Class
 

@@ -1585,7 +1585,7 @@ Namespace CALNENIX.API.Generated.OrderInfo
             Return Me.Getter(p0)
         End Function
         Private Function IOrderDetail_IsFreeShipViaCode() As Boolean Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.IsFreeShipViaCode
-            Return Nothing
+            Return S.OrderDetail_IsFreeShipViaCode(Me)
         End Function
         Private Sub IOrderDetail_SetDisplayAmountValues(Optional ByVal p0 As Object = Nothing) Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.SetDisplayAmountValues
             
@@ -1927,7 +1927,7 @@ Namespace CALNENIX.API.Generated.OrderInfo
             End Set
         End Property
         Private Sub IOrderDetailCCInfo_RetrieveCreditCardOfRecord(ByVal p0 As Long, ByVal p1 As String, Optional ByVal p2 As Object = Nothing) Implements Global.CALNENIX.API.OrderInfo.IOrderDetailCCInfo.RetrieveCreditCardOfRecord
-            
+            S.OrderDetailCCInfo_RetrieveCreditCardOfRecord(Me, p0, p1, p2)
         End Sub
     End Class
 
@@ -2942,7 +2942,7 @@ Namespace CALNENIX.API.Generated.OrderInfo
             Return S.OrderMaster_AddSubProduct(Me, p0, p1)
         End Function
         Private Function IOrderMaster_AutoAdjust() As Boolean Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.AutoAdjust
-            Return Nothing
+            Return S.OrderMaster_AutoAdjust(Me)
         End Function
         Private Sub IOrderMaster_CancelOrder(ByVal p0 As Integer) Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.CancelOrder
             S.OrderMaster_CancelOrder(Me, p0)
@@ -2951,7 +2951,7 @@ Namespace CALNENIX.API.Generated.OrderInfo
             Return S.DeleteItem(Me)
         End Function
         Private Sub IOrderMaster_Dispose() Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.Dispose
-            
+            S.OrderMaster_Dispose(Me)
         End Sub
         Private Function IOrderMaster_GetAuditedSubscriptionOrMemberBenefitProduct() As Global.CALNENIX.API.SubscriptionInfo.ISubscriptionProduct Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.GetAuditedSubscriptionOrMemberBenefitProduct
             Return Nothing
@@ -2966,7 +2966,7 @@ Namespace CALNENIX.API.Generated.OrderInfo
             S.OrderMaster_SetShoppingCartShippingLocation(Me, p0, p1)
         End Sub
         Private Sub IOrderMaster_UseOnlyNewLinesForWebBillMeNow(ByVal p0 As Boolean) Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.UseOnlyNewLinesForWebBillMeNow
-            
+            S.OrderMaster_UseOnlyNewLinesForWebBillMeNow(Me, p0)
         End Sub
         Private Sub IOrderMaster_Validate() Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.Validate
             S.ValidateItem(Me)
@@ -3056,7 +3056,7 @@ Namespace CALNENIX.API.Generated.OrderInfo
             Return S.OrderMasters_CreateNewOrder(Me, p0, p1, p2, p3, p4, p5, p6, p7, p8)
         End Function
         Private Sub IOrderMasters_Dispose() Implements Global.CALNENIX.API.OrderInfo.IOrderMasters.Dispose
-            
+            S.OrderMasters_Dispose(Me)
         End Sub
         Private Sub IOrderMasters_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.OrderInfo.IOrderMasters.Fill
             S.FillByKeys(Me, keys)
