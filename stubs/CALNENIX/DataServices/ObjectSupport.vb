@@ -300,21 +300,26 @@ Namespace CALNENIX.StandIn
         End Function
 
         ''' <summary>Gives a new row the key values it lacks: for each empty key column, one more than the
-        ''' largest value among the rows that share its other key values (numbers kept as text where the
-        ''' column is text).</summary>
+        ''' largest value among the rows that share its other key values (as text of the same width, leading
+        ''' zeros kept, where the column is text).</summary>
         Private Sub NumberNewRow(ByVal row As DataRow)
             Dim t As DataTable = row.Table
             For Each k As DataColumn In t.PrimaryKey
                 If Not row.IsNull(k) Then Continue For
                 Dim others As DataColumn() = t.PrimaryKey.Where(Function(o) o IsNot k).ToArray()
-                Dim max As Long = 0
+                Dim max As Long = 0, width As Integer = 0
                 For Each r As DataRow In t.Rows
                     If r.RowState = DataRowState.Deleted OrElse r.IsNull(k) Then Continue For
                     If Not others.All(Function(o) Object.Equals(r(o), row(o))) Then Continue For
+                    Dim text As String = System.Convert.ToString(r(k), Globalization.CultureInfo.InvariantCulture)
                     Dim n As Long
-                    If Long.TryParse(Convert.ToString(r(k), Globalization.CultureInfo.InvariantCulture), n) Then max = Math.Max(max, n)
+                    If Long.TryParse(text, n) AndAlso n >= max Then max = n : width = text.Length
                 Next
-                row(k) = System.Convert.ChangeType(max + 1, k.DataType, Globalization.CultureInfo.InvariantCulture)
+                If k.DataType Is GetType(String) Then
+                    row(k) = (max + 1).ToString(Globalization.CultureInfo.InvariantCulture).PadLeft(width, "0"c)
+                Else
+                    row(k) = System.Convert.ChangeType(max + 1, k.DataType, Globalization.CultureInfo.InvariantCulture)
+                End If
             Next
         End Sub
 
