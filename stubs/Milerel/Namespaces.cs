@@ -42,7 +42,6 @@ namespace Milerel.DataServices.Entity.Parameters.ActivityTrckerInfo { internal e
 namespace Milerel.DataServices.Entity.Parameters.CustomerInfo { internal enum ServiceUsingMarker { } }
 namespace Milerel.DataServices.Excon { internal enum ServiceUsingMarker { } }
 namespace Milerel.DataServices.RuleManager { internal enum ServiceUsingMarker { } }
-namespace Milerel.DataServices.SSOLoginManager { internal enum ServiceUsingMarker { } }
 namespace Milerel.DataServices.Serialization.Json.Rest { internal enum ServiceUsingMarker { } }
 namespace Milerel.DataServices.ServiceInterfaces.Business { internal enum ServiceUsingMarker { } }
 namespace Milerel.DataServices.ServiceInterfaces.Business.DataContracts { internal enum ServiceUsingMarker { } }

@@ -16,7 +16,6 @@ using CALNENIX.Enumerations;
 using System.Text.RegularExpressions;
 using Milerel.DataServices.Common.Exceptions;
 using CALNENIX;
-using Milerel.DataServices.SSOLoginManager;
 using Milerel.Logging;
 
 namespace Milerel.DataServices.Business.Base.Helpers

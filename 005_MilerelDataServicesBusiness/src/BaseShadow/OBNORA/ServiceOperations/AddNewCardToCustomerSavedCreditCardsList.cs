@@ -9,6 +9,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
     using System;
     using System.Data.Services;
     using CALNENIX.API.Core;
+    using static CALNENIX.Global;
     using CALNENIX.API.Core.CCProcessingInterface;
     using CALNENIX.API.Core.ICCProcessingInterface;
     using CALNENIX.API.CustomerInfo;

@@ -7,7 +7,7 @@ using Milerel.Persistence;
 using System.Linq;
 using CALNENIX.API.Core;
 using CALNENIX.API.OrderInfo;
-using static CALNENIX.Global;
+using CALNENIX;
 using System;
 
 namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations

@@ -8,7 +8,7 @@ using System;
 using System.Data.Services;
 using CALNENIX.API.Core;
 using CALNENIX.API.CustomerInfo;
-using static CALNENIX.Global;
+using CALNENIX;
 
 namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
 {

@@ -4,7 +4,7 @@ using Milerel.DataServices.EF.Model.OBNORA.DataModel;
 using Milerel.Persistence;
 using System;
 using CALNENIX.ApplicationFramework.Infrastructure.ApplicationConfiguration;
-using static CALNENIX.Global;
+using CALNENIX;
 using Milerel.DataServices.Common.Exceptions;
 using CALNENIX.API.Core;
 using CALNENIX.API.CustomerInfo;

@@ -3,7 +3,7 @@ using Milerel.DataServices.Common.Interfaces;
 using Milerel.DataServices.EF.Model.OBNORA.DataModel;
 using Milerel.Persistence;
 using CALNENIX.ApplicationFramework.Infrastructure.ApplicationConfiguration;
-using static CALNENIX.Global;
+using CALNENIX;
 using Milerel.DataServices.Common.Exceptions;
 using CALNENIX.API.Core;
 using CALNENIX.API.CustomerInfo;

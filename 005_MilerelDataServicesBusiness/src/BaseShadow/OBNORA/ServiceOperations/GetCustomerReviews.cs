@@ -173,7 +173,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                 return;
             }
 
-            var priceInfoProducts = CachedApplicationData.ApplicationDataCache.GetWebEnabledProductsWithPriceFromCache(
+            var priceInfoProducts = CALNENIX.API.CachedApplicationData.ApplicationDataCache.GetWebEnabledProductsWithPriceFromCache(
                 productIds,
                 rateStructures,
                 input.CurrencyCode,

@@ -11,6 +11,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
     using Milerel.Persistence;
     using Milerel.DataServices.EF.Model.OBNORA.DataModel;
     using Milerel.DataServices.Business.Base.Helpers;
+    using Helpers = Milerel.DataServices.Business.Base.Helpers.Helpers;
     using CALNENIX.API.WebInfo;
     using CALNENIX.API.CachedApplicationData;		
     using Milerel.Logging	;

@@ -1,7 +1,6 @@
 using Milerel.DataServices.Common.Interfaces;
 using System;
 using System.Collections.Generic;
-using EF = Milerel.DataServices.EF.Model.OBNORA.DataModel;
 using CALNENIX.API.Core;
 using CALNENIX.API.WebInfo;
 using CALNENIX.API.CustomerInfo;
@@ -14,6 +13,7 @@ using Milerel.DataServices.Serialization;
 
 namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
 {
+    using EF = Milerel.DataServices.EF.Model.OBNORA.DataModel;
     internal class MobileAddNewContactRecord : IServiceOperationManager
     {
 

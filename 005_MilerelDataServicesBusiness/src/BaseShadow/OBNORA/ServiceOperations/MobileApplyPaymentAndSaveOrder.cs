@@ -1,5 +1,6 @@
 using System;
 using System.Linq;
+using CALNENIX;
 using Milerel.DataServices.Business.Base.Helpers;
 using Milerel.DataServices.Common.Interfaces;
 using Milerel.DataServices.EF.Model.OBNORA.DataModel;

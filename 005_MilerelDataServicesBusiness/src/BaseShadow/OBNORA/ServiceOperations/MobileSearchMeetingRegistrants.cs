@@ -3,6 +3,7 @@ using DS = Milerel.DataServices.Common.Interfaces;
 using Milerel.Logging;
 using P5_Extensions = Milerel.DataServices.Business.Base.Helpers;
 using P5_Serialization = Milerel.DataServices.Serialization;
+using Milerel.DataServices.Serialization;
 using Sql = CALNENIX.SqlObjects;
 using Milerel.Persistence;
 using System;

@@ -3,6 +3,7 @@ using Milerel.DataServices.Common.Exceptions;
 using Milerel.DataServices.Common.Interfaces;
 using Milerel.DataServices.Core.Provider;
 using Milerel.DataServices.EF.Model.OBNORA;
+using DataModel = Milerel.DataServices.EF.Model.OBNORA.DataModel;
 using CALNENIX;
 using CALNENIX.Enumerations;
 
