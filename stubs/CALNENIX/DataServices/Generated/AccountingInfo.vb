@@ -769,13 +769,13 @@ Namespace CALNENIX.API.Generated.AccountingInfo
             
         End Sub
         Private Sub IARReceipt_ApplyCash(ByVal p0 As Decimal, Optional ByVal p1 As String = Nothing, Optional ByVal p2 As Integer = Nothing, Optional ByVal p3 As Boolean = Nothing) Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.ApplyCash
-            
+            S.ARReceipt_ApplyCash(Me, p0, p1, p2, p3)
         End Sub
         Private Function IARReceipt_AuthorizeCreditCard() As Boolean Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.AuthorizeCreditCard
-            Return Nothing
+            Return S.ARReceipt_AuthorizeCreditCard(Me)
         End Function
         Private Function IARReceipt_AuthorizeCreditCardAndSave() As Boolean Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.AuthorizeCreditCardAndSave
-            Return Nothing
+            Return S.ARReceipt_AuthorizeCreditCardAndSave(Me)
         End Function
         Private Function IARReceipt_CreateReceiptTransferLineLevel(ByVal p0 As String, ByVal p1 As Integer, ByVal p2 As String, ByVal p3 As Integer, ByVal p4 As Decimal) As Nullable(Of Boolean) Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.CreateReceiptTransferLineLevel
             Return Nothing
@@ -787,10 +787,10 @@ Namespace CALNENIX.API.Generated.AccountingInfo
             
         End Sub
         Private Function IARReceipt_RetrieveCreditCardOfRecord(Optional ByVal p0 As Long = Nothing) As String Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.RetrieveCreditCardOfRecord
-            Return Nothing
+            Return S.ARReceipt_RetrieveCreditCardOfRecord(Me, p0)
         End Function
         Private Function IARReceipt_ReverseReceiptAndSave(ByVal p0 As Object, ByVal p1 As String) As String Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.ReverseReceiptAndSave
-            Return Nothing
+            Return S.ARReceipt_ReverseReceiptAndSave(Me, p0, p1)
         End Function
         Private Sub IARReceipt_SaveCreditCardOfRecord() Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.SaveCreditCardOfRecord
             
@@ -833,7 +833,7 @@ Namespace CALNENIX.API.Generated.AccountingInfo
             End Set
         End Property
         Private Function IARReceiptType_IsCreditCardNumberValidForReceiptType(ByVal p0 As String) As Boolean Implements Global.CALNENIX.API.AccountingInfo.IARReceiptType.IsCreditCardNumberValidForReceiptType
-            Return Nothing
+            Return S.ARReceiptType_IsCreditCardNumberValidForReceiptType(Me, p0)
         End Function
     End Class
 
@@ -861,7 +861,7 @@ Namespace CALNENIX.API.Generated.AccountingInfo
             Return CType(S.AddNew(Me), Global.CALNENIX.API.AccountingInfo.IARReceipt)
         End Function
         Private Sub IARReceipts_CreateReceiptForUnsavedOrder(ByVal p0 As Global.CALNENIX.API.OrderInfo.IOrderMasters, ByVal p1 As String, ByVal p2 As Decimal, ByVal p3 As Boolean, ByVal p4 As Boolean, ByVal p5 As Boolean, ByVal p6 As Long, Optional ByVal p7 As String = Nothing, Optional ByVal p8 As String = Nothing) Implements Global.CALNENIX.API.AccountingInfo.IARReceipts.CreateReceiptForUnsavedOrder
-            
+            S.ARReceipts_CreateReceiptForUnsavedOrder(Me, p0, p1, p2, p3, p4, p5, p6, p7, p8)
         End Sub
         Private Sub IARReceipts_Fill(ByVal ParamArray keys As Object()) Implements Global.CALNENIX.API.AccountingInfo.IARReceipts.Fill
             S.FillByKeys(Me, keys)

@@ -4,100 +4,10 @@ Imports S = CALNENIX.StandIn.ObjectSupport
 
 Namespace CALNENIX.API.CustomerInfo
 
-    Public Interface IActivityCode
-        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.IActivityCodeItem
-        Function First() As Global.CALNENIX.API.CustomerInfo.IActivityCodeItem
-    End Interface
-
-    Public Interface IActivityCodeItem
-        Inherits Global.CALNENIX.API.Core.IBusinessObject
-    End Interface
-
-    Public Interface IAddressStatusCode
-        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.IAddressStatusCodeItem
-        Function First() As Global.CALNENIX.API.CustomerInfo.IAddressStatusCodeItem
-    End Interface
-
-    Public Interface IAddressStatusCodeItem
-        Inherits Global.CALNENIX.API.Core.IBusinessObject
-    End Interface
-
-    Public Interface IAddressTypeCode
-        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.IAddressTypeCodeItem
-        Function First() As Global.CALNENIX.API.CustomerInfo.IAddressTypeCodeItem
-    End Interface
-
-    Public Interface IAddressTypeCodeItem
-        Inherits Global.CALNENIX.API.Core.IBusinessObject
-    End Interface
-
     Public Interface IBusinessContext
         Inherits Global.CALNENIX.API.Core.IBusinessObject
         Property OrgId As String
         Property OrgUnitId As String
-    End Interface
-
-    Public Interface ICallTopicCode
-        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ICallTopicCodeItem
-        Function First() As Global.CALNENIX.API.CustomerInfo.ICallTopicCodeItem
-    End Interface
-
-    Public Interface ICallTopicCodeItem
-        Inherits Global.CALNENIX.API.Core.IBusinessObject
-    End Interface
-
-    Public Interface ICallTopicSubcode
-        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ICallTopicSubcodeItem
-        Function First() As Global.CALNENIX.API.CustomerInfo.ICallTopicSubcodeItem
-    End Interface
-
-    Public Interface ICallTopicSubcodeItem
-        Inherits Global.CALNENIX.API.Core.IBusinessObject
-    End Interface
-
-    Public Interface ICallTypeCode
-        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ICallTypeCodeItem
-        Function First() As Global.CALNENIX.API.CustomerInfo.ICallTypeCodeItem
-    End Interface
-
-    Public Interface ICallTypeCodeItem
-        Inherits Global.CALNENIX.API.Core.IBusinessObject
-    End Interface
-
-    Public Interface ICommLocationCode
-        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ICommLocationCodeItem
-        Function First() As Global.CALNENIX.API.CustomerInfo.ICommLocationCodeItem
-    End Interface
-
-    Public Interface ICommLocationCodeItem
-        Inherits Global.CALNENIX.API.Core.IBusinessObject
-    End Interface
-
-    Public Interface ICommTypeCode
-        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ICommTypeCodeItem
-        Function First() As Global.CALNENIX.API.CustomerInfo.ICommTypeCodeItem
-    End Interface
-
-    Public Interface ICommTypeCodeItem
-        Inherits Global.CALNENIX.API.Core.IBusinessObject
-    End Interface
-
-    Public Interface ICountryCode
-        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ICountryCodeItem
-        Function First() As Global.CALNENIX.API.CustomerInfo.ICountryCodeItem
-    End Interface
-
-    Public Interface ICountryCodeItem
-        Inherits Global.CALNENIX.API.Core.IBusinessObject
     End Interface
 
     Public Interface ICreditCard
@@ -454,23 +364,11 @@ Namespace CALNENIX.API.CustomerInfo
         Sub Validate()
     End Interface
 
-    Public Interface IGDPRConsentOptInOptOut
-        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.IGDPRConsentOptInOptOutItem
-        Function First() As Global.CALNENIX.API.CustomerInfo.IGDPRConsentOptInOptOutItem
-    End Interface
-
     Public Interface IGDPRConsentOptInOptOutItem
         Inherits Global.CALNENIX.API.Core.IBusinessObject
         Property DataCategoryString As String
         Property OptInDate As Date
         Property OptInOptOutFlag As Boolean
-    End Interface
-
-    Public Interface IList
-        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.Core.IBusinessObject
-        Function First() As Global.CALNENIX.API.Core.IBusinessObject
     End Interface
 
     Public Interface ILiveRelationship
@@ -481,16 +379,6 @@ Namespace CALNENIX.API.CustomerInfo
         Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
         Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ILiveRelationship
         Function First() As Global.CALNENIX.API.CustomerInfo.ILiveRelationship
-    End Interface
-
-    Public Interface IOriginalSourceCode
-        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.IOriginalSourceCodeItem
-        Function First() As Global.CALNENIX.API.CustomerInfo.IOriginalSourceCodeItem
-    End Interface
-
-    Public Interface IOriginalSourceCodeItem
-        Inherits Global.CALNENIX.API.Core.IBusinessObject
     End Interface
 
     Public Interface IPrimaryAddress
@@ -504,212 +392,9 @@ Namespace CALNENIX.API.CustomerInfo
         Property FormattedPhoneAddress As String
     End Interface
 
-    Public Interface IPrimaryEmployer
-        Inherits Global.CALNENIX.API.Core.IBusinessObject
-        Property LabelName As String
-        Property MasterCustomerId As String
-        Property SubCustomerId As Integer
-    End Interface
-
-    Public Interface IResponse
-        Inherits Global.CALNENIX.API.Core.IBusinessObject
-    End Interface
-
-    Public Interface IResponses
-        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.IResponse
-        Property SelectedResponse As Object
-        Function First() As Global.CALNENIX.API.CustomerInfo.IResponse
-    End Interface
-
-    Public Interface ISourceRow
-        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ISourceRowItem
-        Function First() As Global.CALNENIX.API.CustomerInfo.ISourceRowItem
-    End Interface
-
-    Public Interface ISourceRowItem
-        Inherits Global.CALNENIX.API.Core.IBusinessObject
-    End Interface
-
-    Public Interface IStaffUserId
-        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.IStaffUserIdItem
-        Function First() As Global.CALNENIX.API.CustomerInfo.IStaffUserIdItem
-    End Interface
-
-    Public Interface IStaffUserIdItem
-        Inherits Global.CALNENIX.API.Core.IBusinessObject
-    End Interface
-
-    Public Interface ISubsystem
-        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ISubsystemItem
-        Function First() As Global.CALNENIX.API.CustomerInfo.ISubsystemItem
-    End Interface
-
-    Public Interface ISubsystemItem
-        Inherits Global.CALNENIX.API.Core.IBusinessObject
-    End Interface
-
-    Public Interface IValidationIssue
-        Inherits Global.CALNENIX.API.Core.IBusinessObject
-        Property Key As String
-        Property Responses As Global.CALNENIX.API.CustomerInfo.IResponses
-    End Interface
-
-    Public Interface IValidationIssues
-        Inherits Global.CALNENIX.API.Core.IBusinessObjectCollection
-        Default Shadows ReadOnly Property Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.IValidationIssue
-        Sub Add(ByVal p0 As Object)
-        Function First() As Global.CALNENIX.API.CustomerInfo.IValidationIssue
-        Sub Remove(ByVal p0 As String)
-    End Interface
-
 End Namespace
 
 Namespace CALNENIX.API.Generated.CustomerInfo
-
-    <Serializable()>
-    Partial Public Class ActivityCode
-        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
-        Implements Global.CALNENIX.API.CustomerInfo.IActivityCode
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
-            MyBase.New(OrgId, OrgUnitId)
-        End Sub
-        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
-            MyBase.New(Name, ParentObject)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-        Private ReadOnly Property IActivityCode_Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.IActivityCodeItem Implements Global.CALNENIX.API.CustomerInfo.IActivityCode.Item
-            Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.IActivityCodeItem)
-            End Get
-        End Property
-        Private Function IActivityCode_First() As Global.CALNENIX.API.CustomerInfo.IActivityCodeItem Implements Global.CALNENIX.API.CustomerInfo.IActivityCode.First
-            Return CType(S.FirstItem(Me), Global.CALNENIX.API.CustomerInfo.IActivityCodeItem)
-        End Function
-    End Class
-
-    <Serializable()>
-    Partial Public Class ActivityCodeItem
-        Inherits Global.CALNENIX.API.Core.BusinessObject
-        Implements Global.CALNENIX.API.CustomerInfo.IActivityCodeItem
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-    End Class
-
-    <Serializable()>
-    Partial Public Class AddressStatusCode
-        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
-        Implements Global.CALNENIX.API.CustomerInfo.IAddressStatusCode
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
-            MyBase.New(OrgId, OrgUnitId)
-        End Sub
-        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
-            MyBase.New(Name, ParentObject)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-        Private ReadOnly Property IAddressStatusCode_Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.IAddressStatusCodeItem Implements Global.CALNENIX.API.CustomerInfo.IAddressStatusCode.Item
-            Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.IAddressStatusCodeItem)
-            End Get
-        End Property
-        Private Function IAddressStatusCode_First() As Global.CALNENIX.API.CustomerInfo.IAddressStatusCodeItem Implements Global.CALNENIX.API.CustomerInfo.IAddressStatusCode.First
-            Return CType(S.FirstItem(Me), Global.CALNENIX.API.CustomerInfo.IAddressStatusCodeItem)
-        End Function
-    End Class
-
-    <Serializable()>
-    Partial Public Class AddressStatusCodeItem
-        Inherits Global.CALNENIX.API.Core.BusinessObject
-        Implements Global.CALNENIX.API.CustomerInfo.IAddressStatusCodeItem
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-    End Class
-
-    <Serializable()>
-    Partial Public Class AddressTypeCode
-        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
-        Implements Global.CALNENIX.API.CustomerInfo.IAddressTypeCode
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
-            MyBase.New(OrgId, OrgUnitId)
-        End Sub
-        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
-            MyBase.New(Name, ParentObject)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-        Private ReadOnly Property IAddressTypeCode_Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.IAddressTypeCodeItem Implements Global.CALNENIX.API.CustomerInfo.IAddressTypeCode.Item
-            Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.IAddressTypeCodeItem)
-            End Get
-        End Property
-        Private Function IAddressTypeCode_First() As Global.CALNENIX.API.CustomerInfo.IAddressTypeCodeItem Implements Global.CALNENIX.API.CustomerInfo.IAddressTypeCode.First
-            Return CType(S.FirstItem(Me), Global.CALNENIX.API.CustomerInfo.IAddressTypeCodeItem)
-        End Function
-    End Class
-
-    <Serializable()>
-    Partial Public Class AddressTypeCodeItem
-        Inherits Global.CALNENIX.API.Core.BusinessObject
-        Implements Global.CALNENIX.API.CustomerInfo.IAddressTypeCodeItem
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-    End Class
 
     <Serializable()>
     Partial Public Class BusinessContext
@@ -746,288 +431,6 @@ Namespace CALNENIX.API.Generated.CustomerInfo
                 S.SetValue(Me, "OrgUnitId", value)
             End Set
         End Property
-    End Class
-
-    <Serializable()>
-    Partial Public Class CallTopicCode
-        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
-        Implements Global.CALNENIX.API.CustomerInfo.ICallTopicCode
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
-            MyBase.New(OrgId, OrgUnitId)
-        End Sub
-        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
-            MyBase.New(Name, ParentObject)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-        Private ReadOnly Property ICallTopicCode_Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ICallTopicCodeItem Implements Global.CALNENIX.API.CustomerInfo.ICallTopicCode.Item
-            Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.ICallTopicCodeItem)
-            End Get
-        End Property
-        Private Function ICallTopicCode_First() As Global.CALNENIX.API.CustomerInfo.ICallTopicCodeItem Implements Global.CALNENIX.API.CustomerInfo.ICallTopicCode.First
-            Return CType(S.FirstItem(Me), Global.CALNENIX.API.CustomerInfo.ICallTopicCodeItem)
-        End Function
-    End Class
-
-    <Serializable()>
-    Partial Public Class CallTopicCodeItem
-        Inherits Global.CALNENIX.API.Core.BusinessObject
-        Implements Global.CALNENIX.API.CustomerInfo.ICallTopicCodeItem
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-    End Class
-
-    <Serializable()>
-    Partial Public Class CallTopicSubcode
-        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
-        Implements Global.CALNENIX.API.CustomerInfo.ICallTopicSubcode
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
-            MyBase.New(OrgId, OrgUnitId)
-        End Sub
-        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
-            MyBase.New(Name, ParentObject)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-        Private ReadOnly Property ICallTopicSubcode_Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ICallTopicSubcodeItem Implements Global.CALNENIX.API.CustomerInfo.ICallTopicSubcode.Item
-            Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.ICallTopicSubcodeItem)
-            End Get
-        End Property
-        Private Function ICallTopicSubcode_First() As Global.CALNENIX.API.CustomerInfo.ICallTopicSubcodeItem Implements Global.CALNENIX.API.CustomerInfo.ICallTopicSubcode.First
-            Return CType(S.FirstItem(Me), Global.CALNENIX.API.CustomerInfo.ICallTopicSubcodeItem)
-        End Function
-    End Class
-
-    <Serializable()>
-    Partial Public Class CallTopicSubcodeItem
-        Inherits Global.CALNENIX.API.Core.BusinessObject
-        Implements Global.CALNENIX.API.CustomerInfo.ICallTopicSubcodeItem
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-    End Class
-
-    <Serializable()>
-    Partial Public Class CallTypeCode
-        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
-        Implements Global.CALNENIX.API.CustomerInfo.ICallTypeCode
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
-            MyBase.New(OrgId, OrgUnitId)
-        End Sub
-        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
-            MyBase.New(Name, ParentObject)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-        Private ReadOnly Property ICallTypeCode_Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ICallTypeCodeItem Implements Global.CALNENIX.API.CustomerInfo.ICallTypeCode.Item
-            Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.ICallTypeCodeItem)
-            End Get
-        End Property
-        Private Function ICallTypeCode_First() As Global.CALNENIX.API.CustomerInfo.ICallTypeCodeItem Implements Global.CALNENIX.API.CustomerInfo.ICallTypeCode.First
-            Return CType(S.FirstItem(Me), Global.CALNENIX.API.CustomerInfo.ICallTypeCodeItem)
-        End Function
-    End Class
-
-    <Serializable()>
-    Partial Public Class CallTypeCodeItem
-        Inherits Global.CALNENIX.API.Core.BusinessObject
-        Implements Global.CALNENIX.API.CustomerInfo.ICallTypeCodeItem
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-    End Class
-
-    <Serializable()>
-    Partial Public Class CommLocationCode
-        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
-        Implements Global.CALNENIX.API.CustomerInfo.ICommLocationCode
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
-            MyBase.New(OrgId, OrgUnitId)
-        End Sub
-        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
-            MyBase.New(Name, ParentObject)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-        Private ReadOnly Property ICommLocationCode_Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ICommLocationCodeItem Implements Global.CALNENIX.API.CustomerInfo.ICommLocationCode.Item
-            Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.ICommLocationCodeItem)
-            End Get
-        End Property
-        Private Function ICommLocationCode_First() As Global.CALNENIX.API.CustomerInfo.ICommLocationCodeItem Implements Global.CALNENIX.API.CustomerInfo.ICommLocationCode.First
-            Return CType(S.FirstItem(Me), Global.CALNENIX.API.CustomerInfo.ICommLocationCodeItem)
-        End Function
-    End Class
-
-    <Serializable()>
-    Partial Public Class CommLocationCodeItem
-        Inherits Global.CALNENIX.API.Core.BusinessObject
-        Implements Global.CALNENIX.API.CustomerInfo.ICommLocationCodeItem
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-    End Class
-
-    <Serializable()>
-    Partial Public Class CommTypeCode
-        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
-        Implements Global.CALNENIX.API.CustomerInfo.ICommTypeCode
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
-            MyBase.New(OrgId, OrgUnitId)
-        End Sub
-        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
-            MyBase.New(Name, ParentObject)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-        Private ReadOnly Property ICommTypeCode_Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ICommTypeCodeItem Implements Global.CALNENIX.API.CustomerInfo.ICommTypeCode.Item
-            Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.ICommTypeCodeItem)
-            End Get
-        End Property
-        Private Function ICommTypeCode_First() As Global.CALNENIX.API.CustomerInfo.ICommTypeCodeItem Implements Global.CALNENIX.API.CustomerInfo.ICommTypeCode.First
-            Return CType(S.FirstItem(Me), Global.CALNENIX.API.CustomerInfo.ICommTypeCodeItem)
-        End Function
-    End Class
-
-    <Serializable()>
-    Partial Public Class CommTypeCodeItem
-        Inherits Global.CALNENIX.API.Core.BusinessObject
-        Implements Global.CALNENIX.API.CustomerInfo.ICommTypeCodeItem
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-    End Class
-
-    <Serializable()>
-    Partial Public Class CountryCode
-        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
-        Implements Global.CALNENIX.API.CustomerInfo.ICountryCode
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
-            MyBase.New(OrgId, OrgUnitId)
-        End Sub
-        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
-            MyBase.New(Name, ParentObject)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-        Private ReadOnly Property ICountryCode_Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ICountryCodeItem Implements Global.CALNENIX.API.CustomerInfo.ICountryCode.Item
-            Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.ICountryCodeItem)
-            End Get
-        End Property
-        Private Function ICountryCode_First() As Global.CALNENIX.API.CustomerInfo.ICountryCodeItem Implements Global.CALNENIX.API.CustomerInfo.ICountryCode.First
-            Return CType(S.FirstItem(Me), Global.CALNENIX.API.CustomerInfo.ICountryCodeItem)
-        End Function
-    End Class
-
-    <Serializable()>
-    Partial Public Class CountryCodeItem
-        Inherits Global.CALNENIX.API.Core.BusinessObject
-        Implements Global.CALNENIX.API.CustomerInfo.ICountryCodeItem
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
     End Class
 
     <Serializable()>
@@ -1581,40 +984,40 @@ Namespace CALNENIX.API.Generated.CustomerInfo
             End Set
         End Property
         Private Function ICustomer_AddCreditCardOfRecord(ByVal p0 As Global.CALNENIX.API.CustomerInfo.ICreditCard) As Boolean Implements Global.CALNENIX.API.CustomerInfo.ICustomer.AddCreditCardOfRecord
-            Return Nothing
+            Return S.Customer_AddCreditCardOfRecord(Me, p0)
         End Function
         Private Function ICustomer_CreateDefaultAddress() As Global.CALNENIX.API.CustomerInfo.ICustomerAddressDetail Implements Global.CALNENIX.API.CustomerInfo.ICustomer.CreateDefaultAddress
-            Return Nothing
+            Return S.Customer_CreateDefaultAddress(Me)
         End Function
         Private Function ICustomer_CreateRelationship(ByVal p0 As String, ByVal p1 As Integer, ByVal p2 As String, ByVal p3 As String, ByVal p4 As String, ByVal p5 As Object, ByVal p6 As Boolean) As Global.CALNENIX.API.CustomerInfo.ICustomerRelationship Implements Global.CALNENIX.API.CustomerInfo.ICustomer.CreateRelationship
-            Return Nothing
+            Return S.Customer_CreateRelationship(Me, p0, p1, p2, p3, p4, p5, p6)
         End Function
         Private Function ICustomer_DeleteCreditCardOfRecord(ByVal p0 As Long) As Boolean Implements Global.CALNENIX.API.CustomerInfo.ICustomer.DeleteCreditCardOfRecord
-            Return Nothing
+            Return S.Customer_DeleteCreditCardOfRecord(Me, p0)
         End Function
         Private Function ICustomer_DeleteCustomerAddress(ByVal p0 As Long, ByVal p1 As String) As Boolean Implements Global.CALNENIX.API.CustomerInfo.ICustomer.DeleteCustomerAddress
-            Return Nothing
+            Return S.Customer_DeleteCustomerAddress(Me, p0, p1)
         End Function
         Private Function ICustomer_DeleteRelatedDocument(ByVal p0 As Long) As Boolean Implements Global.CALNENIX.API.CustomerInfo.ICustomer.DeleteRelatedDocument
-            Return Nothing
+            Return S.Customer_DeleteRelatedDocument(Me, p0)
         End Function
         Private Function ICustomer_GetAddressDetailArray(ByVal p0 As Long) As Global.CALNENIX.API.Core.IBusinessObject() Implements Global.CALNENIX.API.CustomerInfo.ICustomer.GetAddressDetailArray
-            Return Nothing
+            Return S.Customer_GetAddressDetailArray(Me, p0)
         End Function
         Private Function ICustomer_GetInvolvementInfo(ByVal p0 As Boolean) As Global.System.Data.DataSet Implements Global.CALNENIX.API.CustomerInfo.ICustomer.GetInvolvementInfo
-            Return Nothing
+            Return S.Customer_GetInvolvementInfo(Me, p0)
         End Function
         Private Function ICustomer_GetPotentialOneClickDuplicateCustomer() As String Implements Global.CALNENIX.API.CustomerInfo.ICustomer.GetPotentialOneClickDuplicateCustomer
             Return Nothing
         End Function
         Private Function ICustomer_GetSSOLoginManager() As Global.CALNENIX.SSOLoginManager Implements Global.CALNENIX.API.CustomerInfo.ICustomer.GetSSOLoginManager
-            Return Nothing
+            Return S.Customer_GetSSOLoginManager(Me)
         End Function
         Private Function ICustomer_ReplaceCreditCard(ByVal p0 As Long, ByVal p1 As Global.CALNENIX.API.CustomerInfo.ICreditCard) As Boolean Implements Global.CALNENIX.API.CustomerInfo.ICustomer.ReplaceCreditCard
-            Return Nothing
+            Return S.Customer_ReplaceCreditCard(Me, p0, p1)
         End Function
         Private Function ICustomer_UpdateCreditCardOfRecord(ByVal p0 As Long, ByVal p1 As Global.CALNENIX.API.CustomerInfo.ICreditCard) As Boolean Implements Global.CALNENIX.API.CustomerInfo.ICustomer.UpdateCreditCardOfRecord
-            Return Nothing
+            Return S.Customer_UpdateCreditCardOfRecord(Me, p0, p1)
         End Function
     End Class
 
@@ -2183,10 +1586,10 @@ Namespace CALNENIX.API.Generated.CustomerInfo
             
         End Sub
         Private Function ICustomerAddressDetail_MakeAddressBad() As Boolean Implements Global.CALNENIX.API.CustomerInfo.ICustomerAddressDetail.MakeAddressBad
-            Return Nothing
+            Return S.CustomerAddressDetail_MakeAddressBad(Me)
         End Function
         Private Sub ICustomerAddressDetail_MakeAddressPrimary() Implements Global.CALNENIX.API.CustomerInfo.ICustomerAddressDetail.MakeAddressPrimary
-            
+            S.CustomerAddressDetail_MakeAddressPrimary(Me)
         End Sub
     End Class
 
@@ -3257,32 +2660,6 @@ Namespace CALNENIX.API.Generated.CustomerInfo
     End Class
 
     <Serializable()>
-    Partial Public Class GDPRConsentOptInOptOut
-        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
-        Implements Global.CALNENIX.API.CustomerInfo.IGDPRConsentOptInOptOut
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
-            MyBase.New(OrgId, OrgUnitId)
-        End Sub
-        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
-            MyBase.New(Name, ParentObject)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-        Private ReadOnly Property IGDPRConsentOptInOptOut_Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.IGDPRConsentOptInOptOutItem Implements Global.CALNENIX.API.CustomerInfo.IGDPRConsentOptInOptOut.Item
-            Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.IGDPRConsentOptInOptOutItem)
-            End Get
-        End Property
-        Private Function IGDPRConsentOptInOptOut_First() As Global.CALNENIX.API.CustomerInfo.IGDPRConsentOptInOptOutItem Implements Global.CALNENIX.API.CustomerInfo.IGDPRConsentOptInOptOut.First
-            Return CType(S.FirstItem(Me), Global.CALNENIX.API.CustomerInfo.IGDPRConsentOptInOptOutItem)
-        End Function
-    End Class
-
-    <Serializable()>
     Partial Public Class GDPRConsentOptInOptOutItem
         Inherits Global.CALNENIX.API.Core.BusinessObject
         Implements Global.CALNENIX.API.CustomerInfo.IGDPRConsentOptInOptOutItem
@@ -3325,32 +2702,6 @@ Namespace CALNENIX.API.Generated.CustomerInfo
                 S.SetValue(Me, "OptInOptOutFlag", value)
             End Set
         End Property
-    End Class
-
-    <Serializable()>
-    Partial Public Class List
-        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
-        Implements Global.CALNENIX.API.CustomerInfo.IList
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
-            MyBase.New(OrgId, OrgUnitId)
-        End Sub
-        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
-            MyBase.New(Name, ParentObject)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-        Private ReadOnly Property IList_Item(ByVal index As Integer) As Global.CALNENIX.API.Core.IBusinessObject Implements Global.CALNENIX.API.CustomerInfo.IList.Item
-            Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.Core.IBusinessObject)
-            End Get
-        End Property
-        Private Function IList_First() As Global.CALNENIX.API.Core.IBusinessObject Implements Global.CALNENIX.API.CustomerInfo.IList.First
-            Return CType(S.FirstItem(Me), Global.CALNENIX.API.Core.IBusinessObject)
-        End Function
     End Class
 
     <Serializable()>
@@ -3398,53 +2749,6 @@ Namespace CALNENIX.API.Generated.CustomerInfo
         Private Function ILiveRelationships_First() As Global.CALNENIX.API.CustomerInfo.ILiveRelationship Implements Global.CALNENIX.API.CustomerInfo.ILiveRelationships.First
             Return CType(S.FirstItem(Me), Global.CALNENIX.API.CustomerInfo.ILiveRelationship)
         End Function
-    End Class
-
-    <Serializable()>
-    Partial Public Class OriginalSourceCode
-        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
-        Implements Global.CALNENIX.API.CustomerInfo.IOriginalSourceCode
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
-            MyBase.New(OrgId, OrgUnitId)
-        End Sub
-        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
-            MyBase.New(Name, ParentObject)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-        Private ReadOnly Property IOriginalSourceCode_Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.IOriginalSourceCodeItem Implements Global.CALNENIX.API.CustomerInfo.IOriginalSourceCode.Item
-            Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.IOriginalSourceCodeItem)
-            End Get
-        End Property
-        Private Function IOriginalSourceCode_First() As Global.CALNENIX.API.CustomerInfo.IOriginalSourceCodeItem Implements Global.CALNENIX.API.CustomerInfo.IOriginalSourceCode.First
-            Return CType(S.FirstItem(Me), Global.CALNENIX.API.CustomerInfo.IOriginalSourceCodeItem)
-        End Function
-    End Class
-
-    <Serializable()>
-    Partial Public Class OriginalSourceCodeItem
-        Inherits Global.CALNENIX.API.Core.BusinessObject
-        Implements Global.CALNENIX.API.CustomerInfo.IOriginalSourceCodeItem
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
     End Class
 
     <Serializable()>
@@ -3511,316 +2815,6 @@ Namespace CALNENIX.API.Generated.CustomerInfo
                 S.SetValue(Me, "FormattedPhoneAddress", value)
             End Set
         End Property
-    End Class
-
-    <Serializable()>
-    Partial Public Class PrimaryEmployer
-        Inherits Global.CALNENIX.API.Core.BusinessObject
-        Implements Global.CALNENIX.API.CustomerInfo.IPrimaryEmployer
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-        Private Property IPrimaryEmployer_LabelName As String Implements Global.CALNENIX.API.CustomerInfo.IPrimaryEmployer.LabelName
-            Get
-                Return S.Value(Of String)(Me, "LabelName")
-            End Get
-            Set(ByVal value As String)
-                S.SetValue(Me, "LabelName", value)
-            End Set
-        End Property
-        Private Property IPrimaryEmployer_MasterCustomerId As String Implements Global.CALNENIX.API.CustomerInfo.IPrimaryEmployer.MasterCustomerId
-            Get
-                Return S.Value(Of String)(Me, "MasterCustomerId")
-            End Get
-            Set(ByVal value As String)
-                S.SetValue(Me, "MasterCustomerId", value)
-            End Set
-        End Property
-        Private Property IPrimaryEmployer_SubCustomerId As Integer Implements Global.CALNENIX.API.CustomerInfo.IPrimaryEmployer.SubCustomerId
-            Get
-                Return S.Value(Of Integer)(Me, "SubCustomerId")
-            End Get
-            Set(ByVal value As Integer)
-                S.SetValue(Me, "SubCustomerId", value)
-            End Set
-        End Property
-    End Class
-
-    <Serializable()>
-    Partial Public Class Response
-        Inherits Global.CALNENIX.API.Core.BusinessObject
-        Implements Global.CALNENIX.API.CustomerInfo.IResponse
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-    End Class
-
-    <Serializable()>
-    Partial Public Class Responses
-        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
-        Implements Global.CALNENIX.API.CustomerInfo.IResponses
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
-            MyBase.New(OrgId, OrgUnitId)
-        End Sub
-        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
-            MyBase.New(Name, ParentObject)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-        Private ReadOnly Property IResponses_Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.IResponse Implements Global.CALNENIX.API.CustomerInfo.IResponses.Item
-            Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.IResponse)
-            End Get
-        End Property
-        Private Property IResponses_SelectedResponse As Object Implements Global.CALNENIX.API.CustomerInfo.IResponses.SelectedResponse
-            Get
-                Return S.Extra(Of Object)(Me, "SelectedResponse")
-            End Get
-            Set(ByVal value As Object)
-                S.SetExtra(Me, "SelectedResponse", value)
-            End Set
-        End Property
-        Private Function IResponses_First() As Global.CALNENIX.API.CustomerInfo.IResponse Implements Global.CALNENIX.API.CustomerInfo.IResponses.First
-            Return CType(S.FirstItem(Me), Global.CALNENIX.API.CustomerInfo.IResponse)
-        End Function
-    End Class
-
-    <Serializable()>
-    Partial Public Class SourceRow
-        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
-        Implements Global.CALNENIX.API.CustomerInfo.ISourceRow
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
-            MyBase.New(OrgId, OrgUnitId)
-        End Sub
-        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
-            MyBase.New(Name, ParentObject)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-        Private ReadOnly Property ISourceRow_Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ISourceRowItem Implements Global.CALNENIX.API.CustomerInfo.ISourceRow.Item
-            Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.ISourceRowItem)
-            End Get
-        End Property
-        Private Function ISourceRow_First() As Global.CALNENIX.API.CustomerInfo.ISourceRowItem Implements Global.CALNENIX.API.CustomerInfo.ISourceRow.First
-            Return CType(S.FirstItem(Me), Global.CALNENIX.API.CustomerInfo.ISourceRowItem)
-        End Function
-    End Class
-
-    <Serializable()>
-    Partial Public Class SourceRowItem
-        Inherits Global.CALNENIX.API.Core.BusinessObject
-        Implements Global.CALNENIX.API.CustomerInfo.ISourceRowItem
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-    End Class
-
-    <Serializable()>
-    Partial Public Class StaffUserId
-        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
-        Implements Global.CALNENIX.API.CustomerInfo.IStaffUserId
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
-            MyBase.New(OrgId, OrgUnitId)
-        End Sub
-        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
-            MyBase.New(Name, ParentObject)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-        Private ReadOnly Property IStaffUserId_Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.IStaffUserIdItem Implements Global.CALNENIX.API.CustomerInfo.IStaffUserId.Item
-            Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.IStaffUserIdItem)
-            End Get
-        End Property
-        Private Function IStaffUserId_First() As Global.CALNENIX.API.CustomerInfo.IStaffUserIdItem Implements Global.CALNENIX.API.CustomerInfo.IStaffUserId.First
-            Return CType(S.FirstItem(Me), Global.CALNENIX.API.CustomerInfo.IStaffUserIdItem)
-        End Function
-    End Class
-
-    <Serializable()>
-    Partial Public Class StaffUserIdItem
-        Inherits Global.CALNENIX.API.Core.BusinessObject
-        Implements Global.CALNENIX.API.CustomerInfo.IStaffUserIdItem
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-    End Class
-
-    <Serializable()>
-    Partial Public Class Subsystem
-        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
-        Implements Global.CALNENIX.API.CustomerInfo.ISubsystem
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
-            MyBase.New(OrgId, OrgUnitId)
-        End Sub
-        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
-            MyBase.New(Name, ParentObject)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-        Private ReadOnly Property ISubsystem_Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.ISubsystemItem Implements Global.CALNENIX.API.CustomerInfo.ISubsystem.Item
-            Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.ISubsystemItem)
-            End Get
-        End Property
-        Private Function ISubsystem_First() As Global.CALNENIX.API.CustomerInfo.ISubsystemItem Implements Global.CALNENIX.API.CustomerInfo.ISubsystem.First
-            Return CType(S.FirstItem(Me), Global.CALNENIX.API.CustomerInfo.ISubsystemItem)
-        End Function
-    End Class
-
-    <Serializable()>
-    Partial Public Class SubsystemItem
-        Inherits Global.CALNENIX.API.Core.BusinessObject
-        Implements Global.CALNENIX.API.CustomerInfo.ISubsystemItem
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-    End Class
-
-    <Serializable()>
-    Partial Public Class ValidationIssue
-        Inherits Global.CALNENIX.API.Core.BusinessObject
-        Implements Global.CALNENIX.API.CustomerInfo.IValidationIssue
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection)
-            MyBase.New(Container)
-        End Sub
-        Public Sub New(ByVal Container As Global.CALNENIX.API.Core.IBusinessObjectCollection, ByVal Row As System.Data.DataRow)
-            MyBase.New(Container, Row)
-        End Sub
-        Public Sub New(ByVal Schema As Global.CALNENIX.API.Core.ISchema)
-            MyBase.New(Schema)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-        Private Property IValidationIssue_Key As String Implements Global.CALNENIX.API.CustomerInfo.IValidationIssue.Key
-            Get
-                Return S.Value(Of String)(Me, "Key")
-            End Get
-            Set(ByVal value As String)
-                S.SetValue(Me, "Key", value)
-            End Set
-        End Property
-        Private Property IValidationIssue_Responses As Global.CALNENIX.API.CustomerInfo.IResponses Implements Global.CALNENIX.API.CustomerInfo.IValidationIssue.Responses
-            Get
-                Return CType(S.Children(Me, "Responses", GetType(Global.CALNENIX.API.CustomerInfo.IResponses)), Global.CALNENIX.API.CustomerInfo.IResponses)
-            End Get
-            Set(ByVal value As Global.CALNENIX.API.CustomerInfo.IResponses)
-                S.SetRelated(Me, "Responses", value)
-            End Set
-        End Property
-    End Class
-
-    <Serializable()>
-    Partial Public Class ValidationIssues
-        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
-        Implements Global.CALNENIX.API.CustomerInfo.IValidationIssues
-        Public Sub New()
-            MyBase.New()
-        End Sub
-        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
-            MyBase.New(OrgId, OrgUnitId)
-        End Sub
-        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
-            MyBase.New(Name, ParentObject)
-        End Sub
-        Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
-            MyBase.New(info, context)
-        End Sub
-        Private ReadOnly Property IValidationIssues_Item(ByVal index As Integer) As Global.CALNENIX.API.CustomerInfo.IValidationIssue Implements Global.CALNENIX.API.CustomerInfo.IValidationIssues.Item
-            Get
-                Return CType(MyBase.Item(index), Global.CALNENIX.API.CustomerInfo.IValidationIssue)
-            End Get
-        End Property
-        Private Sub IValidationIssues_Add(ByVal p0 As Object) Implements Global.CALNENIX.API.CustomerInfo.IValidationIssues.Add
-            
-        End Sub
-        Private Function IValidationIssues_First() As Global.CALNENIX.API.CustomerInfo.IValidationIssue Implements Global.CALNENIX.API.CustomerInfo.IValidationIssues.First
-            Return CType(S.FirstItem(Me), Global.CALNENIX.API.CustomerInfo.IValidationIssue)
-        End Function
-        Private Sub IValidationIssues_Remove(ByVal p0 As String) Implements Global.CALNENIX.API.CustomerInfo.IValidationIssues.Remove
-            S.Remove(Me, p0)
-        End Sub
     End Class
 
 End Namespace
