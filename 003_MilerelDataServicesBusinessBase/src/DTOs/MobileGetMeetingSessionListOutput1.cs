@@ -20,7 +20,7 @@ namespace Milerel.DataServices.Business.Base.DTOs
         {
             // These lists start empty for new instances only. Data contract deserialization skips
             // constructors, so a payload without these members leaves them null.
-            SessionDates = new List<SessionDatesList>();
+            SessionDates = new List<SessionDatesList1>();
             SessionList = new List<MobileMeetingSession1>();
         }
 
@@ -42,9 +42,9 @@ namespace Milerel.DataServices.Business.Base.DTOs
         public Nullable<int> PageSize { get; set; }
 
         [DataMember]
-        [XmlArrayItem(ElementName = "SessionDateList", Type = typeof(SessionDatesList))]
+        [XmlArrayItem(ElementName = "SessionDateList", Type = typeof(SessionDatesList1))]
         [XmlArray("SessionDates")]
-        public List<SessionDatesList> SessionDates { get; set; }
+        public List<SessionDatesList1> SessionDates { get; set; }
 
         [DataMember]
         [XmlArrayItem(ElementName = "MobileMeetingSession", Type = typeof(MobileMeetingSession1))]
