@@ -20,7 +20,6 @@ using CALNENIX.Shared;
 using static CALNENIX.Global;
 using CALNENIX.DALFactory;
 using CALNENIX.API.CachedApplicationData;
-using CALNENIX.Data.DALS.API;
 using System.Security.Cryptography;
 using System.Data.Objects;
 using Milerel.DataServices.Common;
