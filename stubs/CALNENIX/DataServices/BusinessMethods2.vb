@@ -276,6 +276,22 @@ Namespace CALNENIX.StandIn
             Return New SSOLoginManager(Nothing, Nothing, Nothing, Nothing, False)
         End Function
 
+        ''' <summary>Links the address detail to the address of another customer (its owner).</summary>
+        Public Sub CustomerAddressDetail_LinkAddress(ByVal detail As BusinessObject, ByVal ownerMasterCustomerId As String, ByVal ownerSubCustomerId As Integer, ByVal ownerRecordType As String,
+                                                     ByVal companyName As String, ByVal addressStatusCode As String, ByVal ownerAddressId As Long)
+            SetValue(detail, "CompanyMasterCustomerId", ownerMasterCustomerId)
+            SetValue(detail, "CompanySubCustomerId", ownerSubCustomerId)
+            SetValue(detail, "OwnerRecordType", ownerRecordType)
+            If companyName IsNot Nothing Then SetValue(detail, "CompanyName", companyName)
+            If addressStatusCode IsNot Nothing Then SetValue(detail, "AddressStatusCode", addressStatusCode)
+            SetValue(detail, "LinkedCustomerAddressId", ownerAddressId)
+            SetValue(detail, "IsAddressLinked", True)
+        End Sub
+
+        Public Sub CustomerAddresses_Add(ByVal c As BusinessObjectCollection, ByVal address As API.CustomerInfo.ICustomerAddress)
+            c.Add(address)
+        End Sub
+
         Public Function CustomerAddressDetail_MakeAddressBad(ByVal detail As BusinessObject) As Boolean
             SetValue(detail, "AddressStatusCode", "BAD")
             Return True
@@ -314,6 +330,21 @@ Namespace CALNENIX.StandIn
         Public Function OrderDetail_IsFreeShipViaCode(ByVal detail As BusinessObject) As Boolean
             Return String.Equals(Value(Of String)(detail, "ShipViaCode"), "FREE", StringComparison.OrdinalIgnoreCase)
         End Function
+
+        ''' <summary>Adds the downloadable files to the line: a DCDFiles item per file id.</summary>
+        Public Sub OrderDetail_AddDCDFiles(ByVal detail As BusinessObject, ByVal fileIds As Long())
+            Dim files As IBusinessObjectCollection = ChildrenByName(detail, "DCDFiles")
+            If files Is Nothing OrElse fileIds Is Nothing Then Return
+            For Each id As Long In fileIds
+                If files.FindObject("FileId", id) Is Nothing Then files.AddNew().Setter("FileId", id)
+            Next
+        End Sub
+
+        ''' <summary>Assigns the booth to the line (its booth number recorded).</summary>
+        Public Sub OrderDetail_AssignExhibitionBoothToOrder(ByVal detail As BusinessObject, ByVal booth As Object)
+            SetRelated(detail, "Productbooth", booth)
+            If TypeOf booth Is IBusinessObject Then SetValue(detail, "BoothNumber", CType(booth, IBusinessObject).Getter("BoothNumber"))
+        End Sub
 
         Public Sub OrderMaster_AddComponent(ByVal om As BusinessObject, ByVal productId As Long, ByVal parentLineNumber As Object)
             AddLine(om, productId, parentLineNumber)

@@ -1583,7 +1583,7 @@ Namespace CALNENIX.API.Generated.CustomerInfo
             End Set
         End Property
         Private Sub ICustomerAddressDetail_LinkAddress(ByVal p0 As String, ByVal p1 As Integer, ByVal p2 As String, ByVal p3 As String, ByVal p4 As String, ByVal p5 As Long) Implements Global.CALNENIX.API.CustomerInfo.ICustomerAddressDetail.LinkAddress
-            
+            S.CustomerAddressDetail_LinkAddress(Me, p0, p1, p2, p3, p4, p5)
         End Sub
         Private Function ICustomerAddressDetail_MakeAddressBad() As Boolean Implements Global.CALNENIX.API.CustomerInfo.ICustomerAddressDetail.MakeAddressBad
             Return S.CustomerAddressDetail_MakeAddressBad(Me)
@@ -1650,7 +1650,7 @@ Namespace CALNENIX.API.Generated.CustomerInfo
             End Get
         End Property
         Private Sub ICustomerAddresses_Add(ByVal p0 As Global.CALNENIX.API.CustomerInfo.ICustomerAddress) Implements Global.CALNENIX.API.CustomerInfo.ICustomerAddresses.Add
-            
+            S.CustomerAddresses_Add(Me, p0)
         End Sub
         Private Function ICustomerAddresses_First() As Global.CALNENIX.API.CustomerInfo.ICustomerAddress Implements Global.CALNENIX.API.CustomerInfo.ICustomerAddresses.First
             Return CType(S.FirstItem(Me), Global.CALNENIX.API.CustomerInfo.ICustomerAddress)

@@ -1570,10 +1570,10 @@ Namespace CALNENIX.API.Generated.OrderInfo
             End Set
         End Property
         Private Sub IOrderDetail_AddDCDFiles(ByVal p0 As Long()) Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.AddDCDFiles
-            
+            S.OrderDetail_AddDCDFiles(Me, p0)
         End Sub
         Private Sub IOrderDetail_AssignExhibitionBoothToOrder(ByVal p0 As Object) Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.AssignExhibitionBoothToOrder
-            
+            S.OrderDetail_AssignExhibitionBoothToOrder(Me, p0)
         End Sub
         Private Sub IOrderDetail_CreateHotelReservationBridgeForShipCustomer() Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.CreateHotelReservationBridgeForShipCustomer
             
