@@ -1,8 +1,6 @@
 ' Stand-in: the service information of the data models (CALNENIX.Global.ServiceInformation): the
 ' validation issues a model configures with their default responses, read from the table
-' ServiceValidationIssues (Model, Name, DefaultResponse). The type belongs to the Milerel stand-in, so
-' this file builds once CALNENIX.vbproj references ../Milerel/Milerel.csproj and defines MILEREL_STANDIN.
-#If MILEREL_STANDIN Then
+' ServiceValidationIssues (Model, Name, DefaultResponse). The type belongs to the Milerel stand-in.
 Imports System.Data
 Imports Milerel.DataServices.Common.ServiceInfoDefinition
 
@@ -38,4 +36,3 @@ Namespace CALNENIX
     End Module
 
 End Namespace
-#End If
