@@ -1,5 +1,5 @@
 // Start of the data services: does the part of the data-service host that runs one operation.
-//   DataServicesHost.exe <Operation> <input.xml>     runs the operation on the input entity (DataContract XML)
+//   DataServicesHost.exe [db=FILE] <Operation> <input.xml>     runs the operation on the input entity (DataContract XML)
 //   DataServicesHost.exe GenerateICSFile <icsid>     prints the calendar text of one invitation
 //   DataServicesHost.exe Upload <workflowId> <workflowName> <shoppingCartItemId> <dataFile>
 // Settings (database file, organisation, paths) come from App.config.
@@ -88,6 +88,11 @@ namespace DataServicesHost
         {
             try
             {
+                if (args.Length > 0 && args[0].StartsWith("db="))
+                {
+                    CALNENIX.StandIn.Database.File = Path.GetFullPath(args[0].Substring(3));
+                    args = args.Skip(1).ToArray();
+                }
                 if (args.Length == 2 && args[0] == "GenerateICSFile")
                     Console.WriteLine(Direct("DownloadICSFile", "GenerateICSFile", args[1]));
                 else if (args.Length == 5 && args[0] == "Upload")
@@ -96,7 +101,7 @@ namespace DataServicesHost
                     Console.WriteLine(Run(args[0], File.ReadAllText(args[1])));
                 else
                 {
-                    Console.Error.WriteLine("usage: DataServicesHost.exe <Operation> <input.xml> | GenerateICSFile <icsid> | Upload <workflowId> <workflowName> <shoppingCartItemId> <dataFile>");
+                    Console.Error.WriteLine("usage: DataServicesHost.exe [db=FILE] <Operation> <input.xml> | GenerateICSFile <icsid> | Upload <workflowId> <workflowName> <shoppingCartItemId> <dataFile>");
                     return 2;
                 }
                 return 0;
