@@ -25,6 +25,7 @@ Namespace CALNENIX.StandIn
                 If _data Is Nothing Then
                     _data = New DataSet("Database")
                     If Not String.IsNullOrEmpty(_file) AndAlso IO.File.Exists(_file) Then _data.ReadXml(_file, XmlReadMode.ReadSchema)
+                    _data.AcceptChanges() ' rows read from the file are stored rows, not new ones
                 End If
                 Return _data
             End Get

@@ -181,6 +181,7 @@ Namespace CALNENIX.API.Core
                 Return Date.TryParse(CStr(value), d) AndAlso d = CDate(v)
             End If
             If TypeOf v Is String Then Return String.Equals(CStr(v), Convert.ToString(value), StringComparison.OrdinalIgnoreCase)
+            If TypeOf v Is Boolean AndAlso (Convert.ToString(value) = "Y" OrElse Convert.ToString(value) = "N") Then Return CBool(v) = (Convert.ToString(value) = "Y")
             Return String.Equals(Convert.ToString(v, Globalization.CultureInfo.InvariantCulture), Convert.ToString(value, Globalization.CultureInfo.InvariantCulture))
         End Function
 
