@@ -2026,6 +2026,16 @@ Namespace CALNENIX.API.Generated.WebInfo
     Partial Public Class WebShoppingCartItemWorkflows
         Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
         Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItemWorkflows
+        ''' <summary>The platform keeps these rows in WEB_SHOPPING_CART_ITEM_WORKFLOW, the table the cart
+        ''' workflow upload writes.</summary>
+        Protected Overrides Sub InitializeSchema()
+            Dim sc As New Global.CALNENIX.API.Core.Schema With {.Name = Me.GetType().FullName, .TableName = "WEB_SHOPPING_CART_ITEM_WORKFLOW"}
+            For Each p As String() In {({"WebShoppingCartItemWorkflowId", "WEB_SHOPPING_CART_ITEM_WORKFLOW_ID"}), ({"WebShoppingCartItemId", "WEB_SHOPPING_CART_ITEM_ID"}),
+                                       ({"WorkflowId", "WORKFLOW_ID"}), ({"WorkflowName", "WORKFLOW_NAME"}), ({"WorkflowData", "WORKFLOW_DATA"})}
+                sc.PropertyInfoList.Add(New Global.CALNENIX.API.Core.PropertyInfo With {.Name = p(0), .ColumnName = p(1)})
+            Next
+            Schemas.Add(sc)
+        End Sub
         Public Sub New()
             MyBase.New()
         End Sub
