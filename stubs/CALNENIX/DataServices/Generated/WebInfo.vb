@@ -316,8 +316,9 @@ Namespace CALNENIX.API.Generated.WebInfo
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
+        Public ReadOnly Property Names As New List(Of KeyValuePair(Of String, Object))
         Private Sub ISortProperties_Add(ByVal p0 As String, ByVal p1 As Object) Implements Global.CALNENIX.API.WebInfo.ISortProperties.Add
-            
+            Names.Add(New KeyValuePair(Of String, Object)(p0, p1))
         End Sub
     End Class
 
@@ -2095,14 +2096,24 @@ Namespace CALNENIX.API.Generated.WebInfo
                 S.SetExtra(Me, "IsDirty", value)
             End Set
         End Property
+        Private _sortProperties As New SortProperties
         Private Property IWebShoppingCartItems_SortProperties As Global.CALNENIX.API.WebInfo.ISortProperties Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItems.SortProperties
             Get
-                Return CType(S.Related(Me, "SortProperties", GetType(Global.CALNENIX.API.WebInfo.ISortProperties)), Global.CALNENIX.API.WebInfo.ISortProperties)
+                Return _sortProperties
             End Get
             Set(ByVal value As Global.CALNENIX.API.WebInfo.ISortProperties)
-                S.SetRelated(Me, "SortProperties", value)
+                _sortProperties = CType(value, SortProperties)
             End Set
         End Property
+        ''' <summary>The rows in the (ascending) order the sort properties give.</summary>
+        Public Overrides Sub Fill()
+            MyBase.Fill()
+            For Each k As KeyValuePair(Of String, Object) In Enumerable.Reverse(_sortProperties.Names)
+                Dim key As String = k.Key
+                Dim sorted As List(Of Global.CALNENIX.API.Core.IBusinessObject) = Items.OrderBy(Function(i) i.Getter(key)).ToList()
+                Items.Clear() : Items.AddRange(sorted)
+            Next
+        End Sub
         Private Function IWebShoppingCartItems_AddNew() As Global.CALNENIX.API.WebInfo.IWebShoppingCartItem Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItems.AddNew
             Return CType(S.AddNew(Me), Global.CALNENIX.API.WebInfo.IWebShoppingCartItem)
         End Function
