@@ -26,10 +26,10 @@ namespace Milerel.DataServices.Business.Base.DTOs
         public Nullable<System.Int32> Count { get; set; }
 
         [DataMember]
-        public Milerel.DataServices.EF.Model.Base.DataModel.MobileICalendar TopicListCount { get; set; }
+        public MobileICalendar TopicListCount { get; set; }
 
         [DataMember]
-        public Milerel.DataServices.EF.Model.Base.DataModel.MobileIEvents TopicList { get; set; }
+        public MobileIEvents TopicList { get; set; }
 
         [DataMember]
         public List<MobileMeetingSubtopic> SubcodeList { get; set; }
