@@ -135,8 +135,13 @@ namespace BackEnd.Tests
         }
 
         [Fact]
-        public void CalculateShippingAndTaxForCart_refuses_a_customer_without_cart_items()
+        public void CalculateShippingAndTaxForCart_prices_the_cart_for_the_ship_to_place_and_refuses_an_empty_cart()
         {
+            var output = (CalculateShippingAndTaxForCartOutput)Program.Run("CalculateShippingAndTaxForCart", new CalculateShippingAndTaxForCartInput { AnonymousUserID = "a1b2c3d4-guest", ShipToCountry = "USA", ShipToPostalCode = "10001" });
+            // lines 35.00 + 3 x 10.00 at the country's 5%; two books shipped at 7.50 a copy (1 + 3)
+            Assert.Equal(new decimal?[] { 3.25m, 30.00m }, new[] { output.TotalTax, output.TotalShipping });
+            Assert.Equal("USD", output.DisplayCurrency);
+
             var ex = Assert.Throws<DataServiceException>(() => Program.Run("CalculateShippingAndTaxForCart", new CalculateShippingAndTaxForCartInput { MasterCustomerId = "000999", SubCustomerId = 0 }));
             Assert.Contains("could not find shopping cart item(s)", ex.Message);
         }

@@ -367,9 +367,9 @@ Namespace CALNENIX.StandIn
             SetValue(om, "BillSubCustomerId", Value(Of Integer)(om, "EmployerSubCustomerId"))
         End Sub
 
-        Public Sub OrderMaster_SetShoppingCartShippingLocation(ByVal om As BusinessObject, ByVal countryCode As String, ByVal state As String)
+        Public Sub OrderMaster_SetShoppingCartShippingLocation(ByVal om As BusinessObject, ByVal postalCode As String, ByVal countryCode As String)
+            SetValue(om, "ShipPostalCode", postalCode)
             SetValue(om, "ShipCountryCode", countryCode)
-            SetValue(om, "ShipState", state)
         End Sub
 
         ''' <summary>Schedules a payment of the line: a new PaymentSchedules item, pending, due on the date.</summary>

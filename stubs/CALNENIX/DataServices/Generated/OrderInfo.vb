@@ -1086,7 +1086,7 @@ Namespace CALNENIX.API.Generated.OrderInfo
         End Property
         Private Property IOrderDetail_IsLineValid As Boolean Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.IsLineValid
             Get
-                Return S.Value(Of Boolean)(Me, "IsLineValid")
+                Return S.OrderDetail_IsLineValid(Me)
             End Get
             Set(ByVal value As Boolean)
                 S.SetValue(Me, "IsLineValid", value)
@@ -1249,7 +1249,7 @@ Namespace CALNENIX.API.Generated.OrderInfo
                 Return S.Value(Of Long)(Me, "OrderQuantity")
             End Get
             Set(ByVal value As Long)
-                S.SetValue(Me, "OrderQuantity", value)
+                S.OrderDetail_SetOrderQuantity(Me, value)
             End Set
         End Property
         Private Property IOrderDetail_OrderQuestions As Global.CALNENIX.API.OrderInfo.IOrderQuestions Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.OrderQuestions
@@ -2895,7 +2895,7 @@ Namespace CALNENIX.API.Generated.OrderInfo
         End Property
         Private Property IOrderMaster_TotalShippingAmount As Decimal Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.TotalShippingAmount
             Get
-                Return S.Value(Of Decimal)(Me, "TotalShippingAmount")
+                Return S.OrderMaster_TotalShippingAmount(Me)
             End Get
             Set(ByVal value As Decimal)
                 S.SetValue(Me, "TotalShippingAmount", value)
@@ -2903,7 +2903,7 @@ Namespace CALNENIX.API.Generated.OrderInfo
         End Property
         Private Property IOrderMaster_TotalTaxAmount As Decimal Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.TotalTaxAmount
             Get
-                Return S.Value(Of Decimal)(Me, "TotalTaxAmount")
+                Return S.OrderMaster_TotalTaxAmount(Me)
             End Get
             Set(ByVal value As Decimal)
                 S.SetValue(Me, "TotalTaxAmount", value)
@@ -3050,7 +3050,7 @@ Namespace CALNENIX.API.Generated.OrderInfo
             End Set
         End Property
         Private Function IOrderMasters_AddNew() As Global.CALNENIX.API.OrderInfo.IOrderMaster Implements Global.CALNENIX.API.OrderInfo.IOrderMasters.AddNew
-            Return CType(S.AddNew(Me), Global.CALNENIX.API.OrderInfo.IOrderMaster)
+            Return CType(S.OrderMasters_AddNew(Me), Global.CALNENIX.API.OrderInfo.IOrderMaster)
         End Function
         Private Function IOrderMasters_CreateNewOrder(ByVal p0 As Object, ByVal p1 As Object, ByVal p2 As Integer, ByVal p3 As Object, Optional ByVal p4 As Object = Nothing, Optional ByVal p5 As Object = Nothing, Optional ByVal p6 As Integer = Nothing, Optional ByVal p7 As String = Nothing, Optional ByVal p8 As Integer = Nothing) As Global.CALNENIX.API.OrderInfo.IOrderMaster Implements Global.CALNENIX.API.OrderInfo.IOrderMasters.CreateNewOrder
             Return S.OrderMasters_CreateNewOrder(Me, p0, p1, p2, p3, p4, p5, p6, p7, p8)

@@ -1,0 +1,61 @@
+' Stand-in: the order calculations the cart operations read, done on the stand-in database. A new
+' order takes its organization's currency (ApplicationOrganizations.CurrencyCode); tax is the rate of
+' the TaxRates row (CountryCode, PostalCode, TaxRate; an empty PostalCode covers the whole country) for
+' the order's ship-to place, applied to its active lines; shipping is, per active line, the Amount of
+' the ShippingRates row (CountryCode, Subsystem, Amount) of its subsystem, times the quantity.
+Imports System.Data
+Imports CALNENIX.API.Core
+Imports CALNENIX.API.OrderInfo
+
+Namespace CALNENIX.StandIn
+
+    Partial Friend Module ObjectSupport
+
+        Public Function OrderMasters_AddNew(ByVal c As BusinessObjectCollection) As IBusinessObject
+            Dim om As BusinessObject = CType(AddNew(c), BusinessObject)
+            If String.IsNullOrEmpty(Value(Of String)(om, "CurrencyCode")) Then
+                Dim org As DataRow = FirstRow("ApplicationOrganizations", "OrganizationId", c.OrganizationId)
+                If org IsNot Nothing Then SetValue(om, "CurrencyCode", org("CurrencyCode"))
+            End If
+            Return om
+        End Function
+
+        ''' <summary>A line is valid while it is active, names a product and has no error on it.</summary>
+        Public Function OrderDetail_IsLineValid(ByVal detail As BusinessObject) As Boolean
+            Return Value(Of Long)(detail, "ProductId") > 0 AndAlso Value(Of String)(detail, "LineStatusCode") <> "C" AndAlso Issues(detail).ErrorCount = 0
+        End Function
+
+        ''' <summary>A new quantity prices the line again: its total is the unit price times the quantity.</summary>
+        Public Sub OrderDetail_SetOrderQuantity(ByVal detail As BusinessObject, ByVal quantity As Long)
+            SetValue(detail, "OrderQuantity", quantity)
+            SetValue(detail, "ActualTotalAmount", Value(Of Decimal)(detail, "ActualUnitPrice") * quantity)
+        End Sub
+
+        Private Function ActiveLines(ByVal om As BusinessObject) As IEnumerable(Of BusinessObject)
+            Return CType(om, IOrderMaster).Details.Cast(Of BusinessObject)().Where(Function(d) Value(Of String)(d, "LineStatusCode") <> "C")
+        End Function
+
+        Private Function Rows(ByVal table As String) As IEnumerable(Of DataRow)
+            Dim t As DataTable = Database.Data.Tables(table)
+            If t Is Nothing Then Return New DataRow() {}
+            Return t.Rows.Cast(Of DataRow)().Where(Function(r) r.RowState <> DataRowState.Deleted)
+        End Function
+
+        Public Function OrderMaster_TotalTaxAmount(ByVal om As BusinessObject) As Decimal
+            Dim country As String = Value(Of String)(om, "ShipCountryCode"), postal As String = Value(Of String)(om, "ShipPostalCode")
+            Dim rate As DataRow = Rows("TaxRates").Where(Function(r) Convert.ToString(r("CountryCode")) = country AndAlso
+                                                              (Convert.ToString(r("PostalCode")) = postal OrElse Convert.ToString(r("PostalCode")) = "")).
+                                                   OrderByDescending(Function(r) Convert.ToString(r("PostalCode")).Length).FirstOrDefault()
+            If rate Is Nothing Then Return 0D
+            Return Math.Round(ActiveLines(om).Sum(Function(d) Value(Of Decimal)(d, "ActualTotalAmount")) * Convert.ToDecimal(rate("TaxRate")), 2)
+        End Function
+
+        Public Function OrderMaster_TotalShippingAmount(ByVal om As BusinessObject) As Decimal
+            Dim country As String = Value(Of String)(om, "ShipCountryCode")
+            Return ActiveLines(om).Sum(Function(d) Rows("ShippingRates").Where(Function(r) Convert.ToString(r("CountryCode")) = country AndAlso Convert.ToString(r("Subsystem")) = Value(Of String)(d, "Subsystem")).
+                                                   Sum(Function(r) Convert.ToDecimal(r("Amount"))) * Math.Max(1, Value(Of Integer)(d, "OrderQuantity")))
+        End Function
+
+    End Module
+
+End Namespace
