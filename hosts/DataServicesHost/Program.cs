@@ -1,5 +1,6 @@
 // Start of the data services: does the part of the data-service host that runs one operation.
-//   DataServicesHost.exe [db=FILE] <Operation> <input.xml>     runs the operation on the input entity (DataContract XML)
+//   DataServicesHost.exe [db=FILE] <Operation> <input.xml> [<Operation> <input.xml> ...]
+//                                     runs each operation on its input entity (DataContract XML), in one session
 //   DataServicesHost.exe GenerateICSFile <icsid>     prints the calendar text of one invitation
 //   DataServicesHost.exe Upload <workflowId> <workflowName> <shoppingCartItemId> <dataFile>
 // Settings (database file, organisation, paths) come from App.config.
@@ -67,10 +68,13 @@ namespace DataServicesHost
             return (BusinessEntity)read.Invoke(null, new object[] { xml, SourceFormatEnum.XML });
         }
 
+        /// <summary>The session of this run: an order kept under a session key by one operation is there for the next.</summary>
+        static readonly MemoryStateProvider Session = new MemoryStateProvider();
+
         public static BusinessEntity Run(string operation, BusinessEntity input)
         {
             var manager = (IServiceOperationManager)Activator.CreateInstance(FindOperation(operation), true);
-            return manager.DoProcess(new MemoryStateProvider(), input);
+            return manager.DoProcess(Session, input);
         }
 
         public static string Run(string operation, string inputXml)
@@ -97,11 +101,12 @@ namespace DataServicesHost
                     Console.WriteLine(Direct("DownloadICSFile", "GenerateICSFile", args[1]));
                 else if (args.Length == 5 && args[0] == "Upload")
                     Direct("AddUpdateCartWorkflowData", "Upload", args[1], args[2], long.Parse(args[3]), File.ReadAllBytes(args[4]));
-                else if (args.Length == 2)
-                    Console.WriteLine(Run(args[0], File.ReadAllText(args[1])));
+                else if (args.Length >= 2 && args.Length % 2 == 0)
+                    for (int i = 0; i < args.Length; i += 2)
+                        Console.WriteLine(Run(args[i], File.ReadAllText(args[i + 1])));
                 else
                 {
-                    Console.Error.WriteLine("usage: DataServicesHost.exe [db=FILE] <Operation> <input.xml> | GenerateICSFile <icsid> | Upload <workflowId> <workflowName> <shoppingCartItemId> <dataFile>");
+                    Console.Error.WriteLine("usage: DataServicesHost.exe [db=FILE] <Operation> <input.xml> [<Operation> <input.xml> ...] | GenerateICSFile <icsid> | Upload <workflowId> <workflowName> <shoppingCartItemId> <dataFile>");
                     return 2;
                 }
                 return 0;

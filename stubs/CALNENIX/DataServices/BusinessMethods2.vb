@@ -175,31 +175,34 @@ Namespace CALNENIX.StandIn
 
         ' ---------------------------------------------------------------- customers
 
-        ''' <summary>Stores the card as the customer's card of record (a new CustomerCreditCards item).</summary>
+        ''' <summary>Stores the card as the customer's card of record (a new CustomerCreditCards item) once the
+        ''' card processor approves it.</summary>
         Public Function Customer_AddCreditCardOfRecord(ByVal customer As BusinessObject, ByVal card As API.CustomerInfo.ICreditCard) As Boolean
             Dim cards As IBusinessObjectCollection = ChildrenByName(customer, "CreditCards")
-            If cards Is Nothing OrElse card Is Nothing Then Return False
+            If cards Is Nothing OrElse card Is Nothing OrElse Not CardApproved(customer, card) Then Return False
             Dim item As IBusinessObject = cards.AddNew()
             CopyCard(card, item)
-            Return True
+            Return CardsSaved(customer, cards)
         End Function
 
         Public Function Customer_UpdateCreditCardOfRecord(ByVal customer As BusinessObject, ByVal profileId As Long, ByVal card As API.CustomerInfo.ICreditCard) As Boolean
             Dim item As IBusinessObject = CardItem(customer, profileId)
             If item Is Nothing OrElse card Is Nothing Then Return False
             CopyCard(card, item)
-            Return True
+            Return CardsSaved(customer, item.Container)
         End Function
 
+        ''' <summary>A new card number for the profile: stored once the card processor approves it.</summary>
         Public Function Customer_ReplaceCreditCard(ByVal customer As BusinessObject, ByVal profileId As Long, ByVal card As API.CustomerInfo.ICreditCard) As Boolean
-            Return Customer_UpdateCreditCardOfRecord(customer, profileId, card)
+            Return card IsNot Nothing AndAlso CardApproved(customer, card) AndAlso Customer_UpdateCreditCardOfRecord(customer, profileId, card)
         End Function
 
         Public Function Customer_DeleteCreditCardOfRecord(ByVal customer As BusinessObject, ByVal profileId As Long) As Boolean
             Dim item As IBusinessObject = CardItem(customer, profileId)
             If item Is Nothing Then Return False
-            item.Container.Remove(item)
-            Return True
+            Dim cards As IBusinessObjectCollection = item.Container
+            cards.Remove(item)
+            Return CardsSaved(customer, cards)
         End Function
 
         Private Function CardItem(ByVal customer As BusinessObject, ByVal profileId As Long) As IBusinessObject

@@ -56,6 +56,23 @@ Namespace CALNENIX.StandIn
                                                    Sum(Function(r) Convert.ToDecimal(r("Amount"))) * Math.Max(1, Value(Of Integer)(d, "OrderQuantity")))
         End Function
 
+        ''' <summary>Whether the card processor approves the card (a zero authorization); a refusal is an
+        ''' issue on the customer's collection.</summary>
+        Private Function CardApproved(ByVal customer As BusinessObject, ByVal card As API.CustomerInfo.ICreditCard) As Boolean
+            If API.Core.CCProcessingInterface.CardProcessor.Authorize(card.CardNumber, 0D) IsNot Nothing Then Return True
+            AddIssue(If(CObj(customer.Container), customer), "CreditCard", "The card processor declined the card.")
+            Return False
+        End Function
+
+        ''' <summary>Saves the customer's cards; their issues go to the customer's collection.</summary>
+        Private Function CardsSaved(ByVal customer As BusinessObject, ByVal cards As IBusinessObjectCollection) As Boolean
+            If cards.Save() Then Return True
+            For Each i As API.Core.Validation.IIssue In cards.ValidationIssues
+                Issues(If(CObj(customer.Container), customer)).Add(i)
+            Next
+            Return False
+        End Function
+
     End Module
 
 End Namespace
