@@ -196,7 +196,7 @@ Namespace CALNENIX.API.CachedApplicationData
         Public Function GetWebEnabledProductsWithPriceFromCache(ByVal productIds As String(), ByVal rateStructures As String(), ByVal currencyCode As String,
                                                                ByVal orgId As String, ByVal orgUnitId As String, ByVal customerId As String) As API.WebInfo.ITmarWebProductViewList
             Dim c As IBusinessObjectCollection = Fill(GetType(API.WebInfo.ITmarWebProductViewList))
-            Dim ids As New HashSet(Of String)((If(productIds, New String() {})).Select(Function(x) x.Trim()))
+            Dim ids As New HashSet(Of String)((If(productIds, New String() {})).Select(Function(x) x.Trim().Trim("%"c))) ' ids may come as patterns (%id%)
             Dim rates As New HashSet(Of String)(If(rateStructures, New String() {}).Where(Function(x) Not String.IsNullOrEmpty(x)), StringComparer.OrdinalIgnoreCase)
             Dim bc As BusinessObjectCollection = CType(c, BusinessObjectCollection)
             For Each item As IBusinessObject In bc.Items.ToList()

@@ -178,7 +178,7 @@ Namespace CALNENIX.StandIn
         ''' <summary>Stores the card as the customer's card of record (a new CustomerCreditCards item) once the
         ''' card processor approves it.</summary>
         Public Function Customer_AddCreditCardOfRecord(ByVal customer As BusinessObject, ByVal card As API.CustomerInfo.ICreditCard) As Boolean
-            Dim cards As IBusinessObjectCollection = ChildrenByName(customer, "CreditCards")
+            Dim cards As IBusinessObjectCollection = CustomerCards(customer)
             If cards Is Nothing OrElse card Is Nothing OrElse Not CardApproved(customer, card) Then Return False
             Dim item As IBusinessObject = cards.AddNew()
             CopyCard(card, item)
@@ -206,19 +206,19 @@ Namespace CALNENIX.StandIn
         End Function
 
         Private Function CardItem(ByVal customer As BusinessObject, ByVal profileId As Long) As IBusinessObject
-            Dim cards As IBusinessObjectCollection = ChildrenByName(customer, "CreditCards")
+            Dim cards As IBusinessObjectCollection = CustomerCards(customer)
             Return If(cards Is Nothing, Nothing, cards.FindObject("CustomerCreditCardProfileId", profileId))
         End Function
 
+        ''' <summary>The card's given values (an update leaves what the card does not give).</summary>
         Private Sub CopyCard(ByVal card As API.CustomerInfo.ICreditCard, ByVal item As IBusinessObject)
-            item.Setter("CCReferenceDecrypted", card.CardNumber)
-            item.Setter("CCName", card.NameOnCard)
-            item.Setter("CCExpirationDate", card.ExpirationDate)
-            item.Setter("CCAddress1", card.Address)
-            item.Setter("CCCity", card.City)
-            item.Setter("CCState", card.State)
-            item.Setter("CCPostalCode", card.Zip)
-            item.Setter("CCCountryCode", card.CountryCode)
+            For Each v As KeyValuePair(Of String, Object) In {New KeyValuePair(Of String, Object)("CCReferenceDecrypted", card.CardNumber),
+                    New KeyValuePair(Of String, Object)("CCName", card.NameOnCard), New KeyValuePair(Of String, Object)("CCAddress1", card.Address),
+                    New KeyValuePair(Of String, Object)("CCCity", card.City), New KeyValuePair(Of String, Object)("CCState", card.State),
+                    New KeyValuePair(Of String, Object)("CCPostalCode", card.Zip), New KeyValuePair(Of String, Object)("CCCountryCode", card.CountryCode)}
+                If Not String.IsNullOrEmpty(CStr(v.Value)) Then item.Setter(v.Key, v.Value)
+            Next
+            If card.ExpirationDate <> Date.MinValue Then item.Setter("CCExpirationDate", card.ExpirationDate)
         End Sub
 
         ''' <summary>A new address detail of the customer (its first one is primary).</summary>

@@ -56,6 +56,24 @@ Namespace CALNENIX.StandIn
                                                    Sum(Function(r) Convert.ToDecimal(r("Amount"))) * Math.Max(1, Value(Of Integer)(d, "OrderQuantity")))
         End Function
 
+        ''' <summary>The customer's cards of record: the CustomerCreditCards rows of the customer.</summary>
+        Private Function CustomerCards(ByVal customer As BusinessObject) As IBusinessObjectCollection
+            Dim c As BusinessObjectCollection = CType([Global].App.GetCollection(Nothing, Nothing, GetType(API.CustomerInfo.ICustomerCreditCards)), BusinessObjectCollection)
+            c.Filter.Add("MasterCustomerId", customer.Getter("MasterCustomerId"))
+            c.Filter.Add("SubCustomerId", customer.Getter("SubCustomerId"))
+            c.Fill()
+            c.ParentObject = customer
+            Return c
+        End Function
+
+        ''' <summary>The organization and unit a collection works for.</summary>
+        Public Function CollectionContext(ByVal c As BusinessObjectCollection) As API.CustomerInfo.IBusinessContext
+            Dim context As API.CustomerInfo.IBusinessContext = New API.Generated.CustomerInfo.BusinessContext()
+            context.OrgId = c.OrganizationId
+            context.OrgUnitId = c.OrganizationUnitId
+            Return context
+        End Function
+
         ''' <summary>Whether the card processor approves the card (a zero authorization); a refusal is an
         ''' issue on the customer's collection.</summary>
         Private Function CardApproved(ByVal customer As BusinessObject, ByVal card As API.CustomerInfo.ICreditCard) As Boolean

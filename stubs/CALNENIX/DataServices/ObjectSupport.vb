@@ -295,6 +295,10 @@ Namespace CALNENIX.StandIn
             Dim item As IBusinessObject = c.BaseCreateNew()
             Dim bo As BusinessObject = TryCast(item, BusinessObject)
             If bo IsNot Nothing AndAlso bo.Row IsNot Nothing Then NumberNewRow(bo.Row)
+            ' a new row of an organization's table belongs to the organization the collection works for
+            For Each org As String() In {({"OrganizationId", c.OrganizationId}), ({"OrganizationUnitId", c.OrganizationUnitId})}
+                If bo IsNot Nothing AndAlso bo.Row IsNot Nothing AndAlso bo.Row.Table.Columns.Contains(org(0)) AndAlso bo.Row.IsNull(org(0)) AndAlso Not String.IsNullOrEmpty(org(1)) Then bo.Row(org(0)) = org(1)
+            Next
             c.Add(item)
             Return item
         End Function

@@ -2182,7 +2182,7 @@ Namespace CALNENIX.API.Generated.CustomerInfo
         End Property
         Private Property ICustomerCreditCards_BusinessContext As Global.CALNENIX.API.CustomerInfo.IBusinessContext Implements Global.CALNENIX.API.CustomerInfo.ICustomerCreditCards.BusinessContext
             Get
-                Return CType(S.Related(Me, "BusinessContext", GetType(Global.CALNENIX.API.CustomerInfo.IBusinessContext)), Global.CALNENIX.API.CustomerInfo.IBusinessContext)
+                Return S.CollectionContext(Me)
             End Get
             Set(ByVal value As Global.CALNENIX.API.CustomerInfo.IBusinessContext)
                 S.SetRelated(Me, "BusinessContext", value)
