@@ -145,5 +145,68 @@ namespace BackEnd.Tests
             var ex = Assert.Throws<DataServiceException>(() => Program.Run("CalculateShippingAndTaxForCart", new CalculateShippingAndTaxForCartInput { MasterCustomerId = "000999", SubCustomerId = 0 }));
             Assert.Contains("could not find shopping cart item(s)", ex.Message);
         }
+
+        static string Cards(string customer)
+        {
+            return string.Join(";", Rows("CustomerCreditCards", "MasterCustomerId = '" + customer + "'").Select(r => r["CustomerCreditCardProfileId"] + ":" + r["CCReferenceDecrypted"] + ":" + ((DateTime)r["CCExpirationDate"]).ToString("yyyy-MM") + ":" + r["CCCity"]));
+        }
+
+        [Fact]
+        public void AddCustomerCreditCard_puts_the_new_card_in_place_of_the_customers_only_card()
+        {
+            var input = new CustomerCreditCardInput { MasterCustomerId = "000200", SubCustomerId = 0, ReceiptType = "MC", CreditCardNumber = "5105105105105100", ExpirationMonth = 6, ExpirationYear = 2029, BillingAddressStreet = "9 Elm Rd", BillingAddressCity = "Toronto" };
+            Assert.True(((CustomerCreditCardOutput)Program.Run("AddCustomerCreditCard", input)).Success);
+            Assert.Equal("73:5105105105105100:2029-06:Toronto", Cards("000200"));
+        }
+
+        [Fact]
+        public void Cards_of_record_are_added_and_replaced_only_when_the_processor_approves_them()
+        {
+            var add = new NewCustomerCreditCardInput { MasterCustomerId = "000100", SubCustomerId = 0, CreditCardNumber = "4000056655665556", ExpirationMonth = 2, ExpirationYear = 2030, BillingAddressCity = "Chicago" };
+            var replace = new UpdateCustomerCreditCardInput { MasterCustomerId = "000100", SubCustomerId = 0, CustomerCreditCardProfileId = 72, CreditCardNumber = "5200828282828210" };
+            string before = Cards("000100");
+            var declined = (CustomerCreditCardOutput)Program.Run("AddNewCardToCustomerSavedCreditCardsList", add);
+            Assert.NotEqual(true, declined.Success);
+            Assert.Equal("The card processor declined the card.", declined.AddCustomerCreditCardVI.Single().Message);
+            Assert.NotEqual(true, ((CustomerCreditCardOutput)Program.Run("UpdateCustomerSavedCreditCard", replace)).Success);
+            Assert.Equal(before, Cards("000100"));
+
+            CALNENIX.API.Core.CCProcessingInterface.CardProcessor.Approve = true;
+            try
+            {
+                Assert.True(((CustomerCreditCardOutput)Program.Run("AddNewCardToCustomerSavedCreditCardsList", add)).Success);
+                Assert.True(((CustomerCreditCardOutput)Program.Run("UpdateCustomerSavedCreditCard", replace)).Success);
+            }
+            finally { CALNENIX.API.Core.CCProcessingInterface.CardProcessor.Approve = false; }
+            Assert.Equal("71:4111111111111111:2027-08:Chicago;72:5200828282828210:2028-02:Chicago;74:4000056655665556:2030-02:Chicago", Cards("000100"));
+        }
+
+        [Fact]
+        public void UpdateCustomerSavedCreditCard_changes_only_what_the_input_gives()
+        {
+            var input = new UpdateCustomerCreditCardInput { MasterCustomerId = "000100", SubCustomerId = 0, CustomerCreditCardProfileId = 71, ExpirationMonth = 9, ExpirationYear = 2029, BillingAddressCity = "Evanston" };
+            Assert.True(((CustomerCreditCardOutput)Program.Run("UpdateCustomerSavedCreditCard", input)).Success);
+            Assert.StartsWith("71:4111111111111111:2029-09:Evanston;", Cards("000100"));
+        }
+
+        [Fact]
+        public void DeleteCardFromCustomerSavedCreditCardsList_deletes_one_card_and_refuses_an_unknown_customer()
+        {
+            var input = new DeleteCustomerCreditCardInput { MasterCustomerId = "000100", SubCustomerId = 0, CustomerCreditCardProfileId = 72 };
+            Assert.True(((CustomerCreditCardOutput)Program.Run("DeleteCardFromCustomerSavedCreditCardsList", input)).Success);
+            Assert.Equal("71:4111111111111111:2027-08:Chicago", Cards("000100"));
+
+            input.MasterCustomerId = "999999";
+            var ex = Assert.Throws<DataServiceException>(() => Program.Run("DeleteCardFromCustomerSavedCreditCardsList", input));
+            Assert.Contains("Invalid customer in DeleteCustomerCreditCardInput", ex.Message);
+        }
+
+        [Fact]
+        public void MobileAddToCart_adds_the_web_product_at_the_customers_rate_structures()
+        {
+            var output = (MobileAddToCartOutput)Program.Run("MobileAddToCart", new MobileAddToCartInput { MasterCustomerId = "000200", SubCustomerId = 0, ProductId = 700, Qty = 2, RateStructure = "LIST", RateCode = "STD" });
+            var row = Rows("WebShoppingCartItems", "WebShoppingCartItemId = " + output.CartItemId).Single();
+            Assert.Equal("000200/700/INV/2/LIST/USD", string.Join("/", new[] { "MasterCustomerId", "ProductId", "Subsystem", "Quantity", "QualifiedRateStructures", "PreferredCurrency" }.Select(c => row[c])));
+        }
     }
 }
