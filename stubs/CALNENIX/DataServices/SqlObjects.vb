@@ -1,8 +1,10 @@
 ' Stand-in: the platform's SQL request objects (CALNENIX.SqlObjects, CALNENIX.DataAccess, CALNENIX.Interfaces).
 ' No database server: a stored-procedure request is answered from the table of the stand-in database
 ' named like the procedure (further result sets: tables "<name>_2", "<name>_3", ...), keeping the rows
-' whose columns equal the values of the parameters that name them ('@'/'p' prefixes ignored). A
-' SimpleRequest keeps its SQL text as given and is answered from the table named like the request.
+' whose columns equal the values of the parameters that name them ('@'/'p' prefixes ignored); a parameter
+' whose column the schema requires (no minOccurs="0") must be supplied. A SimpleRequest keeps its SQL
+' text as given and is answered from the table named like the request, keeping the rows its WHERE
+' conditions (column = value, column IN (values), joined by AND) select.
 ' Insert and update requests write their table.
 Imports System.Data
 
@@ -302,6 +304,10 @@ Namespace CALNENIX.StandIn
                         Select(Function(p) New KeyValuePair(Of String, Object)(p.Name, p.Value))
                     res.DataSet = Answer(sp.StoredProcedureName, inputs)
                     If Not Database.Data.Tables.Contains(sp.StoredProcedureName) Then res.ValidationMessages.Add("No data for procedure " & sp.StoredProcedureName & ".")
+                    For Each p As SqlObjects.StoredProcedureParameterItem In sp.InvocationParameters
+                        Dim c As DataColumn = If(p.IsInput AndAlso p.Value Is Nothing AndAlso Database.Data.Tables.Contains(sp.StoredProcedureName), Column(Database.Data.Tables(sp.StoredProcedureName), p.Name), Nothing)
+                        If c IsNot Nothing AndAlso Not c.AllowDBNull Then res.ValidationMessages.Add("Procedure or function '" & sp.StoredProcedureName & "' expects parameter '" & p.Name & "', which was not supplied.")
+                    Next
                     ' output parameters take the column of the same name of the first row
                     For Each p As SqlObjects.StoredProcedureParameterItem In sp.InvocationParameters
                         If p.Direction = SqlObjects.StoredProcedureParameterDirection.Input Then Continue For
@@ -312,6 +318,7 @@ Namespace CALNENIX.StandIn
                 Case TypeOf request Is DataAccess.SimpleRequest
                     Dim s As DataAccess.SimpleRequest = CType(request, DataAccess.SimpleRequest)
                     res.DataSet = Answer(s.RequestName, Pairs(s.Parameters))
+                    If res.DataSet.Tables.Count > 0 Then Where(res.DataSet.Tables(0), s.Sql)
                 Case TypeOf request Is SqlObjects.InsertRequest
                     Dim ins As SqlObjects.InsertRequest = CType(request, SqlObjects.InsertRequest)
                     Dim t As DataTable = Table(ins.TableName, ins.QueryParameters)
@@ -350,6 +357,24 @@ Namespace CALNENIX.StandIn
             Next
             Return t
         End Function
+
+        ''' <summary>Drops the rows that the SQL text's WHERE conditions (column = value, column IN (values),
+        ''' joined by AND) do not select; a condition on a column the table lacks selects every row.</summary>
+        Private Shared Sub Where(ByVal t As DataTable, ByVal sql As String)
+            Dim m As Text.RegularExpressions.Match = Text.RegularExpressions.Regex.Match(If(sql, ""), "\bWHERE\b(.*?)(\bORDER\s+BY\b|\bGROUP\s+BY\b|$)", Text.RegularExpressions.RegexOptions.IgnoreCase Or Text.RegularExpressions.RegexOptions.Singleline)
+            If Not m.Success Then Return
+            For Each cond As String In Text.RegularExpressions.Regex.Split(m.Groups(1).Value, "\bAND\b(?=(?:[^']*'[^']*')*[^']*$)", Text.RegularExpressions.RegexOptions.IgnoreCase)
+                Dim c As Text.RegularExpressions.Match = Text.RegularExpressions.Regex.Match(cond, "^\s*\(?\s*(\w+)\s*(?:=|\bIN\b)\s*\(?(.*?)\)?\s*\)?\s*$", Text.RegularExpressions.RegexOptions.IgnoreCase Or Text.RegularExpressions.RegexOptions.Singleline)
+                If Not c.Success OrElse Not t.Columns.Contains(c.Groups(1).Value) Then Continue For
+                Dim values As New List(Of String)
+                For Each v As Text.RegularExpressions.Match In Text.RegularExpressions.Regex.Matches(c.Groups(2).Value, "'((?:[^']|'')*)'|([^,\s]+)")
+                    values.Add(If(v.Groups(1).Success, v.Groups(1).Value.Replace("''", "'"), v.Groups(2).Value))
+                Next
+                For Each r As DataRow In t.Select()
+                    If Not values.Any(Function(v) Same(r(c.Groups(1).Value), v)) Then t.Rows.Remove(r)
+                Next
+            Next
+        End Sub
 
         Private Shared Function Pairs(ByVal parameters As Object) As IEnumerable(Of KeyValuePair(Of String, Object))
             Dim list As New List(Of KeyValuePair(Of String, Object))
