@@ -2,7 +2,8 @@
 //   DataServicesHost.exe [db=FILE] <Operation> <input.xml>     runs the operation on the input entity (DataContract XML)
 //   DataServicesHost.exe GenerateICSFile <icsid>     prints the calendar text of one invitation
 //   DataServicesHost.exe Upload <workflowId> <workflowName> <shoppingCartItemId> <dataFile>
-// Settings (database file, organisation, paths) come from App.config.
+// Settings (database file, organisation, paths) come from App.config; when the database's SSO web service
+// URL is on this machine, the sign-in stand-in (stubs/SSOService) is opened there.
 using System;
 using System.Collections.Generic;
 using System.IO;
@@ -70,6 +71,7 @@ namespace DataServicesHost
         public static BusinessEntity Run(string operation, BusinessEntity input)
         {
             var manager = (IServiceOperationManager)Activator.CreateInstance(FindOperation(operation), true);
+            SSOService.Service.StartFor(CALNENIX.Global.InterfaceParameters.GetParamDetailValue("SSO", "SSO", "SSO WEB SERVICE URL"));
             return manager.DoProcess(new MemoryStateProvider(), input);
         }
 
