@@ -1,0 +1,189 @@
+using System;
+using System.Data;
+using System.IO;
+using System.Linq;
+using CALNENIX.StandIn;
+using DataServicesHost;
+using Milerel.DataServices.Common.Exceptions;
+using Milerel.DataServices.Common.Interfaces;
+using Milerel.DataServices.EF.Model.OBNORA.DataModel;
+using Xunit;
+
+namespace BackEnd.Tests
+{
+    /// <summary>Sign-in and customer profile operations, run through the host's dispatch on a copy of
+    /// data/sso.xml; the SSO calls reach the sign-in stand-in over SOAP at the address that file names.</summary>
+    public class SsoTests : IDisposable
+    {
+        readonly string _database = Path.Combine(Path.GetTempPath(), "BackEnd.Tests." + Guid.NewGuid().ToString("N") + ".xml");
+
+        public SsoTests()
+        {
+            File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data/sso.xml"), _database);
+            Database.File = _database;
+        }
+
+        public void Dispose()
+        {
+            File.Delete(_database);
+        }
+
+        static T Run<T>(string operation, BusinessEntity input) where T : BusinessEntity
+        {
+            return (T)Program.Run(operation, input);
+        }
+
+        static DataRow Row(string table, string column, string value)
+        {
+            return Database.Data.Tables[table].Rows.Cast<DataRow>().Single(r => (string)r[column] == value);
+        }
+
+        [Fact]
+        public void Authenticate_answers_true()
+        {
+            Assert.True(Run<GeneralBooleanOutput>("Authenticate", new UserIdInput { UserId = "jdoe" }).ReturnValue);
+        }
+
+        [Fact]
+        public void CheckIfEmailExistsInSSO_finds_only_a_known_address()
+        {
+            Assert.True(Run<GeneralBooleanOutput>("CheckIfEmailExistsInSSO", new EmailInput { EmailId = "asmith@example.org" }).ReturnValue);
+            Assert.False(Run<GeneralBooleanOutput>("CheckIfEmailExistsInSSO", new EmailInput { EmailId = "nobody@example.org" }).ReturnValue);
+        }
+
+        [Fact]
+        public void CheckIfUserIdExistsInSSO_finds_only_a_known_user()
+        {
+            Assert.True(Run<GeneralBooleanOutput>("CheckIfUserIdExistsInSSO", new UserIdInput { UserId = "jdoe" }).ReturnValue);
+            Assert.False(Run<GeneralBooleanOutput>("CheckIfUserIdExistsInSSO", new UserIdInput { UserId = "jdoe2" }).ReturnValue);
+        }
+
+        [Fact]
+        public void GetCustomerInfoFromTokenInSSO_gives_the_token_holders_identifier()
+        {
+            var output = Run<GetCustomerInfoFromTokenInSSOOutput>("GetCustomerInfoFromTokenInSSO",
+                new GetCustomerInfoFromTokenInSSOInput { CustomerToken = "TK-22B0C4", VendorUsername = "MOBILEAPP", VendorPassword = "Mobile77x" });
+            Assert.Equal("000000100002|0", output.CustomerIdentifier);
+        }
+
+        [Fact]
+        public void GetCustomerNameFromSSO_reports_a_disabled_account()
+        {
+            var output = Run<GetCustomerNameFromSSOOutput>("GetCustomerNameFromSSO", new GetCustomerNameFromSSOInput { VendorCustomerId = "000000100003|1" });
+            Assert.Equal(new object[] { "bwayne", "bwayne@example.org", true, true },
+                new object[] { output.UserName, output.EmailAddress, output.IsUserValid, output.IsAccountDisabled });
+        }
+
+        [Fact]
+        public void GetSSOCustomerByToken_copies_name_and_email_only_for_an_existing_user()
+        {
+            var known = Run<GetSSOCustomerByTokenOutput>("GetSSOCustomerByToken", new GetSSOCustomerByTokenInput { CustomerToken = "TK-7F3A91" });
+            Assert.Equal(new object[] { true, "jdoe", "jdoe@example.org" }, new object[] { known.UserExists, known.UserName, known.Email });
+
+            var unknown = Run<GetSSOCustomerByTokenOutput>("GetSSOCustomerByToken", new GetSSOCustomerByTokenInput { CustomerToken = "TK-000000" });
+            Assert.Equal(new object[] { false, null }, new object[] { unknown.UserExists, unknown.UserName });
+        }
+
+        [Fact]
+        public void Vendor_credentials_left_empty_fall_back_to_the_configured_account_and_wrong_ones_are_refused()
+        {
+            var wrong = Run<GetSSOCustomerByTokenOutput>("GetSSOCustomerByToken",
+                new GetSSOCustomerByTokenInput { CustomerToken = "TK-7F3A91", VendorUserName = "OBNWEB", VendorPassword = "guess" });
+            Assert.False(wrong.UserExists);
+
+            var own = Run<GetSSOCustomerByTokenOutput>("GetSSOCustomerByToken",
+                new GetSSOCustomerByTokenInput { CustomerToken = "TK-7F3A91", VendorUserName = "MOBILEAPP", VendorPassword = "Mobile77x" });
+            Assert.True(own.UserExists);
+        }
+
+        [Fact]
+        public void MobileGetAutheBusinessURL_builds_the_auto_login_address_of_the_page()
+        {
+            var input = new MobileGetAutheBusinessURLInput { MasterCustomerId = "000000100001", SubCustomerId = 0, PageKey = "ShoppingCartPage", UserName = "jdoe", Password = "Secret123" };
+            string url = Run<MobileGetAutheBusinessURLOutput>("MobileGetAutheBusinessURL", input).outputURL;
+            Assert.StartsWith("http://127.0.0.1:8731/sso/AutoLogin.aspx?vi=OBN01&vt=", url);
+
+            input.VendorUserName = "MOBILEAPP"; input.VendorPassword = "Mobile77x"; input.VendorId = "MOB02"; input.VendorBlock = "MOBILE";
+            Assert.StartsWith("http://127.0.0.1:8731/sso/AutoLogin.aspx?vi=MOB02&vt=", Run<MobileGetAutheBusinessURLOutput>("MobileGetAutheBusinessURL", input).outputURL);
+
+            Assert.Null(Run<MobileGetAutheBusinessURLOutput>("MobileGetAutheBusinessURL", new MobileGetAutheBusinessURLInput { PageKey = "ShoppingCartPage" }));
+        }
+
+        [Fact]
+        public void MobileIsUserRegistered_is_true_only_for_a_registered_product()
+        {
+            Assert.True(Run<MobileIsUserRegisteredOutput>("MobileIsUserRegistered", new MobileIsUserRegisteredInput { MasterCustomerID = "000000100002", SubCustomerID = 0, ProductID = 5002 }).UserRegistered);
+            Assert.False(Run<MobileIsUserRegisteredOutput>("MobileIsUserRegistered", new MobileIsUserRegisteredInput { MasterCustomerID = "000000100002", SubCustomerID = 0, ProductID = 5001 }).UserRegistered);
+        }
+
+        [Fact]
+        public void MobileValidateUserCredentials_signs_in_and_builds_the_profile()
+        {
+            var output = Run<MobileValidateUserCredentialsOutput>("MobileValidateUserCredentials", new MobileValidateUserCredentialsInput { UserName = "jdoe", Password = "Secret123" });
+            var profile = output.Entry.Single();
+            Assert.True(output.IsValidUser);
+            Assert.Equal("000000100001-0", profile.Id);
+            Assert.Equal("000000100001|0|OBNORA|OBNORA|OBNORA", profile.UserKey);
+            Assert.Equal(new[] { "501:True:Home", "502:False:Work" }, profile.ProfileAddresses.Select(a => a.Id + ":" + a.Primary + ":" + a.TypeDesc));
+
+            var refused = Run<MobileValidateUserCredentialsOutput>("MobileValidateUserCredentials", new MobileValidateUserCredentialsInput { UserName = "jdoe", Password = "secret123" });
+            Assert.False(refused.IsValidUser);
+            Assert.Null(refused.Entry.FirstOrDefault());
+        }
+
+        [Fact]
+        public void UpdateSSOEmail_changes_the_address_and_reports_the_services_refusal()
+        {
+            var output = Run<UpdateSSOEmailOutput>("UpdateSSOEmail", new UpdateSSOEmailInput { UserName = "jdoe", CustomerEmailAddress = "jane.doe@example.org" });
+            Assert.True(output.IsUpdated);
+            Assert.Equal("jane.doe@example.org", Row("SSOUsers", "UserName", "jdoe")["Email"]);
+
+            var taken = Run<UpdateSSOEmailOutput>("UpdateSSOEmail", new UpdateSSOEmailInput { UserName = "jdoe", CustomerEmailAddress = "bwayne@example.org" });
+            Assert.Equal(new object[] { false, "Another user has this e-mail address.|", true }, new object[] { taken.IsUpdated, taken.Message, taken.operationResult });
+        }
+
+        [Fact]
+        public void UpdateSSOPassword_needs_the_old_password()
+        {
+            var wrong = Run<UpdateSSOPasswordOutput>("UpdateSSOPassword", new UpdateSSOPasswordInput { CustomerUsername = "jdoe", OldPassword = "Secret12", NewPassword = "Autumn2026" });
+            Assert.Equal(new object[] { false, "Invalid Vendor or Customer Credentials" }, new object[] { wrong.IsUpdated, wrong.Message });
+
+            var output = Run<UpdateSSOPasswordOutput>("UpdateSSOPassword", new UpdateSSOPasswordInput { CustomerUsername = "jdoe", OldPassword = "Secret123", NewPassword = "Autumn2026" });
+            Assert.True(output.IsUpdated);
+            Assert.True(Run<MobileValidateUserCredentialsOutput>("MobileValidateUserCredentials", new MobileValidateUserCredentialsInput { UserName = "jdoe", Password = "Autumn2026" }).IsValidUser);
+        }
+
+        [Fact]
+        public void UpdateSSOUsername_moves_the_email_along_with_an_email_user_name()
+        {
+            var output = Run<UpdateSSOUsernameOutput>("UpdateSSOUsername",
+                new UpdateSSOUsernameInput { CustomerEmailAddress = "asmith@example.org", OldUserName = "asmith@example.org", NewUserName = "anna.smith@example.org" });
+            Assert.Equal(new object[] { true, "Username successfully updated" }, new object[] { output.IsUpdated, output.Message });
+            Assert.Equal("anna.smith@example.org", Row("SSOUsers", "UserName", "anna.smith@example.org")["Email"]);
+
+            Run<UpdateSSOUsernameOutput>("UpdateSSOUsername", new UpdateSSOUsernameInput { CustomerEmailAddress = "jdoe@example.org", OldUserName = "jdoe", NewUserName = "janedoe" });
+            Assert.Equal("jdoe@example.org", Row("SSOUsers", "UserName", "janedoe")["Email"]);
+        }
+
+        [Fact]
+        public void UpdateNameDemographic_changes_only_the_given_fields_and_needs_a_customer_number()
+        {
+            var output = Run<SaveCustomerOutput>("UpdateNameDemographic",
+                new UpdateNameDemographicInput { MasterCustomerId = "000000100001", SubCustomerId = 0, FirstName = "Janet", PrimaryJobTitle = "Chief Engineer", BirthDate = new DateTime(1984, 3, 9) });
+            Assert.Equal("000000100001", output.MasterCustomerId);
+            DataRow customer = Row("Customers", "MasterCustomerId", "000000100001");
+            Assert.Equal(new object[] { "Janet", "Doe", "Chief Engineer", new DateTime(1984, 3, 9) },
+                new[] { customer["FirstName"], customer["LastName"], customer["PrimaryJobTitle"], customer["BirthDate"] });
+
+            var ex = Assert.Throws<RuntimeException>(() => Program.Run("UpdateNameDemographic", new UpdateNameDemographicInput { FirstName = "Janet" }));
+            Assert.Equal("Customer number is empty", ex.Message);
+        }
+
+        [Fact]
+        public void AddUpdateSocialEngagementData_runs_the_procedure()
+        {
+            var input = new AddUpdateSocialEngagementDataInput { MasterCustomerId = "000000100001", SubCustomerId = 0, SocialScoreTypeCode = "KLOUT", SocialScoreTypeSubCode = "SCORE", SocialScore = "85" };
+            Assert.True(Run<GeneralBooleanOutput>("AddUpdateSocialEngagementData", input).ReturnValue);
+        }
+    }
+}
