@@ -157,13 +157,14 @@ Namespace CALNENIX.API.Core
             Return CType(Activator.CreateInstance(ItemType, New Object() {CType(Me, IBusinessObjectCollection), row}), BusinessObject)
         End Function
 
-        ''' <summary>Loads the rows of the table whose columns equal every filter value.</summary>
+        ''' <summary>Loads the rows of the table whose columns equal every filter value and that meet its SQL conditions.</summary>
         Public Overridable Sub Fill() Implements IBusinessObjectCollection.Fill
             _items.Clear()
             Dim t As DataTable = Table(False)
             If t Is Nothing Then Return
+            Dim sqlRows As HashSet(Of DataRow) = StandIn.RequestAnswer.SqlRows(t, _filter.SqlConditions)
             For Each r As DataRow In t.Rows
-                If r.RowState = DataRowState.Deleted Then Continue For
+                If r.RowState = DataRowState.Deleted OrElse (sqlRows IsNot Nothing AndAlso Not sqlRows.Contains(r)) Then Continue For
                 Dim ok As Boolean = True
                 For Each f As FilterItem In _filter.Items
                     If Not Matches(r, ColumnFor(f.Name), f.Value) Then ok = False : Exit For

@@ -125,7 +125,7 @@ Namespace CALNENIX.API.Core
             If queryOperator.ToString().StartsWith("IsNull") OrElse queryOperator.ToString().StartsWith("IsEmpty") Then value = Nothing
             Add(name, value)
         End Sub
-        ''' <summary>A condition given as SQL text: kept as given (the stand-in database does not run SQL).</summary>
+        ''' <summary>A condition given as SQL text: Fill keeps the rows that meet it (RequestAnswer.SqlRows).</summary>
         Public Sub Add(ByVal item As FilterItem)
             If String.IsNullOrEmpty(item.Name) Then SqlConditions.Add(item.Sql) Else Items.Add(item)
         End Sub

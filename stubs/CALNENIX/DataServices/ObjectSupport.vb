@@ -204,7 +204,8 @@ Namespace CALNENIX.StandIn
         End Function
 
         ''' <summary>The child list of this name: the item's interface property of that name gives its
-        ''' collection interface (or, for an item property, the collection of that item's class).</summary>
+        ''' collection interface (or, for an item property, the collection of that item's class; without
+        ''' such a property, the collection class named like the item's class and the name).</summary>
         Public Function ChildrenByName(ByVal bo As BusinessObject, ByVal name As String) As IBusinessObjectCollection
             Dim st As ItemState = State(bo)
             Dim o As Object = Nothing
@@ -223,6 +224,21 @@ Namespace CALNENIX.StandIn
                     If bc.Filter.Count > 0 Then bc.Fill()
                 End If
                 c = bc
+            ElseIf p Is Nothing Then
+                ' a list the interfaces do not name: the collection class named like the item's class and the list
+                Dim g As Type = bo.GetType()
+                Do While g IsNot Nothing AndAlso Not (g.Namespace & ".").StartsWith("CALNENIX.API.Generated.")
+                    g = g.BaseType
+                Loop
+                Dim ct As Type = If(g Is Nothing, Nothing, [Global].App.GetAPITypeForClass(g.Namespace & "." & g.Name & name))
+                If ct IsNot Nothing Then
+                    Dim bc As BusinessObjectCollection = CType(ct.GetConstructor(New Type() {GetType(String), GetType(IBusinessObject)}).Invoke(New Object() {name, CType(bo, IBusinessObject)}), BusinessObjectCollection)
+                    For Each k As String In KeyColumns(TableOf(bo))
+                        bc.Filter.Add(k, bo.ColumnValue(k))
+                    Next
+                    If bc.Filter.Count > 0 Then bc.Fill()
+                    c = bc
+                End If
             End If
             st.Related("Children:" & name) = c
             Return c

@@ -2,7 +2,8 @@
 ' No database server: a stored-procedure request is answered from the table of the stand-in database
 ' named like the procedure (further result sets: tables "<name>_2", "<name>_3", ...), keeping the rows
 ' whose columns equal the values of the parameters that name them ('@'/'p' prefixes ignored). A
-' SimpleRequest keeps its SQL text as given and is answered from the table named like the request.
+' SimpleRequest is answered from the table named like the request, keeping the rows that meet the
+' conditions after its SQL text's WHERE (see SqlRows).
 ' Insert and update requests write their table.
 Imports System.Data
 
@@ -293,6 +294,26 @@ Namespace CALNENIX.StandIn
             Return result
         End Function
 
+        ''' <summary>The rows of the table that meet every SQL condition (comparisons, LIKE, IN, AND/OR, as
+        ''' DataTable.Select reads them); a column is named as in the table, or like it in upper case with
+        ''' underscores (CUS_ for Customer). Nothing when there is no condition or one names no column.</summary>
+        Public Shared Function SqlRows(ByVal t As DataTable, ByVal conditions As IEnumerable(Of String)) As HashSet(Of DataRow)
+            If conditions Is Nothing OrElse Not conditions.Any() Then Return Nothing
+            Dim flat As Func(Of String, String) = Function(x) x.Replace("_", "").ToUpperInvariant()
+            Dim expr As String = String.Join(" AND ", conditions.Select(Function(c) "(" & Text.RegularExpressions.Regex.Replace(c, "'[^']*'|[A-Za-z_][A-Za-z0-9_]*",
+                Function(m)
+                    If m.Value.StartsWith("'") OrElse {"AND", "OR", "NOT", "IN", "LIKE", "IS", "NULL"}.Contains(m.Value.ToUpperInvariant()) Then Return m.Value
+                    Dim col As DataColumn = t.Columns.Cast(Of DataColumn)().FirstOrDefault(Function(dc) dc.ColumnName = m.Value OrElse flat(dc.ColumnName) = flat(m.Value) OrElse
+                        flat(dc.ColumnName) = flat(Text.RegularExpressions.Regex.Replace(m.Value, "^CUS_", "CUSTOMER_", Text.RegularExpressions.RegexOptions.IgnoreCase)))
+                    Return If(col Is Nothing, m.Value, "[" & col.ColumnName & "]")
+                End Function) & ")"))
+            Try
+                Return New HashSet(Of DataRow)(t.Select(expr))
+            Catch ex As InvalidExpressionException
+                Return Nothing
+            End Try
+        End Function
+
         Public Shared Function Execute(ByVal request As SqlObjects.IBaseRequest) As SqlObjects.QueryResult
             Dim res As New SqlObjects.QueryResult
             Select Case True
@@ -312,6 +333,11 @@ Namespace CALNENIX.StandIn
                 Case TypeOf request Is DataAccess.SimpleRequest
                     Dim s As DataAccess.SimpleRequest = CType(request, DataAccess.SimpleRequest)
                     res.DataSet = Answer(s.RequestName, Pairs(s.Parameters))
+                    Dim where As Integer = If(s.Sql, "").IndexOf(" WHERE ", StringComparison.OrdinalIgnoreCase)
+                    If where >= 0 AndAlso res.DataSet.Tables.Count > 0 Then
+                        Dim keep As HashSet(Of DataRow) = SqlRows(res.DataSet.Tables(0), {s.Sql.Substring(where + 7)})
+                        If keep IsNot Nothing Then res.DataSet.Tables(0).Rows.Cast(Of DataRow)().Where(Function(r) Not keep.Contains(r)).ToList().ForEach(Sub(r) res.DataSet.Tables(0).Rows.Remove(r))
+                    End If
                 Case TypeOf request Is SqlObjects.InsertRequest
                     Dim ins As SqlObjects.InsertRequest = CType(request, SqlObjects.InsertRequest)
                     Dim t As DataTable = Table(ins.TableName, ins.QueryParameters)

@@ -536,6 +536,11 @@ Namespace CALNENIX.API.Generated.CustomerInfo
         Public Sub New(ByVal info As System.Runtime.Serialization.SerializationInfo, ByVal context As System.Runtime.Serialization.StreamingContext)
             MyBase.New(info, context)
         End Sub
+        ''' <summary>The customer's image id is stored in the column IMAGE_ID (operations also reach it through the row).</summary>
+        Protected Overrides Sub InitializeSchema()
+            MyBase.InitializeSchema()
+            Schema.PropertyInfoList.Add(New CALNENIX.API.Core.PropertyInfo With {.Name = "ImageId", .ColumnName = "IMAGE_ID", .Type = GetType(Long)})
+        End Sub
     End Class
 
 End Namespace
