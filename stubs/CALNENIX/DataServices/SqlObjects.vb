@@ -330,6 +330,14 @@ Namespace CALNENIX.StandIn
                         If t IsNot Nothing AndAlso t.Rows.Count > 0 AndAlso Column(t, p.Name) IsNot Nothing Then p.Value = t.Rows(0)(Column(t, p.Name))
                         res.OutputParameters.Add(p)
                     Next
+                    ' the output parameters' values also come as the table ParameterReturnValues (name, value as text)
+                    If res.OutputParameters.Count > 0 Then
+                        Dim pr As DataTable = res.DataSet.Tables.Add("ParameterReturnValues")
+                        pr.Columns.Add("ParameterName", GetType(String)) : pr.Columns.Add("ParameterValue", GetType(String))
+                        For Each p As SqlObjects.StoredProcedureParameterItem In res.OutputParameters
+                            pr.Rows.Add(p.Name, Convert.ToString(p.Value, Globalization.CultureInfo.InvariantCulture))
+                        Next
+                    End If
                 Case TypeOf request Is DataAccess.SimpleRequest
                     Dim s As DataAccess.SimpleRequest = CType(request, DataAccess.SimpleRequest)
                     res.DataSet = Answer(s.RequestName, Pairs(s.Parameters))
