@@ -327,17 +327,14 @@ Namespace CALNENIX.StandIn
                     For Each p As SqlObjects.StoredProcedureParameterItem In sp.InvocationParameters
                         If p.Direction = SqlObjects.StoredProcedureParameterDirection.Input Then Continue For
                         Dim t As DataTable = If(res.DataSet.Tables.Count > 0, res.DataSet.Tables(0), Nothing)
-                        If t IsNot Nothing AndAlso t.Rows.Count > 0 AndAlso Column(t, p.Name) IsNot Nothing Then p.Value = t.Rows(0)(Column(t, p.Name))
+                        If t IsNot Nothing AndAlso t.Rows.Count > 0 AndAlso Column(t, p.Name) IsNot Nothing Then
+                            p.Value = t.Rows(0)(Column(t, p.Name))
+                            ' the values answered also come as the table ParameterReturnValues (name, value as text)
+                            If Not res.DataSet.Tables.Contains("ParameterReturnValues") Then res.DataSet.Tables.Add("ParameterReturnValues").Columns.AddRange({New DataColumn("ParameterName"), New DataColumn("ParameterValue")})
+                            res.DataSet.Tables("ParameterReturnValues").Rows.Add(p.Name, Convert.ToString(p.Value, Globalization.CultureInfo.InvariantCulture))
+                        End If
                         res.OutputParameters.Add(p)
                     Next
-                    ' the output parameters' values also come as the table ParameterReturnValues (name, value as text)
-                    If res.OutputParameters.Count > 0 Then
-                        Dim pr As DataTable = res.DataSet.Tables.Add("ParameterReturnValues")
-                        pr.Columns.Add("ParameterName", GetType(String)) : pr.Columns.Add("ParameterValue", GetType(String))
-                        For Each p As SqlObjects.StoredProcedureParameterItem In res.OutputParameters
-                            pr.Rows.Add(p.Name, Convert.ToString(p.Value, Globalization.CultureInfo.InvariantCulture))
-                        Next
-                    End If
                 Case TypeOf request Is DataAccess.SimpleRequest
                     Dim s As DataAccess.SimpleRequest = CType(request, DataAccess.SimpleRequest)
                     res.DataSet = Answer(s.RequestName, Pairs(s.Parameters))
