@@ -2751,6 +2751,15 @@ Namespace CALNENIX.API.Generated.CustomerInfo
         End Function
     End Class
 
+    ''' <summary>The customers' primary addresses (a customer's PrimaryAddress is its row here).</summary>
+    <Serializable()>
+    Partial Public Class PrimaryAddresses
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+    End Class
+
     <Serializable()>
     Partial Public Class PrimaryAddress
         Inherits Global.CALNENIX.API.Core.BusinessObject
