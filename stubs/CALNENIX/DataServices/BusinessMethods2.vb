@@ -218,12 +218,20 @@ Namespace CALNENIX.StandIn
             item.Setter("CCCountryCode", card.CountryCode)
         End Sub
 
-        ''' <summary>A new address detail of the customer (its first one is primary).</summary>
+        ''' <summary>A new address detail of the customer (its first one is primary), with a new address.</summary>
         Public Function Customer_CreateDefaultAddress(ByVal customer As BusinessObject) As API.CustomerInfo.ICustomerAddressDetail
             Dim details As IBusinessObjectCollection = ChildrenByName(customer, "AddressDetails")
             If details Is Nothing Then Return Nothing
             Dim d As IBusinessObject = details.AddNew()
             d.Setter("PrioritySeq", If(details.Count = 1, 0, details.Count - 1))
+            ' and the new address it details (numbered like the other addresses)
+            Dim addresses As BusinessObjectCollection = CollectionFor(GetType(API.CustomerInfo.ICustomerAddress), customer)
+            If addresses IsNot Nothing Then
+                Dim a As IBusinessObject = AddNew(addresses)
+                a.Setter("MasterCustomerId", customer.Getter("MasterCustomerId")) : a.Setter("SubCustomerId", customer.Getter("SubCustomerId"))
+                d.Setter("CustomerAddressId", a.Getter("CustomerAddressId"))
+                SetRelated(d, "Address", a)
+            End If
             Return CType(d, API.CustomerInfo.ICustomerAddressDetail)
         End Function
 
