@@ -314,6 +314,13 @@ Namespace CALNENIX.StandIn
             End Try
         End Function
 
+        ''' <summary>Keeps the rows that meet the conditions after the SQL text's WHERE.</summary>
+        Private Shared Sub KeepWhere(ByVal t As DataTable, ByVal sql As String)
+            Dim where As Integer = If(sql, "").IndexOf(" WHERE ", StringComparison.OrdinalIgnoreCase)
+            Dim keep As HashSet(Of DataRow) = If(where < 0, Nothing, SqlRows(t, {sql.Substring(where + 7)}))
+            If keep IsNot Nothing Then t.Rows.Cast(Of DataRow)().Where(Function(r) Not keep.Contains(r)).ToList().ForEach(Sub(r) t.Rows.Remove(r))
+        End Sub
+
         Public Shared Function Execute(ByVal request As SqlObjects.IBaseRequest) As SqlObjects.QueryResult
             Dim res As New SqlObjects.QueryResult
             Select Case True
@@ -327,22 +334,21 @@ Namespace CALNENIX.StandIn
                     For Each p As SqlObjects.StoredProcedureParameterItem In sp.InvocationParameters
                         If p.Direction = SqlObjects.StoredProcedureParameterDirection.Input Then Continue For
                         Dim t As DataTable = If(res.DataSet.Tables.Count > 0, res.DataSet.Tables(0), Nothing)
-                        If t IsNot Nothing AndAlso t.Rows.Count > 0 AndAlso Column(t, p.Name) IsNot Nothing Then
-                            p.Value = t.Rows(0)(Column(t, p.Name))
-                            ' the values answered also come as the table ParameterReturnValues (name, value as text)
-                            If Not res.DataSet.Tables.Contains("ParameterReturnValues") Then res.DataSet.Tables.Add("ParameterReturnValues").Columns.AddRange({New DataColumn("ParameterName"), New DataColumn("ParameterValue")})
-                            res.DataSet.Tables("ParameterReturnValues").Rows.Add(p.Name, Convert.ToString(p.Value, Globalization.CultureInfo.InvariantCulture))
-                        End If
+                        If t IsNot Nothing AndAlso t.Rows.Count > 0 AndAlso Column(t, p.Name) IsNot Nothing Then p.Value = t.Rows(0)(Column(t, p.Name))
                         res.OutputParameters.Add(p)
                     Next
+                    ' as the platform does, the output values also come back as the table ParameterReturnValues
+                    If res.OutputParameters.Count > 0 Then
+                        Dim prv As DataTable = res.DataSet.Tables.Add("ParameterReturnValues")
+                        prv.Columns.Add("ParameterName", GetType(String)) : prv.Columns.Add("ParameterValue", GetType(String))
+                        For Each p As SqlObjects.StoredProcedureParameterItem In res.OutputParameters
+                            prv.Rows.Add(p.Name, Convert.ToString(p.Value, Globalization.CultureInfo.InvariantCulture))
+                        Next
+                    End If
                 Case TypeOf request Is DataAccess.SimpleRequest
                     Dim s As DataAccess.SimpleRequest = CType(request, DataAccess.SimpleRequest)
                     res.DataSet = Answer(s.RequestName, Pairs(s.Parameters))
-                    Dim where As Integer = If(s.Sql, "").IndexOf(" WHERE ", StringComparison.OrdinalIgnoreCase)
-                    If where >= 0 AndAlso res.DataSet.Tables.Count > 0 Then
-                        Dim keep As HashSet(Of DataRow) = SqlRows(res.DataSet.Tables(0), {s.Sql.Substring(where + 7)})
-                        If keep IsNot Nothing Then res.DataSet.Tables(0).Rows.Cast(Of DataRow)().Where(Function(r) Not keep.Contains(r)).ToList().ForEach(Sub(r) res.DataSet.Tables(0).Rows.Remove(r))
-                    End If
+                    If res.DataSet.Tables.Count > 0 Then KeepWhere(res.DataSet.Tables(0), s.Sql)
                 Case TypeOf request Is SqlObjects.InsertRequest
                     Dim ins As SqlObjects.InsertRequest = CType(request, SqlObjects.InsertRequest)
                     Dim t As DataTable = Table(ins.TableName, ins.QueryParameters)
