@@ -2,8 +2,7 @@
 ' No database server: a stored-procedure request is answered from the table of the stand-in database
 ' named like the procedure (further result sets: tables "<name>_2", "<name>_3", ...), keeping the rows
 ' whose columns equal the values of the parameters that name them ('@'/'p' prefixes ignored). A
-' SimpleRequest is answered from the table named like the request, keeping the rows that meet the
-' conditions after its SQL text's WHERE (see SqlRows).
+' SimpleRequest keeps its SQL text as given and is answered from the table named like the request.
 ' Insert and update requests write their table.
 Imports System.Data
 
@@ -314,7 +313,7 @@ Namespace CALNENIX.StandIn
             End Try
         End Function
 
-        ''' <summary>Keeps the rows that meet the conditions after the SQL text's WHERE.</summary>
+        ''' <summary>Keeps the rows of a SimpleRequest's table that meet the conditions after its SQL text's WHERE.</summary>
         Private Shared Sub KeepWhere(ByVal t As DataTable, ByVal sql As String)
             Dim where As Integer = If(sql, "").IndexOf(" WHERE ", StringComparison.OrdinalIgnoreCase)
             Dim keep As HashSet(Of DataRow) = If(where < 0, Nothing, SqlRows(t, {sql.Substring(where + 7)}))
@@ -348,7 +347,6 @@ Namespace CALNENIX.StandIn
                 Case TypeOf request Is DataAccess.SimpleRequest
                     Dim s As DataAccess.SimpleRequest = CType(request, DataAccess.SimpleRequest)
                     res.DataSet = Answer(s.RequestName, Pairs(s.Parameters))
-                    If res.DataSet.Tables.Count > 0 Then KeepWhere(res.DataSet.Tables(0), s.Sql)
                 Case TypeOf request Is SqlObjects.InsertRequest
                     Dim ins As SqlObjects.InsertRequest = CType(request, SqlObjects.InsertRequest)
                     Dim t As DataTable = Table(ins.TableName, ins.QueryParameters)
@@ -375,6 +373,7 @@ Namespace CALNENIX.StandIn
                     res.DataSet = New DataSet
                     res.ValidationMessages.Add("Unknown request.")
             End Select
+            If TypeOf request Is DataAccess.SimpleRequest AndAlso res.DataSet.Tables.Count > 0 Then KeepWhere(res.DataSet.Tables(0), CType(request, DataAccess.SimpleRequest).Sql)
             res.Success = res.ValidationMessages.Count = 0
             Return res
         End Function
