@@ -295,6 +295,33 @@ Namespace CALNENIX.StandIn
             Return result
         End Function
 
+        ''' <summary>The rows of the table that meet every SQL condition (comparisons, LIKE, IN, AND/OR, as
+        ''' DataTable.Select reads them); a column is named as in the table, or like it in upper case with
+        ''' underscores (CUS_ for Customer). Nothing when there is no condition or one names no column.</summary>
+        Public Shared Function SqlRows(ByVal t As DataTable, ByVal conditions As IEnumerable(Of String)) As HashSet(Of DataRow)
+            If conditions Is Nothing OrElse Not conditions.Any() Then Return Nothing
+            Dim flat As Func(Of String, String) = Function(x) x.Replace("_", "").ToUpperInvariant()
+            Dim expr As String = String.Join(" AND ", conditions.Select(Function(c) "(" & Text.RegularExpressions.Regex.Replace(c, "'[^']*'|[A-Za-z_][A-Za-z0-9_]*",
+                Function(m)
+                    If m.Value.StartsWith("'") OrElse {"AND", "OR", "NOT", "IN", "LIKE", "IS", "NULL"}.Contains(m.Value.ToUpperInvariant()) Then Return m.Value
+                    Dim col As DataColumn = t.Columns.Cast(Of DataColumn)().FirstOrDefault(Function(dc) dc.ColumnName = m.Value OrElse flat(dc.ColumnName) = flat(m.Value) OrElse
+                        flat(dc.ColumnName) = flat(Text.RegularExpressions.Regex.Replace(m.Value, "^CUS_", "CUSTOMER_", Text.RegularExpressions.RegexOptions.IgnoreCase)))
+                    Return If(col Is Nothing, m.Value, "[" & col.ColumnName & "]")
+                End Function) & ")"))
+            Try
+                Return New HashSet(Of DataRow)(t.Select(expr))
+            Catch ex As InvalidExpressionException
+                Return Nothing
+            End Try
+        End Function
+
+        ''' <summary>Keeps the rows of a SimpleRequest's table that meet the conditions after its SQL text's WHERE.</summary>
+        Private Shared Sub KeepWhere(ByVal t As DataTable, ByVal sql As String)
+            Dim where As Integer = If(sql, "").IndexOf(" WHERE ", StringComparison.OrdinalIgnoreCase)
+            Dim keep As HashSet(Of DataRow) = If(where < 0, Nothing, SqlRows(t, {sql.Substring(where + 7)}))
+            If keep IsNot Nothing Then t.Rows.Cast(Of DataRow)().Where(Function(r) Not keep.Contains(r)).ToList().ForEach(Sub(r) t.Rows.Remove(r))
+        End Sub
+
         Public Shared Function Execute(ByVal request As SqlObjects.IBaseRequest) As SqlObjects.QueryResult
             Dim res As New SqlObjects.QueryResult
             Select Case True
@@ -315,6 +342,14 @@ Namespace CALNENIX.StandIn
                         If t IsNot Nothing AndAlso t.Rows.Count > 0 AndAlso Column(t, p.Name) IsNot Nothing Then p.Value = t.Rows(0)(Column(t, p.Name))
                         res.OutputParameters.Add(p)
                     Next
+                    ' as the platform does, the output values also come back as the table ParameterReturnValues
+                    If res.OutputParameters.Count > 0 Then
+                        Dim prv As DataTable = res.DataSet.Tables.Add("ParameterReturnValues")
+                        prv.Columns.Add("ParameterName", GetType(String)) : prv.Columns.Add("ParameterValue", GetType(String))
+                        For Each p As SqlObjects.StoredProcedureParameterItem In res.OutputParameters
+                            prv.Rows.Add(p.Name, Convert.ToString(p.Value, Globalization.CultureInfo.InvariantCulture))
+                        Next
+                    End If
                 Case TypeOf request Is DataAccess.SimpleRequest
                     Dim s As DataAccess.SimpleRequest = CType(request, DataAccess.SimpleRequest)
                     res.DataSet = Answer(s.RequestName, Pairs(s.Parameters))
@@ -345,6 +380,7 @@ Namespace CALNENIX.StandIn
                     res.DataSet = New DataSet
                     res.ValidationMessages.Add("Unknown request.")
             End Select
+            If TypeOf request Is DataAccess.SimpleRequest AndAlso res.DataSet.Tables.Count > 0 Then KeepWhere(res.DataSet.Tables(0), CType(request, DataAccess.SimpleRequest).Sql)
             res.Success = res.ValidationMessages.Count = 0
             Return res
         End Function
