@@ -106,6 +106,25 @@ Namespace CALNENIX.StandIn
             Return CType(line, IOrderDetail)
         End Function
 
+        ''' <summary>The order's calculation, run when calculations are no longer deferred: each line with a
+        ''' product but no price yet takes the product's subsystem and codes, its unit price (the given base
+        ''' unit price, else the price of its rate structure and rate code) and the total for its quantity.</summary>
+        Public Sub OrderMaster_Calculate(ByVal om As BusinessObject)
+            For Each d As BusinessObject In CType(om, IOrderMaster).Details
+                If d.ColumnValue("ActualUnitPrice") IsNot Nothing OrElse Value(Of Long)(d, "ProductId") = 0 Then Continue For
+                Dim product As DataRow = FirstRow("Products", "ProductId", Value(Of Long)(d, "ProductId"))
+                If product Is Nothing Then Continue For
+                For Each c As String In New String() {"Subsystem", "ProductCode", "ProductTypeCode"}
+                    If product.Table.Columns.Contains(c) AndAlso d.ColumnValue(c) Is Nothing Then d.Setter(c, product(c))
+                Next
+                If d.ColumnValue("LineStatusCode") Is Nothing Then d.Setter("LineStatusCode", "A")
+                Dim price As DataRow = PriceRow(Value(Of Long)(d, "ProductId"), If(Value(Of String)(d, "RateStructure"), Value(Of String)(om, "RateStructure")), Value(Of String)(d, "RateCode"))
+                Dim unit As Decimal = If(Value(Of Decimal)(d, "BaseUnitPrice") > 0D, Value(Of Decimal)(d, "BaseUnitPrice"), If(price Is Nothing, 0D, CDec(price("Price"))))
+                d.Setter("ActualUnitPrice", unit)
+                d.Setter("ActualTotalAmount", unit * Math.Max(1, Value(Of Integer)(d, "OrderQuantity")))
+            Next
+        End Sub
+
         ''' <summary>The price row of a product for a rate structure and rate code (the first listed when
         ''' they are not given).</summary>
         Public Function PriceRow(ByVal productId As Long, ByVal rateStructure As String, ByVal rateCode As String) As DataRow

@@ -29,8 +29,8 @@ Namespace CALNENIX.StandIn
         ''' <summary>The property's value as T: Nothing (and DBNull) give T's default; a code gives its code.
         ''' A "...CodeString" property reads the column of its "...Code" property.</summary>
         Public Function Value(Of T)(ByVal bo As BusinessObject, ByVal name As String) As T
-            If Not IsColumn(bo, ColumnName(name)) Then Return Extra(Of T)(bo, name)
-            Dim v As Object = bo.Getter(ColumnName(name))
+            If Not IsColumn(bo, ColumnName(bo, name)) Then Return Extra(Of T)(bo, name)
+            Dim v As Object = bo.Getter(ColumnName(bo, name))
             Return ConvertTo(Of T)(v)
         End Function
 
@@ -58,9 +58,17 @@ Namespace CALNENIX.StandIn
             Return name
         End Function
 
+        ''' <summary>As ColumnName; the text accessor "XString" of a code X reads column X where the table has X but not XString.</summary>
+        Public Function ColumnName(ByVal bo As BusinessObject, ByVal name As String) As String
+            Dim c As String = ColumnName(name)
+            Dim t As DataTable = If(bo.Row Is Nothing, Nothing, bo.Row.Table)
+            If t IsNot Nothing AndAlso c.EndsWith("String", StringComparison.Ordinal) AndAlso Not t.Columns.Contains(c) AndAlso t.Columns.Contains(c.Substring(0, c.Length - 6)) Then Return c.Substring(0, c.Length - 6)
+            Return c
+        End Function
+
         ''' <summary>Writes the property's column; a property the table has no column for is kept with the item.</summary>
         Public Sub SetValue(ByVal bo As BusinessObject, ByVal name As String, ByVal value As Object, ByVal ParamArray rest As Object())
-            If IsColumn(bo, ColumnName(name)) Then bo.Setter(ColumnName(name), value) Else SetExtra(bo, name, value)
+            If IsColumn(bo, ColumnName(bo, name)) Then bo.Setter(ColumnName(bo, name), value) Else SetExtra(bo, name, value)
         End Sub
 
         ''' <summary>The key of a parameterized property's value: its name and arguments.</summary>

@@ -2604,6 +2604,7 @@ Namespace CALNENIX.API.Generated.OrderInfo
             End Get
             Set(ByVal value As Boolean)
                 S.SetValue(Me, "DeferOrderCalculations", value)
+                If Not value Then S.OrderMaster_Calculate(Me)
             End Set
         End Property
         Private Property IOrderMaster_Details As Global.CALNENIX.API.OrderInfo.IOrderDetails Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.Details
