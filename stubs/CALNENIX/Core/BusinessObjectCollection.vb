@@ -150,7 +150,11 @@ Namespace CALNENIX.API.Core
         Private Function ColumnFor(ByVal name As String) As String
             Dim p As IPropertyInfo = If(Schema Is Nothing, Nothing, Schema.PropertyInfoList(name))
             If p IsNot Nothing AndAlso Not String.IsNullOrEmpty(p.ColumnName) Then Return p.ColumnName
-            Return name
+            Dim t As DataTable = Table(False)
+            If t Is Nothing OrElse t.Columns.Contains(name) OrElse Not name.Contains("_") Then Return name
+            ' a database column name (ORDER_NO) names the property's column (OrderNumber)
+            Dim bare As String = String.Join("", name.Split("_"c).Select(Function(s) If(String.Equals(s, "NO", StringComparison.OrdinalIgnoreCase), "Number", s)))
+            Return If(t.Columns.Contains(bare), t.Columns(bare).ColumnName, name)
         End Function
 
         Private Function NewItem(ByVal row As DataRow) As BusinessObject

@@ -140,32 +140,54 @@ Namespace CALNENIX.StandIn
             Return ARReceipt_RetrieveCreditCardOfRecord(CType(receipts(0), BusinessObject), profileId) <> ""
         End Function
 
-        ''' <summary>Moves payment from one order to another.</summary>
+        ''' <summary>Moves payment from one order to another; the transfer is saved with the receipt.</summary>
         Public Function ARReceipt_CreateReceiptTransferOrderToOrder(ByVal receipt As BusinessObject, ByVal fromOrder As String, ByVal toOrder As String) As Boolean?
             SetValue(receipt, "XferOrderNumberFrom", fromOrder)
             SetValue(receipt, "XferOrderNumberTo", toOrder)
-            Return True
+            Return SaveContainer(receipt)
         End Function
 
-        ''' <summary>Moves an amount from one order line to another.</summary>
+        ''' <summary>Moves an amount (0: the whole receipt) from one order line to another; saved with the receipt.</summary>
         Public Function ARReceipt_CreateReceiptTransferLineLevel(ByVal receipt As BusinessObject, ByVal fromOrder As String, ByVal fromLine As Integer, ByVal toOrder As String, ByVal toLine As Integer, ByVal amount As Decimal) As Boolean?
             SetValue(receipt, "XferOrderNumberFrom", fromOrder) : SetValue(receipt, "XferOrderLineNumberFrom", fromLine)
             SetValue(receipt, "XferOrderNumberTo", toOrder) : SetValue(receipt, "XferOrderLineNumberTo", toLine)
-            SetValue(receipt, "ActualAmount", amount)
-            Return True
+            If amount <> 0D Then SetValue(receipt, "ActualAmount", amount)
+            Return SaveContainer(receipt)
         End Function
 
-        ''' <summary>The order lines the receipt pays: kept with the receipt, their amounts added to its amount.</summary>
-        Public Sub ARReceipt_AddOrderLineToPayWithReceipt(ByVal receipt As BusinessObject, ByVal lines As Object, Optional ByVal amount As Object = Nothing)
+        Private Function SaveContainer(ByVal bo As BusinessObject) As Boolean
+            Dim c As BusinessObjectCollection = TryCast(bo.Container, BusinessObjectCollection)
+            Return c Is Nothing OrElse c.Save()
+        End Function
+
+        ''' <summary>The order lines the receipt pays ((order number, line number) pairs, or one order number and
+        ''' its line number): kept with the receipt, each line's open balance (ActualTotalAmount less
+        ''' PaidAmount of its OrderDetails row) added to the receipt's amount, the currency of its order taken.</summary>
+        Public Sub ARReceipt_AddOrderLineToPayWithReceipt(ByVal receipt As BusinessObject, ByVal lines As Object, Optional ByVal lineNumber As Object = Nothing)
             Dim paid As List(Of Object) = Held(Of List(Of Object))(receipt, "LinesToPay")
-            If TypeOf lines Is IEnumerable AndAlso Not TypeOf lines Is String Then paid.AddRange(CType(lines, IEnumerable).Cast(Of Object)()) Else paid.Add(lines)
-            If amount IsNot Nothing Then SetValue(receipt, "ActualAmount", Value(Of Decimal)(receipt, "ActualAmount") + ConvertTo(Of Decimal)(amount))
+            If TypeOf lines Is String Then lines = New Tuple(Of String, Integer)() {Tuple.Create(CStr(lines), ConvertTo(Of Integer)(lineNumber))}
+            Dim all As List(Of Object) = If(TypeOf lines Is IEnumerable, CType(lines, IEnumerable).Cast(Of Object)().ToList(), New List(Of Object) From {lines})
+            paid.AddRange(all)
+            For Each l As Tuple(Of String, Integer) In all.OfType(Of Tuple(Of String, Integer))()
+                Dim t As DataTable = Database.Data.Tables("OrderDetails")
+                Dim row As DataRow = If(t Is Nothing, Nothing, t.Select().FirstOrDefault(Function(r) System.Convert.ToString(r("OrderNumber")) = l.Item1 AndAlso System.Convert.ToString(r("OrderLineNumber")) = CStr(l.Item2)))
+                If row Is Nothing Then Continue For
+                Dim balance As Decimal = ConvertTo(Of Decimal)(row("ActualTotalAmount")) - If(t.Columns.Contains("PaidAmount"), ConvertTo(Of Decimal)(row("PaidAmount")), 0D)
+                SetValue(receipt, "ActualAmount", Value(Of Decimal)(receipt, "ActualAmount") + balance)
+                Dim order As DataRow = FirstRow("OrderMasters", "OrderNumber", l.Item1)
+                If String.IsNullOrEmpty(Value(Of String)(receipt, "CurrencyCode")) AndAlso order IsNot Nothing AndAlso order.Table.Columns.Contains("CurrencyCode") Then SetValue(receipt, "CurrencyCode", order("CurrencyCode"))
+            Next
         End Sub
 
-        ''' <summary>The line's card information takes the customer's card of record of this profile.</summary>
+        ''' <summary>The line's card information takes the customer's card of record of this profile (the
+        ''' customer of the information, else the bill-to customer of its order).</summary>
         Public Sub OrderDetailCCInfo_RetrieveCreditCardOfRecord(ByVal info As Object, ByVal profileId As Long, ByVal receiptType As String, Optional ByVal other As Object = Nothing)
             Dim bo As BusinessObject = TryCast(info, BusinessObject)
             If bo Is Nothing Then Return
+            Dim order As DataRow = FirstRow("OrderMasters", "OrderNumber", Value(Of String)(bo, "OrderNumber"))
+            If String.IsNullOrEmpty(Value(Of String)(bo, "MasterCustomerId")) AndAlso order IsNot Nothing Then
+                SetValue(bo, "MasterCustomerId", order("BillMasterCustomerId")) : SetValue(bo, "SubCustomerId", order("BillSubCustomerId"))
+            End If
             Dim row As DataRow = CardOfRecord(Value(Of String)(bo, "MasterCustomerId"), Value(Of Integer)(bo, "SubCustomerId"), profileId)
             If row Is Nothing Then Return
             SetValue(bo, "CustomerCreditCardProfileId", profileId)
