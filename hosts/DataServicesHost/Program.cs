@@ -69,6 +69,13 @@ namespace DataServicesHost
 
         public static BusinessEntity Run(string operation, BusinessEntity input)
         {
+            // the operations run inside a web request of the data-service host (its cache, its request)
+            if (System.Web.HttpContext.Current == null)
+            {
+                AppDomain.CurrentDomain.SetData(".appPath", AppDomain.CurrentDomain.BaseDirectory);
+                AppDomain.CurrentDomain.SetData(".appVPath", "/");
+                System.Web.HttpContext.Current = new System.Web.HttpContext(new System.Web.HttpRequest("", "http://127.0.0.1/", ""), new System.Web.HttpResponse(TextWriter.Null));
+            }
             var manager = (IServiceOperationManager)Activator.CreateInstance(FindOperation(operation), true);
             return manager.DoProcess(new MemoryStateProvider(), input);
         }
