@@ -1,7 +1,8 @@
 ' Stand-in: the platform's SQL request objects (CALNENIX.SqlObjects, CALNENIX.DataAccess, CALNENIX.Interfaces).
 ' No database server: a stored-procedure request is answered from the table of the stand-in database
 ' named like the procedure (further result sets: tables "<name>_2", "<name>_3", ...), keeping the rows
-' whose columns equal the values of the parameters that name them ('@'/'p' prefixes ignored). A
+' whose columns equal the values of the parameters that name them ('@'/'p' prefixes ignored); output
+' parameters take the first row's column of their name and come back in a table PARAMETERRETURNVALUES. A
 ' SimpleRequest keeps its SQL text as given and is answered from the table named like the request.
 ' Insert and update requests write their table.
 Imports System.Data
@@ -309,6 +310,14 @@ Namespace CALNENIX.StandIn
                         If t IsNot Nothing AndAlso t.Rows.Count > 0 AndAlso Column(t, p.Name) IsNot Nothing Then p.Value = t.Rows(0)(Column(t, p.Name))
                         res.OutputParameters.Add(p)
                     Next
+                    ' the platform also returns the output parameters as a table (name, value)
+                    If res.OutputParameters.Count > 0 Then
+                        Dim pr As DataTable = res.DataSet.Tables.Add("PARAMETERRETURNVALUES")
+                        pr.Columns.Add("PARAMETER_NAME") : pr.Columns.Add("PARAMETER_VALUE", GetType(Object))
+                        For Each p As SqlObjects.StoredProcedureParameterItem In res.OutputParameters
+                            pr.Rows.Add(p.Name, p.Value)
+                        Next
+                    End If
                 Case TypeOf request Is DataAccess.SimpleRequest
                     Dim s As DataAccess.SimpleRequest = CType(request, DataAccess.SimpleRequest)
                     res.DataSet = Answer(s.RequestName, Pairs(s.Parameters))
