@@ -249,6 +249,8 @@ Namespace CALNENIX.StandIn
                     For Each p As String In prefixes
                         If p.EndsWith("To") Then prefixes.Add(p.Substring(0, p.Length - 2)) : Exit For
                     Next
+                    ' an item of the owner's own table is named by the columns with the property's prefix
+                    If c.TableName = TableOf(bo) Then prefixes.Remove("")
                     For Each p As String In prefixes
                         Dim vals As Object() = keys.Select(Function(k) bo.ColumnValue(p & k)).ToArray()
                         If vals.Any(Function(v) v Is Nothing) Then Continue For
