@@ -2,7 +2,7 @@
 ' No database server: a stored-procedure request is answered from the table of the stand-in database
 ' named like the procedure (further result sets: tables "<name>_2", "<name>_3", ...), keeping the rows
 ' whose columns equal the values of the parameters that name them ('@'/'p' prefixes ignored); output
-' parameters take the first row's column of their name and come back in a table PARAMETERRETURNVALUES. A
+' parameters take the first row's column of their name and come back in a table ParameterReturnValues. A
 ' SimpleRequest keeps its SQL text as given and is answered from the table named like the request.
 ' Insert and update requests write their table.
 Imports System.Data
@@ -267,7 +267,7 @@ Namespace CALNENIX.StandIn
         ''' <summary>The tables named like the request (and its further result sets), each with the rows the
         ''' given input values select.</summary>
         Public Shared Function Answer(ByVal name As String, ByVal inputs As IEnumerable(Of KeyValuePair(Of String, Object))) As DataSet
-            Dim result As New DataSet(name)
+            Dim result As New DataSet() ' named NewDataSet, as a filled data set is
             Dim db As DataSet = Database.Data
             Dim names As New List(Of String) From {name}
             Dim i As Integer = 2
@@ -312,8 +312,8 @@ Namespace CALNENIX.StandIn
                     Next
                     ' the platform also returns the output parameters as a table (name, value)
                     If res.OutputParameters.Count > 0 Then
-                        Dim pr As DataTable = res.DataSet.Tables.Add("PARAMETERRETURNVALUES")
-                        pr.Columns.Add("PARAMETER_NAME") : pr.Columns.Add("PARAMETER_VALUE", GetType(Object))
+                        Dim pr As DataTable = res.DataSet.Tables.Add("ParameterReturnValues")
+                        pr.Columns.Add("ParameterName") : pr.Columns.Add("ParameterValue", GetType(Object))
                         For Each p As SqlObjects.StoredProcedureParameterItem In res.OutputParameters
                             pr.Rows.Add(p.Name, p.Value)
                         Next
