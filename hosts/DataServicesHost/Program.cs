@@ -74,7 +74,11 @@ namespace DataServicesHost
             {
                 AppDomain.CurrentDomain.SetData(".appPath", AppDomain.CurrentDomain.BaseDirectory);
                 AppDomain.CurrentDomain.SetData(".appVPath", "/");
+                // the web runtime puts in its own configuration system (Mono): the settings stay the program's
+                FieldInfo configSystem = typeof(System.Configuration.ConfigurationManager).GetField("configSystem", BindingFlags.NonPublic | BindingFlags.Static);
+                object settings = configSystem?.GetValue(null);
                 System.Web.HttpContext.Current = new System.Web.HttpContext(new System.Web.HttpRequest("", "http://127.0.0.1/", ""), new System.Web.HttpResponse(TextWriter.Null));
+                configSystem?.SetValue(null, settings);
             }
             var manager = (IServiceOperationManager)Activator.CreateInstance(FindOperation(operation), true);
             return manager.DoProcess(new MemoryStateProvider(), input);

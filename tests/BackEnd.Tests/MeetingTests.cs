@@ -1,0 +1,328 @@
+using System;
+using System.Data.Services;
+using System.IO;
+using System.Linq;
+using DataServicesHost;
+using Milerel.DataServices.Serialization;
+using Milerel.DataServices.EF.Model.OBNORA.DataModel;
+using Xunit;
+using Base = Milerel.DataServices.EF.Model.Base.DataModel;
+using Dto = Milerel.DataServices.Business.Base.DTOs;
+
+namespace BackEnd.Tests
+{
+    /// <summary>Meeting, exhibitor, award and committee operations, each run through the host's dispatch
+    /// on a copy of the host's meeting database (data/meeting.xml).</summary>
+    public class MeetingTests : IDisposable
+    {
+        readonly string _database = Path.Combine(Path.GetTempPath(), "BackEnd.Tests." + Guid.NewGuid().ToString("N") + ".xml");
+
+        public MeetingTests()
+        {
+            File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data/meeting.xml"), _database);
+            CALNENIX.StandIn.Database.File = _database;
+        }
+
+        public void Dispose()
+        {
+            File.Delete(_database);
+        }
+
+        static T Run<T>(string operation, Milerel.DataServices.Common.Interfaces.BusinessEntity input)
+        {
+            return (T)(object)Program.Run(operation, input);
+        }
+
+        // ---- meetings
+
+        [Fact]
+        public void GenerateICSFile_prints_the_calendar_of_the_invitation()
+        {
+            var output = new StringWriter();
+            var stdout = Console.Out;
+            Console.SetOut(output);
+            try { Assert.Equal(0, Program.Main(new[] { "db=" + _database, "GenerateICSFile", "ICS-811" })); }
+            finally { Console.SetOut(stdout); }
+            Assert.Contains("SUMMARY:Opening keynote", output.ToString());
+        }
+
+        [Fact]
+        public void GetExhibitorProductForMeeting_finds_the_exhibition_of_the_meeting()
+        {
+            var output = Run<GetExhibitorForMeetingProductOutput>("GetExhibitorProductForMeeting", new GetExhibitorForMeetingProductInput { MeetingProductId = 812 });
+            Assert.Equal(912, output.ExhibitorProductId);
+            Assert.Equal("EXPO27-TABLE", output.ProductCode);
+        }
+
+        [Fact]
+        public void GetHotelReservationURL_prefers_a_new_reservation()
+        {
+            var output = Run<GeneralStringOutput>("GetHotelReservationURL", new OrderLine { OrderNumber = "2000810", OrderLineNumber = 1 });
+            Assert.Equal("https://127.0.0.1/hotel/R-78", output.ReturnValue);
+        }
+
+        [Fact]
+        public void GetMeetingQuickInfo_prices_for_the_customer_and_refuses_an_unknown_product()
+        {
+            var output = Run<GetMeetingQuickInfoOutput>("GetMeetingQuickInfo", new GetMeetingQuickInfoInput { ProductID = 810, MasterCustomerID = "000000100234", SubCustomerID = 0, CurrencyCode = "USD" });
+            Assert.Equal("Spring Summit 2027", output.ProductName);
+            Assert.Equal(350m, output.YourPrice);
+            Assert.Equal("$", output.CurrencySymbol);
+
+            var ex = Assert.Throws<DataServiceException>(() => Program.Run("GetMeetingQuickInfo", new GetMeetingQuickInfoInput { ProductID = 999, CurrencyCode = "USD" }));
+            Assert.Contains("Product is not a valid product", ex.Message);
+        }
+
+        [Fact]
+        public void GetMeetingSessionDateList_and_Dates_spread_each_session_over_its_days()
+        {
+            var list = Run<GetMeetingSessionDateListOutput>("GetMeetingSessionDateList", new GetMeetingSessionsInput { MeetingProductId = 810 });
+            var dates = Run<GetMeetingSessionDatesOutput>("GetMeetingSessionDates", new GetMeetingSessionDatesInput { MeetingProductId = 810 });
+            var days = new DateTime?[] { new DateTime(2027, 5, 12), new DateTime(2027, 5, 13), new DateTime(2027, 5, 14) };
+            Assert.Equal(days, list.StartDates.Select(d => d.SessionDate));
+            Assert.Equal(days, dates.SessionDates.Select(d => d.SessionDate));
+        }
+
+        [Fact]
+        public void GetMeetingSessionTracks_lists_the_tracks()
+        {
+            var output = Run<GetMeetingSessionTracksOutput>("GetMeetingSessionTracks", new GetMeetingSessionTracksInput());
+            Assert.Equal(new[] { "CLIN", "RES", "LEAD" }, output.SessionTracks.Select(t => t.TrackCode));
+        }
+
+        [Fact]
+        public void GetMeetingSessions_lists_the_sessions_of_the_day_with_their_presenters()
+        {
+            var output = Run<GetMeetingSessionsOutput>("GetMeetingSessions", new GetMeetingSessionsInput { MeetingProductId = 810, DateToSearch = new DateTime(2027, 5, 12) });
+            Assert.Equal(2, output.SessionCount);
+            var keynote = output.Sessions.First();
+            Assert.Equal(new[] { "Dr. Ana Ruiz", "Tom Becker" }, keynote.SessionPresenterList.Select(p => p.LabelName));
+            Assert.Equal("09:00 AM - 10:30 AM", keynote.SessionStartEndTime);
+            Assert.True(output.Sessions.Last().SoldOut);
+        }
+
+        [Fact]
+        public void MobileGetMeetingAgenda_takes_current_session_and_meeting_times()
+        {
+            var output = Run<MobileGetMeetingAgendaOutput>("MobileGetMeetingAgenda", new MobileGetMeetingAgendaInput { MeetingID = 810, MasterCustomerID = "000000100234", SubCustomerID = 0 });
+            var agenda = output.AgendaList.ToList();
+            Assert.Equal(new DateTime(2027, 5, 12, 9, 30, 0), agenda[0].StartDate);
+            Assert.Equal("Cafe", agenda[1].Location);
+            Assert.Equal("Harbor Hotel", agenda[2].Location);
+        }
+
+        [Fact]
+        public void MobileGetMeetingListing_and_its_second_version_build_the_calendar()
+        {
+            var input = new MobileGetMeetingListingInput { MasterCustomerId = "000000100234", SubCustomerId = 0, IsMember = true };
+            var calendar = Run<MobileGetMeetingListingOutput>("MobileGetMeetingListing", input).ICalMeetingList.Single();
+            Assert.Equal(2m, calendar.TotalCount);
+            var summit = calendar.EventList.First();
+            Assert.Equal("M", summit.EventType);
+            Assert.Equal(350m, summit.YourPrice);
+            Assert.Equal(new DateTime(2027, 5, 12, 12, 0, 0), summit.UTCStartDateTime);
+            Assert.Equal(@"\, Austin\, Room 4B", calendar.EventList.Last().Location);
+
+            var second = Run<Dto.MobileGetMeetingListingOutput1>("MobileGetMeetingListing1", input).ICalMeetingList.Single();
+            Assert.Equal(2, second.EventList.Count);
+        }
+
+        [Fact]
+        public void MobileGetMeetingSessionList_and_its_second_version_group_rows_by_session()
+        {
+            var input = new MobileGetMeetingSessionListInput { MeetingID = 810, IsMember = true, StartIndex = 1, MasterCustomerId = "000000100234", SubCustomerId = 0 };
+            var output = Run<MobileGetMeetingSessionListOutput>("MobileGetMeetingSessionList", input);
+            Assert.Equal(3, output.TotalResults);
+            var keynote = output.SessionList.First();
+            Assert.Equal(2, keynote.Speakers.Count);
+            Assert.Equal(new[] { "LEAD", "RES" }, keynote.Track.Select(t => t.Tracks));
+            Assert.Equal(60m, output.SessionList.Last().Price);
+
+            var second = Run<Dto.MobileGetMeetingSessionListOutput1>("MobileGetMeetingSessionList1", input);
+            Assert.Equal(2, second.SessionList.Count);
+            Assert.Equal(2, second.SessionDates.Count);
+        }
+
+        [Fact]
+        public void MobileGetSessionDetail_prices_the_session_for_the_customer()
+        {
+            var output = Run<MobileGetSessionDetailOutput>("MobileGetSessionDetail", new MobileGetSessionDetailInput { sessionID = 8101, MasterCustomerId = "000000100234", SubCustomerId = 0 });
+            Assert.Equal(25m, output.SessionDetail.First().YourPrice);
+            Assert.Equal("MEMBER", output.SessionDetail.First().YourPriceRateStructure);
+        }
+
+        [Fact]
+        public void MobileGetSessionList_lists_member_sessions_with_speakers()
+        {
+            var output = Run<MobileGetSessionListOutput>("MobileGetSessionList", new MobileGetSessionListInput { MeetingID = 810, IsMember = true, StartIndex = 0, ItemsPerPage = 10 });
+            Assert.Equal(new long?[] { 8101, 8102 }, output.SessionList.Select(s => s.SessionID));
+            Assert.Equal(2, output.SessionList.First().SpeakerList.Count);
+            Assert.Equal(2, output.TotalResults);
+        }
+
+        [Fact]
+        public void MobileGetStaffList_lists_the_staff_of_the_default_organization()
+        {
+            var output = Run<MobileGetStaffListOutput>("MobileGetStaffList", new MobileGetStaffListInput());
+            Assert.Equal(new[] { "STAFF01", "STAFF02" }, output.StaffList.Select(s => s.StaffId));
+        }
+
+        [Fact]
+        public void MobileSearchMeetingRegistrants_finds_the_registrants_of_the_meeting()
+        {
+            var output = Run<MobileSearchMeetingRegistrantsOutput>("MobileSearchMeetingRegistrants", new MobileSearchMeetingRegistrantsInput { ProductID = 810, MasterCustomerID = "000000100234", IsStaffMember = true, ItemsPerPage = 10 });
+            Assert.Equal(2, output.TotalResults);
+            Assert.Equal("http://127.0.0.1/images/customers/7101.profile.png", output.MeetingRegistrantsList.First().ImageURL);
+        }
+
+        // ---- exhibitors
+
+        [Fact]
+        public void MobileGetExhibitorData_and_its_second_version_fold_rows_per_exhibitor()
+        {
+            var input = new MobileGetExhibitorDataInput { XbtID = 910, XbtParentProduct = "EXPO27", XbtProductCode = "EXPO27-BOOTH" };
+            var acme = Run<MobileGetExhibitorDataOutput>("MobileGetExhibitorData", input).ExhibitorList.First();
+            Assert.Equal(new long?[] { 51, 52 }, acme.Contacts.Select(c => c.ID));
+            Assert.Equal(new long?[] { 61, 62 }, acme.Products.Select(p => p.ID));
+            Assert.Equal("http://127.0.0.1/logos/acme.png", acme.ExhibitorLogoImageURL);
+
+            var second = Program.Run("MobileGetExhibitorData1", input).ToSerializedXml();
+            Assert.Contains("<MobileGetExhibitorDataOutput1", second);
+            Assert.Contains("<Name>Beta Labs</Name>", second);
+        }
+
+        [Fact]
+        public void MobileGetExhibitorDetail_gives_contacts_products_and_signage()
+        {
+            var output = Run<MobileGetExhibitorDetailOutput>("MobileGetExhibitorDetail", new MobileGetExhibitorDetailInput { XbtID = 910, MasterCustomerId = "000000300501", SubCustomerId = 0 });
+            Assert.Equal("ACME MEDICAL", output.ExhibitorName);
+            Assert.Equal(2, output.XBTContacts.Count);
+            Assert.Equal(2, output.XBTProducts.Count);
+        }
+
+        [Fact]
+        public void MobileGetExhibitorListing_joins_product_texts_per_exhibitor()
+        {
+            var output = Program.Run("MobileGetExhibitorListing", new MobileGetExhibitorListingInput { XbtID = 910 }).ToSerializedXml();
+            Assert.Contains("<SearchText>Open MRI scanner Open MRI scanner Low-dose CT</SearchText>", output);
+            Assert.Contains("<SearchText>Pipettes</SearchText>", output);
+        }
+
+        [Fact]
+        public void UpdateBoothInformation_refuses_an_input_without_order_number()
+        {
+            var ex = Assert.Throws<DataServiceException>(() => Program.Run("UpdateBoothInformation", new UpdateBoothInfoInput()));
+            Assert.Equal("Order number is empty", ex.Message);
+        }
+
+        // ---- awards
+
+        [Fact]
+        public void DeleteNomination_removes_the_nominee_nothing_else_refers_to()
+        {
+            Assert.True(Run<GeneralBooleanOutput>("DeleteNomination", new DeleteNominationInput { NominationId = 4402 }).ReturnValue);
+            var db = CALNENIX.StandIn.Database.Data;
+            Assert.Equal(new object[] { 3301L }, db.Tables["AwardNominees"].Select().Select(r => r["AwardNomineeId"]));
+            Assert.Equal(2, db.Tables["AwardNomineeNominations"].Select().Length);
+        }
+
+        [Fact]
+        public void DeleteNominationAttachment_deletes_one_document_and_refuses_an_unknown_one()
+        {
+            Assert.True(Run<GeneralBooleanOutput>("DeleteNominationAttachment", new DeleteNominationAttachmentInput { NominationId = 4401, AttachmentId = 5502 }).ReturnValue);
+            Assert.Equal(new object[] { 5501L, 5503L }, CALNENIX.StandIn.Database.Data.Tables["AwardNomineeDocuments"].Select().Select(r => r["AwardNomineeDocumentId"]));
+
+            var ex = Assert.Throws<DataServiceException>(() => Program.Run("DeleteNominationAttachment", new DeleteNominationAttachmentInput { NominationId = 4401, AttachmentId = 5509 }));
+            Assert.Equal("Nomination attachment #5509 not found", ex.Message);
+        }
+
+        [Fact]
+        public void GetAwardsProgramNavigationBar_builds_type_category_and_subcategory_headers()
+        {
+            var items = Run<GetAwardsProgramNavigationBarOutput>("GetAwardsProgramNavigationBar", new GetAwardsProgramNavigationBarInput()).NavigationItems.ToList();
+            Assert.Equal(new[] { "HONOR", "HONOR/RES", "HONOR/CLIN", "HONOR/CLIN/NURSE", "HONOR/CLIN/78", "GRANT", "GRANT/80" },
+                items.Select(i => string.Join("/", new object[] { i.ProgramTypeCode, i.ProgramCategoryCode, i.ProgramCategorySubcode ?? (object)i.AwardId }.Where(x => x != null))));
+        }
+
+        [Fact]
+        public void GetCustomerNominations_prices_each_award_fee()
+        {
+            var output = Run<GetCustomerNominationsOutput>("GetCustomerNominations", new GetCustomerNominationsInput { MasterCustomerId = "000000100234", PageNumber = 1, PageSize = 10, CurrencyCode = "USD", RateStructuresString = "MEMBER,LIST" });
+            Assert.Equal(2, output.TotalCount);
+            Assert.Equal(new decimal?[] { 30m, 0m }, output.NominationItems.Select(n => n.AwardNominationFee));
+        }
+
+        [Fact]
+        public void GetCustomerReviews_pages_the_reviews_with_their_award_fee()
+        {
+            var output = Run<GetCustomerReviewsOutput>("GetCustomerReviews", new GetCustomerReviewsInput { MasterCustomerId = "000000100777", SubCustomerId = 0, PageNumber = 1, PageSize = 10, CurrencyCode = "USD", RateStructuresString = "LIST" });
+            Assert.Equal(2, output.TotalCount);
+            Assert.Equal(new decimal?[] { 50m, 0m }, output.ReviewItems.Select(r => r.AwardNominationFee));
+        }
+
+        // ---- committees and directory
+
+        [Fact]
+        public void GetCommRoster_lists_the_current_members()
+        {
+            var output = Run<CommitteeRoster>("GetCommRoster", new CommitteeRosterInput { CommitteeMasterCustomerId = "000000900001", CommitteeSubCustomerId = 0 });
+            Assert.Equal(new[] { "Doe, Jane", "Roe, Rick" }, output.Items.Select(i => i.LastFirstName));
+            Assert.Equal(2, output.TotalItems);
+        }
+
+        [Fact]
+        public void GetCommitteeDefaults_gives_structures_and_the_members_employer()
+        {
+            var output = Run<GetCommitteeDefaultsOutput>("GetCommitteeDefaults", new GetCommitteeDefaultsInput { CommitteeMasterCustomerId = "000000900001", MemberMasterCustomerId = "000000100234", MemberSubCustomerId = 0 });
+            Assert.Equal(new[] { "MEMBER", "CHAIR" }, output.StructureList.Select(s => s.PositionCode));
+            Assert.Equal("City Hospital", output.RepresentsLabelName);
+            Assert.Equal("000000500001", output.RepresentingMasterCustomerId);
+        }
+
+        [Fact]
+        public void GetCusCommunicationMethodList_describes_each_preferred_method()
+        {
+            var output = Run<GetCusCommunicationMethodListOutput>("GetCusCommunicationMethodList", new GetCusCommunicationMethodListInput { MasterCustomerId = "000000100234", SubCustomerId = 0 });
+            Assert.Equal(new[] { "E-mail", "Text message" }, output.CommunicationMethodList.Select(m => m.Description));
+        }
+
+        [Fact]
+        public void GetMemberDirectorySearch_shows_the_result_columns_and_query_string()
+        {
+            var input = new GetMemberDirectorySearchInput { DirectoryId = 7, StartIndex = 1, PageSize = 10, SpecificAddress = "" };
+            input.Params.Add(new GetMemberDirectorySearchParam { ParamName = "IP_SEARCH_TEXT", ParamValue = "MA" });
+            input.Params.Add(new GetMemberDirectorySearchParam { ParamName = "IP_IDENTITY_MCID", ParamValue = "000000100234" });
+            var output = Run<GetMemberDirectorySearchOutput>("GetMemberDirectorySearch", input);
+            Assert.Equal(2, output.TotalCount);
+            var first = output.Rows.First();
+            Assert.Equal("mcid=000000100234&scid=0", first.OutputQueryString);
+            Assert.Equal(new[] { "Jane Doe", "Boston" }, first.Results.Select(r => r.ResultValue));
+        }
+
+        [Fact]
+        public void GetMemberDirectoryStructure_reads_fields_and_their_options()
+        {
+            var output = (Base.GetMemberDirectoryStructureOutput)Program.Run("GetMemberDirectoryStructure", new Base.GetMemberDirectoryStructureInput { DirectoryId = 7 });
+            Assert.Equal("Member Directory", output.DirectoryTitle);
+            Assert.Equal(new[] { 0, 2, 2 }, output.Fields.Select(f => f.Options.Count));
+        }
+
+        [Fact]
+        public void GetSubgroupRoster_lists_the_chapter_members()
+        {
+            var output = Run<SubgroupRoster>("GetSubgroupRoster", new SubgroupRosterInput { SegmentOwnerMasterCustomerId = "000000900010", SegmentOwnerSubCustomerId = 0 });
+            Assert.Equal(new[] { "Regular Membership", "Student Membership" }, output.Items.Select(i => i.Membership));
+        }
+
+        [Fact]
+        public void MobileDeleteCommunication_deletes_a_secondary_channel_and_refuses_a_primary_one()
+        {
+            var output = Run<MobileGetProfileOutput>("MobileDeleteCommunication", new MobileDeleteCommunicationInput { MasterCustomerID = "000000100234", SubCustomerID = 0, CommunicationId = "PHONE,CELL" });
+            Assert.NotNull(output.Entry);
+            Assert.Equal(3, CALNENIX.StandIn.Database.Data.Tables["CustomerCommunications"].Select().Length);
+
+            var ex = Assert.Throws<DataServiceException>(() => Program.Run("MobileDeleteCommunication", new MobileDeleteCommunicationInput { MasterCustomerID = "000000100234", SubCustomerID = 0, CommunicationId = "PHONE,WORK" }));
+            Assert.Contains("Cannot delete a primary communication record.", ex.Message);
+        }
+    }
+}
