@@ -209,8 +209,16 @@ namespace BackEnd.Tests
         }
 
         [Fact]
-        public void UpdateBoothInformation_refuses_an_input_without_order_number()
+        public void UpdateBoothInformation_assigns_the_first_booth_and_refuses_a_missing_order_number()
         {
+            var input = new UpdateBoothInfoInput { OrderNumber = "2000811", OrderLineNumber = 2 };
+            input.BoothInfo.Add(new BoothItem { BoothNumber = "A-12", Location = "Hall A", Length = 10, Width = 12 });
+            input.BoothInfo.Add(new BoothItem { BoothNumber = "A-14" });
+            var output = Run<UpdateBoothInfoOutput>("UpdateBoothInformation", input);
+            Assert.Equal("A-12", output.AssignedBoothNumber);
+            Assert.Equal(1200m, output.TotalAmount);
+            Assert.Equal("Hall A", CALNENIX.StandIn.Database.Data.Tables["ExhibitionProductBooths"].Rows[0]["LocationString"]);
+
             var ex = Assert.Throws<DataServiceException>(() => Program.Run("UpdateBoothInformation", new UpdateBoothInfoInput()));
             Assert.Equal("Order number is empty", ex.Message);
         }

@@ -123,4 +123,19 @@ Namespace CALNENIX.API.Generated.ExhibitionInfo
         End Property
     End Class
 
+    ''' <summary>The list the related ExhibitionProductBooth items are read from.</summary>
+    <Serializable()>
+    Partial Public Class ExhibitionProductBooths
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+    End Class
+
 End Namespace

@@ -3521,4 +3521,19 @@ Namespace CALNENIX.API.Generated.OrderInfo
         End Function
     End Class
 
+    ''' <summary>The list the related ParentDetail items are read from.</summary>
+    <Serializable()>
+    Partial Public Class ParentDetails
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+    End Class
+
 End Namespace
