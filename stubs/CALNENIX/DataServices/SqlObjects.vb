@@ -4,7 +4,8 @@
 ' whose columns equal the values of the parameters that name them ('@'/'p' prefixes ignored); a parameter
 ' whose column the schema requires (no minOccurs="0") must be supplied. A SimpleRequest keeps its SQL
 ' text as given and is answered from the table named like the request, keeping the rows its WHERE
-' conditions (column = value, column IN (values), joined by AND) select.
+' conditions (column = value, column IN (values), joined by AND) select. Output parameters take the first
+' row's column of their name and come back in a table ParameterReturnValues too.
 ' Insert and update requests write their table.
 Imports System.Data
 
@@ -268,7 +269,7 @@ Namespace CALNENIX.StandIn
         ''' <summary>The tables named like the request (and its further result sets), each with the rows the
         ''' given input values select.</summary>
         Public Shared Function Answer(ByVal name As String, ByVal inputs As IEnumerable(Of KeyValuePair(Of String, Object))) As DataSet
-            Dim result As New DataSet(name)
+            Dim result As New DataSet() ' named NewDataSet, as a filled data set is
             Dim db As DataSet = Database.Data
             Dim names As New List(Of String) From {name}
             Dim i As Integer = 2
