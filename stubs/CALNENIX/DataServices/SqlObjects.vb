@@ -1,7 +1,8 @@
 ' Stand-in: the platform's SQL request objects (CALNENIX.SqlObjects, CALNENIX.DataAccess, CALNENIX.Interfaces).
 ' No database server: a stored-procedure request is answered from the table of the stand-in database
 ' named like the procedure (further result sets: tables "<name>_2", "<name>_3", ...), keeping the rows
-' whose columns equal the values of the parameters that name them ('@'/'p' prefixes ignored). A
+' whose columns equal the values of the parameters that name them ('@'/'p' prefixes ignored; a column
+' "IN_<parameter>" takes the parameter before a result column of the parameter's name). A
 ' SimpleRequest keeps its SQL text as given and is answered from the table named like the request.
 ' Insert and update requests write their table.
 Imports System.Data
@@ -248,6 +249,7 @@ Namespace CALNENIX.StandIn
 
         Private Shared Function Column(ByVal t As DataTable, ByVal parameter As String) As DataColumn
             Dim n As String = Bare(parameter)
+            If t.Columns.Contains("IN_" & n) Then Return t.Columns("IN_" & n)
             If t.Columns.Contains(n) Then Return t.Columns(n)
             If n.Length > 1 AndAlso (n(0) = "p"c OrElse n(0) = "P"c) AndAlso t.Columns.Contains(n.Substring(1)) Then Return t.Columns(n.Substring(1))
             Return Nothing
