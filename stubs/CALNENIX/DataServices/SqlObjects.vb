@@ -3,7 +3,9 @@
 ' named like the procedure (further result sets: tables "<name>_2", "<name>_3", ...), keeping the rows
 ' whose columns equal the values of the parameters that name them ('@'/'p' prefixes ignored; a column
 ' "IN_<parameter>" takes the parameter before a result column of the parameter's name). A
-' SimpleRequest keeps its SQL text as given and is answered from the table named like the request.
+' SimpleRequest keeps its SQL text as given and is answered from the table named like the request, or,
+' when its SQL selects FROM a function that has a table, from that table, its arguments filtering the
+' columns IN_1, IN_2, ...
 ' Insert and update requests write their table.
 Imports System.Data
 
@@ -313,7 +315,12 @@ Namespace CALNENIX.StandIn
                     Next
                 Case TypeOf request Is DataAccess.SimpleRequest
                     Dim s As DataAccess.SimpleRequest = CType(request, DataAccess.SimpleRequest)
-                    res.DataSet = Answer(s.RequestName, Pairs(s.Parameters))
+                    Dim f As System.Text.RegularExpressions.Match = System.Text.RegularExpressions.Regex.Match(If(s.Sql, ""), "FROM\s+(?:\[?dbo\]?\.)?\[?(\w+)\]?\s*\(([^)]*)\)", System.Text.RegularExpressions.RegexOptions.IgnoreCase)
+                    If f.Success AndAlso Database.Data.Tables.Contains(f.Groups(1).Value) Then
+                        res.DataSet = Answer(f.Groups(1).Value, Arguments(f.Groups(2).Value))
+                    Else
+                        res.DataSet = Answer(s.RequestName, Pairs(s.Parameters))
+                    End If
                 Case TypeOf request Is SqlObjects.InsertRequest
                     Dim ins As SqlObjects.InsertRequest = CType(request, SqlObjects.InsertRequest)
                     Dim t As DataTable = Table(ins.TableName, ins.QueryParameters)
@@ -351,6 +358,18 @@ Namespace CALNENIX.StandIn
                 If Not t.Columns.Contains(p.ColumnName) Then t.Columns.Add(p.ColumnName, If(p.Value Is Nothing, GetType(String), p.Value.GetType()))
             Next
             Return t
+        End Function
+
+        ''' <summary>A function call's arguments as pairs ("1", value), ("2", value), ...; NULL gives Nothing.</summary>
+        Private Shared Function Arguments(ByVal text As String) As IEnumerable(Of KeyValuePair(Of String, Object))
+            Dim list As New List(Of KeyValuePair(Of String, Object))
+            For Each m As System.Text.RegularExpressions.Match In System.Text.RegularExpressions.Regex.Matches(text, "\s*('(?:[^']|'')*'|[^,]*)\s*(?:,|$)")
+                If m.Index = text.Length AndAlso list.Count > 0 Then Exit For
+                Dim v As String = m.Groups(1).Value.Trim()
+                Dim value As Object = If(v.StartsWith("'"), CObj(v.Substring(1, v.Length - 2).Replace("''", "'")), If(v.Equals("NULL", StringComparison.OrdinalIgnoreCase) OrElse v = "", Nothing, CObj(v)))
+                list.Add(New KeyValuePair(Of String, Object)(CStr(list.Count + 1), value))
+            Next
+            Return list
         End Function
 
         Private Shared Function Pairs(ByVal parameters As Object) As IEnumerable(Of KeyValuePair(Of String, Object))
