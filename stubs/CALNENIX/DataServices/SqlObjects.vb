@@ -313,6 +313,14 @@ Namespace CALNENIX.StandIn
                         If t IsNot Nothing AndAlso t.Rows.Count > 0 AndAlso Column(t, p.Name) IsNot Nothing Then p.Value = t.Rows(0)(Column(t, p.Name))
                         res.OutputParameters.Add(p)
                     Next
+                    ' as the platform does, the output values also come back as the table ParameterReturnValues
+                    If res.OutputParameters.Count > 0 Then
+                        Dim prv As DataTable = res.DataSet.Tables.Add("ParameterReturnValues")
+                        prv.Columns.Add("ParameterName", GetType(String)) : prv.Columns.Add("ParameterValue", GetType(String))
+                        For Each p As SqlObjects.StoredProcedureParameterItem In res.OutputParameters
+                            prv.Rows.Add(p.Name, Convert.ToString(p.Value, Globalization.CultureInfo.InvariantCulture))
+                        Next
+                    End If
                 Case TypeOf request Is DataAccess.SimpleRequest
                     Dim s As DataAccess.SimpleRequest = CType(request, DataAccess.SimpleRequest)
                     Dim f As System.Text.RegularExpressions.Match = System.Text.RegularExpressions.Regex.Match(If(s.Sql, ""), "FROM\s+(?:\[?dbo\]?\.)?\[?(\w+)\]?\s*\(([^)]*)\)", System.Text.RegularExpressions.RegexOptions.IgnoreCase)
