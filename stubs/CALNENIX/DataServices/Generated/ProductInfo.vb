@@ -1429,6 +1429,11 @@ Namespace CALNENIX.API.Generated.ProductInfo
         Public Sub New()
             MyBase.New()
         End Sub
+        ''' <summary>A new rating's id is numbered on save.</summary>
+        Protected Overrides Sub InitializeSchema()
+            MyBase.InitializeSchema()
+            Schema.Add(New Global.CALNENIX.API.Core.LongValuePropertyInfo("ProductStarRatingId") With {.IsAutoNumbered = True})
+        End Sub
         Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
             MyBase.New(OrgId, OrgUnitId)
         End Sub
