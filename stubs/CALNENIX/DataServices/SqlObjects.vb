@@ -5,7 +5,8 @@
 ' "IN_<parameter>" takes the parameter before a result column of the parameter's name). A
 ' SimpleRequest keeps its SQL text as given and is answered from the table named like the request, or,
 ' when its SQL selects FROM a function that has a table, from that table, its arguments filtering the
-' columns IN_1, IN_2, ...
+' columns IN_1, IN_2, ...; when no table has the request's name, from the table its SQL selects FROM,
+' the SQL's comparisons of a column with a literal (alias.COLUMN = 'value') filtering its columns.
 ' Insert and update requests write their table.
 Imports System.Data
 
@@ -324,8 +325,16 @@ Namespace CALNENIX.StandIn
                 Case TypeOf request Is DataAccess.SimpleRequest
                     Dim s As DataAccess.SimpleRequest = CType(request, DataAccess.SimpleRequest)
                     Dim f As System.Text.RegularExpressions.Match = System.Text.RegularExpressions.Regex.Match(If(s.Sql, ""), "FROM\s+(?:\[?dbo\]?\.)?\[?(\w+)\]?\s*\(([^)]*)\)", System.Text.RegularExpressions.RegexOptions.IgnoreCase)
+                    Dim from As String = System.Text.RegularExpressions.Regex.Match(If(s.Sql, ""), "FROM\s+(?:\[?dbo\]?\.)?\[?(\w+)", System.Text.RegularExpressions.RegexOptions.IgnoreCase).Groups(1).Value
                     If f.Success AndAlso Database.Data.Tables.Contains(f.Groups(1).Value) Then
                         res.DataSet = Answer(f.Groups(1).Value, Arguments(f.Groups(2).Value))
+                    ElseIf Not Database.Data.Tables.Contains(s.RequestName) AndAlso from <> "" AndAlso Database.Data.Tables.Contains(from) Then
+                        Dim eq As New List(Of KeyValuePair(Of String, Object))
+                        For Each m As System.Text.RegularExpressions.Match In System.Text.RegularExpressions.Regex.Matches(s.Sql, "(?:\w+\.)?(\w+)\s*=\s*('(?:[^']|'')*'|-?\d+(?:\.\d+)?)")
+                            Dim v As String = m.Groups(2).Value
+                            eq.Add(New KeyValuePair(Of String, Object)(m.Groups(1).Value, If(v.StartsWith("'"), v.Substring(1, v.Length - 2).Replace("''", "'"), v)))
+                        Next
+                        res.DataSet = Answer(from, eq)
                     Else
                         res.DataSet = Answer(s.RequestName, Pairs(s.Parameters))
                     End If
