@@ -1194,7 +1194,7 @@ Namespace CALNENIX.API.Generated.ProductInfo
         End Property
         Private Property IProductRelation_IsEndDateValid As Boolean Implements Global.CALNENIX.API.ProductInfo.IProductRelation.IsEndDateValid
             Get
-                Return S.Value(Of Boolean)(Me, "IsEndDateValid")
+                Return S.Value(Of Date)(Me, "ExpirationDate") = Date.MinValue OrElse S.Value(Of Date)(Me, "ExpirationDate") >= Date.Today ' no end date, or not passed
             End Get
             Set(ByVal value As Boolean)
                 S.SetValue(Me, "IsEndDateValid", value)
@@ -1202,7 +1202,7 @@ Namespace CALNENIX.API.Generated.ProductInfo
         End Property
         Private Property IProductRelation_IsStartDateValid As Boolean Implements Global.CALNENIX.API.ProductInfo.IProductRelation.IsStartDateValid
             Get
-                Return S.Value(Of Boolean)(Me, "IsStartDateValid")
+                Return S.Value(Of Date)(Me, "StartDate") <= Date.Today ' begun (no start date counts as begun)
             End Get
             Set(ByVal value As Boolean)
                 S.SetValue(Me, "IsStartDateValid", value)
