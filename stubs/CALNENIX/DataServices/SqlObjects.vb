@@ -1,12 +1,8 @@
 ' Stand-in: the platform's SQL request objects (CALNENIX.SqlObjects, CALNENIX.DataAccess, CALNENIX.Interfaces).
 ' No database server: a stored-procedure request is answered from the table of the stand-in database
 ' named like the procedure (further result sets: tables "<name>_2", "<name>_3", ...), keeping the rows
-' whose columns equal the values of the parameters that name them ('@'/'p' prefixes ignored; a column
-' "IN_<parameter>" takes the parameter before a result column of the parameter's name). A
-' SimpleRequest keeps its SQL text as given and is answered from the table named like the request, or,
-' when its SQL selects FROM a function that has a table, from that table, its arguments filtering the
-' columns IN_1, IN_2, ...; when no table has the request's name, from the table its SQL selects FROM,
-' the SQL's comparisons of a column with a literal (alias.COLUMN = 'value') filtering its columns.
+' whose columns equal the values of the parameters that name them ('@'/'p' prefixes ignored). A
+' SimpleRequest keeps its SQL text as given and is answered from the table named like the request.
 ' Insert and update requests write their table.
 Imports System.Data
 
@@ -250,6 +246,41 @@ Namespace CALNENIX.StandIn
             Return name
         End Function
 
+        ''' <summary>A SimpleRequest whose SQL selects FROM a function that has a table is answered from that table,
+        ''' the function's arguments selecting on its columns IN_1, IN_2, ...; one whose name no table has, from the
+        ''' table its SQL selects FROM, its comparisons of a column with a literal (alias.COLUMN = 'value')
+        ''' selecting on the columns of that name. False when neither applies.</summary>
+        Private Shared Function FromSql(ByVal s As DataAccess.SimpleRequest, ByVal res As SqlObjects.QueryResult) As Boolean
+            Dim f As System.Text.RegularExpressions.Match = System.Text.RegularExpressions.Regex.Match(If(s.Sql, ""), "FROM\s+(?:\[?dbo\]?\.)?\[?(\w+)\]?\s*\(([^)]*)\)", System.Text.RegularExpressions.RegexOptions.IgnoreCase)
+            Dim from As String = System.Text.RegularExpressions.Regex.Match(If(s.Sql, ""), "FROM\s+(?:\[?dbo\]?\.)?\[?(\w+)", System.Text.RegularExpressions.RegexOptions.IgnoreCase).Groups(1).Value
+            If f.Success AndAlso Database.Data.Tables.Contains(f.Groups(1).Value) Then
+                res.DataSet = Answer(f.Groups(1).Value, Arguments(f.Groups(2).Value))
+            ElseIf Not Database.Data.Tables.Contains(s.RequestName) AndAlso from <> "" AndAlso Database.Data.Tables.Contains(from) Then
+                Dim eq As New List(Of KeyValuePair(Of String, Object))
+                For Each m As System.Text.RegularExpressions.Match In System.Text.RegularExpressions.Regex.Matches(s.Sql, "(?:\w+\.)?(\w+)\s*=\s*('(?:[^']|'')*'|-?\d+(?:\.\d+)?)")
+                    Dim v As String = m.Groups(2).Value
+                    eq.Add(New KeyValuePair(Of String, Object)(m.Groups(1).Value, If(v.StartsWith("'"), v.Substring(1, v.Length - 2).Replace("''", "'"), v)))
+                Next
+                res.DataSet = Answer(from, eq)
+            Else
+                Return False
+            End If
+            Return True
+        End Function
+
+        ''' <summary>A function call's arguments as pairs ("1", value), ("2", value), ...; NULL gives Nothing.</summary>
+        Private Shared Function Arguments(ByVal text As String) As IEnumerable(Of KeyValuePair(Of String, Object))
+            Dim list As New List(Of KeyValuePair(Of String, Object))
+            For Each m As System.Text.RegularExpressions.Match In System.Text.RegularExpressions.Regex.Matches(text, "\s*('(?:[^']|'')*'|[^,]*)\s*(?:,|$)")
+                If m.Index = text.Length AndAlso list.Count > 0 Then Exit For
+                Dim v As String = m.Groups(1).Value.Trim()
+                Dim value As Object = If(v.StartsWith("'"), CObj(v.Substring(1, v.Length - 2).Replace("''", "'")), If(v.Equals("NULL", StringComparison.OrdinalIgnoreCase) OrElse v = "", Nothing, CObj(v)))
+                list.Add(New KeyValuePair(Of String, Object)(CStr(list.Count + 1), value))
+            Next
+            Return list
+        End Function
+
+        ''' <summary>The column a parameter selects on: "IN_&lt;parameter&gt;" before a result column of the parameter's name.</summary>
         Private Shared Function Column(ByVal t As DataTable, ByVal parameter As String) As DataColumn
             Dim n As String = Bare(parameter)
             If t.Columns.Contains("IN_" & n) Then Return t.Columns("IN_" & n)
@@ -324,20 +355,8 @@ Namespace CALNENIX.StandIn
                     End If
                 Case TypeOf request Is DataAccess.SimpleRequest
                     Dim s As DataAccess.SimpleRequest = CType(request, DataAccess.SimpleRequest)
-                    Dim f As System.Text.RegularExpressions.Match = System.Text.RegularExpressions.Regex.Match(If(s.Sql, ""), "FROM\s+(?:\[?dbo\]?\.)?\[?(\w+)\]?\s*\(([^)]*)\)", System.Text.RegularExpressions.RegexOptions.IgnoreCase)
-                    Dim from As String = System.Text.RegularExpressions.Regex.Match(If(s.Sql, ""), "FROM\s+(?:\[?dbo\]?\.)?\[?(\w+)", System.Text.RegularExpressions.RegexOptions.IgnoreCase).Groups(1).Value
-                    If f.Success AndAlso Database.Data.Tables.Contains(f.Groups(1).Value) Then
-                        res.DataSet = Answer(f.Groups(1).Value, Arguments(f.Groups(2).Value))
-                    ElseIf Not Database.Data.Tables.Contains(s.RequestName) AndAlso from <> "" AndAlso Database.Data.Tables.Contains(from) Then
-                        Dim eq As New List(Of KeyValuePair(Of String, Object))
-                        For Each m As System.Text.RegularExpressions.Match In System.Text.RegularExpressions.Regex.Matches(s.Sql, "(?:\w+\.)?(\w+)\s*=\s*('(?:[^']|'')*'|-?\d+(?:\.\d+)?)")
-                            Dim v As String = m.Groups(2).Value
-                            eq.Add(New KeyValuePair(Of String, Object)(m.Groups(1).Value, If(v.StartsWith("'"), v.Substring(1, v.Length - 2).Replace("''", "'"), v)))
-                        Next
-                        res.DataSet = Answer(from, eq)
-                    Else
-                        res.DataSet = Answer(s.RequestName, Pairs(s.Parameters))
-                    End If
+                    If FromSql(s, res) Then Exit Select
+                    res.DataSet = Answer(s.RequestName, Pairs(s.Parameters))
                 Case TypeOf request Is SqlObjects.InsertRequest
                     Dim ins As SqlObjects.InsertRequest = CType(request, SqlObjects.InsertRequest)
                     Dim t As DataTable = Table(ins.TableName, ins.QueryParameters)
@@ -375,18 +394,6 @@ Namespace CALNENIX.StandIn
                 If Not t.Columns.Contains(p.ColumnName) Then t.Columns.Add(p.ColumnName, If(p.Value Is Nothing, GetType(String), p.Value.GetType()))
             Next
             Return t
-        End Function
-
-        ''' <summary>A function call's arguments as pairs ("1", value), ("2", value), ...; NULL gives Nothing.</summary>
-        Private Shared Function Arguments(ByVal text As String) As IEnumerable(Of KeyValuePair(Of String, Object))
-            Dim list As New List(Of KeyValuePair(Of String, Object))
-            For Each m As System.Text.RegularExpressions.Match In System.Text.RegularExpressions.Regex.Matches(text, "\s*('(?:[^']|'')*'|[^,]*)\s*(?:,|$)")
-                If m.Index = text.Length AndAlso list.Count > 0 Then Exit For
-                Dim v As String = m.Groups(1).Value.Trim()
-                Dim value As Object = If(v.StartsWith("'"), CObj(v.Substring(1, v.Length - 2).Replace("''", "'")), If(v.Equals("NULL", StringComparison.OrdinalIgnoreCase) OrElse v = "", Nothing, CObj(v)))
-                list.Add(New KeyValuePair(Of String, Object)(CStr(list.Count + 1), value))
-            Next
-            Return list
         End Function
 
         Private Shared Function Pairs(ByVal parameters As Object) As IEnumerable(Of KeyValuePair(Of String, Object))
