@@ -249,8 +249,44 @@ Namespace CALNENIX.StandIn
             Return name
         End Function
 
+        ''' <summary>A SimpleRequest whose SQL selects FROM a function that has a table is answered from that table,
+        ''' the function's arguments selecting on its columns IN_1, IN_2, ...; one whose name no table has, from the
+        ''' table its SQL selects FROM, its comparisons of a column with a literal (alias.COLUMN = 'value')
+        ''' selecting on the columns of that name. False when neither applies.</summary>
+        Private Shared Function FromSql(ByVal s As DataAccess.SimpleRequest, ByVal res As SqlObjects.QueryResult) As Boolean
+            Dim f As System.Text.RegularExpressions.Match = System.Text.RegularExpressions.Regex.Match(If(s.Sql, ""), "FROM\s+(?:\[?dbo\]?\.)?\[?(\w+)\]?\s*\(([^)]*)\)", System.Text.RegularExpressions.RegexOptions.IgnoreCase)
+            Dim from As String = System.Text.RegularExpressions.Regex.Match(If(s.Sql, ""), "FROM\s+(?:\[?dbo\]?\.)?\[?(\w+)", System.Text.RegularExpressions.RegexOptions.IgnoreCase).Groups(1).Value
+            If f.Success AndAlso Database.Data.Tables.Contains(f.Groups(1).Value) Then
+                res.DataSet = Answer(f.Groups(1).Value, Arguments(f.Groups(2).Value))
+            ElseIf Not Database.Data.Tables.Contains(s.RequestName) AndAlso from <> "" AndAlso Database.Data.Tables.Contains(from) Then
+                Dim eq As New List(Of KeyValuePair(Of String, Object))
+                For Each m As System.Text.RegularExpressions.Match In System.Text.RegularExpressions.Regex.Matches(s.Sql, "(?:\w+\.)?(\w+)\s*=\s*('(?:[^']|'')*'|-?\d+(?:\.\d+)?)")
+                    Dim v As String = m.Groups(2).Value
+                    eq.Add(New KeyValuePair(Of String, Object)(m.Groups(1).Value, If(v.StartsWith("'"), v.Substring(1, v.Length - 2).Replace("''", "'"), v)))
+                Next
+                res.DataSet = Answer(from, eq)
+            Else
+                Return False
+            End If
+            Return True
+        End Function
+
+        ''' <summary>A function call's arguments as pairs ("1", value), ("2", value), ...; NULL gives Nothing.</summary>
+        Private Shared Function Arguments(ByVal text As String) As IEnumerable(Of KeyValuePair(Of String, Object))
+            Dim list As New List(Of KeyValuePair(Of String, Object))
+            For Each m As System.Text.RegularExpressions.Match In System.Text.RegularExpressions.Regex.Matches(text, "\s*('(?:[^']|'')*'|[^,]*)\s*(?:,|$)")
+                If m.Index = text.Length AndAlso list.Count > 0 Then Exit For
+                Dim v As String = m.Groups(1).Value.Trim()
+                Dim value As Object = If(v.StartsWith("'"), CObj(v.Substring(1, v.Length - 2).Replace("''", "'")), If(v.Equals("NULL", StringComparison.OrdinalIgnoreCase) OrElse v = "", Nothing, CObj(v)))
+                list.Add(New KeyValuePair(Of String, Object)(CStr(list.Count + 1), value))
+            Next
+            Return list
+        End Function
+
+        ''' <summary>The column a parameter selects on: "IN_&lt;parameter&gt;" before a result column of the parameter's name.</summary>
         Private Shared Function Column(ByVal t As DataTable, ByVal parameter As String) As DataColumn
             Dim n As String = Bare(parameter)
+            If t.Columns.Contains("IN_" & n) Then Return t.Columns("IN_" & n)
             If t.Columns.Contains(n) Then Return t.Columns(n)
             If n.Length > 1 AndAlso (n(0) = "p"c OrElse n(0) = "P"c) AndAlso t.Columns.Contains(n.Substring(1)) Then Return t.Columns(n.Substring(1))
             Return Nothing
@@ -353,6 +389,7 @@ Namespace CALNENIX.StandIn
                     End If
                 Case TypeOf request Is DataAccess.SimpleRequest
                     Dim s As DataAccess.SimpleRequest = CType(request, DataAccess.SimpleRequest)
+                    If FromSql(s, res) Then Exit Select
                     res.DataSet = Answer(s.RequestName, Pairs(s.Parameters))
                     If res.DataSet.Tables.Count > 0 Then Where(res.DataSet.Tables(0), s.Sql)
                 Case TypeOf request Is SqlObjects.InsertRequest
