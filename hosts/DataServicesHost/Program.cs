@@ -3,7 +3,8 @@
 //                                     runs each operation on its input entity (DataContract XML), in one session
 //   DataServicesHost.exe GenerateICSFile <icsid>     prints the calendar text of one invitation
 //   DataServicesHost.exe Upload <workflowId> <workflowName> <shoppingCartItemId> <dataFile>
-// Settings (database file, organisation, paths) come from App.config.
+// Settings (database file, organisation, paths) come from App.config; when the database's SSO web service
+// URL is on this machine, the sign-in stand-in (stubs/SSOService) is opened there.
 using System;
 using System.Collections.Generic;
 using System.IO;
@@ -73,7 +74,19 @@ namespace DataServicesHost
 
         public static BusinessEntity Run(string operation, BusinessEntity input)
         {
+            // the operations run inside a web request of the data-service host (its cache, its request)
+            if (System.Web.HttpContext.Current == null)
+            {
+                AppDomain.CurrentDomain.SetData(".appPath", AppDomain.CurrentDomain.BaseDirectory);
+                AppDomain.CurrentDomain.SetData(".appVPath", "/");
+                // the web runtime puts in its own configuration system (Mono): the settings stay the program's
+                FieldInfo configSystem = typeof(System.Configuration.ConfigurationManager).GetField("configSystem", BindingFlags.NonPublic | BindingFlags.Static);
+                object settings = configSystem?.GetValue(null);
+                System.Web.HttpContext.Current = new System.Web.HttpContext(new System.Web.HttpRequest("", "http://127.0.0.1/", ""), new System.Web.HttpResponse(TextWriter.Null));
+                configSystem?.SetValue(null, settings);
+            }
             var manager = (IServiceOperationManager)Activator.CreateInstance(FindOperation(operation), true);
+            SSOService.Service.StartFor(CALNENIX.Global.InterfaceParameters.GetParamDetailValue("SSO", "SSO", "SSO WEB SERVICE URL"));
             return manager.DoProcess(Session, input);
         }
 

@@ -150,20 +150,25 @@ Namespace CALNENIX.API.Core
         Private Function ColumnFor(ByVal name As String) As String
             Dim p As IPropertyInfo = If(Schema Is Nothing, Nothing, Schema.PropertyInfoList(name))
             If p IsNot Nothing AndAlso Not String.IsNullOrEmpty(p.ColumnName) Then Return p.ColumnName
-            Return name
+            Dim t As DataTable = Table(False)
+            If t Is Nothing OrElse t.Columns.Contains(name) OrElse Not name.Contains("_") Then Return name
+            ' a database column name (ORDER_NO) names the property's column (OrderNumber)
+            Dim bare As String = String.Join("", name.Split("_"c).Select(Function(s) If(String.Equals(s, "NO", StringComparison.OrdinalIgnoreCase), "Number", s)))
+            Return If(t.Columns.Contains(bare), t.Columns(bare).ColumnName, name)
         End Function
 
         Private Function NewItem(ByVal row As DataRow) As BusinessObject
             Return CType(Activator.CreateInstance(ItemType, New Object() {CType(Me, IBusinessObjectCollection), row}), BusinessObject)
         End Function
 
-        ''' <summary>Loads the rows of the table whose columns equal every filter value.</summary>
+        ''' <summary>Loads the rows of the table whose columns equal every filter value and that meet its SQL conditions.</summary>
         Public Overridable Sub Fill() Implements IBusinessObjectCollection.Fill
             _items.Clear()
             Dim t As DataTable = Table(False)
             If t Is Nothing Then Return
+            Dim sqlRows As HashSet(Of DataRow) = StandIn.RequestAnswer.SqlRows(t, _filter.SqlConditions)
             For Each r As DataRow In t.Rows
-                If r.RowState = DataRowState.Deleted Then Continue For
+                If r.RowState = DataRowState.Deleted OrElse (sqlRows IsNot Nothing AndAlso Not sqlRows.Contains(r)) Then Continue For
                 Dim ok As Boolean = True
                 For Each f As FilterItem In _filter.Items
                     If Not Matches(r, ColumnFor(f.Name), f.Value) Then ok = False : Exit For

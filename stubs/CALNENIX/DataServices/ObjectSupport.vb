@@ -29,8 +29,8 @@ Namespace CALNENIX.StandIn
         ''' <summary>The property's value as T: Nothing (and DBNull) give T's default; a code gives its code.
         ''' A "...CodeString" property reads the column of its "...Code" property.</summary>
         Public Function Value(Of T)(ByVal bo As BusinessObject, ByVal name As String) As T
-            If Not IsColumn(bo, ColumnName(name)) Then Return Extra(Of T)(bo, name)
-            Dim v As Object = bo.Getter(ColumnName(name))
+            If Not IsColumn(bo, ColumnName(bo, name)) Then Return Extra(Of T)(bo, name)
+            Dim v As Object = bo.Getter(ColumnName(bo, name))
             Return ConvertTo(Of T)(v)
         End Function
 
@@ -58,9 +58,17 @@ Namespace CALNENIX.StandIn
             Return name
         End Function
 
+        ''' <summary>As ColumnName; the text accessor "XString" of a code X reads column X where the table has X but not XString.</summary>
+        Public Function ColumnName(ByVal bo As BusinessObject, ByVal name As String) As String
+            Dim c As String = ColumnName(name)
+            Dim t As DataTable = If(bo.Row Is Nothing, Nothing, bo.Row.Table)
+            If t IsNot Nothing AndAlso c.EndsWith("String", StringComparison.Ordinal) AndAlso Not t.Columns.Contains(c) AndAlso t.Columns.Contains(c.Substring(0, c.Length - 6)) Then Return c.Substring(0, c.Length - 6)
+            Return c
+        End Function
+
         ''' <summary>Writes the property's column; a property the table has no column for is kept with the item.</summary>
         Public Sub SetValue(ByVal bo As BusinessObject, ByVal name As String, ByVal value As Object, ByVal ParamArray rest As Object())
-            If IsColumn(bo, ColumnName(name)) Then bo.Setter(ColumnName(name), value) Else SetExtra(bo, name, value)
+            If IsColumn(bo, ColumnName(bo, name)) Then bo.Setter(ColumnName(bo, name), value) Else SetExtra(bo, name, value)
         End Sub
 
         ''' <summary>The key of a parameterized property's value: its name and arguments.</summary>
@@ -204,7 +212,8 @@ Namespace CALNENIX.StandIn
         End Function
 
         ''' <summary>The child list of this name: the item's interface property of that name gives its
-        ''' collection interface (or, for an item property, the collection of that item's class).</summary>
+        ''' collection interface (or, for an item property, the collection of that item's class; without
+        ''' such a property, the collection class named like the item's class and the name).</summary>
         Public Function ChildrenByName(ByVal bo As BusinessObject, ByVal name As String) As IBusinessObjectCollection
             Dim st As ItemState = State(bo)
             Dim o As Object = Nothing
@@ -223,6 +232,21 @@ Namespace CALNENIX.StandIn
                     If bc.Filter.Count > 0 Then bc.Fill()
                 End If
                 c = bc
+            ElseIf p Is Nothing Then
+                ' a list the interfaces do not name: the collection class named like the item's class and the list
+                Dim g As Type = bo.GetType()
+                Do While g IsNot Nothing AndAlso Not (g.Namespace & ".").StartsWith("CALNENIX.API.Generated.")
+                    g = g.BaseType
+                Loop
+                Dim ct As Type = If(g Is Nothing, Nothing, [Global].App.GetAPITypeForClass(g.Namespace & "." & g.Name & name))
+                If ct IsNot Nothing Then
+                    Dim bc As BusinessObjectCollection = CType(ct.GetConstructor(New Type() {GetType(String), GetType(IBusinessObject)}).Invoke(New Object() {name, CType(bo, IBusinessObject)}), BusinessObjectCollection)
+                    For Each k As String In KeyColumns(TableOf(bo))
+                        bc.Filter.Add(k, bo.ColumnValue(k))
+                    Next
+                    If bc.Filter.Count > 0 Then bc.Fill()
+                    c = bc
+                End If
             End If
             st.Related("Children:" & name) = c
             Return c
@@ -249,6 +273,8 @@ Namespace CALNENIX.StandIn
                     For Each p As String In prefixes
                         If p.EndsWith("To") Then prefixes.Add(p.Substring(0, p.Length - 2)) : Exit For
                     Next
+                    ' an item of the owner's own table is named by the columns with the property's prefix
+                    If c.TableName = TableOf(bo) Then prefixes.Remove("")
                     For Each p As String In prefixes
                         Dim vals As Object() = keys.Select(Function(k) bo.ColumnValue(p & k)).ToArray()
                         If vals.Any(Function(v) v Is Nothing) Then Continue For

@@ -2604,6 +2604,7 @@ Namespace CALNENIX.API.Generated.OrderInfo
             End Get
             Set(ByVal value As Boolean)
                 S.SetValue(Me, "DeferOrderCalculations", value)
+                If Not value Then S.OrderMaster_Calculate(Me)
             End Set
         End Property
         Private Property IOrderMaster_Details As Global.CALNENIX.API.OrderInfo.IOrderDetails Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.Details
@@ -3519,6 +3520,21 @@ Namespace CALNENIX.API.Generated.OrderInfo
         Private Function IUpdateableBenefitsOnSave_FirstOrDefault(ByVal p0 As Object) As Object Implements Global.CALNENIX.API.OrderInfo.IUpdateableBenefitsOnSave.FirstOrDefault
             Return Nothing
         End Function
+    End Class
+
+    ''' <summary>The list the related ParentDetail items are read from.</summary>
+    <Serializable()>
+    Partial Public Class ParentDetails
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
     End Class
 
 End Namespace
