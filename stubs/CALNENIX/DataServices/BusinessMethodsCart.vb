@@ -1,8 +1,10 @@
-' Stand-in: the order calculations the cart operations read, done on the stand-in database. A new
-' order takes its organization's currency (ApplicationOrganizations.CurrencyCode); tax is the rate of
-' the TaxRates row (CountryCode, PostalCode, TaxRate; an empty PostalCode covers the whole country) for
-' the order's ship-to place, applied to its active lines; shipping is, per active line, the Amount of
-' the ShippingRates row (CountryCode, Subsystem, Amount) of its subsystem, times the quantity.
+' Stand-in: the order calculations the cart operations read, done on the stand-in database (amounts
+' are shown in the order's currency). A new order takes its organization's currency
+' (ApplicationOrganizations.CurrencyCode); a line's tax is the rate of the TaxRates row (CountryCode,
+' PostalCode, TaxRate; an empty PostalCode covers the whole country) for the order's ship-to place,
+' applied to the line's total; its shipping is the Amount of the ShippingRates row (CountryCode,
+' Subsystem, Amount) of its subsystem, times the quantity; the order's are those of its active lines.
+' Cards of record are the customer's CustomerCreditCards rows.
 Imports System.Data
 Imports CALNENIX.API.Core
 Imports CALNENIX.API.OrderInfo
@@ -41,19 +43,36 @@ Namespace CALNENIX.StandIn
             Return t.Rows.Cast(Of DataRow)().Where(Function(r) r.RowState <> DataRowState.Deleted)
         End Function
 
-        Public Function OrderMaster_TotalTaxAmount(ByVal om As BusinessObject) As Decimal
+        ''' <summary>The order a line belongs to.</summary>
+        Private Function MasterOf(ByVal detail As BusinessObject) As BusinessObject
+            Dim c As BusinessObjectCollection = TryCast(detail.Container, BusinessObjectCollection)
+            Return If(c Is Nothing, Nothing, TryCast(c.ParentObject, BusinessObject))
+        End Function
+
+        Public Function OrderDetail_TaxAmount(ByVal detail As BusinessObject) As Decimal
+            Dim om As BusinessObject = MasterOf(detail)
+            If om Is Nothing OrElse Value(Of String)(detail, "LineStatusCode") = "C" Then Return 0D
             Dim country As String = Value(Of String)(om, "ShipCountryCode"), postal As String = Value(Of String)(om, "ShipPostalCode")
             Dim rate As DataRow = Rows("TaxRates").Where(Function(r) Convert.ToString(r("CountryCode")) = country AndAlso
                                                               (Convert.ToString(r("PostalCode")) = postal OrElse Convert.ToString(r("PostalCode")) = "")).
                                                    OrderByDescending(Function(r) Convert.ToString(r("PostalCode")).Length).FirstOrDefault()
-            If rate Is Nothing Then Return 0D
-            Return Math.Round(ActiveLines(om).Sum(Function(d) Value(Of Decimal)(d, "ActualTotalAmount")) * Convert.ToDecimal(rate("TaxRate")), 2)
+            Return If(rate Is Nothing, 0D, Math.Round(Value(Of Decimal)(detail, "ActualTotalAmount") * Convert.ToDecimal(rate("TaxRate")), 2))
+        End Function
+
+        Public Function OrderDetail_ShipAmount(ByVal detail As BusinessObject) As Decimal
+            Dim om As BusinessObject = MasterOf(detail)
+            If om Is Nothing OrElse Value(Of String)(detail, "LineStatusCode") = "C" Then Return 0D
+            Dim country As String = Value(Of String)(om, "ShipCountryCode")
+            Return Rows("ShippingRates").Where(Function(r) Convert.ToString(r("CountryCode")) = country AndAlso Convert.ToString(r("Subsystem")) = Value(Of String)(detail, "Subsystem")).
+                                         Sum(Function(r) Convert.ToDecimal(r("Amount"))) * Math.Max(1, Value(Of Integer)(detail, "OrderQuantity"))
+        End Function
+
+        Public Function OrderMaster_TotalTaxAmount(ByVal om As BusinessObject) As Decimal
+            Return ActiveLines(om).Sum(Function(d) OrderDetail_TaxAmount(d))
         End Function
 
         Public Function OrderMaster_TotalShippingAmount(ByVal om As BusinessObject) As Decimal
-            Dim country As String = Value(Of String)(om, "ShipCountryCode")
-            Return ActiveLines(om).Sum(Function(d) Rows("ShippingRates").Where(Function(r) Convert.ToString(r("CountryCode")) = country AndAlso Convert.ToString(r("Subsystem")) = Value(Of String)(d, "Subsystem")).
-                                                   Sum(Function(r) Convert.ToDecimal(r("Amount"))) * Math.Max(1, Value(Of Integer)(d, "OrderQuantity")))
+            Return ActiveLines(om).Sum(Function(d) OrderDetail_ShipAmount(d))
         End Function
 
         ''' <summary>The customer's cards of record: the CustomerCreditCards rows of the customer.</summary>

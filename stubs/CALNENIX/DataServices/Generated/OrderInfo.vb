@@ -998,7 +998,7 @@ Namespace CALNENIX.API.Generated.OrderInfo
         End Property
         Private Property IOrderDetail_DisplayShipAmount As Decimal Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.DisplayShipAmount
             Get
-                Return S.Value(Of Decimal)(Me, "DisplayShipAmount")
+                Return S.OrderDetail_ShipAmount(Me)
             End Get
             Set(ByVal value As Decimal)
                 S.SetValue(Me, "DisplayShipAmount", value)
@@ -1006,7 +1006,7 @@ Namespace CALNENIX.API.Generated.OrderInfo
         End Property
         Private Property IOrderDetail_DisplayTaxAmount As Decimal Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.DisplayTaxAmount
             Get
-                Return S.Value(Of Decimal)(Me, "DisplayTaxAmount")
+                Return S.OrderDetail_TaxAmount(Me)
             End Get
             Set(ByVal value As Decimal)
                 S.SetValue(Me, "DisplayTaxAmount", value)
@@ -1014,7 +1014,7 @@ Namespace CALNENIX.API.Generated.OrderInfo
         End Property
         Private Property IOrderDetail_DisplayTotalAmount As Decimal Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.DisplayTotalAmount
             Get
-                Return S.Value(Of Decimal)(Me, "DisplayTotalAmount")
+                Return S.Value(Of Decimal)(Me, "ActualTotalAmount")
             End Get
             Set(ByVal value As Decimal)
                 S.SetValue(Me, "DisplayTotalAmount", value)
@@ -1030,10 +1030,10 @@ Namespace CALNENIX.API.Generated.OrderInfo
         End Property
         Private Property IOrderDetail_DisplayUnitPrice As Decimal Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.DisplayUnitPrice
             Get
-                Return S.Value(Of Decimal)(Me, "DisplayUnitPrice")
+                Return S.Value(Of Decimal)(Me, "ActualUnitPrice")
             End Get
             Set(ByVal value As Decimal)
-                S.SetValue(Me, "DisplayUnitPrice", value)
+                S.SetValue(Me, "ActualUnitPrice", value) : S.OrderDetail_SetOrderQuantity(Me, S.Value(Of Long)(Me, "OrderQuantity"))
             End Set
         End Property
         Private Property IOrderDetail_Fund As String Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.Fund
