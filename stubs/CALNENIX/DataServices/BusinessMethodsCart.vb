@@ -75,6 +75,14 @@ Namespace CALNENIX.StandIn
             Return ActiveLines(om).Sum(Function(d) OrderDetail_ShipAmount(d))
         End Function
 
+        ''' <summary>What the web pays now: the active lines not billed later (only the new ones once the
+        ''' order is told so), with their tax and shipping.</summary>
+        Public Function OrderMaster_TotalWebBillMeNowOrderAmount(ByVal om As BusinessObject) As Decimal
+            Dim onlyNew As Boolean = Extra(Of Boolean)(om, "UseOnlyNewLinesForWebBillMeNow")
+            Return ActiveLines(om).Where(Function(d) Not Value(Of Boolean)(d, "IsBillMe") AndAlso (Not onlyNew OrElse IsNew(d))).
+                                   Sum(Function(d) Value(Of Decimal)(d, "ActualTotalAmount") + OrderDetail_TaxAmount(d) + OrderDetail_ShipAmount(d))
+        End Function
+
         ''' <summary>The customer's cards of record: the CustomerCreditCards rows of the customer.</summary>
         Private Function CustomerCards(ByVal customer As BusinessObject) As IBusinessObjectCollection
             Dim c As BusinessObjectCollection = CType([Global].App.GetCollection(Nothing, Nothing, GetType(API.CustomerInfo.ICustomerCreditCards)), BusinessObjectCollection)

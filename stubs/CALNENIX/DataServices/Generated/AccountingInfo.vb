@@ -400,7 +400,7 @@ Namespace CALNENIX.API.Generated.AccountingInfo
         End Property
         Private Property IARReceipt_CCAuthorization As String Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.CCAuthorization
             Get
-                Return S.Value(Of String)(Me, "CCAuthorization")
+                Return If(S.Value(Of String)(Me, "CCAuthorization"), "") ' no authorization: empty
             End Get
             Set(ByVal value As String)
                 S.SetValue(Me, "CCAuthorization", value)

@@ -2920,7 +2920,7 @@ Namespace CALNENIX.API.Generated.OrderInfo
         End Property
         Private Property IOrderMaster_TotalWebBillMeNowOrderAmount As Decimal Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.TotalWebBillMeNowOrderAmount
             Get
-                Return S.Value(Of Decimal)(Me, "TotalWebBillMeNowOrderAmount")
+                Return S.OrderMaster_TotalWebBillMeNowOrderAmount(Me)
             End Get
             Set(ByVal value As Decimal)
                 S.SetValue(Me, "TotalWebBillMeNowOrderAmount", value)
