@@ -90,6 +90,7 @@ Namespace CALNENIX.StandIn
             Next
             line.Setter("LineStatusCode", "A")
             line.Setter("OrderQuantity", 1)
+            line.Setter("CurrencyCode", om.ColumnValue("CurrencyCode"))
             If parentLineNumber IsNot Nothing Then line.Setter("RelatedLineNumber", parentLineNumber)
             line.Setter("CycleBeginDate", Date.Today)
             line.Setter("CycleEndDate", Date.Today.AddYears(1).AddDays(-1))
@@ -106,22 +107,25 @@ Namespace CALNENIX.StandIn
             Return CType(line, IOrderDetail)
         End Function
 
-        ''' <summary>The order's calculation, run when calculations are no longer deferred: each line with a
-        ''' product but no price yet takes the product's subsystem and codes, its unit price (the given base
-        ''' unit price, else the price of its rate structure and rate code) and the total for its quantity.</summary>
+        ''' <summary>The order's calculation (when calculations are no longer deferred, or the orders are
+        ''' validated): each new line with a product takes the product's subsystem, codes and name, the order's
+        ''' currency, its unit price (the base unit price given, else the price of its rate structure and rate
+        ''' code) and the totals for its quantity. Stored lines keep their stored amounts.</summary>
         Public Sub OrderMaster_Calculate(ByVal om As BusinessObject)
             For Each d As BusinessObject In CType(om, IOrderMaster).Details
-                If d.ColumnValue("ActualUnitPrice") IsNot Nothing OrElse Value(Of Long)(d, "ProductId") = 0 Then Continue For
+                If Not IsNew(d) OrElse Value(Of Long)(d, "ProductId") = 0 Then Continue For
                 Dim product As DataRow = FirstRow("Products", "ProductId", Value(Of Long)(d, "ProductId"))
                 If product Is Nothing Then Continue For
-                For Each c As String In New String() {"Subsystem", "ProductCode", "ProductTypeCode"}
-                    If product.Table.Columns.Contains(c) AndAlso d.ColumnValue(c) Is Nothing Then d.Setter(c, product(c))
+                For Each c As String() In {({"Subsystem", "Subsystem"}), ({"ProductCode", "ProductCode"}), ({"ProductTypeCode", "ProductTypeCode"}), ({"ProductDescription", "ShortName"})}
+                    If product.Table.Columns.Contains(c(1)) AndAlso d.ColumnValue(c(0)) Is Nothing Then d.Setter(c(0), product(c(1)))
                 Next
                 If d.ColumnValue("LineStatusCode") Is Nothing Then d.Setter("LineStatusCode", "A")
+                If d.ColumnValue("CurrencyCode") Is Nothing Then d.Setter("CurrencyCode", om.ColumnValue("CurrencyCode"))
                 Dim price As DataRow = PriceRow(Value(Of Long)(d, "ProductId"), If(Value(Of String)(d, "RateStructure"), Value(Of String)(om, "RateStructure")), Value(Of String)(d, "RateCode"))
                 Dim unit As Decimal = If(Value(Of Decimal)(d, "BaseUnitPrice") > 0D, Value(Of Decimal)(d, "BaseUnitPrice"), If(price Is Nothing, 0D, CDec(price("Price"))))
-                d.Setter("ActualUnitPrice", unit)
-                d.Setter("ActualTotalAmount", unit * Math.Max(1, Value(Of Integer)(d, "OrderQuantity")))
+                Dim total As Decimal = unit * Math.Max(1, Value(Of Integer)(d, "OrderQuantity"))
+                d.Setter("ActualUnitPrice", unit) : d.Setter("BaseUnitPrice", unit)
+                d.Setter("ActualTotalAmount", total) : d.Setter("BaseTotalAmount", total)
             Next
         End Sub
 

@@ -14,11 +14,13 @@ Namespace CALNENIX.StandIn
         ' ---------------------------------------------------------------- receipts and cards
 
         ''' <summary>Authorizes the receipt's amount on its card; on approval the authorization code is
-        ''' stored (CCAuthorization), on decline an issue is added.</summary>
+        ''' stored (CCAuthorization), on decline an issue is added to the receipt and its collection.</summary>
         Public Function ARReceipt_AuthorizeCreditCard(ByVal receipt As BusinessObject) As Boolean
             Dim code As String = CardProcessor.Authorize(Value(Of String)(receipt, "CCReferenceDecrypted"), Value(Of Decimal)(receipt, "ActualAmount"))
             If code Is Nothing Then
-                AddIssue(receipt, "CCAuthorization", "The card was declined.")
+                Dim issue As New API.Base.AccountingInfo.CreditCardAuthorizationFailedIssue("The card was declined.")
+                Issues(receipt).Add(issue)
+                If receipt.Container IsNot Nothing Then Issues(receipt.Container).Add(issue)
                 Return False
             End If
             SetValue(receipt, "CCAuthorization", code)
@@ -45,7 +47,29 @@ Namespace CALNENIX.StandIn
             For Each c As String In New String() {"CCReferenceDecrypted", "CCName", "CCExpirationDate", "CCAddress1", "CCCity", "CCState", "CCPostalCode", "CCCountryCode"}
                 If row.Table.Columns.Contains(c) Then SetValue(receipt, c, If(row.IsNull(c), Nothing, row(c)))
             Next
+            SetValue(receipt, "CCReference", Masked(System.Convert.ToString(row("CCReferenceDecrypted"))))
             Return Masked(System.Convert.ToString(row("CCReferenceDecrypted")))
+        End Function
+
+        Public Function ARReceipt_PayorHasCreditCardOfRecord(ByVal receipt As BusinessObject) As Boolean
+            Return CardOfRecord(Value(Of String)(receipt, "MasterCustomerId"), Value(Of Integer)(receipt, "SubCustomerId"), 0) IsNot Nothing
+        End Function
+
+        ''' <summary>The batch detail of the receipt: of its batch, else of its unit's open financial batch (which
+        ''' the receipt then takes); the detail of the receipt's currency where the batch has one.</summary>
+        Public Function ARReceipt_BatchDetailInfo(ByVal receipt As BusinessObject) As IBusinessObject
+            Dim c As BusinessObjectCollection = TryCast(receipt.Container, BusinessObjectCollection)
+            If String.IsNullOrEmpty(Value(Of String)(receipt, "BatchId")) AndAlso c IsNot Nothing Then
+                Dim open As OpenBatchInformation = [Global].FinancialBatches(c.OrganizationId, c.OrganizationUnitId)
+                If open IsNot Nothing Then SetValue(receipt, "BatchId", open.BatchId)
+            End If
+            Dim t As DataTable = Database.Data.Tables("ARBatchDetails")
+            If t Is Nothing Then Return Nothing
+            Dim rows = t.Select().Where(Function(r) System.Convert.ToString(r("BatchId")) = Value(Of String)(receipt, "BatchId")).ToList()
+            Dim row As DataRow = If(rows.FirstOrDefault(Function(r) System.Convert.ToString(r("CurrencyCode")) = Value(Of String)(receipt, "CurrencyCode")), rows.FirstOrDefault())
+            If row Is Nothing Then Return Nothing
+            Dim details As BusinessObjectCollection = CollectionFor(GetType(API.AccountingInfo.IARBatchDetail), receipt)
+            Return CType(Activator.CreateInstance(details.ItemType, New Object() {CType(details, IBusinessObjectCollection), row}), IBusinessObject)
         End Function
 
         Public Function ARReceiptType_IsCreditCardNumberValidForReceiptType(ByVal type As BusinessObject, ByVal cardNumber As String) As Boolean
@@ -423,6 +447,8 @@ Namespace CALNENIX.StandIn
             Dim om As BusinessObject = CType(AddNew(c), BusinessObject)
             om.Setter("OrderDate", Date.Today)
             om.Setter("OrderStatusCode", "A")
+            Dim org As DataRow = FirstRow("ApplicationOrganizations", "OrganizationId", c.OrganizationId)
+            If org IsNot Nothing AndAlso org.Table.Columns.Contains("CurrencyCode") Then om.Setter("CurrencyCode", org("CurrencyCode"))
             If TypeOf p0 Is String Then
                 om.Setter("ShipMasterCustomerId", p0) : om.Setter("ShipSubCustomerId", p1)
                 If p3 IsNot Nothing Then SetValue(om, "RateStructure", p3)

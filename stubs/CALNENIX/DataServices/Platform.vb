@@ -106,6 +106,14 @@ End Namespace
 Namespace CALNENIX.API.Base.AccountingInfo
 
     ''' <summary>A receipt's card payment was charged back after settlement.</summary>
+    ''' <summary>The card processor declined a receipt's card.</summary>
+    <Serializable()> Public Class CreditCardAuthorizationFailedIssue
+        Inherits Global.CALNENIX.API.Core.Validation.Issue
+        Public Sub New(ByVal message As String)
+            MyBase.New("CreditCardAuthorizationFailedIssue", message, Global.CALNENIX.API.Core.Validation.IssueSeverityEnum.Error)
+        End Sub
+    End Class
+
     <Serializable()> Public Class ChargeBackSettledCreditCardReceiptIssue
         Inherits Global.CALNENIX.API.Core.Validation.Issue
         Public Sub New(ByVal key As String, ByVal message As String)

@@ -352,7 +352,7 @@ Namespace CALNENIX.API.Generated.AccountingInfo
         End Property
         Private Property IARReceipt_BatchDetailInfo As Global.CALNENIX.API.AccountingInfo.IARBatchDetail Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.BatchDetailInfo
             Get
-                Return CType(S.Related(Me, "BatchDetailInfo", GetType(Global.CALNENIX.API.AccountingInfo.IARBatchDetail)), Global.CALNENIX.API.AccountingInfo.IARBatchDetail)
+                Return CType(S.ARReceipt_BatchDetailInfo(Me), Global.CALNENIX.API.AccountingInfo.IARBatchDetail)
             End Get
             Set(ByVal value As Global.CALNENIX.API.AccountingInfo.IARBatchDetail)
                 S.SetRelated(Me, "BatchDetailInfo", value)
@@ -584,7 +584,7 @@ Namespace CALNENIX.API.Generated.AccountingInfo
         End Property
         Private Property IARReceipt_PayorHasCreditCardOfRecord As Boolean Implements Global.CALNENIX.API.AccountingInfo.IARReceipt.PayorHasCreditCardOfRecord
             Get
-                Return S.Value(Of Boolean)(Me, "PayorHasCreditCardOfRecord")
+                Return S.ARReceipt_PayorHasCreditCardOfRecord(Me)
             End Get
             Set(ByVal value As Boolean)
                 S.SetValue(Me, "PayorHasCreditCardOfRecord", value)

@@ -3078,6 +3078,9 @@ Namespace CALNENIX.API.Generated.OrderInfo
             Return S.Save(Me)
         End Function
         Private Sub IOrderMasters_Validate() Implements Global.CALNENIX.API.OrderInfo.IOrderMasters.Validate
+            For Each om As Global.CALNENIX.API.Core.BusinessObject In Me
+                S.OrderMaster_Calculate(om)
+            Next
             S.IsValid(Me)
         End Sub
     End Class
