@@ -221,31 +221,34 @@ Namespace CALNENIX.StandIn
 
         ' ---------------------------------------------------------------- customers
 
-        ''' <summary>Stores the card as the customer's card of record (a new CustomerCreditCards item).</summary>
+        ''' <summary>Stores the card as the customer's card of record (a new CustomerCreditCards item) once the
+        ''' card processor approves it.</summary>
         Public Function Customer_AddCreditCardOfRecord(ByVal customer As BusinessObject, ByVal card As API.CustomerInfo.ICreditCard) As Boolean
             Dim cards As IBusinessObjectCollection = ChildrenByName(customer, "CreditCards")
-            If cards Is Nothing OrElse card Is Nothing Then Return False
+            If cards Is Nothing OrElse card Is Nothing OrElse Not CardApproved(customer, card) Then Return False
             Dim item As IBusinessObject = cards.AddNew()
             CopyCard(card, item)
-            Return True
+            Return CardsSaved(customer, cards)
         End Function
 
         Public Function Customer_UpdateCreditCardOfRecord(ByVal customer As BusinessObject, ByVal profileId As Long, ByVal card As API.CustomerInfo.ICreditCard) As Boolean
             Dim item As IBusinessObject = CardItem(customer, profileId)
             If item Is Nothing OrElse card Is Nothing Then Return False
             CopyCard(card, item)
-            Return True
+            Return CardsSaved(customer, item.Container)
         End Function
 
+        ''' <summary>A new card number for the profile: stored once the card processor approves it.</summary>
         Public Function Customer_ReplaceCreditCard(ByVal customer As BusinessObject, ByVal profileId As Long, ByVal card As API.CustomerInfo.ICreditCard) As Boolean
-            Return Customer_UpdateCreditCardOfRecord(customer, profileId, card)
+            Return card IsNot Nothing AndAlso CardApproved(customer, card) AndAlso Customer_UpdateCreditCardOfRecord(customer, profileId, card)
         End Function
 
         Public Function Customer_DeleteCreditCardOfRecord(ByVal customer As BusinessObject, ByVal profileId As Long) As Boolean
             Dim item As IBusinessObject = CardItem(customer, profileId)
             If item Is Nothing Then Return False
-            item.Container.Remove(item)
-            Return True
+            Dim cards As IBusinessObjectCollection = item.Container
+            cards.Remove(item)
+            Return CardsSaved(customer, cards)
         End Function
 
         Private Function CardItem(ByVal customer As BusinessObject, ByVal profileId As Long) As IBusinessObject
@@ -264,12 +267,20 @@ Namespace CALNENIX.StandIn
             item.Setter("CCCountryCode", card.CountryCode)
         End Sub
 
-        ''' <summary>A new address detail of the customer (its first one is primary).</summary>
+        ''' <summary>A new address detail of the customer (its first one is primary), with a new address.</summary>
         Public Function Customer_CreateDefaultAddress(ByVal customer As BusinessObject) As API.CustomerInfo.ICustomerAddressDetail
             Dim details As IBusinessObjectCollection = ChildrenByName(customer, "AddressDetails")
             If details Is Nothing Then Return Nothing
             Dim d As IBusinessObject = details.AddNew()
             d.Setter("PrioritySeq", If(details.Count = 1, 0, details.Count - 1))
+            ' and the new address it details (numbered like the other addresses)
+            Dim addresses As BusinessObjectCollection = CollectionFor(GetType(API.CustomerInfo.ICustomerAddress), customer)
+            If addresses IsNot Nothing Then
+                Dim a As IBusinessObject = AddNew(addresses)
+                a.Setter("MasterCustomerId", customer.Getter("MasterCustomerId")) : a.Setter("SubCustomerId", customer.Getter("SubCustomerId"))
+                d.Setter("CustomerAddressId", a.Getter("CustomerAddressId"))
+                SetRelated(d, "Address", a)
+            End If
             Return CType(d, API.CustomerInfo.ICustomerAddressDetail)
         End Function
 
@@ -413,9 +424,9 @@ Namespace CALNENIX.StandIn
             SetValue(om, "BillSubCustomerId", Value(Of Integer)(om, "EmployerSubCustomerId"))
         End Sub
 
-        Public Sub OrderMaster_SetShoppingCartShippingLocation(ByVal om As BusinessObject, ByVal countryCode As String, ByVal state As String)
+        Public Sub OrderMaster_SetShoppingCartShippingLocation(ByVal om As BusinessObject, ByVal postalCode As String, ByVal countryCode As String)
+            SetValue(om, "ShipPostalCode", postalCode)
             SetValue(om, "ShipCountryCode", countryCode)
-            SetValue(om, "ShipState", state)
         End Sub
 
         ''' <summary>Schedules a payment of the line: a new PaymentSchedules item, pending, due on the date.</summary>

@@ -1,8 +1,11 @@
 ' Stand-in: the platform's SQL request objects (CALNENIX.SqlObjects, CALNENIX.DataAccess, CALNENIX.Interfaces).
 ' No database server: a stored-procedure request is answered from the table of the stand-in database
 ' named like the procedure (further result sets: tables "<name>_2", "<name>_3", ...), keeping the rows
-' whose columns equal the values of the parameters that name them ('@'/'p' prefixes ignored). A
-' SimpleRequest keeps its SQL text as given and is answered from the table named like the request.
+' whose columns equal the values of the parameters that name them ('@'/'p' prefixes ignored); a parameter
+' whose column the schema requires (no minOccurs="0") must be supplied. A SimpleRequest keeps its SQL
+' text as given and is answered from the table named like the request, keeping the rows its WHERE
+' conditions (column = value, column IN (values), joined by AND) select. Output parameters take the first
+' row's column of their name and come back in a table ParameterReturnValues too.
 ' Insert and update requests write their table.
 Imports System.Data
 
@@ -246,8 +249,44 @@ Namespace CALNENIX.StandIn
             Return name
         End Function
 
+        ''' <summary>A SimpleRequest whose SQL selects FROM a function that has a table is answered from that table,
+        ''' the function's arguments selecting on its columns IN_1, IN_2, ...; one whose name no table has, from the
+        ''' table its SQL selects FROM, its comparisons of a column with a literal (alias.COLUMN = 'value')
+        ''' selecting on the columns of that name. False when neither applies.</summary>
+        Private Shared Function FromSql(ByVal s As DataAccess.SimpleRequest, ByVal res As SqlObjects.QueryResult) As Boolean
+            Dim f As System.Text.RegularExpressions.Match = System.Text.RegularExpressions.Regex.Match(If(s.Sql, ""), "FROM\s+(?:\[?dbo\]?\.)?\[?(\w+)\]?\s*\(([^)]*)\)", System.Text.RegularExpressions.RegexOptions.IgnoreCase)
+            Dim from As String = System.Text.RegularExpressions.Regex.Match(If(s.Sql, ""), "FROM\s+(?:\[?dbo\]?\.)?\[?(\w+)", System.Text.RegularExpressions.RegexOptions.IgnoreCase).Groups(1).Value
+            If f.Success AndAlso Database.Data.Tables.Contains(f.Groups(1).Value) Then
+                res.DataSet = Answer(f.Groups(1).Value, Arguments(f.Groups(2).Value))
+            ElseIf Not Database.Data.Tables.Contains(s.RequestName) AndAlso from <> "" AndAlso Database.Data.Tables.Contains(from) Then
+                Dim eq As New List(Of KeyValuePair(Of String, Object))
+                For Each m As System.Text.RegularExpressions.Match In System.Text.RegularExpressions.Regex.Matches(s.Sql, "(?:\w+\.)?(\w+)\s*=\s*('(?:[^']|'')*'|-?\d+(?:\.\d+)?)")
+                    Dim v As String = m.Groups(2).Value
+                    eq.Add(New KeyValuePair(Of String, Object)(m.Groups(1).Value, If(v.StartsWith("'"), v.Substring(1, v.Length - 2).Replace("''", "'"), v)))
+                Next
+                res.DataSet = Answer(from, eq)
+            Else
+                Return False
+            End If
+            Return True
+        End Function
+
+        ''' <summary>A function call's arguments as pairs ("1", value), ("2", value), ...; NULL gives Nothing.</summary>
+        Private Shared Function Arguments(ByVal text As String) As IEnumerable(Of KeyValuePair(Of String, Object))
+            Dim list As New List(Of KeyValuePair(Of String, Object))
+            For Each m As System.Text.RegularExpressions.Match In System.Text.RegularExpressions.Regex.Matches(text, "\s*('(?:[^']|'')*'|[^,]*)\s*(?:,|$)")
+                If m.Index = text.Length AndAlso list.Count > 0 Then Exit For
+                Dim v As String = m.Groups(1).Value.Trim()
+                Dim value As Object = If(v.StartsWith("'"), CObj(v.Substring(1, v.Length - 2).Replace("''", "'")), If(v.Equals("NULL", StringComparison.OrdinalIgnoreCase) OrElse v = "", Nothing, CObj(v)))
+                list.Add(New KeyValuePair(Of String, Object)(CStr(list.Count + 1), value))
+            Next
+            Return list
+        End Function
+
+        ''' <summary>The column a parameter selects on: "IN_&lt;parameter&gt;" before a result column of the parameter's name.</summary>
         Private Shared Function Column(ByVal t As DataTable, ByVal parameter As String) As DataColumn
             Dim n As String = Bare(parameter)
+            If t.Columns.Contains("IN_" & n) Then Return t.Columns("IN_" & n)
             If t.Columns.Contains(n) Then Return t.Columns(n)
             If n.Length > 1 AndAlso (n(0) = "p"c OrElse n(0) = "P"c) AndAlso t.Columns.Contains(n.Substring(1)) Then Return t.Columns(n.Substring(1))
             Return Nothing
@@ -266,7 +305,7 @@ Namespace CALNENIX.StandIn
         ''' <summary>The tables named like the request (and its further result sets), each with the rows the
         ''' given input values select.</summary>
         Public Shared Function Answer(ByVal name As String, ByVal inputs As IEnumerable(Of KeyValuePair(Of String, Object))) As DataSet
-            Dim result As New DataSet(name)
+            Dim result As New DataSet() ' named NewDataSet, as a filled data set is
             Dim db As DataSet = Database.Data
             Dim names As New List(Of String) From {name}
             Dim i As Integer = 2
@@ -293,6 +332,33 @@ Namespace CALNENIX.StandIn
             Return result
         End Function
 
+        ''' <summary>The rows of the table that meet every SQL condition (comparisons, LIKE, IN, AND/OR, as
+        ''' DataTable.Select reads them); a column is named as in the table, or like it in upper case with
+        ''' underscores (CUS_ for Customer). Nothing when there is no condition or one names no column.</summary>
+        Public Shared Function SqlRows(ByVal t As DataTable, ByVal conditions As IEnumerable(Of String)) As HashSet(Of DataRow)
+            If conditions Is Nothing OrElse Not conditions.Any() Then Return Nothing
+            Dim flat As Func(Of String, String) = Function(x) x.Replace("_", "").ToUpperInvariant()
+            Dim expr As String = String.Join(" AND ", conditions.Select(Function(c) "(" & Text.RegularExpressions.Regex.Replace(c, "'[^']*'|[A-Za-z_][A-Za-z0-9_]*",
+                Function(m)
+                    If m.Value.StartsWith("'") OrElse {"AND", "OR", "NOT", "IN", "LIKE", "IS", "NULL"}.Contains(m.Value.ToUpperInvariant()) Then Return m.Value
+                    Dim col As DataColumn = t.Columns.Cast(Of DataColumn)().FirstOrDefault(Function(dc) dc.ColumnName = m.Value OrElse flat(dc.ColumnName) = flat(m.Value) OrElse
+                        flat(dc.ColumnName) = flat(Text.RegularExpressions.Regex.Replace(m.Value, "^CUS_", "CUSTOMER_", Text.RegularExpressions.RegexOptions.IgnoreCase)))
+                    Return If(col Is Nothing, m.Value, "[" & col.ColumnName & "]")
+                End Function) & ")"))
+            Try
+                Return New HashSet(Of DataRow)(t.Select(expr))
+            Catch ex As InvalidExpressionException
+                Return Nothing
+            End Try
+        End Function
+
+        ''' <summary>Keeps the rows of a SimpleRequest's table that meet the conditions after its SQL text's WHERE.</summary>
+        Private Shared Sub KeepWhere(ByVal t As DataTable, ByVal sql As String)
+            Dim where As Integer = If(sql, "").IndexOf(" WHERE ", StringComparison.OrdinalIgnoreCase)
+            Dim keep As HashSet(Of DataRow) = If(where < 0, Nothing, SqlRows(t, {sql.Substring(where + 7)}))
+            If keep IsNot Nothing Then t.Rows.Cast(Of DataRow)().Where(Function(r) Not keep.Contains(r)).ToList().ForEach(Sub(r) t.Rows.Remove(r))
+        End Sub
+
         Public Shared Function Execute(ByVal request As SqlObjects.IBaseRequest) As SqlObjects.QueryResult
             Dim res As New SqlObjects.QueryResult
             Select Case True
@@ -302,6 +368,10 @@ Namespace CALNENIX.StandIn
                         Select(Function(p) New KeyValuePair(Of String, Object)(p.Name, p.Value))
                     res.DataSet = Answer(sp.StoredProcedureName, inputs)
                     If Not Database.Data.Tables.Contains(sp.StoredProcedureName) Then res.ValidationMessages.Add("No data for procedure " & sp.StoredProcedureName & ".")
+                    For Each p As SqlObjects.StoredProcedureParameterItem In sp.InvocationParameters
+                        Dim c As DataColumn = If(p.IsInput AndAlso p.Value Is Nothing AndAlso Database.Data.Tables.Contains(sp.StoredProcedureName), Column(Database.Data.Tables(sp.StoredProcedureName), p.Name), Nothing)
+                        If c IsNot Nothing AndAlso Not c.AllowDBNull Then res.ValidationMessages.Add("Procedure or function '" & sp.StoredProcedureName & "' expects parameter '" & p.Name & "', which was not supplied.")
+                    Next
                     ' output parameters take the column of the same name of the first row
                     For Each p As SqlObjects.StoredProcedureParameterItem In sp.InvocationParameters
                         If p.Direction = SqlObjects.StoredProcedureParameterDirection.Input Then Continue For
@@ -309,9 +379,19 @@ Namespace CALNENIX.StandIn
                         If t IsNot Nothing AndAlso t.Rows.Count > 0 AndAlso Column(t, p.Name) IsNot Nothing Then p.Value = t.Rows(0)(Column(t, p.Name))
                         res.OutputParameters.Add(p)
                     Next
+                    ' as the platform does, the output values also come back as the table ParameterReturnValues
+                    If res.OutputParameters.Count > 0 Then
+                        Dim prv As DataTable = res.DataSet.Tables.Add("ParameterReturnValues")
+                        prv.Columns.Add("ParameterName", GetType(String)) : prv.Columns.Add("ParameterValue", GetType(String))
+                        For Each p As SqlObjects.StoredProcedureParameterItem In res.OutputParameters
+                            prv.Rows.Add(p.Name, Convert.ToString(p.Value, Globalization.CultureInfo.InvariantCulture))
+                        Next
+                    End If
                 Case TypeOf request Is DataAccess.SimpleRequest
                     Dim s As DataAccess.SimpleRequest = CType(request, DataAccess.SimpleRequest)
+                    If FromSql(s, res) Then Exit Select
                     res.DataSet = Answer(s.RequestName, Pairs(s.Parameters))
+                    If res.DataSet.Tables.Count > 0 Then Where(res.DataSet.Tables(0), s.Sql)
                 Case TypeOf request Is SqlObjects.InsertRequest
                     Dim ins As SqlObjects.InsertRequest = CType(request, SqlObjects.InsertRequest)
                     Dim t As DataTable = Table(ins.TableName, ins.QueryParameters)
@@ -338,6 +418,7 @@ Namespace CALNENIX.StandIn
                     res.DataSet = New DataSet
                     res.ValidationMessages.Add("Unknown request.")
             End Select
+            If TypeOf request Is DataAccess.SimpleRequest AndAlso res.DataSet.Tables.Count > 0 Then KeepWhere(res.DataSet.Tables(0), CType(request, DataAccess.SimpleRequest).Sql)
             res.Success = res.ValidationMessages.Count = 0
             Return res
         End Function
@@ -350,6 +431,24 @@ Namespace CALNENIX.StandIn
             Next
             Return t
         End Function
+
+        ''' <summary>Drops the rows that the SQL text's WHERE conditions (column = value, column IN (values),
+        ''' joined by AND) do not select; a condition on a column the table lacks selects every row.</summary>
+        Private Shared Sub Where(ByVal t As DataTable, ByVal sql As String)
+            Dim m As Text.RegularExpressions.Match = Text.RegularExpressions.Regex.Match(If(sql, ""), "\bWHERE\b(.*?)(\bORDER\s+BY\b|\bGROUP\s+BY\b|$)", Text.RegularExpressions.RegexOptions.IgnoreCase Or Text.RegularExpressions.RegexOptions.Singleline)
+            If Not m.Success Then Return
+            For Each cond As String In Text.RegularExpressions.Regex.Split(m.Groups(1).Value, "\bAND\b(?=(?:[^']*'[^']*')*[^']*$)", Text.RegularExpressions.RegexOptions.IgnoreCase)
+                Dim c As Text.RegularExpressions.Match = Text.RegularExpressions.Regex.Match(cond, "^\s*\(?\s*(\w+)\s*(?:=|\bIN\b)\s*\(?(.*?)\)?\s*\)?\s*$", Text.RegularExpressions.RegexOptions.IgnoreCase Or Text.RegularExpressions.RegexOptions.Singleline)
+                If Not c.Success OrElse Not t.Columns.Contains(c.Groups(1).Value) Then Continue For
+                Dim values As New List(Of String)
+                For Each v As Text.RegularExpressions.Match In Text.RegularExpressions.Regex.Matches(c.Groups(2).Value, "'((?:[^']|'')*)'|([^,\s]+)")
+                    values.Add(If(v.Groups(1).Success, v.Groups(1).Value.Replace("''", "'"), v.Groups(2).Value))
+                Next
+                For Each r As DataRow In t.Select()
+                    If Not values.Any(Function(v) Same(r(c.Groups(1).Value), v)) Then t.Rows.Remove(r)
+                Next
+            Next
+        End Sub
 
         Private Shared Function Pairs(ByVal parameters As Object) As IEnumerable(Of KeyValuePair(Of String, Object))
             Dim list As New List(Of KeyValuePair(Of String, Object))

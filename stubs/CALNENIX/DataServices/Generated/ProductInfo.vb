@@ -1194,7 +1194,7 @@ Namespace CALNENIX.API.Generated.ProductInfo
         End Property
         Private Property IProductRelation_IsEndDateValid As Boolean Implements Global.CALNENIX.API.ProductInfo.IProductRelation.IsEndDateValid
             Get
-                Return S.Value(Of Boolean)(Me, "IsEndDateValid")
+                Return S.Value(Of Date)(Me, "ExpirationDate") = Date.MinValue OrElse S.Value(Of Date)(Me, "ExpirationDate") >= Date.Today ' no end date, or not passed
             End Get
             Set(ByVal value As Boolean)
                 S.SetValue(Me, "IsEndDateValid", value)
@@ -1202,7 +1202,7 @@ Namespace CALNENIX.API.Generated.ProductInfo
         End Property
         Private Property IProductRelation_IsStartDateValid As Boolean Implements Global.CALNENIX.API.ProductInfo.IProductRelation.IsStartDateValid
             Get
-                Return S.Value(Of Boolean)(Me, "IsStartDateValid")
+                Return S.Value(Of Date)(Me, "StartDate") <= Date.Today ' begun (no start date counts as begun)
             End Get
             Set(ByVal value As Boolean)
                 S.SetValue(Me, "IsStartDateValid", value)
@@ -1429,6 +1429,11 @@ Namespace CALNENIX.API.Generated.ProductInfo
         Public Sub New()
             MyBase.New()
         End Sub
+        ''' <summary>A new rating's id is numbered on save.</summary>
+        Protected Overrides Sub InitializeSchema()
+            MyBase.InitializeSchema()
+            Schema.Add(New Global.CALNENIX.API.Core.LongValuePropertyInfo("ProductStarRatingId") With {.IsAutoNumbered = True})
+        End Sub
         Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
             MyBase.New(OrgId, OrgUnitId)
         End Sub
@@ -1607,6 +1612,21 @@ Namespace CALNENIX.API.Generated.ProductInfo
         Private Function IWebThankYouTextList_First() As Global.CALNENIX.API.ProductInfo.IWebThankYouText Implements Global.CALNENIX.API.ProductInfo.IWebThankYouTextList.First
             Return CType(S.FirstItem(Me), Global.CALNENIX.API.ProductInfo.IWebThankYouText)
         End Function
+    End Class
+
+    ''' <summary>The list the related ExhibitionProduct items are read from.</summary>
+    <Serializable()>
+    Partial Public Class ExhibitionProducts
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
     End Class
 
 End Namespace
