@@ -4,8 +4,9 @@
 ' whose columns equal the values of the parameters that name them ('@'/'p' prefixes ignored); a parameter
 ' whose column the schema requires (no minOccurs="0") must be supplied. A SimpleRequest keeps its SQL
 ' text as given and is answered from the table named like the request, keeping the rows its WHERE
-' conditions (column = value, column IN (values), joined by AND) select. Output parameters take the first
-' row's column of their name and come back in a table ParameterReturnValues too.
+' conditions (column = value, column IN (values), joined by AND; a table alias before the column ignored)
+' select. Output parameters take the first row's column of their name and come back in a table
+' ParameterReturnValues too.
 ' Insert and update requests write their table.
 Imports System.Data
 
@@ -438,7 +439,7 @@ Namespace CALNENIX.StandIn
             Dim m As Text.RegularExpressions.Match = Text.RegularExpressions.Regex.Match(If(sql, ""), "\bWHERE\b(.*?)(\bORDER\s+BY\b|\bGROUP\s+BY\b|$)", Text.RegularExpressions.RegexOptions.IgnoreCase Or Text.RegularExpressions.RegexOptions.Singleline)
             If Not m.Success Then Return
             For Each cond As String In Text.RegularExpressions.Regex.Split(m.Groups(1).Value, "\bAND\b(?=(?:[^']*'[^']*')*[^']*$)", Text.RegularExpressions.RegexOptions.IgnoreCase)
-                Dim c As Text.RegularExpressions.Match = Text.RegularExpressions.Regex.Match(cond, "^\s*\(?\s*(\w+)\s*(?:=|\bIN\b)\s*\(?(.*?)\)?\s*\)?\s*$", Text.RegularExpressions.RegexOptions.IgnoreCase Or Text.RegularExpressions.RegexOptions.Singleline)
+                Dim c As Text.RegularExpressions.Match = Text.RegularExpressions.Regex.Match(cond, "^\s*\(?\s*(?:\w+\.)?(\w+)\s*(?:=|\bIN\b)\s*\(?(.*?)\)?\s*\)?\s*$", Text.RegularExpressions.RegexOptions.IgnoreCase Or Text.RegularExpressions.RegexOptions.Singleline)
                 If Not c.Success OrElse Not t.Columns.Contains(c.Groups(1).Value) Then Continue For
                 Dim values As New List(Of String)
                 For Each v As Text.RegularExpressions.Match In Text.RegularExpressions.Regex.Matches(c.Groups(2).Value, "'((?:[^']|'')*)'|([^,\s]+)")
