@@ -35,6 +35,24 @@ Namespace CALNENIX.StandIn
             If Not String.IsNullOrEmpty(_file) Then Data.WriteXml(_file, XmlWriteMode.WriteSchema)
         End Sub
 
+        ''' <summary>Writes the database without the new rows no save has reached (new items of a collection
+        ''' never saved, such as a declined payment's receipt); the given rows are stored rows from then on.</summary>
+        Public Shared Sub Save(ByVal rows As ICollection(Of DataRow))
+            If String.IsNullOrEmpty(_file) Then Return
+            Dim copy As DataSet = Data.Copy()
+            For Each t As DataTable In Data.Tables
+                Dim c As DataTable = copy.Tables(t.TableName)
+                For i As Integer = t.Rows.Count - 1 To 0 Step -1
+                    Dim r As DataRow = t.Rows(i)
+                    If r.RowState = DataRowState.Added AndAlso Not rows.Contains(r) Then c.Rows.RemoveAt(i)
+                Next
+            Next
+            copy.WriteXml(_file, XmlWriteMode.WriteSchema)
+            For Each r As DataRow In rows
+                If r.RowState = DataRowState.Added OrElse r.RowState = DataRowState.Modified Then r.AcceptChanges()
+            Next
+        End Sub
+
     End Class
 
 End Namespace

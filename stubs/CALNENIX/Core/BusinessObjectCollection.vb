@@ -227,9 +227,9 @@ Namespace CALNENIX.API.Core
                 If bo.Row.RowState = DataRowState.Added OrElse bo.Row.RowState = DataRowState.Modified Then Validator.Check(bo, _issues)
             Next
             If _issues.ErrorCount > 0 Then Return False
-            StandIn.Database.Save()
+            StandIn.Database.Save(StandIn.ObjectSupport.RowsOf(Me))
             Dim t As DataTable = Table(False)
-            If t IsNot Nothing Then t.AcceptChanges()
+            If t IsNot Nothing Then t.Select("", "", DataViewRowState.Deleted).ToList().ForEach(Sub(r) r.AcceptChanges())
             Return True
         End Function
 

@@ -24,6 +24,20 @@ Namespace CALNENIX.StandIn
             Return _state.GetValue(o, Function(k) New ItemState)
         End Function
 
+        ''' <summary>The rows a collection's save reaches: its items' rows and those of their child lists.</summary>
+        Public Function RowsOf(ByVal c As BusinessObjectCollection, Optional ByVal rows As HashSet(Of DataRow) = Nothing) As HashSet(Of DataRow)
+            If rows Is Nothing Then rows = New HashSet(Of DataRow)
+            For Each bo As BusinessObject In c.Items.OfType(Of BusinessObject)()
+                If bo.Row Is Nothing OrElse Not rows.Add(bo.Row) Then Continue For
+                Dim st As ItemState = Nothing
+                If Not _state.TryGetValue(bo, st) Then Continue For
+                For Each child As BusinessObjectCollection In st.Related.Values.OfType(Of BusinessObjectCollection)()
+                    RowsOf(child, rows)
+                Next
+            Next
+            Return rows
+        End Function
+
         ' ---------------------------------------------------------------- values
 
         ''' <summary>The property's value as T: Nothing (and DBNull) give T's default; a code gives its code.
