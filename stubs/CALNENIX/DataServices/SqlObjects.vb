@@ -4,7 +4,7 @@
 ' whose columns equal the values of the parameters that name them ('@'/'p' prefixes ignored); a parameter
 ' whose column the schema requires (no minOccurs="0") must be supplied. A SimpleRequest keeps its SQL
 ' text as given and is answered from the table named like the request, keeping the rows its WHERE
-' conditions (column = value, column IN (values), joined by AND) select. Output parameters take the first
+' conditions (column =, <> or IN values, joined by AND) select. Output parameters take the first
 ' row's column of their name and come back in a table ParameterReturnValues too.
 ' Insert and update requests write their table.
 Imports System.Data
@@ -432,20 +432,20 @@ Namespace CALNENIX.StandIn
             Return t
         End Function
 
-        ''' <summary>Drops the rows that the SQL text's WHERE conditions (column = value, column IN (values),
-        ''' joined by AND) do not select; a condition on a column the table lacks selects every row.</summary>
+        ''' <summary>Drops the rows that the SQL text's WHERE conditions (column = value, column <> value,
+        ''' column IN (values), joined by AND) do not select; a condition on a column the table lacks selects every row.</summary>
         Private Shared Sub Where(ByVal t As DataTable, ByVal sql As String)
             Dim m As Text.RegularExpressions.Match = Text.RegularExpressions.Regex.Match(If(sql, ""), "\bWHERE\b(.*?)(\bORDER\s+BY\b|\bGROUP\s+BY\b|$)", Text.RegularExpressions.RegexOptions.IgnoreCase Or Text.RegularExpressions.RegexOptions.Singleline)
             If Not m.Success Then Return
             For Each cond As String In Text.RegularExpressions.Regex.Split(m.Groups(1).Value, "\bAND\b(?=(?:[^']*'[^']*')*[^']*$)", Text.RegularExpressions.RegexOptions.IgnoreCase)
-                Dim c As Text.RegularExpressions.Match = Text.RegularExpressions.Regex.Match(cond, "^\s*\(?\s*(\w+)\s*(?:=|\bIN\b)\s*\(?(.*?)\)?\s*\)?\s*$", Text.RegularExpressions.RegexOptions.IgnoreCase Or Text.RegularExpressions.RegexOptions.Singleline)
+                Dim c As Text.RegularExpressions.Match = Text.RegularExpressions.Regex.Match(cond, "^\s*\(?\s*(?:\w+\.)?(\w+)\s*(=|<>|\bIN\b)\s*\(?(.*?)\)?\s*\)?\s*$", Text.RegularExpressions.RegexOptions.IgnoreCase Or Text.RegularExpressions.RegexOptions.Singleline)
                 If Not c.Success OrElse Not t.Columns.Contains(c.Groups(1).Value) Then Continue For
                 Dim values As New List(Of String)
-                For Each v As Text.RegularExpressions.Match In Text.RegularExpressions.Regex.Matches(c.Groups(2).Value, "'((?:[^']|'')*)'|([^,\s]+)")
+                For Each v As Text.RegularExpressions.Match In Text.RegularExpressions.Regex.Matches(c.Groups(3).Value, "'((?:[^']|'')*)'|([^,\s]+)")
                     values.Add(If(v.Groups(1).Success, v.Groups(1).Value.Replace("''", "'"), v.Groups(2).Value))
                 Next
                 For Each r As DataRow In t.Select()
-                    If Not values.Any(Function(v) Same(r(c.Groups(1).Value), v)) Then t.Rows.Remove(r)
+                    If r.IsNull(c.Groups(1).Value) OrElse values.Any(Function(v) Same(r(c.Groups(1).Value), v)) = (c.Groups(2).Value = "<>") Then t.Rows.Remove(r)
                 Next
             Next
         End Sub
