@@ -3,8 +3,8 @@
 ' named like the procedure (further result sets: tables "<name>_2", "<name>_3", ...), keeping the rows
 ' whose columns equal the values of the parameters that name them ('@'/'p' prefixes ignored); a parameter
 ' whose column the schema requires (no minOccurs="0") must be supplied. A SimpleRequest keeps its SQL
-' text as given and is answered from the table named like the request, keeping the rows its WHERE
-' conditions (column =, <> or IN values, joined by AND) select. Output parameters take the first
+' text as given and is answered from the table named like the request, keeping the rows its WHERE and
+' JOIN ... ON conditions (column =, <> or IN literal values, joined by AND) select. Output parameters take the first
 ' row's column of their name and come back in a table ParameterReturnValues too.
 ' Insert and update requests write their table.
 Imports System.Data
@@ -432,20 +432,24 @@ Namespace CALNENIX.StandIn
             Return t
         End Function
 
-        ''' <summary>Drops the rows that the SQL text's WHERE conditions (column = value, column <> value,
-        ''' column IN (values), joined by AND) do not select; a condition on a column the table lacks selects every row.</summary>
+        ''' <summary>Drops the rows that the SQL text's WHERE and JOIN ... ON conditions (column = value, column <> value,
+        ''' column IN (values), joined by AND) do not select; a condition on a column the table lacks, or between two
+        ''' columns, selects every row.</summary>
         Private Shared Sub Where(ByVal t As DataTable, ByVal sql As String)
-            Dim m As Text.RegularExpressions.Match = Text.RegularExpressions.Regex.Match(If(sql, ""), "\bWHERE\b(.*?)(\bORDER\s+BY\b|\bGROUP\s+BY\b|$)", Text.RegularExpressions.RegexOptions.IgnoreCase Or Text.RegularExpressions.RegexOptions.Singleline)
-            If Not m.Success Then Return
-            For Each cond As String In Text.RegularExpressions.Regex.Split(m.Groups(1).Value, "\bAND\b(?=(?:[^']*'[^']*')*[^']*$)", Text.RegularExpressions.RegexOptions.IgnoreCase)
-                Dim c As Text.RegularExpressions.Match = Text.RegularExpressions.Regex.Match(cond, "^\s*\(?\s*(?:\w+\.)?(\w+)\s*(=|<>|\bIN\b)\s*\(?(.*?)\)?\s*\)?\s*$", Text.RegularExpressions.RegexOptions.IgnoreCase Or Text.RegularExpressions.RegexOptions.Singleline)
-                If Not c.Success OrElse Not t.Columns.Contains(c.Groups(1).Value) Then Continue For
-                Dim values As New List(Of String)
-                For Each v As Text.RegularExpressions.Match In Text.RegularExpressions.Regex.Matches(c.Groups(3).Value, "'((?:[^']|'')*)'|([^,\s]+)")
-                    values.Add(If(v.Groups(1).Success, v.Groups(1).Value.Replace("''", "'"), v.Groups(2).Value))
-                Next
-                For Each r As DataRow In t.Select()
-                    If r.IsNull(c.Groups(1).Value) OrElse values.Any(Function(v) Same(r(c.Groups(1).Value), v)) = (c.Groups(2).Value = "<>") Then t.Rows.Remove(r)
+            Const opts As Text.RegularExpressions.RegexOptions = Text.RegularExpressions.RegexOptions.IgnoreCase Or Text.RegularExpressions.RegexOptions.Singleline
+            For Each m As Text.RegularExpressions.Match In Text.RegularExpressions.Regex.Matches(If(sql, ""), "\b(?:ON|WHERE)\b(.*?)(?=\b(?:INNER|LEFT|RIGHT|JOIN|WHERE|ORDER\s+BY|GROUP\s+BY)\b|$)", opts)
+                For Each cond As String In Text.RegularExpressions.Regex.Split(m.Groups(1).Value, "\bAND\b(?=(?:[^']*'[^']*')*[^']*$)", Text.RegularExpressions.RegexOptions.IgnoreCase)
+                    Dim c As Text.RegularExpressions.Match = Text.RegularExpressions.Regex.Match(cond, "^\s*\(?\s*(?:\w+\.)?(\w+)\s*(=|<>|\bIN\b)\s*\(?(.*?)\)?\s*\)?\s*$", opts)
+                    If Not c.Success OrElse Not t.Columns.Contains(c.Groups(1).Value) Then Continue For
+                    Dim values As New List(Of String)
+                    For Each v As Text.RegularExpressions.Match In Text.RegularExpressions.Regex.Matches(c.Groups(3).Value, "'((?:[^']|'')*)'|([^,\s]+)")
+                        values.Add(If(v.Groups(1).Success, v.Groups(1).Value.Replace("''", "'"), v.Groups(2).Value))
+                        If v.Groups(2).Success AndAlso Not Decimal.TryParse(v.Groups(2).Value, Nothing) Then values = Nothing : Exit For
+                    Next
+                    If values Is Nothing Then Continue For
+                    For Each r As DataRow In t.Select()
+                        If r.IsNull(c.Groups(1).Value) OrElse values.Any(Function(v) Same(r(c.Groups(1).Value), v)) = (c.Groups(2).Value = "<>") Then t.Rows.Remove(r)
+                    Next
                 Next
             Next
         End Sub
