@@ -14,9 +14,12 @@ Namespace CALNENIX.StandIn
         ' ---------------------------------------------------------------- receipts and cards
 
         ''' <summary>Authorizes the receipt's amount on its card; on approval the authorization code is
-        ''' stored (CCAuthorization), on decline an issue is added.</summary>
+        ''' stored (CCAuthorization), on decline an issue is added (replacing one of an earlier attempt).</summary>
         Public Function ARReceipt_AuthorizeCreditCard(ByVal receipt As BusinessObject) As Boolean
             Dim code As String = CardProcessor.Authorize(Value(Of String)(receipt, "CCReferenceDecrypted"), Value(Of Decimal)(receipt, "ActualAmount"))
+            For Each earlier As IIssue In Issues(receipt).Where(Function(i) i.Key = "CCAuthorization").ToList()
+                Issues(receipt).Remove(earlier)
+            Next
             If code Is Nothing Then
                 AddIssue(receipt, "CCAuthorization", "The card was declined.")
                 Return False

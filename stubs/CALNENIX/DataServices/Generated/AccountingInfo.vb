@@ -837,6 +837,15 @@ Namespace CALNENIX.API.Generated.AccountingInfo
         End Function
     End Class
 
+    ''' <summary>The receipt types (table ARReceiptTypes) that ReceiptTypeInfo reads.</summary>
+    <Serializable()>
+    Partial Public Class ARReceiptTypes
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+    End Class
+
     Partial Public Class ARReceipts
         Implements Global.CALNENIX.API.AccountingInfo.IARReceipts
         Private ReadOnly Property IARReceipts_Item(ByVal index As Integer) As Global.CALNENIX.API.AccountingInfo.IARReceipt Implements Global.CALNENIX.API.AccountingInfo.IARReceipts.Item
