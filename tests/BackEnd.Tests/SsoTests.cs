@@ -2,6 +2,8 @@ using System;
 using System.Data;
 using System.IO;
 using System.Linq;
+using System.Net;
+using System.Net.Sockets;
 using CALNENIX.StandIn;
 using DataServicesHost;
 using Milerel.DataServices.Common.Exceptions;
@@ -17,9 +19,22 @@ namespace BackEnd.Tests
     {
         readonly string _database = Path.Combine(Path.GetTempPath(), "BackEnd.Tests." + Guid.NewGuid().ToString("N") + ".xml");
 
+        /// <summary>The stand-in's address in this run: a free port, so that test runs side by side each have their own.</summary>
+        static readonly string Address = "http://127.0.0.1:" + FreePort() + "/sso/service.asmx";
+
+        static int FreePort()
+        {
+            var listener = new TcpListener(IPAddress.Loopback, 0);
+            listener.Start();
+            int port = ((IPEndPoint)listener.LocalEndpoint).Port;
+            listener.Stop();
+            return port;
+        }
+
         public SsoTests()
         {
-            File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data/sso.xml"), _database);
+            string data = File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data/sso.xml"));
+            File.WriteAllText(_database, data.Replace("http://127.0.0.1:8731/sso/service.asmx", Address));
             Database.File = _database;
         }
 
