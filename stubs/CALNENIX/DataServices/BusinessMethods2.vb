@@ -14,14 +14,18 @@ Namespace CALNENIX.StandIn
         ' ---------------------------------------------------------------- receipts and cards
 
         ''' <summary>Authorizes the receipt's amount on its card; on approval the authorization code is
-        ''' stored (CCAuthorization), on decline an issue is added (replacing one of an earlier attempt).</summary>
+        ''' stored (CCAuthorization), on decline an issue is added to the receipt and its collection (replacing one
+        ''' of an earlier attempt).</summary>
         Public Function ARReceipt_AuthorizeCreditCard(ByVal receipt As BusinessObject) As Boolean
             Dim code As String = CardProcessor.Authorize(Value(Of String)(receipt, "CCReferenceDecrypted"), Value(Of Decimal)(receipt, "ActualAmount"))
-            For Each earlier As IIssue In Issues(receipt).Where(Function(i) i.Key = "CCAuthorization").ToList()
+            For Each earlier As IIssue In Issues(receipt).Where(Function(i) i.Key = "CreditCardAuthorizationFailedIssue").ToList()
                 Issues(receipt).Remove(earlier)
+                If receipt.Container IsNot Nothing Then Issues(receipt.Container).Remove(earlier)
             Next
             If code Is Nothing Then
-                AddIssue(receipt, "CCAuthorization", "The card was declined.")
+                Dim issue As New API.Base.AccountingInfo.CreditCardAuthorizationFailedIssue("The card was declined.")
+                Issues(receipt).Add(issue)
+                If receipt.Container IsNot Nothing Then Issues(receipt.Container).Add(issue)
                 Return False
             End If
             SetValue(receipt, "CCAuthorization", code)
@@ -48,7 +52,29 @@ Namespace CALNENIX.StandIn
             For Each c As String In New String() {"CCReferenceDecrypted", "CCName", "CCExpirationDate", "CCAddress1", "CCCity", "CCState", "CCPostalCode", "CCCountryCode"}
                 If row.Table.Columns.Contains(c) Then SetValue(receipt, c, If(row.IsNull(c), Nothing, row(c)))
             Next
+            SetValue(receipt, "CCReference", Masked(System.Convert.ToString(row("CCReferenceDecrypted"))))
             Return Masked(System.Convert.ToString(row("CCReferenceDecrypted")))
+        End Function
+
+        Public Function ARReceipt_PayorHasCreditCardOfRecord(ByVal receipt As BusinessObject) As Boolean
+            Return CardOfRecord(Value(Of String)(receipt, "MasterCustomerId"), Value(Of Integer)(receipt, "SubCustomerId"), 0) IsNot Nothing
+        End Function
+
+        ''' <summary>The batch detail of the receipt: of its batch, else of its unit's open financial batch (which
+        ''' the receipt then takes); the detail of the receipt's currency where the batch has one.</summary>
+        Public Function ARReceipt_BatchDetailInfo(ByVal receipt As BusinessObject) As IBusinessObject
+            Dim c As BusinessObjectCollection = TryCast(receipt.Container, BusinessObjectCollection)
+            If String.IsNullOrEmpty(Value(Of String)(receipt, "BatchId")) AndAlso c IsNot Nothing Then
+                Dim open As OpenBatchInformation = [Global].FinancialBatches(c.OrganizationId, c.OrganizationUnitId)
+                If open IsNot Nothing Then SetValue(receipt, "BatchId", open.BatchId)
+            End If
+            Dim t As DataTable = Database.Data.Tables("ARBatchDetails")
+            If t Is Nothing Then Return Nothing
+            Dim rows = t.Select().Where(Function(r) System.Convert.ToString(r("BatchId")) = Value(Of String)(receipt, "BatchId")).ToList()
+            Dim row As DataRow = If(rows.FirstOrDefault(Function(r) System.Convert.ToString(r("CurrencyCode")) = Value(Of String)(receipt, "CurrencyCode")), rows.FirstOrDefault())
+            If row Is Nothing Then Return Nothing
+            Dim details As BusinessObjectCollection = CollectionFor(GetType(API.AccountingInfo.IARBatchDetail), receipt)
+            Return CType(Activator.CreateInstance(details.ItemType, New Object() {CType(details, IBusinessObjectCollection), row}), IBusinessObject)
         End Function
 
         Public Function ARReceiptType_IsCreditCardNumberValidForReceiptType(ByVal type As BusinessObject, ByVal cardNumber As String) As Boolean
@@ -203,7 +229,7 @@ Namespace CALNENIX.StandIn
         ''' <summary>Stores the card as the customer's card of record (a new CustomerCreditCards item) once the
         ''' card processor approves it.</summary>
         Public Function Customer_AddCreditCardOfRecord(ByVal customer As BusinessObject, ByVal card As API.CustomerInfo.ICreditCard) As Boolean
-            Dim cards As IBusinessObjectCollection = ChildrenByName(customer, "CreditCards")
+            Dim cards As IBusinessObjectCollection = CustomerCards(customer)
             If cards Is Nothing OrElse card Is Nothing OrElse Not CardApproved(customer, card) Then Return False
             Dim item As IBusinessObject = cards.AddNew()
             CopyCard(card, item)
@@ -231,19 +257,19 @@ Namespace CALNENIX.StandIn
         End Function
 
         Private Function CardItem(ByVal customer As BusinessObject, ByVal profileId As Long) As IBusinessObject
-            Dim cards As IBusinessObjectCollection = ChildrenByName(customer, "CreditCards")
+            Dim cards As IBusinessObjectCollection = CustomerCards(customer)
             Return If(cards Is Nothing, Nothing, cards.FindObject("CustomerCreditCardProfileId", profileId))
         End Function
 
+        ''' <summary>The card's given values (an update leaves what the card does not give).</summary>
         Private Sub CopyCard(ByVal card As API.CustomerInfo.ICreditCard, ByVal item As IBusinessObject)
-            item.Setter("CCReferenceDecrypted", card.CardNumber)
-            item.Setter("CCName", card.NameOnCard)
-            item.Setter("CCExpirationDate", card.ExpirationDate)
-            item.Setter("CCAddress1", card.Address)
-            item.Setter("CCCity", card.City)
-            item.Setter("CCState", card.State)
-            item.Setter("CCPostalCode", card.Zip)
-            item.Setter("CCCountryCode", card.CountryCode)
+            For Each v As KeyValuePair(Of String, Object) In {New KeyValuePair(Of String, Object)("CCReferenceDecrypted", card.CardNumber),
+                    New KeyValuePair(Of String, Object)("CCName", card.NameOnCard), New KeyValuePair(Of String, Object)("CCAddress1", card.Address),
+                    New KeyValuePair(Of String, Object)("CCCity", card.City), New KeyValuePair(Of String, Object)("CCState", card.State),
+                    New KeyValuePair(Of String, Object)("CCPostalCode", card.Zip), New KeyValuePair(Of String, Object)("CCCountryCode", card.CountryCode)}
+                If Not String.IsNullOrEmpty(CStr(v.Value)) Then item.Setter(v.Key, v.Value)
+            Next
+            If card.ExpirationDate <> Date.MinValue Then item.Setter("CCExpirationDate", card.ExpirationDate)
         End Sub
 
         ''' <summary>A new address detail of the customer (its first one is primary), with a new address.</summary>
@@ -437,6 +463,8 @@ Namespace CALNENIX.StandIn
             Dim om As BusinessObject = CType(AddNew(c), BusinessObject)
             om.Setter("OrderDate", Date.Today)
             om.Setter("OrderStatusCode", "A")
+            Dim org As DataRow = FirstRow("ApplicationOrganizations", "OrganizationId", c.OrganizationId)
+            If org IsNot Nothing AndAlso org.Table.Columns.Contains("CurrencyCode") Then om.Setter("CurrencyCode", org("CurrencyCode"))
             If TypeOf p0 Is String Then
                 om.Setter("ShipMasterCustomerId", p0) : om.Setter("ShipSubCustomerId", p1)
                 If p3 IsNot Nothing Then SetValue(om, "RateStructure", p3)
