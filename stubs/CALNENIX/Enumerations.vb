@@ -301,6 +301,7 @@ Namespace CALNENIX.Enumerations
         [PendingDelete] = 3
         [ReadOnlyToModified] = 4
         [Update] = 5
+        [Unchanged] = 6 ' stand-in: a stored item not changed since it was read
     End Enum
 
     Public Enum SortDirection

@@ -67,8 +67,8 @@ namespace BackEnd.Tests
 
             var output = (CreateOrderOutput)Program.Run("CreateOrder", input);
 
-            Assert.Equal("1000005", output.OrderNumber);
-            Assert.Equal(new[] { "500||1|120.0", "730|1|1|35.0", "720||2|40.0" }, Lines("1000005"));
+            Assert.Equal("1000007", output.OrderNumber);
+            Assert.Equal(new[] { "500||1|120.0", "730|1|1|35.0", "720||2|40.0" }, Lines("1000007"));
         }
 
         [Fact]

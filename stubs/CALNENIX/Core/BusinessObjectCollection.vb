@@ -178,6 +178,7 @@ Namespace CALNENIX.API.Core
         End Sub
 
         Private Shared Function Matches(ByVal r As DataRow, ByVal column As String, ByVal value As Object) As Boolean
+            If TypeOf value Is String() Then Return CType(value, String()).Any(Function(one) Matches(r, column, one))
             If Not r.Table.Columns.Contains(column) Then Return False
             Dim v As Object = r(column)
             If v Is DBNull.Value Then Return value Is Nothing OrElse Convert.ToString(value) = ""

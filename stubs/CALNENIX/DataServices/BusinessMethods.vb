@@ -156,6 +156,11 @@ Namespace CALNENIX.StandIn
             Return total
         End Function
 
+        ''' <summary>The order's price before discounts, tax and shipping: unit price times quantity of its active lines.</summary>
+        Public Function OrderMaster_TotalUnitPrice(ByVal om As BusinessObject) As Decimal
+            Return ActiveLines(om).Sum(Function(d) Value(Of Decimal)(d, "ActualUnitPrice") * Math.Max(1, Value(Of Integer)(d, "OrderQuantity")))
+        End Function
+
         ''' <summary>The unit's open e-commerce batch (ARBatches of the organization unit not closed); an issue
         ''' on the returned collection when there is none.</summary>
         Public Function ApplicationOrganizationUnit_SetCurrentECommerceBatch(ByVal unit As BusinessObject) As API.AccountingInfo.IARBatches

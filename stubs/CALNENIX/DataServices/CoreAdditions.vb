@@ -120,9 +120,10 @@ Namespace CALNENIX.API.Core
 
     Partial Public Class Filter
         ''' <summary>A condition with an operator: equality conditions select rows on Fill; IsNull and
-        ''' IsEmpty select rows without a value.</summary>
+        ''' IsEmpty select rows without a value; IsIn rows with one of the comma-separated values.</summary>
         Public Sub Add(ByVal name As String, ByVal queryOperator As QueryOperatorEnum, ByVal value As Object)
             If queryOperator.ToString().StartsWith("IsNull") OrElse queryOperator.ToString().StartsWith("IsEmpty") Then value = Nothing
+            If queryOperator = QueryOperatorEnum.IsIn Then value = Convert.ToString(value).Split(","c).Select(Function(v) v.Trim()).ToArray()
             Add(name, value)
         End Sub
         ''' <summary>A condition given as SQL text: Fill keeps the rows that meet it (RequestAnswer.SqlRows).</summary>

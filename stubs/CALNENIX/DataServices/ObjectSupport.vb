@@ -172,6 +172,15 @@ Namespace CALNENIX.StandIn
             Return If(c Is Nothing, New Filter, c.Filter)
         End Function
 
+        ''' <summary>The state set on the item, else its row's: New, Dirty (changed), PendingDelete or Unchanged.</summary>
+        Public Function ObjectState(ByVal bo As BusinessObject) As Enumerations.BusinessObjectState
+            Dim v As Object = Nothing
+            If State(bo).Extra.TryGetValue("ObjectState", v) Then Return CType(v, Enumerations.BusinessObjectState)
+            If IsNew(bo) Then Return Enumerations.BusinessObjectState.[New]
+            If bo.Row.RowState = DataRowState.Deleted Then Return Enumerations.BusinessObjectState.PendingDelete
+            Return If(bo.Row.RowState = DataRowState.Modified, Enumerations.BusinessObjectState.Dirty, Enumerations.BusinessObjectState.Unchanged)
+        End Function
+
         Public Function IsNew(ByVal bo As BusinessObject) As Boolean
             Return bo.Row Is Nothing OrElse bo.Row.RowState = DataRowState.Added OrElse bo.Row.RowState = DataRowState.Detached
         End Function

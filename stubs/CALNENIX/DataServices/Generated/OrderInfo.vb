@@ -1190,7 +1190,7 @@ Namespace CALNENIX.API.Generated.OrderInfo
         End Property
         Private Property IOrderDetail_ObjectState As Global.CALNENIX.Enumerations.BusinessObjectState Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.ObjectState
             Get
-                Return S.Value(Of Global.CALNENIX.Enumerations.BusinessObjectState)(Me, "ObjectState")
+                Return S.ObjectState(Me)
             End Get
             Set(ByVal value As Global.CALNENIX.Enumerations.BusinessObjectState)
                 S.SetValue(Me, "ObjectState", value)
@@ -2912,7 +2912,7 @@ Namespace CALNENIX.API.Generated.OrderInfo
         End Property
         Private Property IOrderMaster_TotalUnitPrice As Decimal Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.TotalUnitPrice
             Get
-                Return S.Value(Of Decimal)(Me, "TotalUnitPrice")
+                Return S.OrderMaster_TotalUnitPrice(Me)
             End Get
             Set(ByVal value As Decimal)
                 S.SetValue(Me, "TotalUnitPrice", value)

@@ -81,7 +81,7 @@ Namespace CALNENIX.API.ProductInfo
     Public Interface IProductComponent
         Inherits Global.CALNENIX.API.Core.IBusinessObject
         Property ActiveFlag As Boolean
-        Property ComponentProductId As String
+        Property ComponentProductId As Long
     End Interface
 
     Public Interface IProductComponents
@@ -702,11 +702,11 @@ Namespace CALNENIX.API.Generated.ProductInfo
                 S.SetValue(Me, "ActiveFlag", value)
             End Set
         End Property
-        Private Property IProductComponent_ComponentProductId As String Implements Global.CALNENIX.API.ProductInfo.IProductComponent.ComponentProductId
+        Private Property IProductComponent_ComponentProductId As Long Implements Global.CALNENIX.API.ProductInfo.IProductComponent.ComponentProductId
             Get
-                Return S.Value(Of String)(Me, "ComponentProductId")
+                Return S.Value(Of Long)(Me, "ComponentProductId")
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Long)
                 S.SetValue(Me, "ComponentProductId", value)
             End Set
         End Property
