@@ -107,13 +107,16 @@ Namespace CALNENIX.StandIn
             Return CType(line, IOrderDetail)
         End Function
 
-        ''' <summary>The order's calculation (when calculations are no longer deferred, or the orders are
-        ''' validated): each new line with a product takes the product's subsystem, codes and name, the order's
+        ''' <summary>The order's calculation (when calculations are no longer deferred, the orders are validated
+        ''' or saved): each new line with a product takes the product's subsystem, codes and name, the order's
         ''' currency, its unit price (the base unit price given, else the price of its rate structure and rate
-        ''' code) and the totals for its quantity. Stored lines keep their stored amounts.</summary>
+        ''' code) and the totals for its quantity; a stored line whose rate changed takes its new rate's price.
+        ''' Other stored lines keep their stored amounts.</summary>
         Public Sub OrderMaster_Calculate(ByVal om As BusinessObject)
             For Each d As BusinessObject In CType(om, IOrderMaster).Details
-                If Not IsNew(d) OrElse Value(Of Long)(d, "ProductId") = 0 Then Continue For
+                Dim rateChanged As Boolean = Not IsNew(d) AndAlso d.Row.RowState = DataRowState.Modified AndAlso
+                    {"RateStructure", "RateCode"}.Any(Function(c) d.Row.Table.Columns.Contains(c) AndAlso Not Object.Equals(d.Row(c, DataRowVersion.Original), d.Row(c)))
+                If Not (IsNew(d) OrElse rateChanged) OrElse Value(Of Long)(d, "ProductId") = 0 Then Continue For
                 Dim product As DataRow = FirstRow("Products", "ProductId", Value(Of Long)(d, "ProductId"))
                 If product Is Nothing Then Continue For
                 For Each c As String() In {({"Subsystem", "Subsystem"}), ({"ProductCode", "ProductCode"}), ({"ProductTypeCode", "ProductTypeCode"}), ({"ProductDescription", "ShortName"})}
@@ -122,7 +125,7 @@ Namespace CALNENIX.StandIn
                 If d.ColumnValue("LineStatusCode") Is Nothing Then d.Setter("LineStatusCode", "A")
                 If d.ColumnValue("CurrencyCode") Is Nothing Then d.Setter("CurrencyCode", om.ColumnValue("CurrencyCode"))
                 Dim price As DataRow = PriceRow(Value(Of Long)(d, "ProductId"), If(Value(Of String)(d, "RateStructure"), Value(Of String)(om, "RateStructure")), Value(Of String)(d, "RateCode"))
-                Dim unit As Decimal = If(Value(Of Decimal)(d, "BaseUnitPrice") > 0D, Value(Of Decimal)(d, "BaseUnitPrice"), If(price Is Nothing, 0D, CDec(price("Price"))))
+                Dim unit As Decimal = If(Not rateChanged AndAlso Value(Of Decimal)(d, "BaseUnitPrice") > 0D, Value(Of Decimal)(d, "BaseUnitPrice"), If(price Is Nothing, 0D, CDec(price("Price"))))
                 Dim total As Decimal = unit * Math.Max(1, Value(Of Integer)(d, "OrderQuantity"))
                 d.Setter("ActualUnitPrice", unit) : d.Setter("BaseUnitPrice", unit)
                 d.Setter("ActualTotalAmount", total) : d.Setter("BaseTotalAmount", total)

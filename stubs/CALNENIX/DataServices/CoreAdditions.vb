@@ -231,13 +231,14 @@ Namespace CALNENIX.API.Core
     End Class
 
     Partial Public Interface ISchema
-        ''' <summary>The property info of this name (Nothing when the schema has none).</summary>
+        ''' <summary>The property info of this name (one is added when the schema lists none yet).</summary>
         Default ReadOnly Property Item(ByVal name As String) As IPropertyInfo
     End Interface
 
     Partial Public Class Schema
         Private ReadOnly Property ISchema_Item(ByVal name As String) As IPropertyInfo Implements ISchema.Item
             Get
+                If PropertyInfoList(name) Is Nothing Then PropertyInfoList.Add(New PropertyInfo(name))
                 Return PropertyInfoList(name)
             End Get
         End Property

@@ -2976,6 +2976,13 @@ Namespace CALNENIX.API.Generated.OrderInfo
 
     Partial Public Class OrderMasters
         Implements Global.CALNENIX.API.OrderInfo.IOrderMasters
+        ''' <summary>The orders are calculated before they are saved.</summary>
+        Public Overrides Function Save() As Boolean
+            For Each om As Global.CALNENIX.API.Core.BusinessObject In Me
+                S.OrderMaster_Calculate(om)
+            Next
+            Return MyBase.Save()
+        End Function
         Private ReadOnly Property IOrderMasters_Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderMaster Implements Global.CALNENIX.API.OrderInfo.IOrderMasters.Item
             Get
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.OrderInfo.IOrderMaster)
