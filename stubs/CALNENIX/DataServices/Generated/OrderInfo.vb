@@ -1190,7 +1190,7 @@ Namespace CALNENIX.API.Generated.OrderInfo
         End Property
         Private Property IOrderDetail_ObjectState As Global.CALNENIX.Enumerations.BusinessObjectState Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.ObjectState
             Get
-                Return S.Value(Of Global.CALNENIX.Enumerations.BusinessObjectState)(Me, "ObjectState")
+                Return S.ObjectState(Me)
             End Get
             Set(ByVal value As Global.CALNENIX.Enumerations.BusinessObjectState)
                 S.SetValue(Me, "ObjectState", value)
@@ -2912,7 +2912,7 @@ Namespace CALNENIX.API.Generated.OrderInfo
         End Property
         Private Property IOrderMaster_TotalUnitPrice As Decimal Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.TotalUnitPrice
             Get
-                Return S.Value(Of Decimal)(Me, "TotalUnitPrice")
+                Return S.OrderMaster_TotalUnitPrice(Me)
             End Get
             Set(ByVal value As Decimal)
                 S.SetValue(Me, "TotalUnitPrice", value)
@@ -2976,6 +2976,13 @@ Namespace CALNENIX.API.Generated.OrderInfo
 
     Partial Public Class OrderMasters
         Implements Global.CALNENIX.API.OrderInfo.IOrderMasters
+        ''' <summary>The orders are calculated before they are saved.</summary>
+        Public Overrides Function Save() As Boolean
+            For Each om As Global.CALNENIX.API.Core.BusinessObject In Me
+                S.OrderMaster_Calculate(om)
+            Next
+            Return MyBase.Save()
+        End Function
         Private ReadOnly Property IOrderMasters_Item(ByVal index As Integer) As Global.CALNENIX.API.OrderInfo.IOrderMaster Implements Global.CALNENIX.API.OrderInfo.IOrderMasters.Item
             Get
                 Return CType(MyBase.Item(index), Global.CALNENIX.API.OrderInfo.IOrderMaster)
