@@ -91,6 +91,7 @@ Namespace CALNENIX.StandIn
             line.Setter("LineStatusCode", "A")
             line.Setter("OrderQuantity", 1)
             line.Setter("CurrencyCode", om.ColumnValue("CurrencyCode"))
+            line.Setter("OrderDate", If(om.ColumnValue("OrderDate"), Date.Today))
             If parentLineNumber IsNot Nothing Then line.Setter("RelatedLineNumber", parentLineNumber)
             line.Setter("CycleBeginDate", Date.Today)
             line.Setter("CycleEndDate", Date.Today.AddYears(1).AddDays(-1))

@@ -1,6 +1,6 @@
 ' Stand-in: the order calculations the cart operations read, done on the stand-in database (amounts
-' are shown in the order's currency). A new order takes its organization's currency
-' (ApplicationOrganizations.CurrencyCode); a line's tax is the rate of the TaxRates row (CountryCode,
+' are shown in the order's currency). A new order is active, dated today and takes its organization's
+' currency (ApplicationOrganizations.CurrencyCode); a line's tax is the rate of the TaxRates row (CountryCode,
 ' PostalCode, TaxRate; an empty PostalCode covers the whole country) for the order's ship-to place,
 ' applied to the line's total; its shipping is the Amount of the ShippingRates row (CountryCode,
 ' Subsystem, Amount) of its subsystem, times the quantity; the order's are those of its active lines.
@@ -15,6 +15,8 @@ Namespace CALNENIX.StandIn
 
         Public Function OrderMasters_AddNew(ByVal c As BusinessObjectCollection) As IBusinessObject
             Dim om As BusinessObject = CType(AddNew(c), BusinessObject)
+            If om.ColumnValue("OrderDate") Is Nothing Then om.Setter("OrderDate", Date.Today)
+            If om.ColumnValue("OrderStatusCode") Is Nothing Then om.Setter("OrderStatusCode", "A")
             If String.IsNullOrEmpty(Value(Of String)(om, "CurrencyCode")) Then
                 Dim org As DataRow = FirstRow("ApplicationOrganizations", "OrganizationId", c.OrganizationId)
                 If org IsNot Nothing Then SetValue(om, "CurrencyCode", org("CurrencyCode"))
