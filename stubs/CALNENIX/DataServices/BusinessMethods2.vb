@@ -14,9 +14,14 @@ Namespace CALNENIX.StandIn
         ' ---------------------------------------------------------------- receipts and cards
 
         ''' <summary>Authorizes the receipt's amount on its card; on approval the authorization code is
-        ''' stored (CCAuthorization), on decline an issue is added to the receipt and its collection.</summary>
+        ''' stored (CCAuthorization), on decline an issue is added to the receipt and its collection (replacing
+        ''' one of an earlier attempt).</summary>
         Public Function ARReceipt_AuthorizeCreditCard(ByVal receipt As BusinessObject) As Boolean
             Dim code As String = CardProcessor.Authorize(Value(Of String)(receipt, "CCReferenceDecrypted"), Value(Of Decimal)(receipt, "ActualAmount"))
+            For Each earlier As IIssue In Issues(receipt).Where(Function(i) i.Key = "CreditCardAuthorizationFailedIssue").ToList()
+                Issues(receipt).Remove(earlier)
+                If receipt.Container IsNot Nothing Then Issues(receipt.Container).Remove(earlier)
+            Next
             If code Is Nothing Then
                 Dim issue As New API.Base.AccountingInfo.CreditCardAuthorizationFailedIssue("The card was declined.")
                 Issues(receipt).Add(issue)
