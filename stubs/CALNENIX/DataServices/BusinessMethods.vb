@@ -159,6 +159,12 @@ Namespace CALNENIX.StandIn
             Return total
         End Function
 
+        ''' <summary>A display amount: the one set, else the actual amount (an order has one currency here).</summary>
+        Public Function DisplayAmount(ByVal d As BusinessObject, ByVal name As String, ByVal actual As String) As Decimal
+            Dim v As Object = Value(Of Object)(d, name)
+            Return If(v Is Nothing, Value(Of Decimal)(d, actual), ConvertTo(Of Decimal)(v))
+        End Function
+
         ''' <summary>The order's price before discounts, tax and shipping: unit price times quantity of its active lines.</summary>
         Public Function OrderMaster_TotalUnitPrice(ByVal om As BusinessObject) As Decimal
             Return ActiveLines(om).Sum(Function(d) Value(Of Decimal)(d, "ActualUnitPrice") * Math.Max(1, Value(Of Integer)(d, "OrderQuantity")))

@@ -1014,7 +1014,7 @@ Namespace CALNENIX.API.Generated.OrderInfo
         End Property
         Private Property IOrderDetail_DisplayTotalAmount As Decimal Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.DisplayTotalAmount
             Get
-                Return S.Value(Of Decimal)(Me, "DisplayTotalAmount")
+                Return S.DisplayAmount(Me, "DisplayTotalAmount", "ActualTotalAmount")
             End Get
             Set(ByVal value As Decimal)
                 S.SetValue(Me, "DisplayTotalAmount", value)
@@ -1030,7 +1030,7 @@ Namespace CALNENIX.API.Generated.OrderInfo
         End Property
         Private Property IOrderDetail_DisplayUnitPrice As Decimal Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.DisplayUnitPrice
             Get
-                Return S.Value(Of Decimal)(Me, "DisplayUnitPrice")
+                Return S.DisplayAmount(Me, "DisplayUnitPrice", "ActualUnitPrice")
             End Get
             Set(ByVal value As Decimal)
                 S.SetValue(Me, "DisplayUnitPrice", value)
