@@ -1014,7 +1014,7 @@ Namespace CALNENIX.API.Generated.OrderInfo
         End Property
         Private Property IOrderDetail_DisplayTotalAmount As Decimal Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.DisplayTotalAmount
             Get
-                Return S.Value(Of Decimal)(Me, "ActualTotalAmount")
+                Return S.DisplayAmount(Me, "DisplayTotalAmount", "ActualTotalAmount")
             End Get
             Set(ByVal value As Decimal)
                 S.SetValue(Me, "DisplayTotalAmount", value)
@@ -1030,10 +1030,10 @@ Namespace CALNENIX.API.Generated.OrderInfo
         End Property
         Private Property IOrderDetail_DisplayUnitPrice As Decimal Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.DisplayUnitPrice
             Get
-                Return S.Value(Of Decimal)(Me, "ActualUnitPrice")
+                Return S.DisplayAmount(Me, "DisplayUnitPrice", "ActualUnitPrice")
             End Get
             Set(ByVal value As Decimal)
-                S.SetValue(Me, "ActualUnitPrice", value) : S.OrderDetail_SetOrderQuantity(Me, S.Value(Of Long)(Me, "OrderQuantity"))
+                S.SetValue(Me, "DisplayUnitPrice", value) : S.SetValue(Me, "ActualUnitPrice", value) : S.OrderDetail_SetOrderQuantity(Me, S.Value(Of Long)(Me, "OrderQuantity"))
             End Set
         End Property
         Private Property IOrderDetail_Fund As String Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.Fund
