@@ -308,6 +308,17 @@ namespace BackEnd.Tests
         }
 
         [Fact]
+        public void GetMemberDirectoryDetail_fills_each_section_from_its_result_table()
+        {
+            var input = new GetMemberDirectoryDetailInput { DirectoryId = 7 };
+            input.Params.Add(new GetMemberDirectoryDetailParam { ParamName = "mcid", ParamValue = "000000100234" });
+            var sections = Run<GetMemberDirectoryDetailOutput>("GetMemberDirectoryDetail", input).Sections.ToList();
+            Assert.Equal(new[] { "Contact", "Committees" }, sections.Select(s => s.SectionName));
+            Assert.Equal(new[] { "Jane Doe", "Boston" }, sections[0].Rows.Single().Results.Select(r => r.ResultValue));
+            Assert.Equal(2, sections[1].Rows.Count);
+        }
+
+        [Fact]
         public void GetMemberDirectoryStructure_reads_fields_and_their_options()
         {
             var output = (Base.GetMemberDirectoryStructureOutput)Program.Run("GetMemberDirectoryStructure", new Base.GetMemberDirectoryStructureInput { DirectoryId = 7 });
