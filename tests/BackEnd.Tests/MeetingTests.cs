@@ -253,6 +253,28 @@ namespace BackEnd.Tests
         }
 
         [Fact]
+        public void GetAwardsProgramListing_prices_the_programs_for_the_rate_structures()
+        {
+            var items = Run<GetAwardsProgramListingOutput>("GetAwardsProgramListing", new GetAwardsProgramListingInput { CurrencyCode = "USD", RateStructuresString = "MEMBER" }).ListingItems;
+            Assert.Equal(new[] { "CLINYEAR", "LIFETIME" }, items.Select(i => i.AwardCode));
+            Assert.Equal(30m, items.First().YourPrice);
+            Assert.True(items.First().PaymentRequired);
+        }
+
+        [Fact]
+        public void GetAwardsProgramDetail_attaches_sponsors_conditions_links_and_files_and_refuses_an_unknown_award()
+        {
+            var award = Run<AwardsProgramListingItem>("GetAwardsProgramDetail", new GetAwardsProgramListingInput { AwardId = 77, CurrencyCode = "USD", RateStructuresString = "MEMBER" });
+            Assert.Equal(new[] { "Acme Medical", "City Hospital" }, award.Sponsors.Select(x => x.LabelName));
+            Assert.Equal(new[] { "ELIG", "DOC" }, award.Conditions.Select(x => x.ConditionTypeCode));
+            Assert.Equal(new[] { "Rules", "Past winners" }, award.RelatedLinks.Select(x => x.DisplayName));
+            Assert.Equal("Nomination form (PDF)", award.RelatedFiles.Single().DisplayName);
+
+            var ex = Assert.Throws<DataServiceException>(() => Program.Run("GetAwardsProgramDetail", new GetAwardsProgramListingInput { AwardId = 99, RateStructuresString = "" }));
+            Assert.Equal("Award #99 not found.", ex.Message);
+        }
+
+        [Fact]
         public void GetCustomerNominations_prices_each_award_fee()
         {
             var output = Run<GetCustomerNominationsOutput>("GetCustomerNominations", new GetCustomerNominationsInput { MasterCustomerId = "000000100234", PageNumber = 1, PageSize = 10, CurrencyCode = "USD", RateStructuresString = "MEMBER,LIST" });
@@ -269,6 +291,18 @@ namespace BackEnd.Tests
         }
 
         // ---- committees and directory
+
+        [Fact]
+        public void AddCommitteeMembers_adds_each_member_to_the_committee()
+        {
+            var input = new AddCommitteeMembersInput { CommitteeMasterCustomerId = "000000900001", CommitteeSubCustomerId = 0 };
+            input.CommitteeMembers.Add(new NewCommitteeMembers { MasterCustomerId = "000000100777", BeginDate = new DateTime(2027, 1, 1), PositionCode = "MEMBER" });
+            input.CommitteeMembers.Add(new NewCommitteeMembers { MasterCustomerId = "000000200101", BeginDate = new DateTime(2027, 1, 1), PositionCode = "CHAIR", RepresentsMasterCustomerId = "000000500001" });
+            Assert.True(Run<AddCommitteeMembersOutput>("AddCommitteeMembers", input).Success);
+            var rows = CALNENIX.StandIn.Database.Data.Tables["CommitteeMembers"].Select();
+            Assert.Equal(new object[] { "000000100234", "000000100777", "000000200101" }, rows.Select(r => r["MemberMasterCustomer"]));
+            Assert.Equal("000000500001", rows[2]["RepresentingMasterCustomer"]);
+        }
 
         [Fact]
         public void GetCommRoster_lists_the_current_members()

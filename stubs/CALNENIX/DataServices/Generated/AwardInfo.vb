@@ -778,6 +778,21 @@ Namespace CALNENIX.API.Generated.AwardInfo
         End Function
     End Class
 
+    ''' <summary>The list the related ResourceInfo items are read from.</summary>
+    <Serializable()>
+    Partial Public Class ResourceInfos
+        Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
+        Public Sub New()
+            MyBase.New()
+        End Sub
+        Public Sub New(ByVal OrgId As String, ByVal OrgUnitId As String)
+            MyBase.New(OrgId, OrgUnitId)
+        End Sub
+        Public Sub New(ByVal Name As String, ByVal ParentObject As Global.CALNENIX.API.Core.IBusinessObject)
+            MyBase.New(Name, ParentObject)
+        End Sub
+    End Class
+
 End Namespace
 
 Namespace CALNENIX.API.Generated.OrderInfo
