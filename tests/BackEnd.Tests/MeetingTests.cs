@@ -102,6 +102,18 @@ namespace BackEnd.Tests
         }
 
         [Fact]
+        public void MtgRegCustomerSessionProductList_lists_the_sessions_that_can_go_to_the_cart()
+        {
+            var input = new MtgRegCustomerSessionProductListInput { MasterCustomerID = "000000100234", QualifiedRateStructures = "MEMBER", CurrencyCode = "USD", IsDailyProductSelected = false };
+            input.CustomerSelectedProducts.Add(new MtgRegCustomerSelectedProduct { SelectedProductID = 810 });
+            var output = Program.Run("MtgRegCustomerSessionProductList", input).ToSerializedXml();
+            Assert.Contains("<ProductID>8101</ProductID>", output);
+            Assert.Contains("<ProductID>8102</ProductID>", output);
+            Assert.DoesNotContain("<ProductID>8103</ProductID>", output);
+            Assert.Contains("<ComponentProductID>8111</ComponentProductID>", output);
+        }
+
+        [Fact]
         public void MobileGetMeetingAgenda_takes_current_session_and_meeting_times()
         {
             var output = Run<MobileGetMeetingAgendaOutput>("MobileGetMeetingAgenda", new MobileGetMeetingAgendaInput { MeetingID = 810, MasterCustomerID = "000000100234", SubCustomerID = 0 });

@@ -799,19 +799,21 @@ namespace Milerel.DataServices.Business.Base.Helpers
                     detailOutput.Credits = GetCECreditList(detailOutput.ProductID.Value);
                     detailOutput.RotatingImages = GetRotatingImagesList(detailOutput.ProductID.Value);
                     detailOutput.MeetingCategoryImages = GetMeetingCategoryImagesList(detailOutput.ProductID.Value);
-                    detailOutput.RelatedLinks = ProductHelpers.GetRelatedLinksList(detailOutput.ProductID.Value, "MTG");
+                    detailOutput.RelatedLinks = OtherModel.AsAll<ProductRelatedLink>(ProductHelpers.GetRelatedLinksList(detailOutput.ProductID.Value, "MTG"));
                     detailOutput.RelatedCustomers = GetRelatedCustomerList(detailOutput.ProductID.Value, "MTG",false);
-                    detailOutput.RelatedFiles = ProductHelpers.GetRelatedFilesList(detailOutput.ProductID.Value);
+                    detailOutput.RelatedFiles = OtherModel.AsAll<ProductRelatedFile>(ProductHelpers.GetRelatedFilesList(detailOutput.ProductID.Value));
 
                     // Prices are computed onto detailOutput itself, using the caller's rate
                     // structures and currency.
-                    ProductHelpers.GenerateMeetingProductPrices(detailOutput, rateStructures, requestedCurrency);
+                    var priced = OtherModel.As<Milerel.DataServices.EF.Model.Base.DataModel.GetMeetingDetailOutput>(detailOutput);
+                    ProductHelpers.GenerateMeetingProductPrices(priced, rateStructures, requestedCurrency);
+                    detailOutput = OtherModel.As<GetMeetingDetailOutput>(priced);
 
                     // Optional columns are read only when the procedure returns them. Missing ones
                     // keep the output's defaults.
                     if(row.Table.Columns.Contains("PRODUCT_CLASS_CODE"))
                     {
-                        detailOutput.MeetingQuantityDiscounts = ProductHelpers.UpdateQuantityDiscounts(row["PRODUCT_CLASS_CODE"].GetNullAsEmptyString(), "MTG", null, null);
+                        detailOutput.MeetingQuantityDiscounts = OtherModel.AsAll<ProductQuantityDiscount>(ProductHelpers.UpdateQuantityDiscounts(row["PRODUCT_CLASS_CODE"].GetNullAsEmptyString(), "MTG", null, null));
                     }                        
                     // The product ID is narrowed to int for the keyword lookup. IDs above
                     // Int32.MaxValue overflow, without an error in an unchecked context.
@@ -844,7 +846,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
                     
                     detailOutput.InviteOnly = (Convert.ToChar(row["INVITE_ONLY_FLAG"]) == 'Y');
 
-                    detailOutput.MeetingSEOAdditionalMetadata = ProductHelpers.GetSEOAdditionalMetadata((int)detailOutput.ProductID.GetValueOrDefault());
+                    detailOutput.MeetingSEOAdditionalMetadata = OtherModel.AsAll<ProductSEOAdditionalMetadataItem>(ProductHelpers.GetSEOAdditionalMetadata((int)detailOutput.ProductID.GetValueOrDefault()));
                 }
                 else
                 {
@@ -1205,7 +1207,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
                 // dropped. For example, " A,,B" becomes A and B. Prices come from the cached web
                 // product list.
                 ITmarWebProductViewList webProductViewList = ApplicationDataCache.get_GetWebEnabledProductsWithPriceFromCache(productIds, QualifiedStructures.Trim().Split(new char[] { ',' }, StringSplitOptions.RemoveEmptyEntries), CurrencyCode, ProductHelpers.BaseCurrency, ProductHelpers.ListRateStructure, ProductHelpers.MemberRateStructure);
-                var ProductListingItems = ProductHelpers.FillProductListingItemFromWebProductInfo(webProductViewList, CurrencyCode);
+                var ProductListingItems = OtherModel.AsAll<ProductListingItem>(ProductHelpers.FillProductListingItemFromWebProductInfo(webProductViewList, CurrencyCode));
                 var ProductRelatedCustomers = GetRelatedCustomersDictionary(result.DataSet.Tables[1]);
                 for (int rowIndex = 0; rowIndex < Rows.Count; rowIndex++)
                 {
@@ -1259,7 +1261,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
                     SessionProduct.MeetingBadgeConfigID = Convert.ToInt64(row["MEETING_BADGE_CONFIG_ID"]);
                     SessionProduct.QuestionaireTitle = row["QUESTIONNAIRE_TITLE"].GetNullAsEmptyString();
                     SessionProduct.SessionTracks = row["SESSION_TRACKS"].GetNullAsEmptyString();
-                    SessionProduct.SessionIncludedComponents = ProductHelpers.UpdateProductComponents(Convert.ToString(pt.ProductID));
+                    SessionProduct.SessionIncludedComponents = OtherModel.AsAll<ProductComponent>(ProductHelpers.UpdateProductComponents(Convert.ToString(pt.ProductID)));
                     SessionProduct.SessionSearchTags = row["SESSION_SEARCH_TAGS"].GetNullAsEmptyString();
                     // The order columns below come from the customer's saved registration. They
                     // are converted directly, so the procedure must supply non-null values for
@@ -1601,7 +1603,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
         internal static EntityCollection<PriceItem> GetPriceOptionsForBadge(long BadgeProductID, string YourRateStructure, string requestedCurrencyCode)
         {
             _logger.Trace(String.Format("MeetingHelper.GetPriceOptionsForBadge method called "));
-            EntityCollection<PriceItem> RateCodes = ProductHelpers.GetMultipleRatecodesForRatestructure(BadgeProductID.ToString(), YourRateStructure, requestedCurrencyCode);
+            EntityCollection<PriceItem> RateCodes = OtherModel.AsAll<PriceItem>(ProductHelpers.GetMultipleRatecodesForRatestructure(BadgeProductID.ToString(), YourRateStructure, requestedCurrencyCode));
             return RateCodes;
         }
         #endregion
