@@ -102,6 +102,19 @@ namespace BackEnd.Tests
         }
 
         [Fact]
+        public void MtgRegCustomerProductList_gives_prices_rates_badges_and_components_of_the_meeting()
+        {
+            var output = Run<MtgRegCustomerProductListOutput>("MtgRegCustomerProductList", new MtgRegCustomerProductListInput { ProductID = 810, MasterCustomerID = "000000100234", CurrencyCode = "USD" });
+            Assert.Equal("MEMBER,LIST", output.QualifiedRateStructures);
+            Assert.Equal(350m, output.YourPrice);
+            Assert.Equal("Member rates", output.YourRateStructureDescr);
+            Assert.Equal(new[] { "EARLY", "STD" }, output.MtgQualifiedRateList.Select(r => r.RateCode));
+            Assert.Equal(60m, output.MtgBadges.Single().YourPrice);
+            Assert.Equal(2, output.MtgIncludedComponents.Count);
+            Assert.Equal("1 Harbor Way|Boston MA", output.FacilityAddress);
+        }
+
+        [Fact]
         public void MtgRegCustomerSessionProductList_lists_the_sessions_that_can_go_to_the_cart()
         {
             var input = new MtgRegCustomerSessionProductListInput { MasterCustomerID = "000000100234", QualifiedRateStructures = "MEMBER", CurrencyCode = "USD", IsDailyProductSelected = false };
