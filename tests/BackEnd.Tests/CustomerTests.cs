@@ -256,5 +256,32 @@ namespace BackEnd.Tests
             var later = (MobileGetPurchaseHistoryOutput)Program.Run("MobileGetPurchaseHistory", new MobileGetPurchaseHistoryInput { MasterCustomerId = Dana, SubCustomerId = 0, StartIndex = 2 });
             Assert.Empty(later.SubSystemList);
         }
+
+        [Fact]
+        public void CreateOrUpdateAddress_adds_a_primary_address_updates_a_known_one_and_refuses_an_unknown_one()
+        {
+            var added = (SaveAddressOutput)Program.Run("CreateOrUpdateAddress", new SaveAddressInput { MasterCustomerId = Ann, SubCustomerId = 0, CustomerAddressId = 0, AddressTypeCode = "HOME", Address1 = "77 Orchard Lane", City = "Urbana", PrimaryAddress = true });
+            Assert.Equal(507L, added.CusAddressId);
+            Assert.Equal("77 Orchard Lane", Rows("CustomerAddresses", "CustomerAddressId = 507").Single()["Address1"]);
+            Assert.Equal(new object[] { 507L, 502L }, Rows("CustomerAddressDetails", "MasterCustomerId = '" + Ann + "'").OrderBy(r => r["PrioritySeq"]).Select(r => r["CustomerAddressId"]));
+
+            var updated = (SaveAddressOutput)Program.Run("CreateOrUpdateAddress", new SaveAddressInput { MasterCustomerId = Dana, SubCustomerId = 0, CustomerAddressId = 505, Address2 = "Suite 14", JobTitle = "Partner" });
+            Assert.Equal(505L, updated.CusAddressId);
+            Assert.Equal("Suite 14", Rows("CustomerAddresses", "CustomerAddressId = 505").Single()["Address2"]);
+
+            Assert.Throws<DataServiceException>(() => Program.Run("CreateOrUpdateAddress", new SaveAddressInput { MasterCustomerId = Dana, SubCustomerId = 0, CustomerAddressId = 999 }));
+        }
+
+        [Fact]
+        public void MobileAddNewContactRecord_numbers_a_new_follow_up_and_refuses_an_unknown_call_type()
+        {
+            var input = new MobileContactActivityDetail { ActivityId = 0, MasterCustomerId = Dana, SubCustomerId = 0, CallTypeCode = "PHONE", Topic = "RENEWAL", Subject = "QUOTE", StaffUserId = "STAFF01", ActivityText = "Called back", ParentActivityId = 7001, ResolvedFlag = "Y" };
+            Assert.Equal(7005L, ((MobileAddNewContactRecordOutput)Program.Run("MobileAddNewContactRecord", input)).NewActivityId);
+            DataRow row = Rows("CustomerActivities", "CustomerActivityId = 7005").Single();
+            Assert.Equal(new object[] { "PHONE", 7001L, true }, new[] { row["CallTypeCode"], row["ParentActivityId"], row["ResolvedFlag"] });
+
+            input.CallTypeCode = "PIGEON";
+            Assert.Throws<DataServiceException>(() => Program.Run("MobileAddNewContactRecord", input));
+        }
     }
 }

@@ -113,9 +113,9 @@ Namespace CALNENIX.API.CustomerInfo
         Property CallTopicCode As Global.CALNENIX.API.Core.ICode
         Property CallTopicSubcode As Global.CALNENIX.API.Core.ICode
         Property CallTypeCode As Global.CALNENIX.API.Core.ICode
-        Property CustomerActivityId As String
+        Property CustomerActivityId As Long
         Property MasterCustomerId As String
-        Property ParentActivityId As String
+        Property ParentActivityId As Long
         Property PersonContacted As Object
         Property PrivateContactFlag As Boolean
         Property ResolvedFlag As Boolean
@@ -1109,11 +1109,11 @@ Namespace CALNENIX.API.Generated.CustomerInfo
                 S.SetValue(Me, "CallTypeCode", value)
             End Set
         End Property
-        Private Property ICustomerActivity_CustomerActivityId As String Implements Global.CALNENIX.API.CustomerInfo.ICustomerActivity.CustomerActivityId
+        Private Property ICustomerActivity_CustomerActivityId As Long Implements Global.CALNENIX.API.CustomerInfo.ICustomerActivity.CustomerActivityId
             Get
-                Return S.Value(Of String)(Me, "CustomerActivityId")
+                Return S.Value(Of Long)(Me, "CustomerActivityId")
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Long)
                 S.SetValue(Me, "CustomerActivityId", value)
             End Set
         End Property
@@ -1125,11 +1125,11 @@ Namespace CALNENIX.API.Generated.CustomerInfo
                 S.SetValue(Me, "MasterCustomerId", value)
             End Set
         End Property
-        Private Property ICustomerActivity_ParentActivityId As String Implements Global.CALNENIX.API.CustomerInfo.ICustomerActivity.ParentActivityId
+        Private Property ICustomerActivity_ParentActivityId As Long Implements Global.CALNENIX.API.CustomerInfo.ICustomerActivity.ParentActivityId
             Get
-                Return S.Value(Of String)(Me, "ParentActivityId")
+                Return S.Value(Of Long)(Me, "ParentActivityId")
             End Get
-            Set(ByVal value As String)
+            Set(ByVal value As Long)
                 S.SetValue(Me, "ParentActivityId", value)
             End Set
         End Property
