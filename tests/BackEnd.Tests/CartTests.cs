@@ -31,6 +31,14 @@ namespace BackEnd.Tests
             return CALNENIX.StandIn.Database.Data.Tables[table].Select(where, "");
         }
 
+        /// <summary>The rows as written to the database file.</summary>
+        DataRow[] Stored(string table, string where)
+        {
+            var data = new DataSet();
+            data.ReadXml(_database, XmlReadMode.ReadSchema);
+            return data.Tables[table].Select(where);
+        }
+
         static long[] CartIds(string where)
         {
             return Rows("WebShoppingCartItems", where).Select(r => Convert.ToInt64(r["WebShoppingCartItemId"])).OrderBy(i => i).ToArray();
@@ -144,6 +152,156 @@ namespace BackEnd.Tests
 
             var ex = Assert.Throws<DataServiceException>(() => Program.Run("CalculateShippingAndTaxForCart", new CalculateShippingAndTaxForCartInput { MasterCustomerId = "000999", SubCustomerId = 0 }));
             Assert.Contains("could not find shopping cart item(s)", ex.Message);
+        }
+
+        static string Cards(string customer)
+        {
+            return string.Join(";", Rows("CustomerCreditCards", "MasterCustomerId = '" + customer + "'").Select(r => r["CustomerCreditCardProfileId"] + ":" + r["CCReferenceDecrypted"] + ":" + ((DateTime)r["CCExpirationDate"]).ToString("yyyy-MM") + ":" + r["CCCity"]));
+        }
+
+        [Fact]
+        public void AddCustomerCreditCard_puts_the_new_card_in_place_of_the_customers_only_card()
+        {
+            var input = new CustomerCreditCardInput { MasterCustomerId = "000200", SubCustomerId = 0, ReceiptType = "MC", CreditCardNumber = "5105105105105100", ExpirationMonth = 6, ExpirationYear = 2029, BillingAddressStreet = "9 Elm Rd", BillingAddressCity = "Toronto" };
+            Assert.True(((CustomerCreditCardOutput)Program.Run("AddCustomerCreditCard", input)).Success);
+            Assert.Equal("73:5105105105105100:2029-06:Toronto", Cards("000200"));
+        }
+
+        [Fact]
+        public void Cards_of_record_are_added_and_replaced_only_when_the_processor_approves_them()
+        {
+            var add = new NewCustomerCreditCardInput { MasterCustomerId = "000100", SubCustomerId = 0, CreditCardNumber = "4000056655665556", ExpirationMonth = 2, ExpirationYear = 2030, BillingAddressCity = "Chicago" };
+            var replace = new UpdateCustomerCreditCardInput { MasterCustomerId = "000100", SubCustomerId = 0, CustomerCreditCardProfileId = 72, CreditCardNumber = "5200828282828210" };
+            string before = Cards("000100");
+            var declined = (CustomerCreditCardOutput)Program.Run("AddNewCardToCustomerSavedCreditCardsList", add);
+            Assert.NotEqual(true, declined.Success);
+            Assert.Equal("The card processor declined the card.", declined.AddCustomerCreditCardVI.Single().Message);
+            Assert.NotEqual(true, ((CustomerCreditCardOutput)Program.Run("UpdateCustomerSavedCreditCard", replace)).Success);
+            Assert.Equal(before, Cards("000100"));
+
+            CALNENIX.API.Core.CCProcessingInterface.CardProcessor.Approve = true;
+            try
+            {
+                Assert.True(((CustomerCreditCardOutput)Program.Run("AddNewCardToCustomerSavedCreditCardsList", add)).Success);
+                Assert.True(((CustomerCreditCardOutput)Program.Run("UpdateCustomerSavedCreditCard", replace)).Success);
+            }
+            finally { CALNENIX.API.Core.CCProcessingInterface.CardProcessor.Approve = false; }
+            Assert.Equal("71:4111111111111111:2027-08:Chicago;72:5200828282828210:2028-02:Chicago;74:4000056655665556:2030-02:Chicago", Cards("000100"));
+        }
+
+        [Fact]
+        public void UpdateCustomerSavedCreditCard_changes_only_what_the_input_gives()
+        {
+            var input = new UpdateCustomerCreditCardInput { MasterCustomerId = "000100", SubCustomerId = 0, CustomerCreditCardProfileId = 71, ExpirationMonth = 9, ExpirationYear = 2029, BillingAddressCity = "Evanston" };
+            Assert.True(((CustomerCreditCardOutput)Program.Run("UpdateCustomerSavedCreditCard", input)).Success);
+            Assert.StartsWith("71:4111111111111111:2029-09:Evanston;", Cards("000100"));
+        }
+
+        [Fact]
+        public void DeleteCardFromCustomerSavedCreditCardsList_deletes_one_card_and_refuses_an_unknown_customer()
+        {
+            var input = new DeleteCustomerCreditCardInput { MasterCustomerId = "000100", SubCustomerId = 0, CustomerCreditCardProfileId = 72 };
+            Assert.True(((CustomerCreditCardOutput)Program.Run("DeleteCardFromCustomerSavedCreditCardsList", input)).Success);
+            Assert.Equal("71:4111111111111111:2027-08:Chicago", Cards("000100"));
+
+            input.MasterCustomerId = "999999";
+            var ex = Assert.Throws<DataServiceException>(() => Program.Run("DeleteCardFromCustomerSavedCreditCardsList", input));
+            Assert.Contains("Invalid customer in DeleteCustomerCreditCardInput", ex.Message);
+        }
+
+        [Fact]
+        public void MobileAddToCart_adds_the_web_product_at_the_customers_rate_structures()
+        {
+            var output = (MobileAddToCartOutput)Program.Run("MobileAddToCart", new MobileAddToCartInput { MasterCustomerId = "000200", SubCustomerId = 0, ProductId = 700, Qty = 2, RateStructure = "LIST", RateCode = "STD" });
+            var row = Rows("WebShoppingCartItems", "WebShoppingCartItemId = " + output.CartItemId).Single();
+            Assert.Equal("000200/700/INV/2/LIST/USD", string.Join("/", new[] { "MasterCustomerId", "ProductId", "Subsystem", "Quantity", "QualifiedRateStructures", "PreferredCurrency" }.Select(c => row[c])));
+        }
+
+        static string Lines(ShoppingCartOrderSummaryOutput order)
+        {
+            return string.Join(";", order.Details.Select(d => d.OrderLineNumber + ":" + d.ProductID + "x" + d.Quantity + "=" + d.TotalAmount));
+        }
+
+        static CreateShoppingCartOrderInput CartOrder()
+        {
+            return new CreateShoppingCartOrderInput { MasterCustomerID = "000100", SubCustomerID = 0, OrderSessionStateKey = "cart-" + Guid.NewGuid().ToString("N") };
+        }
+
+        [Fact]
+        public void CreateShoppingCartOrder_builds_an_order_of_the_cart_and_keeps_it_in_the_session_only()
+        {
+            var input = CartOrder();
+            var order = (ShoppingCartOrderSummaryOutput)Program.Run("CreateShoppingCartOrder", input);
+            // memberships first, then other products, then the items related to them; quantities from the cart
+            Assert.Equal("1:500x1=150.00;2:610x2=700.00;3:611x1=45.00", Lines(order));
+            Assert.Equal(895.00m, order.OrderBalance);
+            Assert.Empty(Stored("OrderMasters", "OrderNumber = '" + order.OrderNumber + "'"));
+
+            var kept = (ShoppingCartOrderSummaryOutput)Program.Run("GetShoppingCartOrder", new GetShoppingCartOrderInput { OrderSessionStateKey = input.OrderSessionStateKey });
+            Assert.Equal(Lines(order), Lines(kept));
+        }
+
+        [Fact]
+        public void GetShoppingCartOrder_reads_a_stored_order_with_its_open_balance_and_refuses_an_unknown_one()
+        {
+            var order = (ShoppingCartOrderSummaryOutput)Program.Run("GetShoppingCartOrder", new GetShoppingCartOrderInput { OrderNumber = "2000001" });
+            Assert.Equal("1:700x1=35.00;2:701x2=20.00", Lines(order));
+            Assert.Equal(45.00m, order.OrderBalance);
+
+            var ex = Assert.Throws<DataServiceException>(() => Program.Run("GetShoppingCartOrder", new GetShoppingCartOrderInput { OrderNumber = "2999999" }));
+            Assert.Contains("Order #2999999 not found", ex.Message);
+        }
+
+        [Fact]
+        public void UpdateShoppingCartOrder_bills_one_line_later_and_leaves_the_rest_due_now()
+        {
+            var create = CartOrder();
+            Program.Run("CreateShoppingCartOrder", create);
+            var order = (ShoppingCartOrderSummaryOutput)Program.Run("UpdateShoppingCartOrder", new UpdateShoppingCartOrderInput { OrderSessionStateKey = create.OrderSessionStateKey, OrderLineNumber = 2, BillMeLater = true });
+            Assert.Equal(new decimal?[] { 700.00m, 195.00m }, new[] { order.BillMeLaterAmount, order.CurrentDueAmount });
+        }
+
+        static SaveShoppingCartOrderInput Payment(string key)
+        {
+            return new SaveShoppingCartOrderInput { OrderSessionStateKey = key, ReceiptType = "VISA", CreditCardNumber = "4111111111111111", ExpirationMonth = 8, ExpirationYear = 2027, CurrencyCode = "USD", PayorName = "Ann Lee" };
+        }
+
+        [Fact]
+        public void SaveShoppingCartOrder_stores_the_order_and_its_receipt_only_when_the_card_is_approved()
+        {
+            var create = CartOrder();
+            string number = ((ShoppingCartOrderSummaryOutput)Program.Run("CreateShoppingCartOrder", create)).OrderNumber;
+
+            var declined = (CreateOrderOutput)Program.Run("SaveShoppingCartOrder", Payment(create.OrderSessionStateKey));
+            Assert.Equal("The card was declined.", declined.CreateOrderVI.Single().Message);
+            Assert.Empty(Stored("OrderMasters", "OrderNumber = '" + number + "'"));
+
+            CALNENIX.API.Core.CCProcessingInterface.CardProcessor.Approve = true;
+            CreateOrderOutput saved;
+            try { saved = (CreateOrderOutput)Program.Run("SaveShoppingCartOrder", Payment(create.OrderSessionStateKey)); }
+            finally { CALNENIX.API.Core.CCProcessingInterface.CardProcessor.Approve = false; }
+            Assert.Equal(number + "/1,2,3", saved.OrderNumber + "/" + saved.OrderLineNumbers);
+            Assert.Equal(3, Stored("OrderDetails", "OrderNumber = '" + number + "'").Length);
+            Assert.Equal(895.00m, (decimal)Stored("ARReceipts", "").Single()["ActualAmount"]);
+        }
+
+        [Fact]
+        public void CreateAndSaveShoppingCartOrderForSimpleProducts_pays_the_kept_order_of_a_known_customer()
+        {
+            var create = CartOrder();
+            string number = ((ShoppingCartOrderSummaryOutput)Program.Run("CreateShoppingCartOrder", create)).OrderNumber;
+            var input = new CreateAndSaveOrderForSimpleProductsInput { MasterCustomerID = "000100", SubCustomerID = 0, OrderNumber = number, OrderSessionStateKey = create.OrderSessionStateKey, CreditCardNumber = "4111111111111111", ExpirationMonth = 8, ExpirationYear = 2027, CurrencyCode = "USD", PayorName = "Ann Lee" };
+
+            Assert.Equal("The card was declined.", ((CreateOrderOutput)Program.Run("CreateAndSaveShoppingCartOrderForSimpleProducts", input)).CreateOrderVI.Single().Message);
+            Assert.Empty(Stored("OrderMasters", "OrderNumber = '" + number + "'"));
+
+            CALNENIX.API.Core.CCProcessingInterface.CardProcessor.Approve = true;
+            CreateOrderOutput paid;
+            try { paid = (CreateOrderOutput)Program.Run("CreateAndSaveShoppingCartOrderForSimpleProducts", input); }
+            finally { CALNENIX.API.Core.CCProcessingInterface.CardProcessor.Approve = false; }
+            Assert.Equal(number + "/1,2,3", paid.OrderNumber + "/" + paid.OrderLineNumbers);
+            Assert.Single(Stored("OrderMasters", "OrderNumber = '" + number + "'"));
+            Assert.Equal(895.00m, (decimal)Stored("ARReceipts", "").Single()["ActualAmount"]);
         }
     }
 }

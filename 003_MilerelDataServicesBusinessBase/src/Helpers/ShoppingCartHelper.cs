@@ -1615,6 +1615,14 @@ namespace Milerel.DataServices.Business.Base.Helpers
         /// answering its validation issues, unless the failure is a card decline. Saving the card
         /// of record may fail without undoing the authorization.
         /// </summary>
+        /// <summary>The responses given as entities of another model.</summary>
+        internal static bool authorizeReceipt<T>(IARReceipts receipts, bool saveIfSuccessful, bool saveCreditCardOfRecord, EntityCollection<T> additionalIssueResponses) where T : Milerel.DataServices.Common.Interfaces.BusinessEntity
+        {
+            var responses = new EntityCollection<ValidationIssueResponse>();
+            if (additionalIssueResponses != null) responses.AddAs(additionalIssueResponses);
+            return authorizeReceipt(receipts, saveIfSuccessful, saveCreditCardOfRecord, responses);
+        }
+
         internal static bool authorizeReceipt(IARReceipts receipts, bool saveIfSuccessful, bool saveCreditCardOfRecord, EntityCollection<ValidationIssueResponse> additionalIssueResponses)
         {
             if (receipts == null || receipts.Count == 0)

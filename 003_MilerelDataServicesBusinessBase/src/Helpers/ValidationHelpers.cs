@@ -225,6 +225,14 @@ namespace Milerel.DataServices.Business.Base.Helpers
         /// For each response, the issue key is tried first; the type name match is used only when
         /// the key is empty or did not find an issue.
         /// </summary>
+        /// <summary>The responses given as entities of another model.</summary>
+        internal static void SetResponses<T>(IIssuesCollection issues, EntityCollection<T> responses) where T : Milerel.DataServices.Common.Interfaces.BusinessEntity
+        {
+            var set = new EntityCollection<ValidationIssueResponse>();
+            if (responses != null) set.AddAs(responses);
+            SetResponses(issues, set);
+        }
+
         internal static void SetResponses(IIssuesCollection issues, EntityCollection<ValidationIssueResponse> responses)
         {
             if (responses != null && responses.Count > 0)
@@ -277,6 +285,14 @@ namespace Milerel.DataServices.Business.Base.Helpers
         /// Appends one entity per issue with its response options and marks the option that equals
         /// the default response.
         /// </summary>
+        /// <summary>The issues as validation issues of another model.</summary>
+        internal static void TransformValidationIssuesToEntitySet<T>(IIssuesCollection issues, EntityCollection<T> entitySet, String category) where T : Milerel.DataServices.Common.Interfaces.BusinessEntity
+        {
+            var set = new EntityCollection<Milerel.DataServices.EF.Model.Base.DataModel.ValidationIssue>();
+            TransformValidationIssuesToEntitySet(issues, set, category);
+            entitySet.AddAs(set);
+        }
+
         internal static void TransformValidationIssuesToEntitySet(IIssuesCollection issues, EntityCollection<Milerel.DataServices.EF.Model.Base.DataModel.ValidationIssue> entitySet, String category)
         {
             // A null collection is replaced locally only, so the caller's argument stays null and

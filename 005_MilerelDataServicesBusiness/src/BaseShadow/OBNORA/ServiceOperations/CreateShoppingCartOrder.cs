@@ -42,7 +42,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                                                                                                         inputEntity.WorkflowID,
                                                                                                         inputEntity.SegmentQualifier1,
                                                                                                         inputEntity.SegmentQualifier2,
-                                                                                                        online: false, excludedChapters: inputEntity.ExcludedChapters);
+                                                                                                        PreviewMode: false, shipPostalCode: null, shipCountry: null, excludedChapters: inputEntity.ExcludedChapters);
                 // A null or empty result is treated the same way: no order could be built from the
                 // cart.
                 if (orderMasters == null || orderMasters.Count == 0)
@@ -99,7 +99,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                 }
                 //finalizeOrderIfPaymentNotRequired = false, or order is not saved, save to states
                 ShoppingCartHelper.saveCollectionToSessionStateDB(StateMgr, orderMasters, inputEntity.OrderSessionStateKey);
-                outputEntity = ShoppingCartHelper.fillOutputEntity(orderMasters[0], string.Empty, false);
+                outputEntity = ShoppingCartHelper.fillOutputEntity(orderMasters[0], string.Empty, false).As<ShoppingCartOrderSummaryOutput>();
 
                 outputEntity.OrderBalance = ShoppingCartHelper.GetOrderActualBalace(orderMasters[0]);
 

@@ -54,7 +54,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                 else
                 {
                     _logger.Trace("retrieving order from session state");
-                    IBusinessObjectCollection collectionFromSessionState = ShoppingCartHelper.getCollectionFromSessionStateDB(StateMgr, getShoppingCartOrderInput.OrderSessionStateKey);
+                    IBusinessObjectCollection collectionFromSessionState = (IBusinessObjectCollection)ShoppingCartHelper.getCollectionFromSessionStateDB(StateMgr, getShoppingCartOrderInput.OrderSessionStateKey);
                     
                     // A session entry that is missing or holds another collection type leaves
                     // orders null, so the result is null rather than an error unless an order
@@ -69,7 +69,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                 if (orders != null && orders.Count > 0)
                 {
                     // Only the first order in the collection is summarised.
-                    output = ShoppingCartHelper.fillOutputEntity(orders[0], string.Empty, isRenewal);
+                    output = ShoppingCartHelper.fillOutputEntity(orders[0], string.Empty, isRenewal).As<ShoppingCartOrderSummaryOutput>();
                     output.OrderBalance = ShoppingCartHelper.GetOrderActualBalace(orders[0], isRenewal);
 
                     // The audited product lookup runs only when both the request and the

@@ -227,7 +227,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                     // apply coupons to master as we do not know the order lines yet
                     if (!string.IsNullOrEmpty(input.CouponCodes))
                     {
-                        ShoppingCartHelper.setMarketCouponCode(input.CouponCodes, masters);
+                        ShoppingCartHelper.setMarketCouponCode(input.CouponCodes, masters, null);
                     }
 
                     if (!string.IsNullOrEmpty(input.EmployerMasterCustomerID))
@@ -402,7 +402,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                 }
 
                 // allow callers to check validation issues (e.g. Bill To changed)
-                result = ShoppingCartHelper.fillOutputEntity(currentMaster, string.Empty, false);
+                result = ShoppingCartHelper.fillOutputEntity(currentMaster, string.Empty, false).As<ShoppingCartOrderSummaryOutput>();
 
                 if (currentMaster != null)
                 {
