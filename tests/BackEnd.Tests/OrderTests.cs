@@ -72,9 +72,9 @@ namespace BackEnd.Tests
         }
 
         [Fact]
-        public void UpdateOrder_adds_a_sub_product_under_the_parent_products_related_line_and_refuses_an_unknown_order()
+        public void UpdateOrder_adds_a_sub_product_under_the_parent_products_line_and_refuses_an_unknown_order()
         {
-            var output = (OrderNumberParam)Program.Run("UpdateOrder", new UpdateOrderInput { OrderNumber = "1000001", ParentProductID = 730, SubProductID = 740, Quantity = 1, MarketCode = "SPRING" });
+            var output = (OrderNumberParam)Program.Run("UpdateOrder", new UpdateOrderInput { OrderNumber = "1000001", ParentProductID = 500, SubProductID = 740, Quantity = 1, MarketCode = "SPRING" });
             Assert.Equal("1000001", output.OrderNumber);
             Assert.Equal("740|1|1|30.0", Lines("1000001").Last());
             Assert.Equal("SPRING", Row("OrderDetails", "OrderNumber = '1000001' AND OrderLineNumber = 5")["MarketCode"]);
@@ -201,6 +201,81 @@ namespace BackEnd.Tests
             Assert.Equal(new object[] { "************1111", "500 Market Street, Suite 4, Salem OR 97301" }, new object[] { paid.CCard, paid.shipAddress });
             var receipt = Row("ARReceipts", "CCAuthorization IS NOT NULL");
             Assert.Equal(new object[] { 40m, "WEB-2026-12", "000000100234" }, new[] { receipt["ActualAmount"], receipt["BatchId"], receipt["MasterCustomerId"] });
+        }
+        [Fact]
+        public void GetIndividualMembershipRenewalInfo_describes_the_renewal_with_its_rates_chapters_groups_and_offered_gifts()
+        {
+            var output = (RenewalOutput)Program.Run("GetIndividualMembershipRenewalInfo", new RenewalInput { OrderNumber = "1000006", CurrencyCode = "USD" });
+
+            var national = output.NationalMemberships.Single();
+            Assert.Equal(new object[] { 1, "Ms. Jane Doe", true }, new object[] { national.OrderLineNumber, national.ShipCustomerLabelName, national.AutoRenew });
+            Assert.Equal(new[] { "STD 150.0 True", "2YR 280.0 False" }, national.MembershipRates.Select(r => r.RateCode + " " + r.Price + " " + r.IsDefault));
+            Assert.Equal(new[] { "720 False", "760 True" }, national.AdditionalBenefits.Select(b => b.ProductId + " " + b.OptedOut));
+            Assert.Equal(new long?[] { 730 }, output.Chapters.Select(c => c.ChapterProductId));
+            Assert.Equal(new long?[] { 750 }, output.SpecialInterestGroups.Select(g => g.ProductId));
+            Assert.Equal(new[] { "800:GIFT25,GIFT50", "820:" }, output.Gifts.Select(g => g.ProductId + ":" + string.Join(",", g.GiftRates.Select(r => r.RateCode))));
+            Assert.Equal(new object[] { 200.0m, "$200.00" }, new object[] { output.TotalAmount, output.TotalAmountFormatted });
+
+            var ex = Assert.Throws<DataServiceException>(() => Program.Run("GetIndividualMembershipRenewalInfo", new RenewalInput { OrderNumber = "1000001", CurrencyCode = "USD" }));
+            Assert.Equal("Order should have original order number in order to be renewed", ex.Message);
+        }
+
+        [Fact]
+        public void UpdateRenewalOrder_changes_rate_auto_renewal_gifts_and_chapters_of_the_stored_renewal_order()
+        {
+            var input = new UpdateRenewalOrderInput { OrderNumber = "1000006", CurrencyCode = "USD", AutoRenew = false };
+            input.NationalMemberships.Add(new UpdateRenewalNationalMembership { OrderLineNumber = 1, RateStructure = "LIST", RateCode = "2YR" });
+            input.Gifts.Add(new UpdateRenewalGift { ProductId = 800, RateStructure = "LIST", RateCode = "GIFT50" });
+            input.Gifts.Add(new UpdateRenewalGift { ProductId = 820, RateStructure = "LIST", RateCode = "GIFT25", Amount = 30m });
+            input.Chapters.Add(new RenewalSubProductItem { ProductId = 740, RateStructure = "LIST", RateCode = "STD" });
+
+            var output = (UpdateRenewalOrderOutput)Program.Run("UpdateRenewalOrder", input);
+
+            Assert.True(output.operationResult);
+            CALNENIX.StandIn.Database.File = _database;
+            Assert.Equal(new[] { "500|1|1|280.0", "730|1|1|35.0", "750|1|1|15.0", "800||1|50.0", "820||1|30", "740|1|1|30.0" }, Lines("1000006"));
+            Assert.Equal(new object[] { false, false, false }, CALNENIX.StandIn.Database.Data.Tables["OrderDetails"].Select("OrderNumber = '1000006' AND OrderLineNumber <= 3").Select(r => r["RenewToCCFlag"]));
+        }
+        [Fact]
+        public void GetCheckedoutOrderSummary_sums_the_top_level_lines_and_lists_the_orders_receipts_and_refuses_no_order()
+        {
+            var output = (Milerel.DataServices.EF.Model.Base.DataModel.ShoppingCartOrderSummaryOutput)Program.Run("GetCheckedoutOrderSummary", new OrderAndLineNumbers { OrderNumber = "1000001", OrderLineNumbers = "1,2" });
+            Assert.Equal(new long?[] { 500, 610 }, output.Details.Select(d => (long?)d.ProductID));
+            Assert.Equal(245m, output.TotalPrice);
+            Assert.Equal(new decimal?[] { 25m, 150m }, output.PaidRecieptDetails.Select(r => (decimal?)r.ReceiptAmount));
+
+            var ex = Assert.Throws<DataServiceException>(() => Program.Run("GetCheckedoutOrderSummary", new OrderAndLineNumbers()));
+            Assert.Equal("OrderNumber can not be null.", ex.Message);
+        }
+
+        [Fact]
+        public void GetDonationOrderSummary_describes_the_donation_line_of_the_order()
+        {
+            var output = (Milerel.DataServices.EF.Model.Base.DataModel.DonationOrderSummaryOutput)Program.Run("GetDonationOrderSummary", new OrderAndLineNumbers { OrderNumber = "1000003", OrderLineNumbers = "1" });
+            Assert.Equal(new object[] { 800L, 100.0m, "Ms. Jane Doe", "General Operating Fund" }, new object[] { output.ProductId, output.GiftAmount, output.CustomerLabelName, output.FundDescription });
+            Assert.Equal(new[] { "Visa 100.0 1111" }, output.PaymentDetails.Select(p => p.ReceiptType + " " + p.ReceiptAmount + " " + p.PartialCrediCardNumber));
+        }
+
+        [Fact]
+        public void GetCusHistoricalOrder_lists_the_customers_products_by_descending_price()
+        {
+            var output = (Milerel.DataServices.EF.Model.Base.DataModel.ProductMarketingOutput)Program.Run("GetCusHistoricalOrder",
+                new GetCusHistoricalOrderInput { MasterCustomerID = "000000100234", SubCustomerID = 0, TopCount = 5, RateStructures = "LIST", CurrencyCode = "USD", SortBy = "price" });
+            Assert.Equal(new[] { "500 150.0", "610 95.0", "720 20.0" }, output.ProductItems.Select(i => i.ProductID + " " + i.YourPrice));
+        }
+
+        [Fact]
+        public void GetGroupPurchaseSummary_prices_the_meeting_for_each_customer_at_the_rate_structures_they_qualify_for()
+        {
+            var input = new GetGroupPurchaseSummaryInput { ProductId = 610, BillMasterCustomerId = "000000100777", BillSubCustomerId = 0, CurrencyCode = "USD" };
+            input.CustomerList.Add(new GroupCustomerList { ShipMasterCustomerId = "000000100234", ShipSubCustomerId = 0 });
+            input.CustomerList.Add(new GroupCustomerList { ShipMasterCustomerId = "000000100777", ShipSubCustomerId = 0 });
+
+            var output = (GetGroupPurchaseSummaryOutput)Program.Run("GetGroupPurchaseSummary", input);
+
+            Assert.Equal(new[] { "000000100234 MEMBER 80.0 True", "000000100777 LIST 95.0 True" },
+                output.ProductByCustomerList.Select(c => c.ShipMasterCustomerId + " " + c.YourPriceRateStructure + " " + c.YourPrice + " " + c.IsUserRegistered));
+            Assert.Equal(88, output.TotalMTGSeatsRemaining);
         }
     }
 }

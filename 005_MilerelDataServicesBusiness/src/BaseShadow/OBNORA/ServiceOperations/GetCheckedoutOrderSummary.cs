@@ -30,7 +30,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
         public BusinessEntity DoProcess(IBocStateProvider StateMgr, BusinessEntity o)
         {
             var input = (OrderAndLineNumbers) o;
-            ShoppingCartOrderSummaryOutput output = null;
+            Milerel.DataServices.EF.Model.Base.DataModel.ShoppingCartOrderSummaryOutput output = null;
             
             // An empty order number is rejected before any lookup.
             if(string.IsNullOrEmpty(input.OrderNumber))

@@ -56,7 +56,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
             QueryRequest queryRequest = new QueryRequest(spRequest, null);
 
             //execute query request
-            ProductMarketingOutput output = ProductHelpers.GenerateProductMarketing(queryRequest, currencyCode, rateStructures, (sortBy == "price" ? true : false));
+            Milerel.DataServices.EF.Model.Base.DataModel.ProductMarketingOutput output = ProductHelpers.GenerateProductMarketing(queryRequest, currencyCode, rateStructures, (sortBy == "price" ? true : false));
             return output;
         }
     }

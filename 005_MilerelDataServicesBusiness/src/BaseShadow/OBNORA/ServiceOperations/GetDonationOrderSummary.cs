@@ -31,7 +31,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
         {
             OrderAndLineNumbers requestEntity = (OrderAndLineNumbers)o;
 
-            DonationOrderSummaryOutput checkedoutOrderSummaryOutput = null;
+            Milerel.DataServices.EF.Model.Base.DataModel.DonationOrderSummaryOutput checkedoutOrderSummaryOutput = null;
 
             //retrieve order number
             if (String.IsNullOrEmpty(requestEntity.OrderNumber) || String.IsNullOrEmpty(requestEntity.OrderLineNumbers))

@@ -146,7 +146,8 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                                 // now build up the daily.
 
                                 item.DailyMeetingSubProductList = ProductHelpers.BuildDailyProductListForCustomer(dailyMeetingProdInfoList, item.QualifiedRateStructures, rsBaseRateStructure, rsMemberRateStructure,
-                                    input.CurrencyCode, orgBaseCurrency);
+                                    input.CurrencyCode, orgBaseCurrency).Select(d => new DailyProductList { ProductId = d.ProductId, ProductName = d.ProductName, YourPrice = d.YourPrice, YourPriceRateCode = d.YourPriceRateCode,
+                                    YourPriceRateStructure = d.YourPriceRateStructure, RepeatedEventId = d.RepeatedEventId, CurrencyCode = d.CurrencyCode, StartDate = d.StartDate, EndDate = d.EndDate }).ToEntityCollection();
                             }
                         }
                     }

@@ -128,7 +128,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
             //calculating dues
             renewalOutput.OrderNumber = primaryMemberships[0].OrderNumber;
             renewalOutput.HasSchedules = hasSchedule;
-            renewalOutput.TotalAmount = Milerel.DataServices.Business.Base.Helpers.ShoppingCartHelper.GetOrderActualBalace(orderMaster, isRenewalOrRejoinOrder: true);
+            renewalOutput.TotalAmount = Milerel.DataServices.Business.Base.Helpers.ShoppingCartHelper.GetOrderActualBalace(orderMaster, isRenewal: true);
             renewalOutput.TotalDiscount = orderMaster.TotalDiscountAmount;
             renewalOutput.SubTotalAmount = orderMaster.TotalUnitPrice;
             renewalOutput.TotalTaxAmount = orderMaster.TotalTaxAmount;

@@ -33,6 +33,73 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
         private WebCurrencyConversionHelper currencyConverter;
 
         /// <summary>
+        /// Applies the requested changes (rates, auto renewal, ship-to address, additional benefits, gifts,
+        /// SIGs, chapters, questionnaire) to a renewal order: the copy kept in the session under
+        /// OrderSessionKey, else the stored order, which is then saved.
+        /// </summary>
+        public BusinessEntity DoProcess(Milerel.Persistence.IBocStateProvider StateMgr, BusinessEntity o)
+        {
+            var input = (UpdateRenewalOrderInput)o;
+            IOrderMasters orderMasters = null;
+            if (!string.IsNullOrEmpty(input.OrderSessionKey))
+            {
+                orderMasters = (IOrderMasters)ShoppingCartHelper.getCollectionFromSessionStateDB(StateMgr, input.OrderSessionKey);
+            }
+            bool orderFoundInSession = (orderMasters != null);
+            if (!orderFoundInSession)
+            {
+                orderMasters = (IOrderMasters)Global.GetCollection(ProductHelpers.OrgId, ProductHelpers.OrgUnitId, Enums.NamespaceEnum.OrderMaster, "OrderMasters");
+                orderMasters.Filter.Add("OrderNumber", input.OrderNumber);
+                orderMasters.Fill();
+                if (orderMasters.Count == 0)
+                {
+                    throw ValidationHelpers.CreateException(string.Format("Could not find order for OrderNo = {0}", input.OrderNumber));
+                }
+            }
+            IOrderMaster orderMaster = orderMasters[0];
+            CheckRenewalOrder(orderMaster);
+            currencyConverter = new WebCurrencyConversionHelper(input.CurrencyCode);
+            IOrderDetails orderDetails = orderMaster.Details;
+            List<ExtendedOrderLineInfo> extOrderdetails = orderFoundInSession
+                ? MembershipHelper.GetExtendedOrderLinesInformation(orderDetails)
+                : MembershipHelper.GetExtendedOrderLinesInformation(orderMaster.OrderNumber);
+            IList<IOrderDetail> nationalMemberships = MembershipHelper.FindPrimaryMembershipOrderLines(orderMaster, extOrderdetails);
+
+            UpdateMembershipRate(input, orderDetails);
+            UpdateAutoRenewFlag(input, orderMaster, nationalMemberships, extOrderdetails);
+            UpdateShipToAddress(input, orderMaster, orderDetails, extOrderdetails, nationalMemberships);
+            UpdateAdditionalBenefits(input, orderDetails);
+            if (input.Gifts != null)
+            {
+                UpdateGifts(input, orderDetails);
+            }
+            if (input.SIGs != null)
+            {
+                UpdateSIGs(input, orderMaster);
+            }
+            if (input.Chapters != null)
+            {
+                UpdateChapters(input, orderMaster);
+            }
+            AddUpdateQuestionnaire(input, orderMaster);
+
+            if (orderFoundInSession)
+            {
+                ShoppingCartHelper.saveCollectionToSessionStateDB(StateMgr, orderMasters, input.OrderSessionKey);
+            }
+            else if (!ValidationHelpers.SaveBusinessObjectCollection(orderMasters)
+                     && !(ProcessBadAddressForGiftsIssue(input, orderDetails, orderMaster) && ValidationHelpers.SaveBusinessObjectCollection(orderMasters)))
+            {
+                throw new BusinessException(orderMasters.ValidationIssues);
+            }
+            return new UpdateRenewalOrderOutput
+            {
+                HasSchedules = orderDetails.Cast<IOrderDetail>().Any(detail => ((IBusinessObjectCollection)detail.PaymentSchedules).Count > 0),
+                operationResult = true
+            };
+        }
+
+        /// <summary>
         /// Check if order anyhow related to national membership
         /// </summary>
         /// <param name="nationalMemberships"></param>
@@ -222,7 +289,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                 //Which chapters do we need to add?
                 IOrderDetail orderDetail = shipTo[i];
 
-                List<GetZipLinkedChaptersOutput> chaptersZipped = ZipLinkedProductsHelper.PopulateZipLinkedChapters(new GetZipLinkedChaptersInput
+                var chaptersZipped = ZipLinkedProductsHelper.PopulateZipLinkedChapters(new Milerel.DataServices.EF.Model.Base.DataModel.GetZipLinkedChaptersInput
                 {
                     MasterCustomerId = input.ShipMasterCustomerId,
                     SubCustomerId = input.ShipSubCustomerId,
