@@ -22,6 +22,7 @@ namespace BackEnd.Tests
             Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory;
             File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "data/product.xml"), _database);
             CALNENIX.StandIn.Database.File = _database;
+            Milerel.DataServices.Business.Base.Helpers.ContextCache.Clear();
         }
 
         public void Dispose()
@@ -52,6 +53,49 @@ namespace BackEnd.Tests
                 new GetProductsByIDInput { ProductID = 101, MasterCustomerID = Customer, SubCustomerID = 0, RateStructures = "LIST" });
             Assert.Equal(new int?[] { 103, 104 }, output.ProductItems.Select(i => i.ProductID));
             Assert.Equal("$", output.ProductItems.First().CurrencySymbol);
+        }
+
+        [Fact]
+        public void GetCrossSell_suggests_the_products_sold_with_the_product()
+        {
+            var output = Run<BaseModel.ProductMarketingOutput>("GetCrossSell", new GetProductsByIDInput { ProductID = 101, RateStructures = "LIST" });
+            Assert.Equal(new int?[] { 102, 104 }, output.ProductItems.Select(i => i.ProductID));
+        }
+
+        [Fact]
+        public void GetUpSell_suggests_dearer_products_priced_at_the_rate_structure()
+        {
+            var output = Run<BaseModel.ProductMarketingOutput>("GetUpSell", new GetProductsByIDInput { ProductID = 102, RateStructures = "MEMBER" });
+            Assert.Equal(new decimal?[] { 30m }, output.ProductItems.Select(i => i.YourPrice));
+        }
+
+        [Fact]
+        public void GetProfileSuggested_suggests_products_for_the_customers_roles()
+        {
+            var output = Run<BaseModel.ProductMarketingOutput>("GetProfileSuggested", new GetProfileSuggestedInput { MasterCustomerID = Customer, Roles = "AUTHOR,MEMBER", RateStructures = "LIST" });
+            Assert.Equal(new int?[] { 102, 103 }, output.ProductItems.Select(i => i.ProductID));
+        }
+
+        [Fact]
+        public void GetPageContentSuggested_suggests_products_for_the_page_tags()
+        {
+            var output = Run<BaseModel.ProductMarketingOutput>("GetPageContentSuggested", new GetPageContentSuggestedInput { PageTags = "HYDROLOGY", RateStructures = "LIST" });
+            Assert.Equal(new int?[] { 103 }, output.ProductItems.Select(i => i.ProductID));
+        }
+
+        [Fact]
+        public void GetFeaturedCategory_lists_the_featured_products_of_a_category()
+        {
+            var output = Run<BaseModel.ProductMarketingOutput>("GetFeaturedCategory", new GetFeaturedCategoryInput { Category = "BOOKS", SubCategory = "KITS", RateStructures = "LIST" });
+            Assert.Equal(new int?[] { 104 }, output.ProductItems.Select(i => i.ProductID));
+        }
+
+        [Fact]
+        public void GetFeaturedProduct_lists_the_featured_products()
+        {
+            var output = Run<BaseModel.ProductMarketingOutput>("GetFeaturedProduct", new GetFeaturedProductInput { RateStructures = "LIST" });
+            Assert.Equal(new int?[] { 101, 103 }, output.ProductItems.Select(i => i.ProductID));
+            Assert.Equal(new bool?[] { false, true }, output.ProductItems.Select(i => i.MembersOnly));
         }
 
         // ---------------------------------------------------------------- downloadable files
@@ -125,6 +169,49 @@ namespace BackEnd.Tests
             Assert.Equal(new[] { "BOOK", "KIT" }, output.Categories.First().SubType.Select(s => s.Code));
             // a topic without its own count adds up its sub-topics
             Assert.Equal(new[] { "GEO2", "HYD1" }, output.Topics.Select(c => c.Code + c.Count));
+        }
+
+        [Fact]
+        public void GetProductListing_pages_the_search_sorted_by_name()
+        {
+            var output = Run<BaseModel.ProductListingOutput>("GetProductListing",
+                new ProductListingInput { ProductType = "INV", SortType = "NAME_DESC", PageNumber = 1, PageSize = 10, RateStructures = "LIST" });
+            Assert.Equal(3, output.TotalCount);
+            Assert.Equal(new[] { "Starter Kit", "Pocket Atlas", "Field Guide" }, output.ListingItems.Select(i => i.ProductName));
+        }
+
+        [Fact]
+        public void GetLegendIcons_lists_the_active_icons_of_the_type_and_subsystem()
+        {
+            var output = Run<BaseModel.GetLegendIconsOutput>("GetLegendIcons", new GetLegendIconsInput { IconType = "PRODUCT_ICON", Subsystem = "INV" });
+            Assert.Equal(new[] { "icons|new.png", "icons|sale.png" }, output.IconItems.Select(i => i.ImageURL));
+        }
+
+        [Fact]
+        public void GetProductRelatedFiles_lists_the_web_files_and_gives_nothing_without_a_subsystem()
+        {
+            var output = Run<BaseModel.GetProductRelatedFilesOutput>("GetProductRelatedFiles", new GetProductRelatedFilesInput { ProductId = 101, SubsystemCode = "INV" });
+            Assert.Equal(new[] { "101|chapter1.pdf", "101|toc.pdf" }, output.ProductRelatedFiles.Select(f => f.FileURL));
+            Assert.Empty(Run<BaseModel.GetProductRelatedFilesOutput>("GetProductRelatedFiles", new GetProductRelatedFilesInput { ProductId = 101 }).ProductRelatedFiles);
+        }
+
+        [Fact]
+        public void GetProductRelatedLinks_lists_the_active_links()
+        {
+            var output = Run<BaseModel.GetProductRelatedLinksOutput>("GetProductRelatedLinks", new GetProductRelatedLinksInput { ProductId = 101, SubsystemCode = "INV" });
+            Assert.Equal(new[] { "Author page", "Errata" }, output.ProductRelatedLinks.Select(l => l.DisplayLabel));
+        }
+
+        [Fact]
+        public void GetRelatedProductDetails_gives_current_cross_sell_relations_and_refuses_a_missing_product()
+        {
+            var output = Run<BaseModel.ProductRelationsOutput>("GetRelatedProductDetails", new ProductRelationsInput { ProductId = 101, RateStructures = "LIST", BaseCurrency = "USD" });
+            var relation = output.RelatedProducts.Single();
+            Assert.Equal(105, relation.RelatedProductId);
+            Assert.Equal("Annual Fund", relation.ProductDetails.Single().ProductName);
+
+            var ex = Assert.Throws<DataServiceException>(() => Program.Run("GetRelatedProductDetails", new ProductRelationsInput()));
+            Assert.Contains("Invalid input product id", ex.Message);
         }
 
         [Fact]

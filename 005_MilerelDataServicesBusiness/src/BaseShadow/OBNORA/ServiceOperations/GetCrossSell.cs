@@ -5,6 +5,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
     using Milerel.DataServices.Common.Interfaces;
     using Milerel.DataServices.Business.Base.Helpers;
     using Milerel.DataServices.EF.Model.OBNORA.DataModel;
+    using ProductMarketingOutput = Milerel.DataServices.EF.Model.Base.DataModel.ProductMarketingOutput; // 003's helpers answer with the Base model's entity
     using CALNENIX.SqlObjects;
     using System.Data;
     /// <summary>
@@ -19,7 +20,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
             // Throws InvalidCastException if the entity is not a GetProductsByIDInput.
             GetProductsByIDInput input = (GetProductsByIDInput)o;
             string masterCustomerid = input.MasterCustomerID;
-            string products = input.ProductID;
+            int products = input.ProductID;
             int? topCount = input.TopCount;
 
             //get SPRequest

@@ -3,6 +3,7 @@ using System.Data;
 using Milerel.DataServices.Business.Base.Helpers;
 using Milerel.DataServices.Common.Interfaces;
 using Milerel.DataServices.EF.Model.OBNORA.DataModel;
+using ProductMarketingOutput = Milerel.DataServices.EF.Model.Base.DataModel.ProductMarketingOutput; // 003's helpers answer with the Base model's entity
 using Milerel.Persistence;
 using CALNENIX.SqlObjects;
 

@@ -8,6 +8,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
     using CALNENIX.SqlObjects;
     using Milerel.Persistence;
     using Milerel.DataServices.EF.Model.OBNORA.DataModel;
+    using GetLegendIconsOutput = Milerel.DataServices.EF.Model.Base.DataModel.GetLegendIconsOutput; // 003's helpers answer with the Base model's entity
     using Milerel.DataServices.Business.Base.Helpers;
     using CALNENIX.API.WebInfo;
     using CALNENIX.API.CachedApplicationData;	

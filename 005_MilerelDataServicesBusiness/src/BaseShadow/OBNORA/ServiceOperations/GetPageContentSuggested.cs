@@ -6,6 +6,7 @@ using Milerel.Persistence;
 using CALNENIX.SqlObjects;
 using CALNENIX.Enumerations;
 using Milerel.DataServices.EF.Model.OBNORA.DataModel;
+using ProductMarketingOutput = Milerel.DataServices.EF.Model.Base.DataModel.ProductMarketingOutput; // 003's helpers answer with the Base model's entity
 using CALNENIX.API.CommonInfo;
 
 namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations

@@ -4,6 +4,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
     using Milerel.DataServices.Business.Base.Helpers;
     using Milerel.DataServices.Business.OBNORA.Helpers;
     using Milerel.DataServices.EF.Model.OBNORA.DataModel;
+    using ProductListingOutput = Milerel.DataServices.EF.Model.Base.DataModel.ProductListingOutput; // 003's helpers answer with the Base model's entity
     using Persistence;
     using CALNENIX.API.ProductSearch;
     using CALNENIX.API.Core;

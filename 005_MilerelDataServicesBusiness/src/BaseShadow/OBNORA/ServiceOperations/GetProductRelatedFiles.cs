@@ -3,6 +3,7 @@ using System.Collections.Generic;
 using Milerel.DataServices.Common.Interfaces;
 using Milerel.DataServices.Common;
 using Milerel.DataServices.EF.Model.OBNORA.DataModel;
+using GetProductRelatedFilesOutput = Milerel.DataServices.EF.Model.Base.DataModel.GetProductRelatedFilesOutput; // 003's helpers answer with the Base model's entity
 using Milerel.DataServices.Business.Base.Helpers;
 using Milerel.Logging;
 using Milerel.Persistence;

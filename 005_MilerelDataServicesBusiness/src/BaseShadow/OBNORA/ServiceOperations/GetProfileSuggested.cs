@@ -6,6 +6,7 @@ using Milerel.DataServices.Business.Base.Helpers;
 using Milerel.DataServices.Common;
 using Milerel.DataServices.Common.Interfaces;
 using Milerel.DataServices.EF.Model.OBNORA.DataModel;
+using ProductMarketingOutput = Milerel.DataServices.EF.Model.Base.DataModel.ProductMarketingOutput; // 003's helpers answer with the Base model's entity
 using CALNENIX.SqlObjects;
 
 namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations

@@ -5,6 +5,7 @@ using Milerel.DataServices.Common;
 using Milerel.Persistence;
 using Milerel.Logging;
 using Milerel.DataServices.EF.Model.OBNORA.DataModel;
+using ProductRelationsOutput = Milerel.DataServices.EF.Model.Base.DataModel.ProductRelationsOutput; // 003's helpers answer with the Base model's entity
 using Milerel.DataServices.Business.Base.Helpers;
 
 namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations

@@ -32,6 +32,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
     using Milerel.DataServices.Common.Interfaces;
     using Milerel.DataServices.EF.Model;
     using Milerel.DataServices.EF.Model.OBNORA.DataModel;
+    using ProductMarketingOutput = Milerel.DataServices.EF.Model.Base.DataModel.ProductMarketingOutput; // 003's helpers answer with the Base model's entity
 
     using CALNENIX.SqlObjects;
 
