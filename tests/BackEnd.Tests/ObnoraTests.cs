@@ -3,7 +3,9 @@ using System.Data;
 using System.Data.Services;
 using System.IO;
 using System.Linq;
+using CALNENIX.API.Core.CCProcessingInterface;
 using DataServicesHost;
+using Milerel.DataServices.Common.Exceptions;
 using Milerel.DataServices.EF.Model.OBNORA.DataModel;
 using Xunit;
 
@@ -172,6 +174,117 @@ namespace BackEnd.Tests
             Assert.Equal(new[] { "SERVICES", "SVY_INFO", "WEB_ACCESS" }, rows.Select(r => (string)r["RelationshipCode"]));
             Assert.Equal(new object[] { DBNull.Value, DateTime.Today.AddDays(-1), DBNull.Value }, rows.Select(r => r["EndDate"]));
             Assert.Equal("Operations director", CALNENIX.StandIn.Database.Data.Tables["Customers"].Select("MasterCustomerId = '000000100601'")[0]["PrimaryJobTitle"]);
+        }
+
+        // ---- meetings and products
+
+        [Fact]
+        public void GetMeetingCalendar_pages_the_meetings_with_their_sponsors_and_credits()
+        {
+            var calendar = (GetMeetingCalendarOutput)Program.Run("GetMeetingCalendar", new GetMeetingCalendarInput { PageNumber = 1, PageSize = 2 });
+
+            Assert.Equal(3, calendar.TotalCount);
+            var items = calendar.CalendarItems.ToList();
+            Assert.Equal(new long?[] { 701, 702 }, items.Select(i => i.ProductID));
+            Assert.Equal(new[] { "http://acme.example", "https://birch.example" }, items[0].MeetingSponsorItems.Select(s => s.SponsorURL));
+            Assert.Equal(new decimal?[] { 1.5m, 12m }, items[0].MeetingCeCreditItems.Select(c => c.NumberOfCredits));
+            Assert.Equal(new[] { true, true }, new[] { items[1].SoldOut, items[1].MembersOnly });
+        }
+
+        [Fact]
+        public void GetMeetingNavigationBar_groups_the_facets_and_puts_other_locations_last()
+        {
+            var bar = (GetMeetingNavigationBarOutput)Program.Run("GetMeetingNavigationBar", new GetMeetingCalendarInput());
+
+            Assert.Equal(new[] { "OR", "WA", "Other" }, bar.NavigationBarLocationItems.Select(i => i.ItemId));
+            Assert.Equal(new[] { "INPERSON", "WEB" }, bar.NavigationBarEventFormatItems.Select(i => i.ItemId));
+            Assert.Equal(new int?[] { 1 }, bar.NavigationBarSponsorItems.Select(i => i.Count));
+        }
+
+        [Fact]
+        public void GetMeetingDetail_gives_the_meeting_with_its_web_enabled_parts_and_prices()
+        {
+            var detail = (GetMeetingDetailOutput)Program.Run("GetMeetingDetail", new GetMeetingDetailInput { ProductID = 701, CurrencyCode = "USD", RateStructures = "LIST,MEMBER" });
+
+            Assert.Equal(200, detail.OperationResult);
+            Assert.Equal(new[] { "Ann Acme", "Bo Baker" }, detail.RelatedCustomers.Select(c => c.CustomerName));
+            Assert.Equal(new[] { "Hotel" }, detail.RelatedLinks.Select(l => l.DisplayLabel));
+            Assert.Equal(new[] { "701|sss27-agenda.pdf" }, detail.RelatedFiles.Select(f => f.FileURL));
+            Assert.Equal(2, detail.RotatingImages.Count);
+            Assert.Equal(new decimal?[] { 650m, 450m, 595m }, new[] { detail.ListPrice, detail.MemberPrice, detail.ListSalePrice });
+        }
+
+        [Fact]
+        public void GetProductListingDetail_describes_a_stocked_product()
+        {
+            var detail = (ProductListingDetailOutput)Program.Run("GetProductListingDetail", new ProductListingDetailInput { ProductId = 801, CurrencyCode = "USD", RateStructures = "LIST,MEMBER" });
+
+            Assert.Equal(200, detail.OperationResult);
+            Assert.Equal("The Workplace Safety Handbook, 4th edition", detail.LongDescription);
+            Assert.Equal(4, detail.NumberInStock);
+            Assert.True(detail.LimitedQuantityAvailable);
+            Assert.Equal("$", detail.CurrencySymbol);
+        }
+
+        [Fact]
+        public void A_product_that_is_gone_follows_its_301_relation_once_or_is_not_found()
+        {
+            var product = (ProductListingDetailOutput)Program.Run("GetProductListingDetail", new ProductListingDetailInput { ProductId = 802, CurrencyCode = "USD" });
+            Assert.Equal(new int?[] { 301, 801 }, new[] { product.OperationResult, product.RedirectProductID });
+            Assert.Equal(404, ((ProductListingDetailOutput)Program.Run("GetProductListingDetail", new ProductListingDetailInput { ProductId = 803, CurrencyCode = "USD" })).OperationResult);
+
+            // 801 is no meeting, so the meeting page cannot follow the redirect
+            Assert.Throws<BusinessException>(() => Program.Run("GetMeetingDetail", new GetMeetingDetailInput { ProductID = 802 }));
+            Assert.Equal(404, ((GetMeetingDetailOutput)Program.Run("GetMeetingDetail", new GetMeetingDetailInput { ProductID = 799 })).OperationResult);
+        }
+
+        // ---- receipts and payment
+
+        [Fact]
+        public void GetReceiptOrdersSummary_lists_the_lines_the_receipt_paid()
+        {
+            var summary = (ShoppingCartOrderSummaryOutput)Program.Run("GetReceiptOrdersSummary", new GetReceiptOrdersSummaryInput { ReceiptNumber = 50001 });
+
+            Assert.Equal(new short?[] { 1, 2 }, summary.Details.Select(d => d.OrderLineNumber));
+            Assert.Equal(new decimal?[] { 0m, -10m, 570m }, new[] { summary.BalanceAmount, summary.TotalAdjustment, summary.ReceiptAmount });
+            Assert.Equal(new[] { "Visa card", "1111", "Acme Tooling Inc" }, new[] { summary.ReceiptType, summary.PartialCrediCardNumber, summary.BillCustomerName });
+
+            var one = (ShoppingCartOrderSummaryOutput)Program.Run("GetReceiptOrdersSummary", new GetReceiptOrdersSummaryInput { ReceiptNumber = 50001, InvoiceNo = "INV-9002" });
+            Assert.Equal(new short?[] { 2 }, one.Details.Select(d => d.OrderLineNumber));
+
+            var ex = Assert.Throws<DataServiceException>(() => Program.Run("GetReceiptOrdersSummary", new GetReceiptOrdersSummaryInput { ReceiptNumber = 59999 }));
+            Assert.Contains("Receipt #59999 not found", ex.Message);
+        }
+
+        [Fact]
+        public void PayOrder_is_declined_unless_the_card_processor_approves_and_refuses_a_bad_line_number()
+        {
+            var input = new PayOrderInput
+            {
+                OrderNumber = "2000101", OrderLineNumbers = "3", MasterCustomerId = "000000100501", SubCustomerId = 0, ReceiptType = "VISA", CurrencyCode = "USD",
+                CreditCardNumber = "4111111111111111", Cvv2 = "123", ExpirationMonth = 8, ExpirationYear = 2029, NameOnCard = "Ann Acme",
+            };
+            var declined = (PayOrderOutput)Program.Run("PayOrder", input);
+            Assert.False(declined.Success);
+            Assert.Contains("declined", declined.ErrorMessage);
+
+            CardProcessor.Approve = true;
+            try
+            {
+                var paid = (PayOrderOutput)Program.Run("PayOrder", input);
+                Assert.True(paid.Success);
+                Assert.False(string.IsNullOrEmpty(paid.AuthorizationNumber));
+                var receipt = CALNENIX.StandIn.Database.Data.Tables["ARReceipts"].Select("ReceiptNumber = " + paid.ReceiptNumber)[0];
+                Assert.Equal(60m, receipt["ActualAmount"]);
+            }
+            finally
+            {
+                CardProcessor.Approve = false;
+            }
+
+            input.OrderLineNumbers = "three";
+            var ex = Assert.Throws<DataServiceException>(() => Program.Run("PayOrder", input));
+            Assert.Contains("Invalid order line number", ex.Message);
         }
     }
 }
