@@ -194,6 +194,80 @@ namespace BackEnd.Tests
             Assert.Equal("Customer number is empty", ex.Message);
         }
 
+        static SaveCustomerInput NewCustomer(string first, string last, string email, string password)
+        {
+            var input = new SaveCustomerInput { FirstName = first, LastName = last, WebUserId = email, WebPassword = password };
+            input.Addresses.Add(new SaveAddressInput { AddressTypeCode = "HOME", Address1 = "5 Birch Lane", City = "Madison", State = "WI", PostalCode = "53703", CountryCode = "USA", PrioritySeq = 0 });
+            input.Communication.Add(new CusCommunicationInput { CommTypeCode = "EMAIL", CommLocationCode = "HOME", FormattedPhoneAddress = email, PrimaryFlag = true });
+            return input;
+        }
+
+        static DataRow[] Rows(string table, string masterCustomerId)
+        {
+            return Database.Data.Tables[table].Rows.Cast<DataRow>().Where(r => (string)r["MasterCustomerId"] == masterCustomerId).ToArray();
+        }
+
+        [Fact]
+        public void CreateIndividual_saves_the_customer_with_its_consents_and_refuses_a_weak_password()
+        {
+            var input = NewCustomer("Maria", "Lopez", "mlopez@example.org", "Harbor2026");
+            input.GDPRConsentOptInOptOuts.Add(new GDPRConsentData { DataCategory = "MARKETING", OptInOptOutFlag = true });
+            input.GDPRConsentOptInOptOuts.Add(new GDPRConsentData { DataCategory = "PROFILING", OptInOptOutFlag = false });
+            var output = Run<SaveCustomerOutput>("CreateIndividual", input);
+            Assert.Equal(new object[] { true, "000000200002", 0 }, new object[] { output.operationResult, output.MasterCustomerId, output.SubCustomerId });
+            Assert.Equal("INDIV", Row("Customers", "MasterCustomerId", "000000200002")["CustomerClassCode"]);
+            Assert.Equal(new[] { "MARKETING:True", "PROFILING:False" }, Rows("ApplicationGdprMasterConsentOptInOptOuts", "000000200002").Select(r => r["DataCategory"] + ":" + r["OptInOptOutFlag"]));
+
+            var weak = Assert.Throws<BusinessException>(() => Program.Run("CreateIndividual", NewCustomer("Max", "Lopez", "max@example.org", "harbor")));
+            Assert.Equal("The password must be at least 8 characters long and hold a letter and a digit.", weak.Message);
+        }
+
+        [Fact]
+        public void SaveGuestCustomer_saves_a_guest_with_contact_switched_off_and_needs_a_password()
+        {
+            var output = Run<SaveCustomerOutput>("SaveGuestCustomer", NewCustomer("Tom", "Guest", "tguest@example.org", "Harbor2026"));
+            DataRow guest = Row("Customers", "MasterCustomerId", output.MasterCustomerId);
+            Assert.Equal(new object[] { "GUEST", true, false, false, true }, new[] { guest["CustomerClassCode"], guest["GuestCheckoutFlag"], guest["AllowEmailFlag"], guest["IncludeInDirectoryFlag"], guest["AllowInternalMailFlag"] });
+            Assert.Equal(true, Rows("CustomerCommunications", output.MasterCustomerId).Single()["DoNotCallFlag"]);
+            Assert.Equal(true, Rows("CustomerAddressDetails", output.MasterCustomerId).Single()["ConfidentialFlag"]);
+
+            var ex = Assert.Throws<BusinessException>(() => Program.Run("SaveGuestCustomer", NewCustomer("Tim", "Guest", "tim@example.org", "")));
+            Assert.Equal("User password is not provided", ex.Message);
+        }
+
+        [Fact]
+        public void CreateCompany_saves_a_company_with_its_address()
+        {
+            var input = new SaveCustomerInput { LastName = "Gearworks Ltd" };
+            input.Addresses.Add(new SaveAddressInput { AddressTypeCode = "WORK", Address1 = "77 Industrial Way", City = "Dayton", State = "OH", PostalCode = "45402", CountryCode = "USA", PrioritySeq = 0 });
+            var output = Run<SaveCustomerOutput>("CreateCompany", input);
+            DataRow company = Row("Customers", "MasterCustomerId", output.MasterCustomerId);
+            Assert.Equal(new object[] { "C", "COMPANY", "Gearworks Ltd" }, new[] { company["RecordType"], company["CustomerClassCode"], company["LastName"] });
+            Assert.Equal("Dayton", Rows("CustomerAddresses", output.MasterCustomerId).Single()["City"]);
+        }
+
+        [Fact]
+        public void UpdateIndividual_changes_a_known_address_in_place_and_adds_a_new_one()
+        {
+            var input = new SaveCustomerInput { MasterCustomerId = "000000100001", SubCustomerId = 0, LastName = "Doe-Carter" };
+            input.Addresses.Add(new SaveAddressInput { CustomerAddressId = 501, AddressTypeCode = "HOME", Address1 = "14 Elm Street", City = "Springfield", State = "IL", PostalCode = "62702", CountryCode = "USA" });
+            input.Addresses.Add(new SaveAddressInput { AddressTypeCode = "WORK", Address1 = "400 Main Street", City = "Chicago", State = "IL", PostalCode = "60601", CountryCode = "USA", PrioritySeq = 1 });
+            Assert.Equal("000000100001", Run<SaveCustomerOutput>("UpdateIndividual", input).MasterCustomerId);
+            Assert.Equal("Doe-Carter", Row("Customers", "MasterCustomerId", "000000100001")["LastName"]);
+            Assert.Equal(new[] { "501:14 Elm Street", "602:400 Main Street" }, Rows("CustomerAddresses", "000000100001").Select(r => r["CustomerAddressId"] + ":" + r["Address1"]));
+        }
+
+        [Fact]
+        public void CreateGDPRConsentService_changes_a_known_category_and_adds_a_new_one()
+        {
+            var input = new GDPRConsentInput();
+            input.Consents.Add(new GDPRConsentData { MasterCustomerId = "000000100001", SubCustomerId = 0, DataCategory = "MARKETING", OptInOptOutFlag = true });
+            input.Consents.Add(new GDPRConsentData { MasterCustomerId = "000000100001", SubCustomerId = 0, DataCategory = "PROFILING", OptInOptOutFlag = false });
+            Assert.Null(Run<GDPRConsentOutput>("CreateGDPRConsentService", input).WarningMessage);
+            Assert.Equal(new[] { "MARKETING:True:" + DateTime.Today.ToString("yyyy-MM-dd"), "NEWSLETTER:True:2025-05-01", "PROFILING:False:" },
+                Rows("ApplicationGdprMasterConsentOptInOptOuts", "000000100001").Select(r => r["DataCategory"] + ":" + r["OptInOptOutFlag"] + ":" + (r["OptInDate"] is DateTime ? ((DateTime)r["OptInDate"]).ToString("yyyy-MM-dd") : "")));
+        }
+
         [Fact]
         public void AddUpdateSocialEngagementData_runs_the_procedure()
         {

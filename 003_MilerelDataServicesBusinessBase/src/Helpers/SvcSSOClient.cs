@@ -236,11 +236,11 @@ namespace Milerel.DataServices.Business.Base.Helpers
 
         #region Helper Methods
 
-        public static string GetVendorUsername(string strVendorUsername)
+        public static string GetVendorUsername(string strVendorUsername = null)
         {
             return string.IsNullOrEmpty(strVendorUsername)? ConfigHelper.VendorUserName : strVendorUsername;
         }
-        public static string GetVendorPassword(string strvendorPassword)
+        public static string GetVendorPassword(string strvendorPassword = null)
         {
             return string.IsNullOrEmpty(strvendorPassword) ? ConfigHelper.VendorPassword : strvendorPassword;
         }

@@ -195,13 +195,13 @@ Namespace CALNENIX
             Return Find("Email", email) IsNot Nothing
         End Function
         ''' <summary>The SSO record of a customer: the SSOUsers row whose MasterCustomerId and SubCustomerId match.</summary>
-        Public Function GetSSOCustomerRecordByVendorCustomerId(ByVal masterCustomerId As String, ByVal subCustomerId As Integer) As SSOCustomerRecord
+        Public Function GetSSOCustomerRecordByVendorCustomerId(ByVal masterCustomerId As String, ByVal subCustomerId As Integer) As SSOCustomerResult
             Dim t As DataTable = StandIn.Database.Data.Tables("SSOUsers")
             Dim r As DataRow = Nothing
             If t IsNot Nothing AndAlso t.Columns.Contains("MasterCustomerId") AndAlso t.Columns.Contains("SubCustomerId") Then
                 r = t.Rows.Cast(Of DataRow)().FirstOrDefault(Function(x) x.RowState <> DataRowState.Deleted AndAlso Convert.ToString(x("MasterCustomerId")) = masterCustomerId AndAlso Convert.ToString(x("SubCustomerId")) = CStr(subCustomerId))
             End If
-            Return New SSOCustomerRecord With {.UserExists = r IsNot Nothing, .UserName = If(r Is Nothing, Nothing, Convert.ToString(r("UserName"))), .Email = If(r Is Nothing OrElse Not t.Columns.Contains("Email"), Nothing, Convert.ToString(r("Email")))}
+            Return New SSOCustomerResult With {.UserExists = r IsNot Nothing, .UserName = If(r Is Nothing, Nothing, Convert.ToString(r("UserName"))), .Email = If(r Is Nothing OrElse Not t.Columns.Contains("Email"), Nothing, Convert.ToString(r("Email")))}
         End Function
         ''' <summary>Sends the user a reset mail; False when no user has this e-mail address.</summary>
         Public Function SSOResetPAssword(ByVal email As String) As Boolean
@@ -211,7 +211,7 @@ Namespace CALNENIX
         End Function
     End Class
 
-    Public Class SSOCustomerRecord
+    Public Class SSOCustomerResult
         Public Property UserExists As Boolean
         Public Property UserName As String
         Public Property Email As String

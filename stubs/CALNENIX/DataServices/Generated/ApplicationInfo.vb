@@ -66,7 +66,7 @@ Namespace CALNENIX.API.ApplicationInfo
         Property DataCategoryString As String
         Property MasterCustomerId As String
         Property OptInDate As Date
-        Property OptInOptOutFlag As Nullable(Of Boolean)
+        Property OptInOptOutFlag As Boolean
         Property OptOutDate As Date
         Property SubCustomerId As Integer
     End Interface
@@ -418,11 +418,11 @@ Namespace CALNENIX.API.Generated.ApplicationInfo
                 S.SetValue(Me, "OptInDate", value)
             End Set
         End Property
-        Private Property IApplicationGdprMasterConsentOptInOptOut_OptInOptOutFlag As Nullable(Of Boolean) Implements Global.CALNENIX.API.ApplicationInfo.IApplicationGdprMasterConsentOptInOptOut.OptInOptOutFlag
+        Private Property IApplicationGdprMasterConsentOptInOptOut_OptInOptOutFlag As Boolean Implements Global.CALNENIX.API.ApplicationInfo.IApplicationGdprMasterConsentOptInOptOut.OptInOptOutFlag
             Get
-                Return S.Value(Of Nullable(Of Boolean))(Me, "OptInOptOutFlag")
+                Return S.Value(Of Boolean)(Me, "OptInOptOutFlag")
             End Get
-            Set(ByVal value As Nullable(Of Boolean))
+            Set(ByVal value As Boolean)
                 S.SetValue(Me, "OptInOptOutFlag", value)
             End Set
         End Property
