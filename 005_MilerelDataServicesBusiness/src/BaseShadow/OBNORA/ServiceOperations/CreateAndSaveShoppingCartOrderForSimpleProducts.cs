@@ -223,7 +223,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
             }
             _logger.Debug("Creating Customer");
             // "I" is passed unchanged to BuildCustomerObject.
-            customers = CustomerHelpers.BuildCustomerObject(saveCustomerInput.As<Milerel.DataServices.EF.Model.Base.DataModel.SaveCustomerInput>(), "I", null);
+            customers = CustomerHelpers.BuildCustomerObject(saveCustomerInput, "I", null);
             if (customers == null || customers.Count == 0)
             {
                 _logger.Error("Unable to create customer");
@@ -236,7 +236,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                 customers = PerformDuplicateCheck(customers);
                 if (!string.IsNullOrEmpty(input.AnonymousUserID))
                 {
-                    ICustomerAddress tmp = CustomerHelpers.CheckAndCreateAddressesForAnonymousUser(customers, saveCustomerInput.As<Milerel.DataServices.EF.Model.Base.DataModel.SaveCustomerInput>(), false);
+                    ICustomerAddress tmp = CustomerHelpers.CheckAndCreateAddressesForAnonymousUser(customers, saveCustomerInput, false);
                     if (tmp != null)
                     {
                         lngBillShipCusAddressId = tmp.CustomerAddressId;

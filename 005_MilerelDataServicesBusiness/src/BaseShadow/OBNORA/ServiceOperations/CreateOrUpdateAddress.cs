@@ -178,7 +178,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                 // Convert.ToInt32 returns 0 for a null OwnerSubCustomer. The validity check that
                 // follows decides whether the link is accepted.
                 pCustomerAddressDetail.CompanySubCustomer = Convert.ToInt32(p.OwnerSubCustomer);
-                if ( CustomerHelpers.IfDataIsValidForLinkAddresses(new EF.Model.Base.DataModel.SaveAddressInput { LinkToOwnersAddress = p.LinkToOwnersAddress, OwnerAddressId = p.OwnerAddressId, OwnerAddressStatusCode = p.OwnerAddressStatusCode, OwnerMasterCustomer = p.OwnerMasterCustomer, OwnerSubCustomer = p.OwnerSubCustomer, OwnerRecordType = p.OwnerRecordType }) )
+                if ( CustomerHelpers.IfDataIsValidForLinkAddresses(p) )
                 {
                     pCustomerAddressDetail.LinkAddress(p.OwnerMasterCustomer, Convert.ToInt32(p.OwnerSubCustomer), p.OwnerRecordType, p.OwnerCompanyName,  p.OwnerAddressStatusCode, p.OwnerAddressId.Value );
                 }
