@@ -12,6 +12,7 @@ using CALNENIX.Enumerations;
 using CALNENIX.Interfaces;
 using CALNENIX.SqlObjects;
 using Milerel.DataServices.Common;
+using Milerel.DataServices.Business.Base.Helpers;
 using Milerel.DataServices.EF.Model.OBNORA.DataModel;
 using Milerel.DataServices.Common.Exceptions;
 using System.Data.Objects.DataClasses;
@@ -804,21 +805,25 @@ namespace Milerel.DataServices.Business.Base.Helpers
                     detailOutput.Credits = GetCECreditList(detailOutput.ProductID.Value);
                     detailOutput.RotatingImages = GetRotatingImagesList(detailOutput.ProductID.Value);
                     detailOutput.MeetingCategoryImages = GetMeetingCategoryImagesList(detailOutput.ProductID.Value);
-                    detailOutput.RelatedLinks = OtherModel.AsAll<ProductRelatedLink>(ProductHelpers.GetRelatedLinksList(detailOutput.ProductID.Value, "MTG"));
+                    detailOutput.RelatedLinks = ProductHelpers.GetRelatedLinksList(detailOutput.ProductID.Value, "MTG").AsAll<ProductRelatedLink>();
                     detailOutput.RelatedCustomers = GetRelatedCustomerList(detailOutput.ProductID.Value, "MTG",false);
-                    detailOutput.RelatedFiles = OtherModel.AsAll<ProductRelatedFile>(ProductHelpers.GetRelatedFilesList(detailOutput.ProductID.Value));
+                    detailOutput.RelatedFiles = ProductHelpers.GetRelatedFilesList(detailOutput.ProductID.Value).AsAll<ProductRelatedFile>();
 
                     // Prices are computed onto detailOutput itself, using the caller's rate
                     // structures and currency.
-                    var priced = OtherModel.As<Milerel.DataServices.EF.Model.Base.DataModel.GetMeetingDetailOutput>(detailOutput);
+#if OBNORA_LAYER
+                    ProductHelpers.GenerateMeetingProductPrices(detailOutput, rateStructures, requestedCurrency);
+#else
+                    var priced = detailOutput.As<Milerel.DataServices.EF.Model.Base.DataModel.GetMeetingDetailOutput>();
                     ProductHelpers.GenerateMeetingProductPrices(priced, rateStructures, requestedCurrency);
-                    detailOutput = OtherModel.As<GetMeetingDetailOutput>(priced);
+                    detailOutput = priced.As<GetMeetingDetailOutput>();
+#endif
 
                     // Optional columns are read only when the procedure returns them. Missing ones
                     // keep the output's defaults.
                     if(row.Table.Columns.Contains("PRODUCT_CLASS_CODE"))
                     {
-                        detailOutput.MeetingQuantityDiscounts = OtherModel.AsAll<ProductQuantityDiscount>(ProductHelpers.UpdateQuantityDiscounts(row["PRODUCT_CLASS_CODE"].GetNullAsEmptyString(), "MTG", null, null));
+                        detailOutput.MeetingQuantityDiscounts = ProductHelpers.UpdateQuantityDiscounts(row["PRODUCT_CLASS_CODE"].GetNullAsEmptyString(), "MTG", null, null).AsAll<ProductQuantityDiscount>();
                     }                        
                     // The product ID is narrowed to int for the keyword lookup. IDs above
                     // Int32.MaxValue overflow, without an error in an unchecked context.
@@ -851,7 +856,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
                     
                     detailOutput.InviteOnly = (Convert.ToChar(row["INVITE_ONLY_FLAG"]) == 'Y');
 
-                    detailOutput.MeetingSEOAdditionalMetadata = OtherModel.AsAll<ProductSEOAdditionalMetadataItem>(ProductHelpers.GetSEOAdditionalMetadata((int)detailOutput.ProductID.GetValueOrDefault()));
+                    detailOutput.MeetingSEOAdditionalMetadata = ProductHelpers.GetSEOAdditionalMetadata((int)detailOutput.ProductID.GetValueOrDefault()).AsAll<ProductSEOAdditionalMetadataItem>();
                 }
                 else
                 {
@@ -1212,7 +1217,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
                 // dropped. For example, " A,,B" becomes A and B. Prices come from the cached web
                 // product list.
                 ITmarWebProductViewList webProductViewList = ApplicationDataCache.get_GetWebEnabledProductsWithPriceFromCache(productIds, QualifiedStructures.Trim().Split(new char[] { ',' }, StringSplitOptions.RemoveEmptyEntries), CurrencyCode, ProductHelpers.BaseCurrency, ProductHelpers.ListRateStructure, ProductHelpers.MemberRateStructure);
-                var ProductListingItems = OtherModel.AsAll<ProductListingItem>(ProductHelpers.FillProductListingItemFromWebProductInfo(webProductViewList, CurrencyCode));
+                var ProductListingItems = ProductHelpers.FillProductListingItemFromWebProductInfo(webProductViewList, CurrencyCode).AsAll<ProductListingItem>();
                 var ProductRelatedCustomers = GetRelatedCustomersDictionary(result.DataSet.Tables[1]);
                 for (int rowIndex = 0; rowIndex < Rows.Count; rowIndex++)
                 {
@@ -1266,7 +1271,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
                     SessionProduct.MeetingBadgeConfigID = Convert.ToInt64(row["MEETING_BADGE_CONFIG_ID"]);
                     SessionProduct.QuestionaireTitle = row["QUESTIONNAIRE_TITLE"].GetNullAsEmptyString();
                     SessionProduct.SessionTracks = row["SESSION_TRACKS"].GetNullAsEmptyString();
-                    SessionProduct.SessionIncludedComponents = OtherModel.AsAll<ProductComponent>(ProductHelpers.UpdateProductComponents(Convert.ToString(pt.ProductID)));
+                    SessionProduct.SessionIncludedComponents = ProductHelpers.UpdateProductComponents(Convert.ToString(pt.ProductID)).AsAll<ProductComponent>();
                     SessionProduct.SessionSearchTags = row["SESSION_SEARCH_TAGS"].GetNullAsEmptyString();
                     // The order columns below come from the customer's saved registration. They
                     // are converted directly, so the procedure must supply non-null values for
@@ -1608,7 +1613,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
         internal static EntityCollection<PriceItem> GetPriceOptionsForBadge(long BadgeProductID, string YourRateStructure, string requestedCurrencyCode)
         {
             _logger.Trace(String.Format("MeetingHelper.GetPriceOptionsForBadge method called "));
-            EntityCollection<PriceItem> RateCodes = OtherModel.AsAll<PriceItem>(ProductHelpers.GetMultipleRatecodesForRatestructure(BadgeProductID.ToString(), YourRateStructure, requestedCurrencyCode));
+            EntityCollection<PriceItem> RateCodes = ProductHelpers.GetMultipleRatecodesForRatestructure(BadgeProductID.ToString(), YourRateStructure, requestedCurrencyCode).AsAll<PriceItem>();
             return RateCodes;
         }
         #endregion

@@ -41,9 +41,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                 // message set.
                 if (cmcol.ValidationIssues.Count > 0)
                 {
-                    var issues = new System.Data.Objects.DataClasses.EntityCollection<Milerel.DataServices.EF.Model.Base.DataModel.ValidationIssue>();
-                    ValidationHelpers.TransformValidationIssuesToEntitySet(cmcol.ValidationIssues, issues, "Committee");
-                    foreach (var issue in OtherModel.AsAll<ValidationIssue>(issues)) oup.ValidationMessages.Add(issue);
+                    ValidationHelpers.TransformValidationIssuesToEntitySet(cmcol.ValidationIssues,oup.ValidationMessages, "Committee");
                 }
                 
             }

@@ -26,7 +26,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
 
             GetAwardsProgramListingInput input = (GetAwardsProgramListingInput)entity;
 
-            var awards = new AwardsLProgramListingHelper().GetAwardsProgramListingItems(OtherModel.As<Milerel.DataServices.EF.Model.Base.DataModel.GetAwardsProgramListingInput>(input));
+            var awards = new AwardsLProgramListingHelper().GetAwardsProgramListingItems(input.As<Milerel.DataServices.EF.Model.Base.DataModel.GetAwardsProgramListingInput>());
 
             string awardNotFoundMsg = string.Format("Award #{0} not found.", input.AwardId);
             // An empty listing is reported to the caller as a validation error naming the
@@ -38,7 +38,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
 
             // Only the first listing item is used, so if the filters match several awards the rest
             // are ignored.
-            var award = OtherModel.As<AwardsProgramListingItem>(awards.First());
+            var award = awards.First().As<AwardsProgramListingItem>();
             // Each child query is lazy and runs again when the result is enumerated, once for the
             // debug count and again inside ToEntityCollection.
             award.Sponsors = GetSponsors(award).ToEntityCollection();

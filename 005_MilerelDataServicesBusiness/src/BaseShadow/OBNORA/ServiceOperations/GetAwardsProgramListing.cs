@@ -20,11 +20,11 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
 
             GetAwardsProgramListingInput input = (GetAwardsProgramListingInput)entity;
 
-            var listingItems = helper.GetAwardsProgramListingItems(OtherModel.As<Milerel.DataServices.EF.Model.Base.DataModel.GetAwardsProgramListingInput>(input));
+            var listingItems = helper.GetAwardsProgramListingItems(input.As<Milerel.DataServices.EF.Model.Base.DataModel.GetAwardsProgramListingInput>());
 
             return new GetAwardsProgramListingOutput()
                 {
-                    ListingItems = OtherModel.AsAll<AwardsProgramListingItem>(listingItems)
+                    ListingItems = listingItems.AsAll<AwardsProgramListingItem>()
                 };
         }
     }

@@ -105,7 +105,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                     output.Location = productInfo[0].MeetingLocation;
                 }
 
-                output.MtgIncludedComponents = OtherModel.AsAll<ProductComponent>(Milerel.DataServices.Business.Base.Helpers.ProductHelpers.UpdateProductComponents(Convert.ToString(output.GroupProductID)));
+                output.MtgIncludedComponents = Milerel.DataServices.Business.Base.Helpers.ProductHelpers.UpdateProductComponents(Convert.ToString(output.GroupProductID)).AsAll<ProductComponent>();
                 output.YourPrice = productInfo[0].YourPrice;
                 output.YourPriceRateCode = productInfo[0].YourPriceRateCode;
                 output.YourPriceRateStructure = productInfo[0].YourPriceRateStructure;
@@ -200,7 +200,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                     List<string> dailyProductLevel = ProductHelpers.GetListOfDailyProducts("MTG", productInfo[0].ParentProduct);
                     if (dailyProductLevel != null && dailyProductLevel.Count > 0)
                     {
-                        output.DailyProducts = OtherModel.AsAll<DailyProductList>(ProductHelpers.BuildDailyProductListForCustomer(dailyProductLevel, output.QualifiedRateStructures, webRateStructure, memberRateStructure, request.CurrencyCode, baseCurrency));
+                        output.DailyProducts = ProductHelpers.BuildDailyProductListForCustomer(dailyProductLevel, output.QualifiedRateStructures, webRateStructure, memberRateStructure, request.CurrencyCode, baseCurrency).AsAll<DailyProductList>();
                         output.IsDailyProductExists = true;
                     }
                 }

@@ -46,7 +46,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                 return null;
             }
 
-            return new Business.Base.DTOs.MtgRegCustomerSessionProductListOutputSerializer(OtherModel.As<Milerel.DataServices.EF.Model.Base.DataModel.MtgRegCustomerSessionProductListOutput>(output));
+            return new Business.Base.DTOs.MtgRegCustomerSessionProductListOutputSerializer(output.As<Milerel.DataServices.EF.Model.Base.DataModel.MtgRegCustomerSessionProductListOutput>());
         }
 
     }
