@@ -102,6 +102,22 @@ namespace BackEnd.Tests
         }
 
         [Fact]
+        public void MeetingRegistration_puts_the_meeting_and_its_badges_in_the_cart()
+        {
+            var product = new CartItemProduct { ProductId = 810, Subsystem = "MTG", RateStructure = "MEMBER", RateCode = "EARLY", Quantity = 1, ShipMasterCustomerId = "000000100234", ShipSubCustomerId = 0 };
+            product.MeetingBadges.Add(new CartItemMeetingBadges { BadgeTypeCode = "ATTENDEE", FirstName = "Jane" });
+            product.MeetingBadges.Add(new CartItemMeetingBadges { BadgeTypeCode = "GUEST", FirstName = "John" });
+            var input = new MeetingRegistrationInput { MasterCustomerId = "000000100234", SubCustomerId = 0 };
+            input.MtgProductList.Add(product);
+            var output = Run<MeetingRegistrationOutput>("MeetingRegistration", input);
+            Assert.True(output.Result);
+            Assert.Equal(7002, output.ShoppingCartItemId);
+            var badges = CALNENIX.StandIn.Database.Data.Tables["WebShoppingCartItemBadges"].Select();
+            Assert.Equal(new object[] { "ATTENDEE", "GUEST" }, badges.Select(b => b["BadgeTypeCode"]));
+            Assert.All(badges, b => Assert.Equal(7002L, b["WebShoppingCartItemId"]));
+        }
+
+        [Fact]
         public void MtgRegCustomerProductList_gives_prices_rates_badges_and_components_of_the_meeting()
         {
             var output = Run<MtgRegCustomerProductListOutput>("MtgRegCustomerProductList", new MtgRegCustomerProductListInput { ProductID = 810, MasterCustomerID = "000000100234", CurrencyCode = "USD" });

@@ -199,6 +199,13 @@ Namespace CALNENIX.StandIn
             Return bo.Row Is Nothing OrElse bo.Row.RowState = DataRowState.Added OrElse bo.Row.RowState = DataRowState.Detached
         End Function
 
+        ''' <summary>Whether the list holds new, changed or removed rows not saved yet.</summary>
+        Public Function IsDirty(ByVal c As BusinessObjectCollection) As Boolean
+            If c.Items.OfType(Of BusinessObject)().Any(Function(b) b.Row Is Nothing OrElse b.Row.RowState <> DataRowState.Unchanged) Then Return True
+            Dim t As DataTable = Database.Data.Tables(c.TableName)
+            Return t IsNot Nothing AndAlso t.Select("", "", DataViewRowState.Deleted).Length > 0
+        End Function
+
         ' ---------------------------------------------------------------- keys, child lists, related items
 
         ''' <summary>The key columns of a table: its primary key in the database file, else its first column.</summary>

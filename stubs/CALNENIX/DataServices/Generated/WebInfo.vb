@@ -2090,7 +2090,7 @@ Namespace CALNENIX.API.Generated.WebInfo
         End Property
         Private Property IWebShoppingCartItems_IsDirty As Boolean Implements Global.CALNENIX.API.WebInfo.IWebShoppingCartItems.IsDirty
             Get
-                Return S.Extra(Of Boolean)(Me, "IsDirty")
+                Return S.IsDirty(Me)
             End Get
             Set(ByVal value As Boolean)
                 S.SetExtra(Me, "IsDirty", value)
