@@ -35,6 +35,7 @@ using CALNENIX.Enumerations;
 using CALNENIX.Interfaces;
 using CALNENIX.SqlObjects;
 using static CALNENIX.Global;
+using MeetingHelper = Milerel.DataServices.Business.Base.Helpers.MeetingHelper;
 
 namespace Milerel.DataServices.Business.OBNORA.Helpers
 {

@@ -1,4 +1,5 @@
 using Milerel.DataServices.Business.OBNORA.Helpers;
+using MeetingHelper = Milerel.DataServices.Business.Base.Helpers.MeetingHelper;
 using Milerel.DataServices.Common.Exceptions;
 using Milerel.DataServices.Common.Interfaces;
 using Milerel.DataServices.EF.Model.OBNORA.DataModel;

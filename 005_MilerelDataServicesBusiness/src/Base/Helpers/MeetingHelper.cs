@@ -18,12 +18,7 @@ using System.Data.Objects.DataClasses;
 using Milerel.Logging;
 using Milerel.DataServices.Caching;
 
-// The OBNORA layer (006) builds this file too, as its own MeetingHelper on its own product helpers.
-#if OBNORA_LAYER
-namespace Milerel.DataServices.Business.OBNORA.Helpers
-#else
 namespace Milerel.DataServices.Business.Base.Helpers
-#endif
 {
     /// <summary>
     /// Static helper that builds the meeting search and detail stored-procedure requests, runs
