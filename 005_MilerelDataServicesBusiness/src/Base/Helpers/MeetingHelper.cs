@@ -806,13 +806,9 @@ namespace Milerel.DataServices.Business.Base.Helpers
 
                     // Prices are computed onto detailOutput itself, using the caller's rate
                     // structures and currency.
-#if OBNORA_LAYER
-                    ProductHelpers.GenerateMeetingProductPrices(detailOutput, rateStructures, requestedCurrency);
-#else
                     var priced = detailOutput.As<Milerel.DataServices.EF.Model.Base.DataModel.GetMeetingDetailOutput>();
                     ProductHelpers.GenerateMeetingProductPrices(priced, rateStructures, requestedCurrency);
                     detailOutput = priced.As<GetMeetingDetailOutput>();
-#endif
 
                     // Optional columns are read only when the procedure returns them. Missing ones
                     // keep the output's defaults.
