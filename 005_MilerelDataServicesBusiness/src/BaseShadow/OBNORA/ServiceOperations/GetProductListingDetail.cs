@@ -4,6 +4,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
     using Common.Interfaces;
     using Milerel.DataServices.Business.Base.Helpers;
     using Milerel.DataServices.EF.Model.OBNORA.DataModel;
+    using ProductListingDetailOutput = Milerel.DataServices.EF.Model.Base.DataModel.ProductListingDetailOutput; // 003's helpers answer with the Base model's entity
     using Persistence;
 
     internal class GetProductListingDetail : IServiceOperationManager

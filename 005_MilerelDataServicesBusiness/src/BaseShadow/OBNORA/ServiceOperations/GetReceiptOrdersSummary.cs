@@ -129,12 +129,14 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
 
             foreach (IOrderDetail orderDetail in orderDetails)
             {
-                ShoppingCartOrderDetail convertOrderDetail = ShoppingCartHelper.ConvertOrderDetail(output,
+                var baseOutput = output.As<Milerel.DataServices.EF.Model.Base.DataModel.ShoppingCartOrderSummaryOutput>(); // 003's helper works on the Base model's entity
+                ShoppingCartOrderDetail convertOrderDetail = ShoppingCartHelper.ConvertOrderDetail(baseOutput,
                                                                                                    orderDetail,
                                                                                                    false,
                                                                                                    true,
                                                                                                    false,
-                                                                                                   false);
+                                                                                                   false).As<ShoppingCartOrderDetail>();
+                output = baseOutput.As<ShoppingCartOrderSummaryOutput>();
                 orderNumbers.Add(orderDetail.OrderNumber);
 
                 ValidationHelpers.TransformValidationIssuesToEntitySet(orderDetail.ValidationIssuesForMe, entitySet, "Order");
