@@ -191,10 +191,12 @@ Namespace CALNENIX.API.CachedApplicationData
             Return MemberRateStructure(orgId, orgUnitId)
         End Function
 
-        ''' <summary>The web view rows of the products, priced: rows of TmarWebProductViewList whose ProductId
-        ''' is one of the ids and, when rate structures are given, whose RateStructure is one of them.</summary>
-        Public Function GetWebEnabledProductsWithPriceFromCache(ByVal productIds As String(), ByVal rateStructures As String(), ByVal currencyCode As String,
-                                                               ByVal orgId As String, ByVal orgUnitId As String, ByVal customerId As String) As API.WebInfo.ITmarWebProductViewList
+        ''' <summary>The web view rows of the products, priced: of the rows of TmarWebProductViewList whose ProductId
+        ''' is one of the ids and, when rate structures are given, whose RateStructure is one of them, the one with
+        ''' the lowest YourPrice of each product; its amounts (the ...Price columns) converted from the base currency
+        ''' to the requested one, on a copy of the row.</summary>
+        Public Function GetWebEnabledProductsWithPriceFromCache(ByVal productIds As String(), ByVal rateStructures As String(), ByVal requestedCurrency As String,
+                                                               ByVal baseCurrency As String, ByVal listRateStructure As String, ByVal memberRateStructure As String) As API.WebInfo.ITmarWebProductViewList
             Dim c As IBusinessObjectCollection = Fill(GetType(API.WebInfo.ITmarWebProductViewList))
             Dim ids As New HashSet(Of String)((If(productIds, New String() {})).Select(Function(x) x.Trim().Trim("%"c))) ' ids may come as patterns (%id%)
             Dim rates As New HashSet(Of String)(If(rateStructures, New String() {}).Where(Function(x) Not String.IsNullOrEmpty(x)), StringComparer.OrdinalIgnoreCase)
@@ -204,11 +206,33 @@ Namespace CALNENIX.API.CachedApplicationData
                 If keep AndAlso rates.Count > 0 AndAlso item.Getter("RateStructure") IsNot Nothing Then keep = rates.Contains(Convert.ToString(item.Getter("RateStructure")))
                 If Not keep Then bc.Items.Remove(item)
             Next
+            Dim best As List(Of IBusinessObject) = bc.Items.GroupBy(Function(i) Convert.ToString(i.Getter("ProductId"))).Select(Function(g) g.OrderBy(Function(i) Convert.ToDecimal(i.Getter("YourPrice"))).First()).ToList()
+            bc.Items.Clear()
+            bc.Items.AddRange(best)
+            Dim rate As Decimal = RateFromBase(baseCurrency, requestedCurrency)
+            If rate <> 1D Then
+                For Each item As BusinessObject In bc.Items
+                    Dim copy As DataRow = item.Row.Table.NewRow()
+                    copy.ItemArray = item.Row.ItemArray
+                    For Each col As DataColumn In copy.Table.Columns
+                        If col.ColumnName.EndsWith("Price") AndAlso Not copy.IsNull(col) Then copy(col) = Math.Round(Convert.ToDecimal(copy(col)) * rate, 2)
+                    Next
+                    item.Row = copy
+                Next
+            End If
             Return CType(c, API.WebInfo.ITmarWebProductViewList)
         End Function
-        Public Function get_GetWebEnabledProductsWithPriceFromCache(ByVal productIds As String(), ByVal rateStructures As String(), ByVal currencyCode As String,
-                                                                   ByVal orgId As String, ByVal orgUnitId As String, ByVal customerId As String) As API.WebInfo.ITmarWebProductViewList
-            Return GetWebEnabledProductsWithPriceFromCache(productIds, rateStructures, currencyCode, orgId, orgUnitId, customerId)
+        Public Function get_GetWebEnabledProductsWithPriceFromCache(ByVal productIds As String(), ByVal rateStructures As String(), ByVal requestedCurrency As String,
+                                                                   ByVal baseCurrency As String, ByVal listRateStructure As String, ByVal memberRateStructure As String) As API.WebInfo.ITmarWebProductViewList
+            Return GetWebEnabledProductsWithPriceFromCache(productIds, rateStructures, requestedCurrency, baseCurrency, listRateStructure, memberRateStructure)
+        End Function
+
+        ''' <summary>The rate from the base currency to the requested one in force today: 1 when none is requested,
+        ''' it is the base currency or no rate is found.</summary>
+        Private Function RateFromBase(ByVal baseCurrency As String, ByVal requestedCurrency As String) As Decimal
+            If String.IsNullOrEmpty(requestedCurrency) OrElse String.Equals(requestedCurrency, baseCurrency, StringComparison.OrdinalIgnoreCase) Then Return 1D
+            Dim er As IApplicationExchangeRate = ExchangeRate(baseCurrency, requestedCurrency, Date.Now)
+            Return If(er Is Nothing, 1D, Convert.ToDecimal(CType(er, IBusinessObject).Getter("ExchangeRate")))
         End Function
 
         ''' <summary>The prices of a product for a rate structure: rows of ProductPrices (ProductId, RateStructure,
@@ -217,11 +241,7 @@ Namespace CALNENIX.API.CachedApplicationData
             Dim list As New List(Of YourPriceItem)
             Dim t As DataTable = StandIn.Database.Data.Tables("ProductPrices")
             If t Is Nothing Then Return list
-            Dim rate As Decimal = 1D
-            If Not String.IsNullOrEmpty(requestedCurrency) AndAlso Not String.Equals(requestedCurrency, baseCurrency, StringComparison.OrdinalIgnoreCase) Then
-                Dim er As IApplicationExchangeRate = ExchangeRate(baseCurrency, requestedCurrency, Date.Now)
-                If er IsNot Nothing Then rate = Convert.ToDecimal(CType(er, IBusinessObject).Getter("ExchangeRate"))
-            End If
+            Dim rate As Decimal = RateFromBase(baseCurrency, requestedCurrency)
             For Each r As DataRow In t.Rows
                 If r.RowState = DataRowState.Deleted OrElse Convert.ToString(r("ProductId")) <> productId Then Continue For
                 If Not String.IsNullOrEmpty(rateStructure) AndAlso t.Columns.Contains("RateStructure") AndAlso Not String.Equals(Convert.ToString(r("RateStructure")), rateStructure, StringComparison.OrdinalIgnoreCase) Then Continue For
