@@ -303,6 +303,13 @@ namespace BackEnd.Tests
         }
 
         [Fact]
+        public void GetAwardsProgramListing_converts_the_prices_to_the_requested_currency()
+        {
+            var item = Run<GetAwardsProgramListingOutput>("GetAwardsProgramListing", new GetAwardsProgramListingInput { CurrencyCode = "CAD", RateStructuresString = "LIST,MEMBER" }).ListingItems.First();
+            Assert.Equal(new decimal?[] { 65m, 39m, 39m }, new[] { item.ListPrice, item.MemberPrice, item.YourPrice });
+        }
+
+        [Fact]
         public void GetAwardsProgramDetail_attaches_sponsors_conditions_links_and_files_and_refuses_an_unknown_award()
         {
             var award = Run<AwardsProgramListingItem>("GetAwardsProgramDetail", new GetAwardsProgramListingInput { AwardId = 77, CurrencyCode = "USD", RateStructuresString = "MEMBER" });

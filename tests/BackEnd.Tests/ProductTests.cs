@@ -227,6 +227,15 @@ namespace BackEnd.Tests
         }
 
         [Fact]
+        public void MobileGetProductList_gives_a_member_the_member_price_and_others_the_list_price()
+        {
+            var member = Run<MobileGetProductListOutput>("MobileGetProductList", new MobileGetProductListInput { StartIndex = 1, ItemsPerPage = 10, MasterCustomerId = Customer, SubCustomerId = 0 }).ProductList.First();
+            var other = Run<MobileGetProductListOutput>("MobileGetProductList", new MobileGetProductListInput { StartIndex = 1, ItemsPerPage = 10 }).ProductList.First();
+            Assert.Equal(new object[] { 30m, "MEMBER", "STD" }, new object[] { member.YourPrice, member.YourPriceRateStructure, member.YourPriceRateCode });
+            Assert.Equal(new object[] { 40m, "LIST" }, new object[] { other.YourPrice, other.YourPriceRateStructure });
+        }
+
+        [Fact]
         public void MobileGetProductListWithSearch_returns_the_products_of_the_search_term()
         {
             var output = Run<MobileGetProductListOutput>("MobileGetProductListWithSearch",
