@@ -313,8 +313,9 @@ Namespace CALNENIX.API.Core
         Sub Add(ByVal info As IPropertyInfo)
     End Interface
 
+    ''' <summary>The schema is also its property-info list: those members pass through to the properties it holds.</summary>
     <Serializable()> Partial Public Class Schema
-        Implements ISchema
+        Implements ISchema, IPropertyInfoList
         Public Property Name As String = "" Implements ISchema.Name
         Public Property ItemCaption As String = "" Implements ISchema.ItemCaption
         Public Property TableName As String = "" Implements ISchema.TableName
@@ -333,9 +334,29 @@ Namespace CALNENIX.API.Core
             End Get
         End Property
 
-        Public Sub Add(ByVal info As IPropertyInfo) Implements ISchema.Add
+        Public Sub Add(ByVal info As IPropertyInfo) Implements ISchema.Add, IPropertyInfoList.Add
             PropertyInfoList.Add(info)
         End Sub
+
+        Private ReadOnly Property ListItem(ByVal name As String) As IPropertyInfo Implements IPropertyInfoList.Item
+            Get
+                Return PropertyInfoList(name)
+            End Get
+        End Property
+
+        Private ReadOnly Property ListCount As Integer Implements IPropertyInfoList.Count
+            Get
+                Return PropertyInfoList.Count
+            End Get
+        End Property
+
+        Private Function GetEnumerator() As IEnumerator(Of IPropertyInfo) Implements IEnumerable(Of IPropertyInfo).GetEnumerator
+            Return PropertyInfoList.GetEnumerator()
+        End Function
+
+        Private Function GetEnumerator1() As IEnumerator Implements IEnumerable.GetEnumerator
+            Return PropertyInfoList.GetEnumerator()
+        End Function
     End Class
 
     Public Interface ISchemaList
