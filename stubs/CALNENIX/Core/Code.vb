@@ -50,7 +50,7 @@ Namespace CALNENIX.API.Core
             End Get
         End Property
 
-        Public Function ToCodeObject() As ICode
+        Public Overridable Function ToCodeObject() As ICode
             Return Me
         End Function
 
@@ -97,15 +97,27 @@ Namespace CALNENIX.API.Core
         End Property
     End Class
 
+    ''' <summary>A member of a code list is itself a code of that list.</summary>
     <Serializable()> Public Class CodeListMember
+        Inherits AppCode
         Implements ICodeListMember
         Private ReadOnly _list As CodeList
+        Private ReadOnly _description As String
         Public Sub New(ByVal list As CodeList, ByVal code As String, ByVal description As String)
-            _list = list : Me.Code = code : Me.Description = description
+            MyBase.New(list, code)
+            _list = list : _description = description
         End Sub
-        Public ReadOnly Property Code As String Implements ICodeListMember.Code
-        Public ReadOnly Property Description As String Implements ICodeListMember.Description
-        Public Function ToCodeObject() As ICode Implements ICodeListMember.ToCodeObject
+        Private ReadOnly Property MemberCode As String Implements ICodeListMember.Code
+            Get
+                Return Code
+            End Get
+        End Property
+        Private ReadOnly Property MemberDescription As String Implements ICodeListMember.Description
+            Get
+                Return _description
+            End Get
+        End Property
+        Public Overrides Function ToCodeObject() As ICode Implements ICodeListMember.ToCodeObject
             If _list.IsSubcodeList Then Return New AppSubcode(_list, Code)
             Return New AppCode(_list, Code)
         End Function
