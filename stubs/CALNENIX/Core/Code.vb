@@ -161,6 +161,12 @@ Namespace CALNENIX.API.Core
                     Case "CODE" : parent = v : subcodes = True
                 End Select
             Next
+            ' a kind that names its list by type (StateCode: STATE, AppLanguage: LANGUAGE, CurrencyCode: CURRENCY)
+            If type Is Nothing AndAlso info.Type IsNot Nothing Then
+                If GetType(StateCode).IsAssignableFrom(info.Type) Then type = "STATE"
+                If GetType(AppLanguage).IsAssignableFrom(info.Type) Then type = "LANGUAGE"
+                If GetType(CurrencyCode).IsAssignableFrom(info.Type) Then type = "CURRENCY"
+            End If
             Return New CodeList(subsystem, type, parent, subcodes)
         End Function
 
