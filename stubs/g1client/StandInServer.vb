@@ -209,7 +209,7 @@ Namespace g1client.StandIn
         Private Shared Function Cased(ByVal value As String, ByVal casing As String) As String
             Select Case casing.ToUpperInvariant()
                 Case "U" : Return value.ToUpperInvariant()
-                Case "L" : Return value.ToLowerInvariant()
+                Case "Y" : Return value.ToLowerInvariant()
                 Case Else : Return CultureInfo.InvariantCulture.TextInfo.ToTitleCase(value.ToLowerInvariant())
             End Select
         End Function
