@@ -38,6 +38,14 @@ Public Class ApiUserTests
     End Sub
 
     <Fact>
+    Public Sub U1_Goals_PeriodCodes_AddedSavedReadBackRemoved()
+        Assert.Contains("save: ok", Host("IUserDefinedGoales", "add", "RepId=R1", "GoalPeriodString=Q", "QuarterString=Q2", "AddedBy=T", "save"))
+        Dim run = Host("IUserDefinedGoales", "fill", "RepId=R1", "GoalId=1", "show", "GoalId,GoalPeriod,Quarter", "print", "remove", "0", "save")
+        Assert.Equal({"[0] GoalId=1; GoalPeriod=Q; Quarter=Q2"}, Rows(run))
+        Assert.Empty(Rows(Host("IUserDefinedGoales", "fill", "RepId=R1", "print")))
+    End Sub
+
+    <Fact>
     Public Sub U2_CustomerUserDefinedColumns_ReadAndWritten()
         Dim show = "UserDefinedDba,UserDefinedCharityYn,UserDefinedAcademicMajor,UserDefinedAnnualRevenue"
         Assert.Equal({"[0] UserDefinedDba=Lane Works Trading; UserDefinedCharityYn=False; UserDefinedAcademicMajor=BIO; UserDefinedAnnualRevenue=125000.50"},
@@ -63,6 +71,14 @@ Public Class ApiUserTests
                       "codes: SubscriptionCategoryCode (now 'ANNUAL'), 2 valid", "  ANNUAL - Annual meeting", "  REGIONAL - Regional meeting"},
                      run.Where(Function(l) l.StartsWith("codes") OrElse l.StartsWith("  ")).ToArray())
         Assert.Equal("[1] CategoryCode=MTG", Rows(run)(1))
+    End Sub
+
+    <Fact>
+    Public Sub U4_StateProperty_OffersOnlyTheStateCodes()
+        Dim run = Host("IUserDefinedXtblCountyZips", "add", "StateString=MN", "codes", "0", "State")
+        Assert.Equal({"codes: State (now 'MN'), 2 valid", "  MN - Minnesota", "  NY - New York"}, run.Where(Function(l) l.StartsWith("codes") OrElse l.StartsWith("  ")).ToArray())
+        Dim ex = Assert.Throws(Of Reflection.TargetInvocationException)(Sub() Host("IUserDefinedXtblCountyZips", "add", "StateString=MTG"))
+        Assert.IsType(Of NullReferenceException)(ex.InnerException)
     End Sub
 
     <Fact>

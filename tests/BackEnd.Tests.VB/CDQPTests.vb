@@ -43,6 +43,13 @@ Public Class CDQPTests
     End Sub
 
     <Fact>
+    Public Sub C1_OutputCasingY_AnswersInLowerCase()
+        Dim r As ValidateAddressResponse = Send(New ValidateAddressRequest With {.CDQPSetupInfo = Setup("Y"), .AddressLine1 = "123  Main St", .City = "Mpls", .State = "MN", .PostalCode = "55401", .Country = "USA"})
+
+        Assert.Equal(("123 main st", "minneapolis", "hennepin"), (r.AddressLine1, r.City, r.USA_County))
+    End Sub
+
+    <Fact>
     Public Sub C2_GeoCode_GivesThePlacesCoordinates()
         Dim r As GeoCodeAddressResponse = Send(New GeoCodeAddressRequest With {.CDQPSetupInfo = Setup(), .AddressLine1 = "500 Pine St", .City = "Seattle", .State = "WA", .PostalCode = "98101"})
 
