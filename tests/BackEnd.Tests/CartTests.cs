@@ -45,13 +45,14 @@ namespace BackEnd.Tests
         }
 
         [Fact]
-        public void GetPaymentType_lists_card_types_and_allows_echeck_and_paypal_of_the_open_batch()
+        public void GetPaymentType_lists_card_types_and_allows_echeck_and_paypal_of_the_open_batch_in_its_currencies()
         {
             var output = (GetPaymentTypeOutput)Program.Run("GetPaymentType", new GetPaymentTypeInput { CurrencyCode = "USD" });
             Assert.Equal(new[] { "VISA", "MC" }, output.CreditCardTypes.Select(t => t.ReceiptType));
             Assert.Equal("WEB-2026-12", output.Batch);
             Assert.True(output.AllowECheck == true && output.PersonalIdentifierRequiredFlag == true && output.AllowPayPal == true);
             Assert.Equal("OBNPP", output.PayPalMerchant);
+            Assert.Empty(((GetPaymentTypeOutput)Program.Run("GetPaymentType", new GetPaymentTypeInput { CurrencyCode = "EUR" })).CreditCardTypes);
         }
 
         [Fact]

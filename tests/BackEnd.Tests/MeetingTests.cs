@@ -68,6 +68,7 @@ namespace BackEnd.Tests
             Assert.Equal("Spring Summit 2027", output.ProductName);
             Assert.Equal(350m, output.YourPrice);
             Assert.Equal("$", output.CurrencySymbol);
+            Assert.Equal("C$", Run<GetMeetingQuickInfoOutput>("GetMeetingQuickInfo", new GetMeetingQuickInfoInput { ProductID = 810, CurrencyCode = "CAD" }).CurrencySymbol);
 
             var ex = Assert.Throws<DataServiceException>(() => Program.Run("GetMeetingQuickInfo", new GetMeetingQuickInfoInput { ProductID = 999, CurrencyCode = "USD" }));
             Assert.Contains("Product is not a valid product", ex.Message);
