@@ -119,16 +119,17 @@ namespace BackEnd.Tests
         }
 
         [Fact]
-        public void MtgRegCustomerProductList_gives_prices_rates_badges_and_components_of_the_meeting()
+        public void MtgRegCustomerProductList_gives_prices_rates_badges_and_components_of_the_meeting_to_members_and_others()
         {
             var output = Run<MtgRegCustomerProductListOutput>("MtgRegCustomerProductList", new MtgRegCustomerProductListInput { ProductID = 810, MasterCustomerID = "000000100234", CurrencyCode = "USD" });
             Assert.Equal("MEMBER,LIST", output.QualifiedRateStructures);
             Assert.Equal(350m, output.YourPrice);
             Assert.Equal("Member rates", output.YourRateStructureDescr);
             Assert.Equal(new[] { "EARLY", "STD" }, output.MtgQualifiedRateList.Select(r => r.RateCode));
-            Assert.Equal(60m, output.MtgBadges.Single().YourPrice);
+            Assert.Equal(60m, output.MtgBadges.First().YourPrice);
             Assert.Equal(2, output.MtgIncludedComponents.Count);
             Assert.Equal("1 Harbor Way|Boston MA", output.FacilityAddress);
+            Assert.Equal(80m, Run<MtgRegCustomerProductListOutput>("MtgRegCustomerProductList", new MtgRegCustomerProductListInput { ProductID = 810, MasterCustomerID = "000000100777", CurrencyCode = "USD" }).MtgBadges.Single().YourPrice);
         }
 
         [Fact]
@@ -141,6 +142,7 @@ namespace BackEnd.Tests
             Assert.Contains("<ProductID>8102</ProductID>", output);
             Assert.DoesNotContain("<ProductID>8103</ProductID>", output);
             Assert.Contains("<ComponentProductID>8111</ComponentProductID>", output);
+            Assert.Contains("<CustomerName>Dr. Ana Ruiz</CustomerName>", output);
         }
 
         [Fact]
@@ -295,12 +297,13 @@ namespace BackEnd.Tests
         }
 
         [Fact]
-        public void GetAwardsProgramListing_prices_the_programs_for_the_rate_structures()
+        public void GetAwardsProgramListing_prices_the_programs_of_the_type_for_the_rate_structures()
         {
-            var items = Run<GetAwardsProgramListingOutput>("GetAwardsProgramListing", new GetAwardsProgramListingInput { CurrencyCode = "USD", RateStructuresString = "MEMBER" }).ListingItems;
+            var items = Run<GetAwardsProgramListingOutput>("GetAwardsProgramListing", new GetAwardsProgramListingInput { CurrencyCode = "USD", RateStructuresString = "MEMBER", ProgramTypeCode = "HONOR" }).ListingItems;
             Assert.Equal(new[] { "CLINYEAR", "LIFETIME" }, items.Select(i => i.AwardCode));
             Assert.Equal(30m, items.First().YourPrice);
             Assert.True(items.First().PaymentRequired);
+            Assert.Equal("OPENGRANT", Run<GetAwardsProgramListingOutput>("GetAwardsProgramListing", new GetAwardsProgramListingInput { RateStructuresString = "MEMBER", ProgramTypeCode = "GRANT" }).ListingItems.Single().AwardCode);
         }
 
         [Fact]
