@@ -215,6 +215,13 @@ namespace BackEnd.Tests
         }
 
         [Fact]
+        public void GetProductListingDetail_names_the_customers_related_to_an_inventory_product()
+        {
+            var detail = Run<ProductListingDetailOutput>("GetProductListingDetail", new ProductListingDetailInput { ProductId = 101, CurrencyCode = "USD", RateStructures = "LIST" });
+            Assert.Equal("Dr. Lee Park", detail.LinkedCustomers.Single().CustomerName);
+        }
+
+        [Fact]
         public void MobileGetProductList_prices_each_product_and_lists_the_classes_on_the_first_page()
         {
             var output = Run<MobileGetProductListOutput>("MobileGetProductList", new MobileGetProductListInput { StartIndex = 1, ItemsPerPage = 10 });
