@@ -126,7 +126,7 @@ namespace BackEnd.Tests
             Assert.Equal(350m, output.YourPrice);
             Assert.Equal("Member rates", output.YourRateStructureDescr);
             Assert.Equal(new[] { "EARLY", "STD" }, output.MtgQualifiedRateList.Select(r => r.RateCode));
-            Assert.Equal(60m, output.MtgBadges.First().YourPrice);
+            Assert.Equal(60m, output.MtgBadges.Single().YourPrice);
             Assert.Equal(2, output.MtgIncludedComponents.Count);
             Assert.Equal("1 Harbor Way|Boston MA", output.FacilityAddress);
             Assert.Equal(80m, Run<MtgRegCustomerProductListOutput>("MtgRegCustomerProductList", new MtgRegCustomerProductListInput { ProductID = 810, MasterCustomerID = "000000100777", CurrencyCode = "USD" }).MtgBadges.Single().YourPrice);
