@@ -26,6 +26,7 @@ Namespace CALNENIX.StandIn
                     _data = New DataSet("Database")
                     If Not String.IsNullOrEmpty(_file) AndAlso IO.File.Exists(_file) Then _data.ReadXml(_file, XmlReadMode.ReadSchema)
                     _data.AcceptChanges() ' rows read from the file are stored rows, not new ones
+                    _data.EnforceConstraints = False ' an item's row may lack a non-null value until it is saved
                 End If
                 Return _data
             End Get
@@ -47,6 +48,7 @@ Namespace CALNENIX.StandIn
                     If r.RowState = DataRowState.Added AndAlso Not rows.Contains(r) Then c.Rows.RemoveAt(i)
                 Next
             Next
+            copy.EnforceConstraints = True ' the rows written keep the database's constraints
             copy.WriteXml(_file, XmlWriteMode.WriteSchema)
             For Each r As DataRow In rows
                 If r.RowState = DataRowState.Added OrElse r.RowState = DataRowState.Modified Then r.AcceptChanges()

@@ -346,6 +346,16 @@ namespace BackEnd.Tests
         }
 
         [Fact]
+        public void AddCommitteeMembers_returns_the_validation_message_of_a_member_without_customer()
+        {
+            var input = new AddCommitteeMembersInput { CommitteeMasterCustomerId = "000000900001", CommitteeSubCustomerId = 0 };
+            input.CommitteeMembers.Add(new NewCommitteeMembers { BeginDate = new DateTime(2027, 1, 1), PositionCode = "MEMBER" });
+            var output = Run<AddCommitteeMembersOutput>("AddCommitteeMembers", input);
+            Assert.False(output.Success);
+            Assert.Equal(new[] { "MemberMasterCustomer is required." }, output.ValidationMessages.Select(m => m.Message));
+        }
+
+        [Fact]
         public void GetCommRoster_lists_the_current_members()
         {
             var output = Run<CommitteeRoster>("GetCommRoster", new CommitteeRosterInput { CommitteeMasterCustomerId = "000000900001", CommitteeSubCustomerId = 0 });

@@ -1,5 +1,6 @@
 ' Stand-in: the platform's validation (CALNENIX.API.Core.Validation). On save every new or changed
-' item is checked against the rules its schema's property infos set: required, max length, range.
+' item is checked against the rules its schema's property infos set (required, max length, range) and
+' the database's: a non-null column of its table is required.
 
 Namespace CALNENIX.API.Core.Validation
 
@@ -40,13 +41,16 @@ Namespace CALNENIX.API.Core
         Private Sub New()
         End Sub
 
+        ''' <summary>A property is required where its info says so or where its database column is non-null.</summary>
         Public Shared Sub Check(ByVal item As BusinessObject, ByVal issues As Validation.IssuesCollection)
+            Dim notNull As List(Of System.Data.DataColumn) = item.Row.Table.Columns.Cast(Of System.Data.DataColumn)().Where(Function(c) Not c.AllowDBNull).ToList()
             For Each p As IPropertyInfo In item.Schema.PropertyInfoList
                 If TypeOf p Is ListPropertyInfo Then Continue For
-                Dim v As Object = item.ColumnValue(item.ColumnFor(p.Name))
-                Dim empty As Boolean = v Is Nothing OrElse (TypeOf v Is String AndAlso CStr(v).Trim() = "")
-                If empty Then
-                    If p.IsRequired AndAlso Not p.IsAutoNumbered Then Add(issues, p, p.Name & " is required.")
+                Dim column As String = item.ColumnFor(p.Name)
+                Dim required As Boolean = notNull.RemoveAll(Function(c) String.Equals(c.ColumnName, column, StringComparison.OrdinalIgnoreCase)) > 0 OrElse p.IsRequired
+                Dim v As Object = item.ColumnValue(column)
+                If IsEmpty(v) Then
+                    If required AndAlso Not p.IsAutoNumbered Then Add(issues, p, p.Name & " is required.")
                     Continue For
                 End If
                 If p.MaxLength > 0 AndAlso TypeOf v Is String AndAlso CStr(v).Length > p.MaxLength Then
@@ -56,7 +60,14 @@ Namespace CALNENIX.API.Core
                     Add(issues, p, p.Name & " is outside " & Convert.ToString(p.MinValue) & " .. " & Convert.ToString(p.MaxValue) & ".")
                 End If
             Next
+            For Each c As System.Data.DataColumn In notNull
+                If IsEmpty(item.ColumnValue(c.ColumnName)) Then issues.Add(New Validation.Issue(c.ColumnName, c.ColumnName & " is required.", Validation.IssueSeverityEnum.Error))
+            Next
         End Sub
+
+        Private Shared Function IsEmpty(ByVal v As Object) As Boolean
+            Return v Is Nothing OrElse (TypeOf v Is String AndAlso CStr(v).Trim() = "")
+        End Function
 
         Private Shared Function Compare(ByVal v As Object, ByVal bound As Object) As Integer
             If TypeOf v Is Date OrElse TypeOf bound Is Date Then Return Date.Compare(Convert.ToDateTime(v), Convert.ToDateTime(bound))
