@@ -210,6 +210,17 @@ namespace BackEnd.Tests
         }
 
         [Fact]
+        public void A_card_profile_not_the_customers_is_refused_with_its_issue()
+        {
+            var delete = (CustomerCreditCardOutput)Program.Run("DeleteCardFromCustomerSavedCreditCardsList", new DeleteCustomerCreditCardInput { MasterCustomerId = "000100", SubCustomerId = 0, CustomerCreditCardProfileId = 73 });
+            var update = (CustomerCreditCardOutput)Program.Run("UpdateCustomerSavedCreditCard", new UpdateCustomerCreditCardInput { MasterCustomerId = "000100", SubCustomerId = 0, CustomerCreditCardProfileId = 99, BillingAddressCity = "Evanston" });
+            Assert.False(delete.Success == true || update.Success == true);
+            Assert.Equal("The customer has no credit card of record with profile 73.", delete.AddCustomerCreditCardVI.Single().Message);
+            Assert.Equal("The customer has no credit card of record with profile 99.", update.AddCustomerCreditCardVI.Single().Message);
+            Assert.Single(Rows("CustomerCreditCards", "CustomerCreditCardProfileId = 73"));
+        }
+
+        [Fact]
         public void MobileAddToCart_adds_the_web_product_at_the_customers_rate_structures()
         {
             var output = (MobileAddToCartOutput)Program.Run("MobileAddToCart", new MobileAddToCartInput { MasterCustomerId = "000200", SubCustomerId = 0, ProductId = 700, Qty = 2, RateStructure = "LIST", RateCode = "STD" });

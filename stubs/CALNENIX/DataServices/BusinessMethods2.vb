@@ -238,7 +238,8 @@ Namespace CALNENIX.StandIn
 
         Public Function Customer_UpdateCreditCardOfRecord(ByVal customer As BusinessObject, ByVal profileId As Long, ByVal card As API.CustomerInfo.ICreditCard) As Boolean
             Dim item As IBusinessObject = CardItem(customer, profileId)
-            If item Is Nothing OrElse card Is Nothing Then Return False
+            If item Is Nothing Then Return NoCard(customer, profileId)
+            If card Is Nothing Then Return False
             CopyCard(card, item)
             Return CardsSaved(customer, item.Container)
         End Function
@@ -250,7 +251,7 @@ Namespace CALNENIX.StandIn
 
         Public Function Customer_DeleteCreditCardOfRecord(ByVal customer As BusinessObject, ByVal profileId As Long) As Boolean
             Dim item As IBusinessObject = CardItem(customer, profileId)
-            If item Is Nothing Then Return False
+            If item Is Nothing Then Return NoCard(customer, profileId)
             Dim cards As IBusinessObjectCollection = item.Container
             cards.Remove(item)
             Return CardsSaved(customer, cards)
@@ -259,6 +260,12 @@ Namespace CALNENIX.StandIn
         Private Function CardItem(ByVal customer As BusinessObject, ByVal profileId As Long) As IBusinessObject
             Dim cards As IBusinessObjectCollection = CustomerCards(customer)
             Return If(cards Is Nothing, Nothing, cards.FindObject("CustomerCreditCardProfileId", profileId))
+        End Function
+
+        ''' <summary>Refuses a profile the customer has no card of record for: an issue on the customer's collection.</summary>
+        Private Function NoCard(ByVal customer As BusinessObject, ByVal profileId As Long) As Boolean
+            AddIssue(If(CObj(customer.Container), customer), "CustomerCreditCardProfileId", "The customer has no credit card of record with profile " & profileId & ".")
+            Return False
         End Function
 
         ''' <summary>The card's given values (an update leaves what the card does not give).</summary>
