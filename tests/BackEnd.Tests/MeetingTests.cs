@@ -62,6 +62,14 @@ namespace BackEnd.Tests
         }
 
         [Fact]
+        public void GetHotelReservationURL_adds_the_reservation_row_of_a_line_without_one()
+        {
+            foreach (var r in CALNENIX.StandIn.Database.Data.Tables["OrderDetailHotels"].Select("OrderNumber = '2000810' AND OrderLineNumber = 1")) r.Delete();
+            var output = Run<GeneralStringOutput>("GetHotelReservationURL", new OrderLine { OrderNumber = "2000810", OrderLineNumber = 1 });
+            Assert.Equal("https://127.0.0.1/hotel/book?event=SUMMIT27&customer=000000100234-0", output.ReturnValue);
+        }
+
+        [Fact]
         public void GetMeetingQuickInfo_prices_for_the_customer_and_refuses_an_unknown_product()
         {
             var output = Run<GetMeetingQuickInfoOutput>("GetMeetingQuickInfo", new GetMeetingQuickInfoInput { ProductID = 810, MasterCustomerID = "000000100234", SubCustomerID = 0, CurrencyCode = "USD" });

@@ -415,6 +415,22 @@ Namespace CALNENIX.StandIn
             If TypeOf booth Is IBusinessObject Then SetValue(detail, "BoothNumber", CType(booth, IBusinessObject).Getter("BoothNumber"))
         End Sub
 
+        ''' <summary>Adds the line's hotel reservation row for the ship-to customer of its order, no reservation
+        ''' made yet: the URL is the meeting's hotel reservation address (MeetingProducts row of the line's
+        ''' product: EnableHotelReservationFlag, HotelReservationURL, HotelReservationEventID) for the event and
+        ''' that customer. Nothing for a product whose meeting takes no hotel reservations.</summary>
+        Public Sub OrderDetail_CreateHotelReservationBridgeForShipCustomer(ByVal detail As BusinessObject)
+            Dim meeting As DataRow = FirstRow("MeetingProducts", "ProductId", Value(Of Long)(detail, "ProductId"))
+            Dim order As DataRow = FirstRow("OrderMasters", "OrderNumber", Value(Of String)(detail, "OrderNumber"))
+            If meeting Is Nothing OrElse order Is Nothing OrElse Not ConvertTo(Of Boolean)(meeting("EnableHotelReservationFlag")) Then Return
+            Dim hotels As IBusinessObjectCollection = CType(detail, API.OrderInfo.IOrderDetail).OrderDetailHotels
+            Dim bridge As IBusinessObject = hotels.AddNew()
+            bridge.Setter("HotelReservationId", "")
+            bridge.Setter("HotelReservationStatus", "")
+            bridge.Setter("HotelReservationURL", meeting("HotelReservationURL") & "?event=" & meeting("HotelReservationEventID") & "&customer=" & order("ShipMasterCustomerId") & "-" & order("ShipSubCustomerId"))
+            hotels.Save()
+        End Sub
+
         Public Sub OrderMaster_AddComponent(ByVal om As BusinessObject, ByVal productId As Long, ByVal parentLineNumber As Object)
             AddLine(om, productId, parentLineNumber)
         End Sub

@@ -1576,7 +1576,7 @@ Namespace CALNENIX.API.Generated.OrderInfo
             S.OrderDetail_AssignExhibitionBoothToOrder(Me, p0)
         End Sub
         Private Sub IOrderDetail_CreateHotelReservationBridgeForShipCustomer() Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.CreateHotelReservationBridgeForShipCustomer
-            
+            S.OrderDetail_CreateHotelReservationBridgeForShipCustomer(Me)
         End Sub
         Private Sub IOrderDetail_CreatePaymentSchedule(ByVal p0 As Object, ByVal p1 As Date, Optional ByVal p2 As Object = Nothing, Optional ByVal p3 As Integer = Nothing) Implements Global.CALNENIX.API.OrderInfo.IOrderDetail.CreatePaymentSchedule
             S.OrderDetail_CreatePaymentSchedule(Me, p0, p1, p2, p3)
