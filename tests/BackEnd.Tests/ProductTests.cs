@@ -356,5 +356,18 @@ namespace BackEnd.Tests
             Assert.True(Run<SendEmailOutput>("SendEmail", new SendEmailInput { To = "jdoe@example.org", FromEmail = "store@example.org", Subject = subject, Body = "Shipped." }).Status);
             Assert.Contains(Directory.GetFiles("mail"), f => File.ReadAllText(f).Contains("Subject: " + subject));
         }
+
+        [Fact]
+        public void SendEmail_reads_the_attachment_into_the_message_and_refuses_a_missing_one()
+        {
+            string file = Path.Combine(Path.GetTempPath(), "agenda-" + Guid.NewGuid().ToString("N") + ".txt");
+            var ex = Assert.Throws<IOException>(() => Program.Run("SendEmail", new SendEmailInput { To = "jdoe@example.org", Attachments = file }));
+            Assert.StartsWith("Unable to access email attachment files", ex.Message);
+
+            File.WriteAllText(file, "Agenda");
+            try { Assert.True(Run<SendEmailOutput>("SendEmail", new SendEmailInput { To = "jdoe@example.org", Subject = file, Attachments = file }).Status); }
+            finally { File.Delete(file); }
+            Assert.Contains(Directory.GetFiles("mail"), f => File.ReadAllText(f).Contains("Subject: " + file) && File.ReadAllText(f).Contains("X-Attachment: " + Path.GetFileName(file) + " (6 bytes)") && File.ReadAllText(f).Contains("QWdlbmRh"));
+        }
     }
 }

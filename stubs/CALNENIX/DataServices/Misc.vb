@@ -218,7 +218,7 @@ Namespace CALNENIX
     End Class
 
     ''' <summary>Mail stand-in: Send writes the message as a text file into the folder that the appSetting
-    ''' "CALNENIX.MailFolder" names.</summary>
+    ''' "CALNENIX.MailFolder" names, each attachment file (Attachment: paths separated by ";") read into it.</summary>
     Public Class EmailManager
         Public Property [To] As String
         Public Property Cc As String
@@ -230,18 +230,32 @@ Namespace CALNENIX
         Public Property Body As String
         Public Property IsBodyHtml As Boolean
         Public Property Attachment As Object
-        ''' <summary>Writes the message; a missing folder setting or a write failure raises SendEMailFailureException.</summary>
+        ''' <summary>Writes the message; a missing folder setting, an attachment file that cannot be read or a
+        ''' write failure raises SendEMailFailureException.</summary>
         Public Function Send() As Boolean
             Dim folder As String = ConfigurationManager.AppSettings("CALNENIX.MailFolder")
             If String.IsNullOrEmpty(folder) Then Throw New Exceptions.EmailAndFax.SendEMailFailureException("The appSetting CALNENIX.MailFolder names no folder for mail.")
+            Dim files As New List(Of KeyValuePair(Of String, Byte()))
+            For Each path As String In Convert.ToString(Attachment).Split(";"c).Select(Function(p) p.Trim()).Where(Function(p) p <> "")
+                files.Add(New KeyValuePair(Of String, Byte())(IO.Path.GetFileName(path), ReadAttachment(path)))
+            Next
             Try
-                Return Write(folder)
+                Return Write(folder, files)
             Catch ex As IO.IOException
                 Throw New Exceptions.EmailAndFax.SendEMailFailureException(ex.Message, ex)
             End Try
         End Function
 
-        Private Function Write(ByVal folder As String) As Boolean
+        ''' <summary>The file's bytes. As the platform's, a file that cannot be read leaves no buffer to attach.</summary>
+        Private Shared Function ReadAttachment(ByVal path As String) As Byte()
+            Try
+                Return IO.File.ReadAllBytes(path)
+            Catch ex As Exception When TypeOf ex Is IO.IOException OrElse TypeOf ex Is UnauthorizedAccessException
+                Throw New Exceptions.EmailAndFax.SendEMailFailureException("Buffer cannot be null", ex)
+            End Try
+        End Function
+
+        Private Function Write(ByVal folder As String, ByVal files As List(Of KeyValuePair(Of String, Byte()))) As Boolean
             IO.Directory.CreateDirectory(folder)
             Dim text As New Text.StringBuilder
             text.AppendLine("From: " & FromName & " <" & FromEmail & ">")
@@ -251,9 +265,14 @@ Namespace CALNENIX
             If Not String.IsNullOrEmpty(ReplyTo) Then text.AppendLine("Reply-To: " & ReplyTo)
             text.AppendLine("Subject: " & Subject)
             text.AppendLine("Content-Type: " & If(IsBodyHtml, "text/html", "text/plain"))
-            If Attachment IsNot Nothing Then text.AppendLine("X-Attachment: " & Attachment.ToString())
+            For Each f As KeyValuePair(Of String, Byte()) In files
+                text.AppendLine("X-Attachment: " & f.Key & " (" & f.Value.Length & " bytes)")
+            Next
             text.AppendLine()
             text.Append(Body)
+            For Each f As KeyValuePair(Of String, Byte()) In files
+                text.AppendLine().AppendLine().AppendLine("--- " & f.Key & " (base64)").Append(Convert.ToBase64String(f.Value, Base64FormattingOptions.InsertLineBreaks))
+            Next
             IO.File.WriteAllText(IO.Path.Combine(folder, Date.Now.ToString("yyyyMMddHHmmssfff") & "-" & Guid.NewGuid().ToString("N").Substring(0, 8) & ".eml"), text.ToString())
             Return True
         End Function
