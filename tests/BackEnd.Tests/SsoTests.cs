@@ -74,6 +74,14 @@ namespace BackEnd.Tests
         }
 
         [Fact]
+        public void CheckIfUserIdExistsInSSO_and_CheckIfEmailExistsInSSO_know_no_user_when_the_vendor_password_is_wrong()
+        {
+            Row("SSOVendors", "VendorUsername", "OBNWEB")["VendorPassword"] = "Changed2027";
+            Assert.False(Run<GeneralBooleanOutput>("CheckIfUserIdExistsInSSO", new UserIdInput { UserId = "jdoe" }).ReturnValue);
+            Assert.False(Run<GeneralBooleanOutput>("CheckIfEmailExistsInSSO", new EmailInput { EmailId = "asmith@example.org" }).ReturnValue);
+        }
+
+        [Fact]
         public void GetCustomerInfoFromTokenInSSO_gives_the_token_holders_identifier()
         {
             var output = Run<GetCustomerInfoFromTokenInSSOOutput>("GetCustomerInfoFromTokenInSSO",

@@ -341,8 +341,11 @@ Namespace CALNENIX.StandIn
             Return CType(r, API.CustomerInfo.ICustomerRelationship)
         End Function
 
+        ''' <summary>The sign-in manager of the settings: the vendor of the SSO interface parameters.</summary>
         Public Function Customer_GetSSOLoginManager(ByVal customer As BusinessObject) As SSOLoginManager
-            Return New SSOLoginManager(Nothing, Nothing, Nothing, Nothing, False)
+            Dim p As InterfaceParameterList = [Global].InterfaceParameters
+            Return New SSOLoginManager(p.GetParamDetailValue("SSO", "SSO", "SSO USERNAME"), Common.Encryption.Decrypt(p.GetParamDetailValue("SSO", "SSO", "SSO PASSWORD")),
+                                       p.GetParamDetailValue("SSO", "SSO", "SSO WEB SERVICE URL"), p.GetParamDetailValue("SSO", "SSO", "SSO VENDOR IDENTIFIER"), True)
         End Function
 
         ''' <summary>Links the address detail to the address of another customer (its owner).</summary>

@@ -1,7 +1,7 @@
 ' Stand-in: smaller platform types the data services call - search objects, pricing structures,
-' issue types of the order and customer layers, the SSO login manager (users from the table SSOUsers)
-' and the mail manager (each message written as a file into the folder the appSetting
-' "CALNENIX.MailFolder" names).
+' issue types of the order and customer layers, the SSO login manager (users from the table SSOUsers,
+' answered to a vendor of the table SSOVendors) and the mail manager (each message, its attachment files
+' read into it, written as a file into the folder the appSetting "CALNENIX.MailFolder" names).
 Imports System.Configuration
 Imports System.Data
 Imports CALNENIX.API.Core
@@ -179,13 +179,22 @@ End Namespace
 
 Namespace CALNENIX
 
-    ''' <summary>Sign-in stand-in: the users are the rows of the table SSOUsers (UserName, Email, Password).</summary>
+    ''' <summary>Sign-in stand-in: the users are the rows of the table SSOUsers (UserName, Email, Password). As the
+    ''' sign-in service, it answers only the vendor it was given when that vendor's name and password are those
+    ''' of a row of the table SSOVendors (VendorUsername, VendorPassword); to any other it knows no user.</summary>
     Public Class SSOLoginManager
+        Private ReadOnly _vendorUsername As String, _vendorPassword As String
         Public Sub New(ByVal userName As String, ByVal password As String, ByVal webServiceUrl As String, ByVal vendorIdentifier As String, ByVal encrypted As Boolean)
+            _vendorUsername = userName : _vendorPassword = password
         End Sub
-        Private Shared Function Find(ByVal column As String, ByVal value As String) As DataRow
+        Private Function VendorAllowed() As Boolean
+            Dim t As DataTable = StandIn.Database.Data.Tables("SSOVendors")
+            Return t IsNot Nothing AndAlso t.Rows.Cast(Of DataRow)().Any(Function(r) r.RowState <> DataRowState.Deleted AndAlso
+                String.Equals(Convert.ToString(r("VendorUsername")), _vendorUsername, StringComparison.OrdinalIgnoreCase) AndAlso String.Equals(Convert.ToString(r("VendorPassword")), _vendorPassword))
+        End Function
+        Private Function Find(ByVal column As String, ByVal value As String) As DataRow
             Dim t As DataTable = StandIn.Database.Data.Tables("SSOUsers")
-            If t Is Nothing OrElse Not t.Columns.Contains(column) Then Return Nothing
+            If t Is Nothing OrElse Not t.Columns.Contains(column) OrElse Not VendorAllowed() Then Return Nothing
             Return t.Rows.Cast(Of DataRow)().FirstOrDefault(Function(r) r.RowState <> DataRowState.Deleted AndAlso String.Equals(Convert.ToString(r(column)), value, StringComparison.OrdinalIgnoreCase))
         End Function
         Public Function DoesUserExist(ByVal userName As String) As Boolean
@@ -198,7 +207,7 @@ Namespace CALNENIX
         Public Function GetSSOCustomerRecordByVendorCustomerId(ByVal masterCustomerId As String, ByVal subCustomerId As Integer) As SSOCustomerResult
             Dim t As DataTable = StandIn.Database.Data.Tables("SSOUsers")
             Dim r As DataRow = Nothing
-            If t IsNot Nothing AndAlso t.Columns.Contains("MasterCustomerId") AndAlso t.Columns.Contains("SubCustomerId") Then
+            If t IsNot Nothing AndAlso t.Columns.Contains("MasterCustomerId") AndAlso t.Columns.Contains("SubCustomerId") AndAlso VendorAllowed() Then
                 r = t.Rows.Cast(Of DataRow)().FirstOrDefault(Function(x) x.RowState <> DataRowState.Deleted AndAlso Convert.ToString(x("MasterCustomerId")) = masterCustomerId AndAlso Convert.ToString(x("SubCustomerId")) = CStr(subCustomerId))
             End If
             Return New SSOCustomerResult With {.UserExists = r IsNot Nothing, .UserName = If(r Is Nothing, Nothing, Convert.ToString(r("UserName"))), .Email = If(r Is Nothing OrElse Not t.Columns.Contains("Email"), Nothing, Convert.ToString(r("Email")))}
