@@ -62,6 +62,14 @@ namespace BackEnd.Tests
         }
 
         [Fact]
+        public void GetHotelReservationURL_adds_the_reservation_row_of_a_line_without_one()
+        {
+            foreach (var r in CALNENIX.StandIn.Database.Data.Tables["OrderDetailHotels"].Select("OrderNumber = '2000810' AND OrderLineNumber = 1")) r.Delete();
+            var output = Run<GeneralStringOutput>("GetHotelReservationURL", new OrderLine { OrderNumber = "2000810", OrderLineNumber = 1 });
+            Assert.Equal("https://127.0.0.1/hotel/book?event=SUMMIT27&customer=000000100234-0", output.ReturnValue);
+        }
+
+        [Fact]
         public void GetMeetingQuickInfo_prices_for_the_customer_and_refuses_an_unknown_product()
         {
             var output = Run<GetMeetingQuickInfoOutput>("GetMeetingQuickInfo", new GetMeetingQuickInfoInput { ProductID = 810, MasterCustomerID = "000000100234", SubCustomerID = 0, CurrencyCode = "USD" });
@@ -354,6 +362,16 @@ namespace BackEnd.Tests
             var rows = CALNENIX.StandIn.Database.Data.Tables["CommitteeMembers"].Select();
             Assert.Equal(new object[] { "000000100234", "000000100777", "000000200101" }, rows.Select(r => r["MemberMasterCustomer"]));
             Assert.Equal("000000500001", rows[2]["RepresentingMasterCustomer"]);
+        }
+
+        [Fact]
+        public void AddCommitteeMembers_returns_the_validation_message_of_a_member_without_customer()
+        {
+            var input = new AddCommitteeMembersInput { CommitteeMasterCustomerId = "000000900001", CommitteeSubCustomerId = 0 };
+            input.CommitteeMembers.Add(new NewCommitteeMembers { BeginDate = new DateTime(2027, 1, 1), PositionCode = "MEMBER" });
+            var output = Run<AddCommitteeMembersOutput>("AddCommitteeMembers", input);
+            Assert.False(output.Success);
+            Assert.Equal(new[] { "MemberMasterCustomer is required." }, output.ValidationMessages.Select(m => m.Message));
         }
 
         [Fact]

@@ -238,7 +238,8 @@ Namespace CALNENIX.StandIn
 
         Public Function Customer_UpdateCreditCardOfRecord(ByVal customer As BusinessObject, ByVal profileId As Long, ByVal card As API.CustomerInfo.ICreditCard) As Boolean
             Dim item As IBusinessObject = CardItem(customer, profileId)
-            If item Is Nothing OrElse card Is Nothing Then Return False
+            If item Is Nothing Then Return NoCard(customer, profileId)
+            If card Is Nothing Then Return False
             CopyCard(card, item)
             Return CardsSaved(customer, item.Container)
         End Function
@@ -250,7 +251,7 @@ Namespace CALNENIX.StandIn
 
         Public Function Customer_DeleteCreditCardOfRecord(ByVal customer As BusinessObject, ByVal profileId As Long) As Boolean
             Dim item As IBusinessObject = CardItem(customer, profileId)
-            If item Is Nothing Then Return False
+            If item Is Nothing Then Return NoCard(customer, profileId)
             Dim cards As IBusinessObjectCollection = item.Container
             cards.Remove(item)
             Return CardsSaved(customer, cards)
@@ -259,6 +260,12 @@ Namespace CALNENIX.StandIn
         Private Function CardItem(ByVal customer As BusinessObject, ByVal profileId As Long) As IBusinessObject
             Dim cards As IBusinessObjectCollection = CustomerCards(customer)
             Return If(cards Is Nothing, Nothing, cards.FindObject("CustomerCreditCardProfileId", profileId))
+        End Function
+
+        ''' <summary>Refuses a profile the customer has no card of record for: an issue on the customer's collection.</summary>
+        Private Function NoCard(ByVal customer As BusinessObject, ByVal profileId As Long) As Boolean
+            AddIssue(If(CObj(customer.Container), customer), "CustomerCreditCardProfileId", "The customer has no credit card of record with profile " & profileId & ".")
+            Return False
         End Function
 
         ''' <summary>The card's given values (an update leaves what the card does not give).</summary>
@@ -334,8 +341,11 @@ Namespace CALNENIX.StandIn
             Return CType(r, API.CustomerInfo.ICustomerRelationship)
         End Function
 
+        ''' <summary>The sign-in manager of the settings: the vendor of the SSO interface parameters.</summary>
         Public Function Customer_GetSSOLoginManager(ByVal customer As BusinessObject) As SSOLoginManager
-            Return New SSOLoginManager(Nothing, Nothing, Nothing, Nothing, False)
+            Dim p As InterfaceParameterList = [Global].InterfaceParameters
+            Return New SSOLoginManager(p.GetParamDetailValue("SSO", "SSO", "SSO USERNAME"), Common.Encryption.Decrypt(p.GetParamDetailValue("SSO", "SSO", "SSO PASSWORD")),
+                                       p.GetParamDetailValue("SSO", "SSO", "SSO WEB SERVICE URL"), p.GetParamDetailValue("SSO", "SSO", "SSO VENDOR IDENTIFIER"), True)
         End Function
 
         ''' <summary>Links the address detail to the address of another customer (its owner).</summary>
@@ -406,6 +416,22 @@ Namespace CALNENIX.StandIn
         Public Sub OrderDetail_AssignExhibitionBoothToOrder(ByVal detail As BusinessObject, ByVal booth As Object)
             SetRelated(detail, "Productbooth", booth)
             If TypeOf booth Is IBusinessObject Then SetValue(detail, "BoothNumber", CType(booth, IBusinessObject).Getter("BoothNumber"))
+        End Sub
+
+        ''' <summary>Adds the line's hotel reservation row for the ship-to customer of its order, no reservation
+        ''' made yet: the URL is the meeting's hotel reservation address (MeetingProducts row of the line's
+        ''' product: EnableHotelReservationFlag, HotelReservationURL, HotelReservationEventID) for the event and
+        ''' that customer. Nothing for a product whose meeting takes no hotel reservations.</summary>
+        Public Sub OrderDetail_CreateHotelReservationBridgeForShipCustomer(ByVal detail As BusinessObject)
+            Dim meeting As DataRow = FirstRow("MeetingProducts", "ProductId", Value(Of Long)(detail, "ProductId"))
+            Dim order As DataRow = FirstRow("OrderMasters", "OrderNumber", Value(Of String)(detail, "OrderNumber"))
+            If meeting Is Nothing OrElse order Is Nothing OrElse Not ConvertTo(Of Boolean)(meeting("EnableHotelReservationFlag")) Then Return
+            Dim hotels As IBusinessObjectCollection = CType(detail, API.OrderInfo.IOrderDetail).OrderDetailHotels
+            Dim bridge As IBusinessObject = hotels.AddNew()
+            bridge.Setter("HotelReservationId", "")
+            bridge.Setter("HotelReservationStatus", "")
+            bridge.Setter("HotelReservationURL", meeting("HotelReservationURL") & "?event=" & meeting("HotelReservationEventID") & "&customer=" & order("ShipMasterCustomerId") & "-" & order("ShipSubCustomerId"))
+            hotels.Save()
         End Sub
 
         Public Sub OrderMaster_AddComponent(ByVal om As BusinessObject, ByVal productId As Long, ByVal parentLineNumber As Object)

@@ -1,7 +1,7 @@
 ' Stand-in: smaller platform types the data services call - search objects, pricing structures,
-' issue types of the order and customer layers, the SSO login manager (users from the table SSOUsers)
-' and the mail manager (each message written as a file into the folder the appSetting
-' "CALNENIX.MailFolder" names).
+' issue types of the order and customer layers, the SSO login manager (users from the table SSOUsers,
+' answered to a vendor of the table SSOVendors) and the mail manager (each message, its attachment files
+' read into it, written as a file into the folder the appSetting "CALNENIX.MailFolder" names).
 Imports System.Configuration
 Imports System.Data
 Imports CALNENIX.API.Core
@@ -179,13 +179,22 @@ End Namespace
 
 Namespace CALNENIX
 
-    ''' <summary>Sign-in stand-in: the users are the rows of the table SSOUsers (UserName, Email, Password).</summary>
+    ''' <summary>Sign-in stand-in: the users are the rows of the table SSOUsers (UserName, Email, Password). As the
+    ''' sign-in service, it answers only the vendor it was given when that vendor's name and password are those
+    ''' of a row of the table SSOVendors (VendorUsername, VendorPassword); to any other it knows no user.</summary>
     Public Class SSOLoginManager
+        Private ReadOnly _vendorUsername As String, _vendorPassword As String
         Public Sub New(ByVal userName As String, ByVal password As String, ByVal webServiceUrl As String, ByVal vendorIdentifier As String, ByVal encrypted As Boolean)
+            _vendorUsername = userName : _vendorPassword = password
         End Sub
-        Private Shared Function Find(ByVal column As String, ByVal value As String) As DataRow
+        Private Function VendorAllowed() As Boolean
+            Dim t As DataTable = StandIn.Database.Data.Tables("SSOVendors")
+            Return t IsNot Nothing AndAlso t.Rows.Cast(Of DataRow)().Any(Function(r) r.RowState <> DataRowState.Deleted AndAlso
+                String.Equals(Convert.ToString(r("VendorUsername")), _vendorUsername, StringComparison.OrdinalIgnoreCase) AndAlso String.Equals(Convert.ToString(r("VendorPassword")), _vendorPassword))
+        End Function
+        Private Function Find(ByVal column As String, ByVal value As String) As DataRow
             Dim t As DataTable = StandIn.Database.Data.Tables("SSOUsers")
-            If t Is Nothing OrElse Not t.Columns.Contains(column) Then Return Nothing
+            If t Is Nothing OrElse Not t.Columns.Contains(column) OrElse Not VendorAllowed() Then Return Nothing
             Return t.Rows.Cast(Of DataRow)().FirstOrDefault(Function(r) r.RowState <> DataRowState.Deleted AndAlso String.Equals(Convert.ToString(r(column)), value, StringComparison.OrdinalIgnoreCase))
         End Function
         Public Function DoesUserExist(ByVal userName As String) As Boolean
@@ -198,7 +207,7 @@ Namespace CALNENIX
         Public Function GetSSOCustomerRecordByVendorCustomerId(ByVal masterCustomerId As String, ByVal subCustomerId As Integer) As SSOCustomerResult
             Dim t As DataTable = StandIn.Database.Data.Tables("SSOUsers")
             Dim r As DataRow = Nothing
-            If t IsNot Nothing AndAlso t.Columns.Contains("MasterCustomerId") AndAlso t.Columns.Contains("SubCustomerId") Then
+            If t IsNot Nothing AndAlso t.Columns.Contains("MasterCustomerId") AndAlso t.Columns.Contains("SubCustomerId") AndAlso VendorAllowed() Then
                 r = t.Rows.Cast(Of DataRow)().FirstOrDefault(Function(x) x.RowState <> DataRowState.Deleted AndAlso Convert.ToString(x("MasterCustomerId")) = masterCustomerId AndAlso Convert.ToString(x("SubCustomerId")) = CStr(subCustomerId))
             End If
             Return New SSOCustomerResult With {.UserExists = r IsNot Nothing, .UserName = If(r Is Nothing, Nothing, Convert.ToString(r("UserName"))), .Email = If(r Is Nothing OrElse Not t.Columns.Contains("Email"), Nothing, Convert.ToString(r("Email")))}
@@ -218,7 +227,7 @@ Namespace CALNENIX
     End Class
 
     ''' <summary>Mail stand-in: Send writes the message as a text file into the folder that the appSetting
-    ''' "CALNENIX.MailFolder" names.</summary>
+    ''' "CALNENIX.MailFolder" names, each attachment file (Attachment: paths separated by ";") read into it.</summary>
     Public Class EmailManager
         Public Property [To] As String
         Public Property Cc As String
@@ -230,18 +239,32 @@ Namespace CALNENIX
         Public Property Body As String
         Public Property IsBodyHtml As Boolean
         Public Property Attachment As Object
-        ''' <summary>Writes the message; a missing folder setting or a write failure raises SendEMailFailureException.</summary>
+        ''' <summary>Writes the message; a missing folder setting, an attachment file that cannot be read or a
+        ''' write failure raises SendEMailFailureException.</summary>
         Public Function Send() As Boolean
             Dim folder As String = ConfigurationManager.AppSettings("CALNENIX.MailFolder")
             If String.IsNullOrEmpty(folder) Then Throw New Exceptions.EmailAndFax.SendEMailFailureException("The appSetting CALNENIX.MailFolder names no folder for mail.")
+            Dim files As New List(Of KeyValuePair(Of String, Byte()))
+            For Each path As String In Convert.ToString(Attachment).Split(";"c).Select(Function(p) p.Trim()).Where(Function(p) p <> "")
+                files.Add(New KeyValuePair(Of String, Byte())(IO.Path.GetFileName(path), ReadAttachment(path)))
+            Next
             Try
-                Return Write(folder)
+                Return Write(folder, files)
             Catch ex As IO.IOException
                 Throw New Exceptions.EmailAndFax.SendEMailFailureException(ex.Message, ex)
             End Try
         End Function
 
-        Private Function Write(ByVal folder As String) As Boolean
+        ''' <summary>The file's bytes. As the platform's, a file that cannot be read leaves no buffer to attach.</summary>
+        Private Shared Function ReadAttachment(ByVal path As String) As Byte()
+            Try
+                Return IO.File.ReadAllBytes(path)
+            Catch ex As Exception When TypeOf ex Is IO.IOException OrElse TypeOf ex Is UnauthorizedAccessException
+                Throw New Exceptions.EmailAndFax.SendEMailFailureException("Buffer cannot be null", ex)
+            End Try
+        End Function
+
+        Private Function Write(ByVal folder As String, ByVal files As List(Of KeyValuePair(Of String, Byte()))) As Boolean
             IO.Directory.CreateDirectory(folder)
             Dim text As New Text.StringBuilder
             text.AppendLine("From: " & FromName & " <" & FromEmail & ">")
@@ -251,9 +274,14 @@ Namespace CALNENIX
             If Not String.IsNullOrEmpty(ReplyTo) Then text.AppendLine("Reply-To: " & ReplyTo)
             text.AppendLine("Subject: " & Subject)
             text.AppendLine("Content-Type: " & If(IsBodyHtml, "text/html", "text/plain"))
-            If Attachment IsNot Nothing Then text.AppendLine("X-Attachment: " & Attachment.ToString())
+            For Each f As KeyValuePair(Of String, Byte()) In files
+                text.AppendLine("X-Attachment: " & f.Key & " (" & f.Value.Length & " bytes)")
+            Next
             text.AppendLine()
             text.Append(Body)
+            For Each f As KeyValuePair(Of String, Byte()) In files
+                text.AppendLine().AppendLine().AppendLine("--- " & f.Key & " (base64)").Append(Convert.ToBase64String(f.Value, Base64FormattingOptions.InsertLineBreaks))
+            Next
             IO.File.WriteAllText(IO.Path.Combine(folder, Date.Now.ToString("yyyyMMddHHmmssfff") & "-" & Guid.NewGuid().ToString("N").Substring(0, 8) & ".eml"), text.ToString())
             Return True
         End Function
