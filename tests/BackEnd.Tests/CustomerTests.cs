@@ -273,6 +273,15 @@ namespace BackEnd.Tests
         }
 
         [Fact]
+        public void CreateOrUpdateAddress_writes_the_new_address_its_detail_points_to()
+        {
+            long id = ((SaveAddressOutput)Program.Run("CreateOrUpdateAddress", new SaveAddressInput { MasterCustomerId = Dana, SubCustomerId = 0, CustomerAddressId = 0, AddressTypeCode = "WORK", Address1 = "9 Mill Road", City = "Peoria" })).CusAddressId.Value;
+            CALNENIX.StandIn.Database.File = CALNENIX.StandIn.Database.File; // read back what was written
+            Assert.Equal("9 Mill Road", Rows("CustomerAddresses", "CustomerAddressId = " + id).Single()["Address1"]);
+            Assert.Single(Rows("CustomerAddressDetails", "CustomerAddressId = " + id));
+        }
+
+        [Fact]
         public void MobileAddNewContactRecord_numbers_a_new_follow_up_and_refuses_an_unknown_call_type()
         {
             var input = new MobileContactActivityDetail { ActivityId = 0, MasterCustomerId = Dana, SubCustomerId = 0, CallTypeCode = "PHONE", Topic = "RENEWAL", Subject = "QUOTE", StaffUserId = "STAFF01", ActivityText = "Called back", ParentActivityId = 7001, ResolvedFlag = "Y" };

@@ -24,7 +24,7 @@ Namespace CALNENIX.StandIn
             Return _state.GetValue(o, Function(k) New ItemState)
         End Function
 
-        ''' <summary>The rows a collection's save reaches: its items' rows and those of their child lists.</summary>
+        ''' <summary>The rows a collection's save reaches: its items' rows and those of their child lists and related items.</summary>
         Public Function RowsOf(ByVal c As BusinessObjectCollection, Optional ByVal rows As HashSet(Of DataRow) = Nothing) As HashSet(Of DataRow)
             If rows Is Nothing Then rows = New HashSet(Of DataRow)
             For Each bo As BusinessObject In c.Items.OfType(Of BusinessObject)()
@@ -33,6 +33,9 @@ Namespace CALNENIX.StandIn
                 If Not _state.TryGetValue(bo, st) Then Continue For
                 For Each child As BusinessObjectCollection In st.Related.Values.OfType(Of BusinessObjectCollection)()
                     RowsOf(child, rows)
+                Next
+                For Each one As BusinessObject In st.Related.Values.OfType(Of BusinessObject)()
+                    If one.Row IsNot Nothing Then rows.Add(one.Row)
                 Next
             Next
             Return rows
