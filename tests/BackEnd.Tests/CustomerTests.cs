@@ -122,7 +122,7 @@ namespace BackEnd.Tests
             var output = (DeleteCusImageOutput)Program.Run("DeleteCusImage", new DeleteCusImageInput { MasterCustomerId = Dana });
             Assert.True(output.IsImageDeleted);
             Assert.True(Rows("Customers", "MasterCustomerId = '" + Dana + "'").Single().IsNull("IMAGE_ID"));
-            Assert.Empty(Rows("ApplicationImages", "ImageId = 310"));
+            Assert.Empty(Rows("APP_IMAGE", "IMAGE_ID = 310"));
             Assert.False(File.Exists("data/files/RemoteImageFile/310.profile.png"));
         }
 
@@ -138,6 +138,18 @@ namespace BackEnd.Tests
 
             input.RelatedFileName = "portrait.png";
             Assert.Throws<DataServiceException>(() => Program.Run("UploadCusImage", input));
+        }
+
+        [Fact]
+        public void UploadCusImage_stores_its_image_row_which_DeleteCusImage_then_removes()
+        {
+            Program.Run("UploadCusImage", new UploadCusImageInput { MasterCustomerId = Ann, RelatedFileName = "0123456789abcdef0123456789abcdef_portrait.png" });
+            CALNENIX.StandIn.Database.File = CALNENIX.StandIn.Database.File; // read back what was written
+            Assert.Single(Rows("APP_IMAGE", "IMAGE_ID = 312"));
+
+            Assert.True(((DeleteCusImageOutput)Program.Run("DeleteCusImage", new DeleteCusImageInput { MasterCustomerId = Ann })).IsImageDeleted);
+            Assert.Empty(Rows("APP_IMAGE", "IMAGE_ID = 312"));
+            Assert.True(Rows("Customers", "MasterCustomerId = '" + Ann + "'").Single().IsNull("IMAGE_ID"));
         }
 
         [Fact]

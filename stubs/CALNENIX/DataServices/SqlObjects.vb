@@ -400,7 +400,7 @@ Namespace CALNENIX.StandIn
                         r(p.ColumnName) = If(p.Value, DBNull.Value)
                     Next
                     t.Rows.Add(r)
-                    Database.Save()
+                    Database.Save({r}) ' a stored row: a later save keeps it
                     res.DataSet = New DataSet
                 Case TypeOf request Is SqlObjects.UpdateRequest
                     Dim upd As SqlObjects.UpdateRequest = CType(request, SqlObjects.UpdateRequest)

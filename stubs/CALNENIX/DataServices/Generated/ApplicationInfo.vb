@@ -506,6 +506,10 @@ Namespace CALNENIX.API.Generated.ApplicationInfo
     Partial Public Class ApplicationImages
         Inherits Global.CALNENIX.API.Core.BusinessObjectCollection
         Implements Global.CALNENIX.API.ApplicationInfo.IApplicationImages
+        ''' <summary>The platform keeps these rows in APP_IMAGE, the table the image upload writes.</summary>
+        Protected Overrides Sub InitializeSchema()
+            Schemas.Add(New Global.CALNENIX.API.Core.Schema With {.Name = Me.GetType().FullName, .TableName = "APP_IMAGE"})
+        End Sub
         Public Sub New()
             MyBase.New()
         End Sub
