@@ -242,6 +242,14 @@ namespace BackEnd.Tests
         }
 
         [Fact]
+        public void CreateShoppingCartOrder_orders_an_item_that_MobileAddToCart_just_added()
+        {
+            Program.Run("MobileAddToCart", new MobileAddToCartInput { MasterCustomerId = "000200", SubCustomerId = 0, ProductId = 701, Qty = 3, RateStructure = "LIST", RateCode = "STD" });
+            var order = (ShoppingCartOrderSummaryOutput)Program.Run("CreateShoppingCartOrder", new CreateShoppingCartOrderInput { MasterCustomerID = "000200", SubCustomerID = 0, OrderSessionStateKey = "cart-000200" });
+            Assert.Equal("1:701x3=30.00", Lines(order));
+        }
+
+        [Fact]
         public void GetShoppingCartOrder_reads_a_stored_order_with_its_open_balance_and_refuses_an_unknown_one()
         {
             var order = (ShoppingCartOrderSummaryOutput)Program.Run("GetShoppingCartOrder", new GetShoppingCartOrderInput { OrderNumber = "2000001" });

@@ -43,12 +43,13 @@ Namespace CALNENIX.StandIn
 
         ' ---------------------------------------------------------------- values
 
-        ''' <summary>The property's value as T: Nothing (and DBNull) give T's default; a code gives its code.
+        ''' <summary>The property's value as T: Nothing (and DBNull) give T's default, "" for a string; a code gives its code.
         ''' A "...CodeString" property reads the column of its "...Code" property.</summary>
         Public Function Value(Of T)(ByVal bo As BusinessObject, ByVal name As String) As T
             If Not IsColumn(bo, ColumnName(bo, name)) Then Return Extra(Of T)(bo, name)
-            Dim v As Object = bo.Getter(ColumnName(bo, name))
-            Return ConvertTo(Of T)(v)
+            Dim v As T = ConvertTo(Of T)(bo.Getter(ColumnName(bo, name)))
+            If v Is Nothing AndAlso GetType(T) Is GetType(String) Then Return CType(CObj(""), T)
+            Return v
         End Function
 
         ''' <summary>Whether a property is stored in the item's row: its table (as the database file defines
