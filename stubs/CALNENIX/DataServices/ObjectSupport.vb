@@ -24,7 +24,7 @@ Namespace CALNENIX.StandIn
             Return _state.GetValue(o, Function(k) New ItemState)
         End Function
 
-        ''' <summary>The rows a collection's save reaches: its items' rows and those of their child lists.</summary>
+        ''' <summary>The rows a collection's save reaches: its items' rows and those of their child lists and related items.</summary>
         Public Function RowsOf(ByVal c As BusinessObjectCollection, Optional ByVal rows As HashSet(Of DataRow) = Nothing) As HashSet(Of DataRow)
             If rows Is Nothing Then rows = New HashSet(Of DataRow)
             For Each bo As BusinessObject In c.Items.OfType(Of BusinessObject)()
@@ -34,18 +34,22 @@ Namespace CALNENIX.StandIn
                 For Each child As BusinessObjectCollection In st.Related.Values.OfType(Of BusinessObjectCollection)()
                     RowsOf(child, rows)
                 Next
+                For Each one As BusinessObject In st.Related.Values.OfType(Of BusinessObject)()
+                    If one.Row IsNot Nothing Then rows.Add(one.Row)
+                Next
             Next
             Return rows
         End Function
 
         ' ---------------------------------------------------------------- values
 
-        ''' <summary>The property's value as T: Nothing (and DBNull) give T's default; a code gives its code.
+        ''' <summary>The property's value as T: Nothing (and DBNull) give T's default, "" for a string; a code gives its code.
         ''' A "...CodeString" property reads the column of its "...Code" property.</summary>
         Public Function Value(Of T)(ByVal bo As BusinessObject, ByVal name As String) As T
             If Not IsColumn(bo, ColumnName(bo, name)) Then Return Extra(Of T)(bo, name)
-            Dim v As Object = bo.Getter(ColumnName(bo, name))
-            Return ConvertTo(Of T)(v)
+            Dim v As T = ConvertTo(Of T)(bo.Getter(ColumnName(bo, name)))
+            If v Is Nothing AndAlso GetType(T) Is GetType(String) Then Return CType(CObj(""), T)
+            Return v
         End Function
 
         ''' <summary>Whether a property is stored in the item's row: its table (as the database file defines
