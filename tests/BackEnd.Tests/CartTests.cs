@@ -127,6 +127,18 @@ namespace BackEnd.Tests
         }
 
         [Fact]
+        public void AddListOfProductsToCart_deletes_the_earlier_items_of_the_same_workflow()
+        {
+            foreach (long product in new long[] { 700, 701 })
+            {
+                var input = new AddListOfProductsToCartInput { MasterCustomerId = "000300", SubCustomerId = 0, WorkflowId = "WF-7", WorkflowName = "Renew" };
+                input.ProductList.Add(new CartItemProduct { ProductId = product, Subsystem = "INV", RateStructure = "LIST", RateCode = "STD", ShipMasterCustomerId = "000300", ShipSubCustomerId = 0 });
+                Program.Run("AddListOfProductsToCart", input);
+            }
+            Assert.Equal(new object[] { 701L }, Rows("WebShoppingCartItems", "MasterCustomerId = '000300'").Select(r => r["ProductId"]));
+        }
+
+        [Fact]
         public void Upload_updates_the_workflow_data_of_a_cart_item_or_adds_it()
         {
             string data = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") + ".xml");
@@ -283,6 +295,8 @@ namespace BackEnd.Tests
             Assert.Equal(number + "/1,2,3", saved.OrderNumber + "/" + saved.OrderLineNumbers);
             Assert.Equal(3, Stored("OrderDetails", "OrderNumber = '" + number + "'").Length);
             Assert.Equal(895.00m, (decimal)Stored("ARReceipts", "").Single()["ActualAmount"]);
+            // the ordered items leave the cart; the wish list stays
+            Assert.Equal(new object[] { 4004L }, Stored("WebShoppingCartItems", "MasterCustomerId = '000100'").Select(r => r["WebShoppingCartItemId"]));
         }
 
         [Fact]

@@ -146,6 +146,14 @@ namespace BackEnd.Tests
         }
 
         [Fact]
+        public void GetMemberSubProducts_gives_the_groups_in_display_order()
+        {
+            CALNENIX.StandIn.Database.Data.Tables["udf_GetSpecialInterestGroups"].Select("SIG_PRODUCT_ID = 530")[0]["DISPLAY_ORDER"] = 3;
+            var output = Run<GetMemberSubProductsOutputList>("GetMemberSubProducts", new GetMemberSubProductsInput { MembershipProductId = 500 });
+            Assert.Equal(new long?[] { 531, 530 }, output.SpecialInterestGroups.Select(p => p.SubProductId));
+        }
+
+        [Fact]
         public void GetZipLinkedChapters_gives_linked_chapters_searches_others_and_refuses_a_missing_product()
         {
             var linked = Run<GetZipLinkedChaptersOutputList>("GetZipLinkedChapters",

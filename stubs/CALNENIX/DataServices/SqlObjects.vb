@@ -2,10 +2,11 @@
 ' No database server: a stored-procedure request is answered from the table of the stand-in database
 ' named like the procedure (further result sets: tables "<name>_2", "<name>_3", ...), keeping the rows
 ' whose columns equal the values of the parameters that name them ('@'/'p' prefixes ignored); a parameter
-' whose column the schema requires (no minOccurs="0") must be supplied. A SimpleRequest keeps its SQL
-' text as given and is answered from the table named like the request, keeping the rows its WHERE and
-' JOIN ... ON conditions (column =, <> or IN literal values, joined by AND) select. Output parameters take the first
-' row's column of their name and come back in a table ParameterReturnValues too.
+' whose column the schema requires (no minOccurs="0") must be supplied.
+' A SimpleRequest keeps its SQL text as given and is answered from the table named like the request, keeping
+' the rows its WHERE and JOIN ... ON conditions (column =, <> or IN literal values, joined by AND) select, in
+' the order of its ORDER BY columns; a DELETE removes the rows its conditions select. Output parameters take
+' the first row's column of their name and come back in a table ParameterReturnValues too.
 ' Insert and update requests write their table.
 Imports System.Data
 
@@ -332,17 +333,25 @@ Namespace CALNENIX.StandIn
             Return result
         End Function
 
+        ''' <summary>The column of the table that a SQL name names: the same name, or one like it in upper case with
+        ''' underscores (CUS_ for Customer), else the text column ...String of a code named so.</summary>
+        Private Shared Function SqlColumn(ByVal t As DataTable, ByVal name As String) As DataColumn
+            Dim flat As Func(Of String, String) = Function(x) x.Replace("_", "").ToUpperInvariant()
+            Dim cols As IEnumerable(Of DataColumn) = t.Columns.Cast(Of DataColumn)()
+            Return If(cols.FirstOrDefault(Function(dc) dc.ColumnName = name OrElse flat(dc.ColumnName) = flat(name) OrElse
+                flat(dc.ColumnName) = flat(Text.RegularExpressions.Regex.Replace(name, "^CUS_", "CUSTOMER_", Text.RegularExpressions.RegexOptions.IgnoreCase))),
+                cols.FirstOrDefault(Function(dc) flat(dc.ColumnName) = flat(name) & "STRING"))
+        End Function
+
         ''' <summary>The rows of the table that meet every SQL condition (comparisons, LIKE, IN, AND/OR, as
-        ''' DataTable.Select reads them); a column is named as in the table, or like it in upper case with
-        ''' underscores (CUS_ for Customer). Nothing when there is no condition or one names no column.</summary>
+        ''' DataTable.Select reads them); a column is named as SqlColumn finds it. Nothing when there is no
+        ''' condition or one names no column.</summary>
         Public Shared Function SqlRows(ByVal t As DataTable, ByVal conditions As IEnumerable(Of String)) As HashSet(Of DataRow)
             If conditions Is Nothing OrElse Not conditions.Any() Then Return Nothing
-            Dim flat As Func(Of String, String) = Function(x) x.Replace("_", "").ToUpperInvariant()
             Dim expr As String = String.Join(" AND ", conditions.Select(Function(c) "(" & Text.RegularExpressions.Regex.Replace(c, "'[^']*'|[A-Za-z_][A-Za-z0-9_]*",
                 Function(m)
                     If m.Value.StartsWith("'") OrElse {"AND", "OR", "NOT", "IN", "LIKE", "IS", "NULL"}.Contains(m.Value.ToUpperInvariant()) Then Return m.Value
-                    Dim col As DataColumn = t.Columns.Cast(Of DataColumn)().FirstOrDefault(Function(dc) dc.ColumnName = m.Value OrElse flat(dc.ColumnName) = flat(m.Value) OrElse
-                        flat(dc.ColumnName) = flat(Text.RegularExpressions.Regex.Replace(m.Value, "^CUS_", "CUSTOMER_", Text.RegularExpressions.RegexOptions.IgnoreCase)))
+                    Dim col As DataColumn = SqlColumn(t, m.Value)
                     Return If(col Is Nothing, m.Value, "[" & col.ColumnName & "]")
                 End Function) & ")"))
             Try
@@ -358,6 +367,95 @@ Namespace CALNENIX.StandIn
             Dim keep As HashSet(Of DataRow) = If(where < 0, Nothing, SqlRows(t, {sql.Substring(where + 7)}))
             If keep IsNot Nothing Then t.Rows.Cast(Of DataRow)().Where(Function(r) Not keep.Contains(r)).ToList().ForEach(Sub(r) t.Rows.Remove(r))
         End Sub
+
+        ''' <summary>Puts the rows in the order of the SQL text's ORDER BY columns that the table has.</summary>
+        Private Shared Sub Sort(ByVal t As DataTable, ByVal sql As String)
+            Dim by As Text.RegularExpressions.Match = Text.RegularExpressions.Regex.Match(If(sql, ""), ".*\bORDER\s+BY\s+(.*)$", Text.RegularExpressions.RegexOptions.IgnoreCase Or Text.RegularExpressions.RegexOptions.Singleline)
+            Dim keys As String() = by.Groups(1).Value.Split(","c).Select(Function(k) Text.RegularExpressions.Regex.Match(k, "^\s*(?:\w+\.)?(\w+)(\s+(?:ASC|DESC))?\s*$", Text.RegularExpressions.RegexOptions.IgnoreCase)).
+                Where(Function(k) k.Success AndAlso t.Columns.Contains(k.Groups(1).Value)).Select(Function(k) "[" & k.Groups(1).Value & "]" & k.Groups(2).Value).ToArray()
+            If keys.Length = 0 Then Return
+            Dim rows As List(Of Object()) = t.Select("", String.Join(",", keys)).Select(Function(r) r.ItemArray).ToList()
+            t.Rows.Clear()
+            rows.ForEach(Sub(values) t.Rows.Add(values))
+        End Sub
+
+        ''' <summary>The table that the business objects named like a database table use (WEB_SHOPPING_CART_ITEM:
+        ''' WebShoppingCartItems), else the table of that name.</summary>
+        Private Shared Function ObjectTable(ByVal name As String) As DataTable
+            Dim n As String = String.Concat(name.Split("_"c).Where(Function(w) w <> "").Select(Function(w) w.Substring(0, 1).ToUpperInvariant() & w.Substring(1).ToLowerInvariant()))
+            For Each c As String In {n & "s", n & "es", n & "List"}
+                Dim objects As API.Core.BusinessObjectCollection = TryCast([Global].App.GetCollection("", "", Nothing, c), API.Core.BusinessObjectCollection)
+                If objects IsNot Nothing Then Return Database.Data.Tables(objects.TableName)
+            Next
+            Return Database.Data.Tables(name)
+        End Function
+
+        ''' <summary>A DELETE request (DELETE [alias] FROM table [alias] [INNER JOIN table alias ON ...] WHERE ...)
+        ''' removes the stored rows of its table (as ObjectTable finds it) for which, with a row of the joined table,
+        ''' the ON and WHERE conditions hold, and saves. False for any other request.</summary>
+        Private Shared Function Delete(ByVal sql As String, ByVal res As SqlObjects.QueryResult) As Boolean
+            Dim m As Text.RegularExpressions.Match = Text.RegularExpressions.Regex.Match(If(sql, ""), "^\s*DELETE\s+(?:\w+\s+)?FROM\s+(\w+)(?:\s+(?!WHERE\b|INNER\b|JOIN\b)(\w+))?(?:\s+(?:INNER\s+)?JOIN\s+(\w+)\s+(\w+)\s+ON\s+(.*?))?\s+WHERE\s+(.*)$",
+                Text.RegularExpressions.RegexOptions.IgnoreCase Or Text.RegularExpressions.RegexOptions.Singleline)
+            If Not m.Success Then Return False
+            res.DataSet = New DataSet
+            Dim t As DataTable = ObjectTable(m.Groups(1).Value)
+            Dim j As DataTable = If(m.Groups(3).Success, ObjectTable(m.Groups(3).Value), Nothing)
+            If t Is Nothing OrElse (m.Groups(3).Success AndAlso j Is Nothing) Then Return True
+            Dim cond As String = If(m.Groups(5).Success, "(" & m.Groups(5).Value & ") AND ", "") & "(" & m.Groups(6).Value & ")"
+            Dim gone As List(Of DataRow) = t.Select().Where(Function(r) r.RowState <> DataRowState.Added AndAlso If(j Is Nothing, {CType(Nothing, DataRow)}, j.Select()).Any(
+                Function(s) Holds(cond, Bound(Bound(Bound(New Dictionary(Of String, DataRow)(StringComparer.OrdinalIgnoreCase), m.Groups(4).Value, s), m.Groups(1).Value, r), m.Groups(2).Value, r)))).ToList()
+            gone.ForEach(Sub(r) t.Rows.Remove(r))
+            Database.Save(New HashSet(Of DataRow))
+            Return True
+        End Function
+
+        ''' <summary>The rows bound to aliases, with the row bound to the alias and to "" (bare column names).</summary>
+        Private Shared Function Bound(ByVal rows As Dictionary(Of String, DataRow), ByVal [alias] As String, ByVal row As DataRow) As Dictionary(Of String, DataRow)
+            Dim b As New Dictionary(Of String, DataRow)(rows, rows.Comparer)
+            b([alias]) = row : b("") = row
+            Return b
+        End Function
+
+        ''' <summary>Whether a SQL condition holds for the rows bound to its aliases: a (SELECT alias.COLUMN FROM table
+        ''' alias WHERE ...) gives the column of its first row, an alias.COLUMN or bare COLUMN (as SqlColumn names it)
+        ''' the bound row's value, a comparison with a column its row lacks holds, CASE WHEN ... THEN ... ELSE ... END
+        ''' is an IIF, and the rest is read as DataTable.Select reads it.</summary>
+        Private Shared Function Holds(ByVal cond As String, ByVal rows As Dictionary(Of String, DataRow)) As Boolean
+            Const ci As Text.RegularExpressions.RegexOptions = Text.RegularExpressions.RegexOptions.IgnoreCase Or Text.RegularExpressions.RegexOptions.Singleline
+            cond = Text.RegularExpressions.Regex.Replace(cond, "\(\s*SELECT\s+(?:\w+\.)?(\w+)\s+FROM\s+(\w+)\s+(\w+)\s+WHERE\s+([^()]*)\)", Function(q)
+                Dim t As DataTable = ObjectTable(q.Groups(2).Value)
+                Dim first As DataRow = If(t Is Nothing, Nothing, t.Select().FirstOrDefault(Function(r) Holds(q.Groups(4).Value, Bound(rows, q.Groups(3).Value, r))))
+                Dim c As DataColumn = If(first Is Nothing, Nothing, SqlColumn(t, q.Groups(1).Value))
+                Return If(c Is Nothing, "NULL", Literal(first(c)))
+            End Function, ci)
+            cond = Text.RegularExpressions.Regex.Replace(cond, "'(?:[^']|'')*'|\b(?:(\w+)\.)?([A-Za-z_]\w*)\b", Function(x)
+                Dim r As DataRow = Nothing
+                If x.Value.StartsWith("'") OrElse {"AND", "OR", "NOT", "IN", "LIKE", "IS", "NULL", "CASE", "WHEN", "THEN", "ELSE", "END"}.Contains(x.Value.ToUpperInvariant()) OrElse
+                    Not rows.TryGetValue(x.Groups(1).Value, r) OrElse r Is Nothing Then Return x.Value
+                Dim c As DataColumn = SqlColumn(r.Table, x.Groups(2).Value)
+                Return If(c Is Nothing, "[?]", Literal(r(c)))
+            End Function)
+            Const operand As String = "(?:'(?:[^']|'')*'|[^\s()']+)"
+            cond = Text.RegularExpressions.Regex.Replace(cond, "\[\?\]\s*(?:=|<>|<=|>=|<|>)\s*" & operand & "|" & operand & "\s*(?:=|<>|<=|>=|<|>)\s*\[\?\]|\[\?\]\s+IS\s+(?:NOT\s+)?NULL", "1 = 1", ci)
+            cond = Text.RegularExpressions.Regex.Replace(cond, "\bCASE\s+WHEN\s+(.*?)\s+THEN\s+(.*?)\s+ELSE\s+(.*?)\s+END\b", "IIF($1, $2, $3)", ci)
+            Try
+                Dim one As New DataTable
+                one.Rows.Add()
+                Return one.Select(cond).Length = 1
+            Catch ex As InvalidExpressionException
+                Return False
+            End Try
+        End Function
+
+        ''' <summary>A value as a SQL literal; true/false as 'Y'/'N'.</summary>
+        Private Shared Function Literal(ByVal v As Object) As String
+            Select Case Type.GetTypeCode(v.GetType())
+                Case TypeCode.DBNull : Return "NULL"
+                Case TypeCode.Boolean : Return If(CBool(v), "'Y'", "'N'")
+                Case TypeCode.SByte To TypeCode.Decimal : Return Convert.ToString(v, Globalization.CultureInfo.InvariantCulture)
+                Case Else : Return "'" & Convert.ToString(v, Globalization.CultureInfo.InvariantCulture).Replace("'", "''") & "'"
+            End Select
+        End Function
 
         Public Shared Function Execute(ByVal request As SqlObjects.IBaseRequest) As SqlObjects.QueryResult
             Dim res As New SqlObjects.QueryResult
@@ -389,7 +487,7 @@ Namespace CALNENIX.StandIn
                     End If
                 Case TypeOf request Is DataAccess.SimpleRequest
                     Dim s As DataAccess.SimpleRequest = CType(request, DataAccess.SimpleRequest)
-                    If FromSql(s, res) Then Exit Select
+                    If Delete(s.Sql, res) OrElse FromSql(s, res) Then Exit Select
                     res.DataSet = Answer(s.RequestName, Pairs(s.Parameters))
                     If res.DataSet.Tables.Count > 0 Then Where(res.DataSet.Tables(0), s.Sql)
                 Case TypeOf request Is SqlObjects.InsertRequest
@@ -418,7 +516,7 @@ Namespace CALNENIX.StandIn
                     res.DataSet = New DataSet
                     res.ValidationMessages.Add("Unknown request.")
             End Select
-            If TypeOf request Is DataAccess.SimpleRequest AndAlso res.DataSet.Tables.Count > 0 Then KeepWhere(res.DataSet.Tables(0), CType(request, DataAccess.SimpleRequest).Sql)
+            If TypeOf request Is DataAccess.SimpleRequest AndAlso res.DataSet.Tables.Count > 0 Then KeepWhere(res.DataSet.Tables(0), CType(request, DataAccess.SimpleRequest).Sql) : Sort(res.DataSet.Tables(0), CType(request, DataAccess.SimpleRequest).Sql)
             res.Success = res.ValidationMessages.Count = 0
             Return res
         End Function
