@@ -36,10 +36,11 @@ namespace BackEnd.Tests
         // ---- web membership application
 
         [Fact]
-        public void AddMemberApplicationCustomer_returns_the_new_id_and_refuses_an_unknown_application_type()
+        public void AddMemberApplicationCustomer_stores_the_application_under_a_new_id_and_refuses_an_unknown_application_type()
         {
             var output = (AddMemberApplicationCustomerOutput)Program.Run("AddMemberApplicationCustomer", new AddMemberApplicationCustomerInput { ApplicationType = "MEMBER", Name = "Birch Labs LLC" });
-            Assert.Equal(502, output.WebAppCustomerId);
+            Assert.Equal(504, output.WebAppCustomerId);
+            Assert.Equal("Birch Labs LLC", CALNENIX.StandIn.Database.Data.Tables["USR_OBNORA_WEBSVCS_WebAppCustomer"].Select("CustomerId = 504").Single()["Name"]);
 
             var ex = Assert.Throws<Exception>(() => Program.Run("AddMemberApplicationCustomer", new AddMemberApplicationCustomerInput { ApplicationType = "ASSOCIATE", Name = "Birch Labs LLC" }));
             Assert.StartsWith("Error: ", ex.Message);
@@ -90,10 +91,12 @@ namespace BackEnd.Tests
         }
 
         [Fact]
-        public void WebDeleteCusRegion_removes_the_region()
+        public void WebDeleteCusRegion_removes_the_region_that_WebCreateCusRegion_stores()
         {
             var output = (WebDeleteCusRegionOutput)Program.Run("WebDeleteCusRegion", new WebDeleteCusRegionInput { CustomerId = "501", RegionCode = "NORTH", EndDate = "2026-12-31" });
             Assert.True(output.Success);
+            Program.Run("WebCreateCusRegion", new WebCreateCusRegionInput { CustomerId = "501", RegionCode = "WEST", StartDate = "2026-12-14" });
+            Assert.Equal(new object[] { "WEST" }, CALNENIX.StandIn.Database.Data.Tables["USR_OBNORA_WEBSVCS_WebRegion"].Select("CustomerId = '501'").Select(r => r["Region"]));
         }
 
         [Fact]

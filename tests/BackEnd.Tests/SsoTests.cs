@@ -269,10 +269,14 @@ namespace BackEnd.Tests
         }
 
         [Fact]
-        public void AddUpdateSocialEngagementData_runs_the_procedure()
+        public void AddUpdateSocialEngagementData_stores_the_score_and_refuses_one_without_a_customer()
         {
             var input = new AddUpdateSocialEngagementDataInput { MasterCustomerId = "000000100001", SubCustomerId = 0, SocialScoreTypeCode = "KLOUT", SocialScoreTypeSubCode = "SCORE", SocialScore = "85" };
             Assert.True(Run<GeneralBooleanOutput>("AddUpdateSocialEngagementData", input).ReturnValue);
+            Assert.Equal("KLOUT/85", Database.Data.Tables["CRM360_Social_Data"].Select("CUS_Social_Score_ID = 3").Select(r => r["Social_Score_Type_Code"] + "/" + r["Social_Score"]).Single());
+
+            input.MasterCustomerId = null;
+            Assert.False(Run<GeneralBooleanOutput>("AddUpdateSocialEngagementData", input).ReturnValue);
         }
     }
 }

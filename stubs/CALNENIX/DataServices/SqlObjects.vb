@@ -2,7 +2,9 @@
 ' No database server: a stored-procedure request is answered from the table of the stand-in database
 ' named like the procedure (further result sets: tables "<name>_2", "<name>_3", ...), keeping the rows
 ' whose columns equal the values of the parameters that name them ('@'/'p' prefixes ignored); a parameter
-' whose column the schema requires (no minOccurs="0") must be supplied.
+' whose column the schema requires (no minOccurs="0") must be supplied. A procedure named for a write
+' (..._CreateX, ..._Add_X, ..._DeleteX) stores its input values as a row of the table named without the verb
+' (..._X), or deletes that row.
 ' A SimpleRequest keeps its SQL text as given and is answered from the table named like the request, keeping
 ' the rows its WHERE and JOIN ... ON conditions (column =, <> or IN literal values, joined by AND) select, in
 ' the order of its ORDER BY columns; a DELETE removes the rows its conditions select. Output parameters take
@@ -457,19 +459,57 @@ Namespace CALNENIX.StandIn
             End Select
         End Function
 
+        ''' <summary>Stores a writing procedure's input values as a row of its table (a value that names no column
+        ''' adds one): the row whose key columns (the primary key, else the first column) equal the values given
+        ''' for them is changed, else a row is added, a key given as 0 or not at all taking the next number; a
+        ''' delete removes that row instead. Saves, and gives the row's key values.</summary>
+        Private Shared Function Write(ByVal t As DataTable, ByVal inputs As IEnumerable(Of KeyValuePair(Of String, Object)), ByVal delete As Boolean) As IEnumerable(Of KeyValuePair(Of String, Object))
+            For Each p As KeyValuePair(Of String, Object) In inputs.Where(Function(i) Not delete AndAlso Column(t, i.Key) Is Nothing)
+                t.Columns.Add(Bare(p.Key), If(p.Value Is Nothing, GetType(String), p.Value.GetType()))
+            Next
+            Dim keys As DataColumn() = If(t.PrimaryKey.Length > 0, t.PrimaryKey, {t.Columns(0)})
+            Dim given As Func(Of DataColumn, Object) = Function(k) inputs.Where(Function(p) Column(t, p.Key) Is k).Select(Function(p) p.Value).FirstOrDefault()
+            Dim row As DataRow = t.Select().FirstOrDefault(Function(r) keys.All(Function(k) given(k) IsNot Nothing AndAlso Same(r(k), given(k))))
+            If delete Then
+                If row IsNot Nothing Then t.Rows.Remove(row)
+                Database.Save(New HashSet(Of DataRow))
+                Return keys.Select(Function(k) New KeyValuePair(Of String, Object)(k.ColumnName, given(k))).ToList()
+            End If
+            If row Is Nothing Then row = t.NewRow()
+            For Each p As KeyValuePair(Of String, Object) In inputs
+                row(Column(t, p.Key)) = If(p.Value, DBNull.Value)
+            Next
+            For Each k As DataColumn In keys.Where(Function(c) row.IsNull(c) OrElse Convert.ToString(row(c)) = "0")
+                row(k) = [Global].App.NextNumber(t.TableName, k.ColumnName)
+            Next
+            If row.RowState = DataRowState.Detached Then t.Rows.Add(row)
+            Database.Save(New HashSet(Of DataRow) From {row})
+            Return keys.Select(Function(k) New KeyValuePair(Of String, Object)(k.ColumnName, row(k))).ToList()
+        End Function
+
         Public Shared Function Execute(ByVal request As SqlObjects.IBaseRequest) As SqlObjects.QueryResult
             Dim res As New SqlObjects.QueryResult
             Select Case True
                 Case TypeOf request Is SqlObjects.IStoredProcedureRequest
                     Dim sp As SqlObjects.IStoredProcedureRequest = CType(request, SqlObjects.IStoredProcedureRequest)
-                    Dim inputs = sp.InvocationParameters.Where(Function(p) p.IsInput).
-                        Select(Function(p) New KeyValuePair(Of String, Object)(p.Name, p.Value))
-                    res.DataSet = Answer(sp.StoredProcedureName, inputs)
-                    If Not Database.Data.Tables.Contains(sp.StoredProcedureName) Then res.ValidationMessages.Add("No data for procedure " & sp.StoredProcedureName & ".")
+                    Dim inputs As IEnumerable(Of KeyValuePair(Of String, Object)) = sp.InvocationParameters.Where(Function(p) p.IsInput).
+                        Select(Function(p) New KeyValuePair(Of String, Object)(p.Name, p.Value)).ToList()
+                    ' a procedure named for a write (..._CreateX, ..._Add_X, ..._DeleteX) writes the table named without the verb
+                    Dim w As Text.RegularExpressions.Match = Text.RegularExpressions.Regex.Match(sp.StoredProcedureName, "^(.*_)(Add|Create|Insert|Update|Delete)_?(?=[A-Z])(.*)$")
+                    Dim name As String = If(w.Success AndAlso Database.Data.Tables.Contains(w.Groups(1).Value & w.Groups(3).Value), w.Groups(1).Value & w.Groups(3).Value, sp.StoredProcedureName)
+                    If Not Database.Data.Tables.Contains(name) Then res.ValidationMessages.Add("No data for procedure " & sp.StoredProcedureName & ".")
                     For Each p As SqlObjects.StoredProcedureParameterItem In sp.InvocationParameters
-                        Dim c As DataColumn = If(p.IsInput AndAlso p.Value Is Nothing AndAlso Database.Data.Tables.Contains(sp.StoredProcedureName), Column(Database.Data.Tables(sp.StoredProcedureName), p.Name), Nothing)
+                        Dim c As DataColumn = If(p.IsInput AndAlso p.Value Is Nothing AndAlso Database.Data.Tables.Contains(name), Column(Database.Data.Tables(name), p.Name), Nothing)
                         If c IsNot Nothing AndAlso Not c.AllowDBNull Then res.ValidationMessages.Add("Procedure or function '" & sp.StoredProcedureName & "' expects parameter '" & p.Name & "', which was not supplied.")
                     Next
+                    If name <> sp.StoredProcedureName AndAlso res.ValidationMessages.Count = 0 Then
+                        Try
+                            inputs = Write(Database.Data.Tables(name), inputs, w.Groups(2).Value = "Delete")
+                        Catch ex As DataException
+                            res.ValidationMessages.Add(ex.Message)
+                        End Try
+                    End If
+                    res.DataSet = Answer(name, inputs)
                     ' output parameters take the column of the same name of the first row
                     For Each p As SqlObjects.StoredProcedureParameterItem In sp.InvocationParameters
                         If p.Direction = SqlObjects.StoredProcedureParameterDirection.Input Then Continue For
