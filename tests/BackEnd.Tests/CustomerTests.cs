@@ -194,8 +194,8 @@ namespace BackEnd.Tests
         {
             var output = (MobileGetProfileOutput)Program.Run("MobileGetProfile", new MobileGetProfileInput { MasterCustomerId = Dana, SubCustomerId = 0, ReqMasterCustomerId = Dana, ReqSubCustomerId = 0, RecordType = "I" });
             MobileFullProfile p = output.Entry.Single();
-            Assert.Equal(new[] { "501", "505" }, p.Addresses.Select(a => a.Id));
-            Assert.Equal(new bool?[] { true, false }, p.Addresses.Select(a => a.CanEdit));
+            Assert.Equal(new[] { "501", "505", "506" }, p.Addresses.Select(a => a.Id));
+            Assert.Equal(new bool?[] { true, false, true }, p.Addresses.Select(a => a.CanEdit));
             Assert.Equal(new[] { "dana@example.org", "dana.home@example.org" }, p.Emails.Select(e => e.Value));
             Assert.Equal("Mobile", p.PhoneNumbers.Last().TypeDesc);
             Assert.Equal("HOME:Home,WORK:Work", output.AddressTypeList);
@@ -219,6 +219,19 @@ namespace BackEnd.Tests
             Assert.Equal("dana.whitfield@example.net", Rows("CustomerCommunications", "CustomerCommunicationId = 603").Single()["FormattedPhoneAddress"]);
             DataRow cell = Rows("CustomerCommunications", "CustomerCommunicationId = 602").Single();
             Assert.Equal(new object[] { "312", "5550188", "12" }, new[] { cell["PhoneAreaCode"], cell["PhoneNumber"], cell["PhoneExtension"] });
+        }
+
+        [Fact]
+        public void MobileAddUpdateProfile_answers_with_the_customers_current_name_addresses_and_communications()
+        {
+            var profile = new MobileFullProfile { MasterCustomerId = Dana, SubCustomerId = "0", Type = "I", DisplayName = "Dana Whitfield" };
+            profile.Name.Add(new MobileProfileName { GivenName = "Dana", FamilyName = "Whitfield-Lee" });
+            profile.Addresses.Add(new MobileProfileAddresses { Id = "506", Type = "SEASONAL", MarkForDelete = true });
+            profile.Emails.Add(new MobileNameValues { Id = "EMAIL,HOME", MarkForDelete = true });
+            MobileFullProfile p = ((MobileGetProfileOutput)Program.Run("MobileAddUpdateProfile", profile)).Entry.Single();
+            Assert.Equal("Whitfield-Lee", p.Name.Single().FamilyName);
+            Assert.Equal(new[] { "501", "505" }, p.Addresses.Select(a => a.Id));
+            Assert.Equal(new[] { "dana@example.org" }, p.Emails.Select(e => e.Value));
         }
 
         [Fact]

@@ -4,7 +4,7 @@
 ' whose columns equal the values of the parameters that name them ('@'/'p' prefixes ignored); a parameter
 ' whose column the schema requires (no minOccurs="0") must be supplied. A procedure named for a write
 ' (..._CreateX, ..._Add_X, ..._DeleteX) stores its input values as a row of the table named without the verb
-' (..._X), or deletes that row.
+' (..._X), or deletes that row. MOBILE2_GET_PROFILE is answered from the customer's current rows.
 ' A SimpleRequest keeps its SQL text as given and is answered from the table named like the request, keeping
 ' the rows its WHERE and JOIN ... ON conditions (column =, <> or IN literal values, joined by AND) select, in
 ' the order of its ORDER BY columns; a DELETE removes the rows its conditions select. Output parameters take
@@ -487,6 +487,42 @@ Namespace CALNENIX.StandIn
             Return keys.Select(Function(k) New KeyValuePair(Of String, Object)(k.ColumnName, row(k))).ToList()
         End Function
 
+        ''' <summary>MOBILE2_GET_PROFILE for the customer that IP_MCID and IP_SCID name, from the customer's current
+        ''' rows: its Customers row (the job title of its PrimaryAddresses row), its CustomerAddressDetails rows each
+        ''' with its CustomerAddresses row, and its CustomerCommunications rows make the first three result tables.
+        ''' A column takes the value of the column of these rows that SqlColumn names by it (true/false as Y/N);
+        ''' one they lack keeps the procedure table's value for the same customer, address or communication type.
+        ''' The company contacts (fourth table) are as stored.</summary>
+        Private Shared Function Profile(ByVal inputs As IEnumerable(Of KeyValuePair(Of String, Object))) As DataSet
+            Dim who As Object() = {"IP_MCID", "IP_SCID"}.Select(Function(n) inputs.FirstOrDefault(Function(p) Bare(p.Key) = n).Value).ToArray()
+            Dim mine As Func(Of String, DataRow()) = Function(n) If(Database.Data.Tables(n) Is Nothing, New DataRow() {},
+                Database.Data.Tables(n).Select().Where(Function(r) Same(r("MasterCustomerId"), who(0)) AndAlso Same(r("SubCustomerId"), who(1))).ToArray())
+            Dim sources As IEnumerable(Of DataRow())() = {mine("Customers").Select(Function(c) {c}),
+                mine("CustomerAddressDetails").Select(Function(d) {d}.Concat(Database.Data.Tables("CustomerAddresses").Select().Where(Function(a) Same(a("CustomerAddressId"), d("CustomerAddressId")))).ToArray()),
+                mine("CustomerCommunications").Select(Function(c) {c})}
+            Dim keys As String()() = {({"IP_MCID", "IP_SCID"}), ({"cus_address_id"}), ({"comm_type_code"})}
+            Dim result As DataSet = Answer("MOBILE2_GET_PROFILE", inputs)
+            For i As Integer = 0 To Math.Min(2, result.Tables.Count - 1)
+                Dim t As DataTable = result.Tables(i), stored As DataTable = Database.Data.Tables("MOBILE2_GET_PROFILE" & If(i = 0, "", "_" & (i + 1)))
+                t.Rows.Clear()
+                For Each src As DataRow() In sources(i)
+                    Dim r As DataRow = t.NewRow()
+                    r("IP_MCID") = who(0) : r("IP_SCID") = who(1)
+                    For Each c As DataColumn In t.Columns
+                        Dim v As Object = src.Select(Function(s) If(SqlColumn(s.Table, c.ColumnName) Is Nothing, DBNull.Value, s(SqlColumn(s.Table, c.ColumnName)))).FirstOrDefault(Function(x) x IsNot DBNull.Value)
+                        If v IsNot Nothing Then r(c) = If(TypeOf v Is Boolean AndAlso c.DataType IsNot GetType(Boolean), If(CBool(v), "Y", "N"), v)
+                    Next
+                    If i = 0 AndAlso mine("PrimaryAddresses").Length > 0 Then r("PRIMARY_JOB_TITLE") = mine("PrimaryAddresses")(0)("JobTitle")
+                    Dim old As DataRow = stored.Select().FirstOrDefault(Function(o) keys(i).All(Function(k) Same(o(k), r(k))))
+                    For Each c As DataColumn In t.Columns
+                        If r.IsNull(c) AndAlso old IsNot Nothing Then r(c) = old(c.ColumnName)
+                    Next
+                    t.Rows.Add(r)
+                Next
+            Next
+            Return result
+        End Function
+
         Public Shared Function Execute(ByVal request As SqlObjects.IBaseRequest) As SqlObjects.QueryResult
             Dim res As New SqlObjects.QueryResult
             Select Case True
@@ -509,7 +545,7 @@ Namespace CALNENIX.StandIn
                             res.ValidationMessages.Add(ex.Message)
                         End Try
                     End If
-                    res.DataSet = Answer(name, inputs)
+                    res.DataSet = If(name = "MOBILE2_GET_PROFILE", Profile(inputs), Answer(name, inputs))
                     ' output parameters take the column of the same name of the first row
                     For Each p As SqlObjects.StoredProcedureParameterItem In sp.InvocationParameters
                         If p.Direction = SqlObjects.StoredProcedureParameterDirection.Input Then Continue For
