@@ -111,7 +111,7 @@ namespace BackEnd.Tests
         }
 
         [Fact]
-        public void MeetingRegistration_puts_the_meeting_and_its_badges_in_the_cart()
+        public void MeetingRegistration_puts_the_meeting_and_its_badges_in_the_cart_and_replaces_them_on_a_change()
         {
             var product = new CartItemProduct { ProductId = 810, Subsystem = "MTG", RateStructure = "MEMBER", RateCode = "EARLY", Quantity = 1, ShipMasterCustomerId = "000000100234", ShipSubCustomerId = 0 };
             product.MeetingBadges.Add(new CartItemMeetingBadges { BadgeTypeCode = "ATTENDEE", FirstName = "Jane" });
@@ -124,6 +124,11 @@ namespace BackEnd.Tests
             var badges = CALNENIX.StandIn.Database.Data.Tables["WebShoppingCartItemBadges"].Select();
             Assert.Equal(new object[] { "ATTENDEE", "GUEST" }, badges.Select(b => b["BadgeTypeCode"]));
             Assert.All(badges, b => Assert.Equal(7002L, b["WebShoppingCartItemId"]));
+
+            input.CartItemId = 7002;
+            Assert.Equal(7002, Run<MeetingRegistrationOutput>("MeetingRegistration", input).ShoppingCartItemId);
+            Assert.Single(CALNENIX.StandIn.Database.Data.Tables["WebShoppingCartItems"].Select("ProductId = 810"));
+            Assert.Equal(2, CALNENIX.StandIn.Database.Data.Tables["WebShoppingCartItemBadges"].Select().Length);
         }
 
         [Fact]

@@ -406,6 +406,12 @@ Namespace CALNENIX.StandIn
             Dim cond As String = If(m.Groups(5).Success, "(" & m.Groups(5).Value & ") AND ", "") & "(" & m.Groups(6).Value & ")"
             Dim gone As List(Of DataRow) = t.Select().Where(Function(r) r.RowState <> DataRowState.Added AndAlso If(j Is Nothing, {CType(Nothing, DataRow)}, j.Select()).Any(
                 Function(s) Holds(cond, Bound(Bound(Bound(New Dictionary(Of String, DataRow)(StringComparer.OrdinalIgnoreCase), m.Groups(4).Value, s), m.Groups(1).Value, r), m.Groups(2).Value, r)))).ToList()
+            ' the rows' own child tables (WebShoppingCartItemBadges of WebShoppingCartItems) lose theirs, as a cascading key does
+            Dim key As DataColumn = t.PrimaryKey.FirstOrDefault()
+            Dim ids As List(Of Object) = If(key Is Nothing, New List(Of Object), gone.Select(Function(r) r(key)).ToList())
+            For Each c As DataTable In Database.Data.Tables.Cast(Of DataTable)().Where(Function(x) key IsNot Nothing AndAlso x IsNot t AndAlso x.TableName.StartsWith(t.TableName.TrimEnd("s"c)) AndAlso x.Columns.Contains(key.ColumnName))
+                c.Select().Where(Function(r) ids.Contains(r(key.ColumnName))).ToList().ForEach(Sub(r) c.Rows.Remove(r))
+            Next
             gone.ForEach(Sub(r) t.Rows.Remove(r))
             Database.Save(New HashSet(Of DataRow))
             Return True
