@@ -66,7 +66,9 @@ Public Module Program
                     Fill(coll, Pairs(rest, 0))
                     out.WriteLine("fill: " & coll.Count & " rows")
                 Case "add"
-                    Dim item As Object = AddNew(coll)
+                    ' the collection's own AddNew, else its interface's (a standard collection of the stand-in has it there only)
+                    Dim item As Object = If(coll.GetType().GetMethods().Any(Function(m) m.Name = "AddNew"), coll.AddNew(),
+                        coll.GetType().GetInterfaces().Select(Function(t) t.GetMethod("AddNew", Type.EmptyTypes)).First(Function(m) m IsNot Nothing).Invoke(coll, Nothing))
                     SetAll(item, Pairs(rest, 0))
                     out.WriteLine("add: row " & (coll.Count - 1))
                 Case "set"
@@ -160,12 +162,6 @@ Public Module Program
         Next
         coll.Fill()
     End Sub
-
-    ''' <summary>The collection's AddNew: its own, else its interface's (a standard collection of the stand-in has it there only).</summary>
-    Private Function AddNew(ByVal coll As Object) As Object
-        If coll.GetType().GetMethods().Any(Function(m) m.Name = "AddNew") Then Return coll.AddNew()
-        Return coll.GetType().GetInterfaces().Select(Function(t) t.GetMethod("AddNew", Type.EmptyTypes)).First(Function(m) m IsNot Nothing).Invoke(coll, Nothing)
-    End Function
 
     ''' <summary>Item N as the collection hands it out (Nothing for an index it has no item at).</summary>
     Private Function ItemAt(ByVal coll As Object, ByVal index As String) As Object
