@@ -13,7 +13,7 @@ namespace Milerel.DataServices.Business.Base.DTOs
     /// </summary>
     [Serializable]
     [DataContract(IsReference = true)]
-    class MobileExhibitorListing
+    public class MobileExhibitorListing
     {
         private string _BoothNos;
         private string _SearchText;

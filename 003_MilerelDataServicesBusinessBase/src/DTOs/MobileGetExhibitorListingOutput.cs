@@ -12,7 +12,7 @@ namespace Milerel.DataServices.Business.Base.DTOs
     [DataContract(IsReference = true)]
     #endregion
 
-    class MobileGetExhibitorListingOutput : BusinessEntity
+    public class MobileGetExhibitorListingOutput : BusinessEntity
     {
         private DateTime? _AccessDateTime;
 
