@@ -42,7 +42,7 @@ namespace Milerel.DataServices.Business.Base.DTOs
         /// </summary>
         [SoapIgnore]
         [DataMember]
-        [XmlArrayItem(ElementName = "MobileExhibitorListing", Type = typeof(MobileGetExhibitorDataClass))]
+        [XmlArrayItem(ElementName = "MobileExhibitorListing", Type = typeof(MobileExhibitorListing))]
         [XmlArray("ExhibitorList")]
         public List<MobileExhibitorListing> ExhibitorList
         {
