@@ -25,12 +25,15 @@ namespace Milerel.DataServices.Business.Base.Helpers
         {
             object value;
 
-            // The first lookup skips the lock; the lookup is repeated under the lock so two
+            // The first lookup also takes the lock; the lookup is repeated under the lock so two
             // callers racing on the same missing key create the value only once.
-            if (cache.TryGetValue(key, out value))
+            lock (cache)
             {
-                // A key reused with a different T throws InvalidCastException here.
-                return (T)value;
+                if (cache.TryGetValue(key, out value))
+                {
+                    // A key reused with a different T throws InvalidCastException here.
+                    return (T)value;
+                }
             }
 
             lock (cache)
