@@ -339,14 +339,16 @@ namespace Milerel.DataServices.Business.Base.Helpers.Helpers
 
                 // Prices in the display currency are always added. A price in another currency is
                 // added only if nothing with the same rate code and structure is in the list yet.
-                // That makes the result depend on order: a foreign price met first stays in even
-                // after the matching local one is added. SingleOrDefault throws once two entries
-                // share a rate code and structure.
+                // A foreign price met first is removed when the matching local one is added.
                 if (String.Compare(productPricing.CurrencyCodeString, currencyConverter.CurrencyCode, StringComparison.OrdinalIgnoreCase) == 0)
+                {
+                    retVal.RemoveAll(x => x.RateCodeString == productPricing.RateCodeString && x.RateStructureString == productPricing.RateStructureString
+                        && String.Compare(x.CurrencyCodeString, currencyConverter.CurrencyCode, StringComparison.OrdinalIgnoreCase) != 0);
                     retVal.Add(productPricing);
+                }
 
                 if (String.Compare(productPricing.CurrencyCodeString, currencyConverter.CurrencyCode, StringComparison.OrdinalIgnoreCase) != 0
-                    && retVal.SingleOrDefault(x => x.RateCodeString == productPricing.RateCodeString && x.RateStructureString == productPricing.RateStructureString) == null)
+                    && !retVal.Any(x => x.RateCodeString == productPricing.RateCodeString && x.RateStructureString == productPricing.RateStructureString))
                     retVal.Add(productPricing);
             }
 
