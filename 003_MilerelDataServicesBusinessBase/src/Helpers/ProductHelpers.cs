@@ -1537,7 +1537,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
                     // other list type throws InvalidCastException.
                     System.Collections.ObjectModel.Collection<IBusinessObject> li = (System.ComponentModel.BindingList<IBusinessObject>)cachedWebProductInfo;
                     var li2 = li.Count;
-                    if (li2 > 1)
+                    if (li2 > 0)
                     {
                         IOrderedEnumerable<IBusinessObject> boInfo;
 
@@ -2071,8 +2071,10 @@ namespace Milerel.DataServices.Business.Base.Helpers
                 {
                     priceToCompare = p.MinimumGroupMemberComparisonPrice;
                 }
-
-                priceToCompare = p.MinimumGroupListComparisonPrice;
+                else
+                {
+                    priceToCompare = p.MinimumGroupListComparisonPrice;
+                }
             }
             else
             {
