@@ -1024,7 +1024,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
 
             detailOutput.HidePaypalOption = !detail.IsEligibleForPaypalPaymentOption;
 
-            detailOutput.IsDonationProduct = (detail.Subsystem == "FND" || detail.Product.IsDonationFlag) ? true : false;
+            detailOutput.IsDonationProduct = (detail.Subsystem == "FND" || (detail.Product != null && detail.Product.IsDonationFlag)) ? true : false;
 
             if (!string.IsNullOrEmpty(detail.ShipViaCodeString))
             {
@@ -3075,10 +3075,12 @@ namespace Milerel.DataServices.Business.Base.Helpers
         #region |  Market Code or Coupon |
 
         /// <summary>
-        /// This static state is shared across calls and threads. It is set as a side effect of
+        /// This static state is kept per thread and shared across calls on that thread. It is set as a side effect of
         /// recordExists and read right after it, so nothing may run between the call and the read.
         /// </summary>
-        private static bool IsCouponOrderLevel { get; set; }
+        [ThreadStatic]
+        private static bool _isCouponOrderLevel;
+        private static bool IsCouponOrderLevel { get { return _isCouponOrderLevel; } set { _isCouponOrderLevel = value; } }
 
         /// <summary>
         /// Returns true when the query finds at least one row. It also records whether the first
