@@ -274,19 +274,6 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
 
                 oShoppingCart.ProductId = oProduct.ProductId;
 
-                if (!String.IsNullOrEmpty(pinput.RemovedChapters))
-                {
-                    string[] oProductIdList = pinput.RemovedChapters.Split(',');
-                    for (int i = pShoppingCartItems.Count - 1; i >= 0; i--)
-                    {
-                        var oItem = pShoppingCartItems[i];
-                        if (oItem.RelatedWebShoppingCartItemId == pRelatedWebShoppingCartItem && oProductIdList.Contains(oItem.ProductId.ToString()))
-                        {
-                            pShoppingCartItems.Remove(oItem);
-                        }
-                    }
-                }
-
                 if (oProduct.Quantity != null && oProduct.Quantity > 0)
                 {
                     oShoppingCart.Quantity = (int)oProduct.Quantity;
@@ -512,7 +499,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                         oShoppingCartItem.AddToOrderFlag = !(oProductSubitem.DoNotAddToOrder ?? false);
                         oShoppingCartItem.MbrSubBenefitFlag = oProductSubitem.MbrSubBenefitFlag ?? false;
                                                 
-                        oShoppingCartItem.ProductId = oProductSubitem.ProductId;
+                        oShoppingCartItem.ProductId = oChapterBenifit.ProductId;
                         
                         if (oChapterBenifit.Price != null && oChapterBenifit.Price > 0)
                         {
@@ -527,6 +514,20 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                         if (oChapterBenifit.OptedOutFlag != null)
                         {
                             oShoppingCartItem.OptedOutFlag = (bool)oChapterBenifit.OptedOutFlag;
+                        }
+                    }
+                }
+
+                if (!String.IsNullOrEmpty(pinput.RemovedChapters))
+                {
+                    string[] oProductIdList = pinput.RemovedChapters.Split(',');
+                    List<long> oSubItemIds = pShoppingCartItems.Cast<IWebShoppingCartItem>().Where(x => x.RelatedWebShoppingCartItemId == pRelatedWebShoppingCartItem).Select(x => (long)x.WebShoppingCartItemId).ToList();
+                    for (int i = pShoppingCartItems.Count - 1; i >= 0; i--)
+                    {
+                        var oItem = pShoppingCartItems[i];
+                        if (oSubItemIds.Contains((long)oItem.RelatedWebShoppingCartItemId) && oProductIdList.Contains(oItem.ProductId.ToString()))
+                        {
+                            pShoppingCartItems.Remove(oItem);
                         }
                     }
                 }
