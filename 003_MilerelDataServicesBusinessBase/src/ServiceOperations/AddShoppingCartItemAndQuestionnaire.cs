@@ -124,6 +124,10 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                     {
                         foreach (var quest in input.ShoppingCartItemQuestionnaires)
                         {
+                            if (quest.ProductId.GetValueOrDefault() != 0 && quest.ProductId.Value != shoppingCartItem.ProductId)
+                            {
+                                continue;
+                            }
                             var shoppingCartItemQuest = shoppingCartItemList.CartItemQuestionnaires.AddNew();
                             shoppingCartItemQuest.WebShoppingCartItemId = shoppingCartItemList.WebShoppingCartItemId;
                             shoppingCartItemQuest.QuestionText = quest.QuestionText;
