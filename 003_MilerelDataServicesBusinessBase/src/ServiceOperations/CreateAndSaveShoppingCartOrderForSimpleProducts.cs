@@ -256,7 +256,13 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
             if (tmpObject != null && tmpObject is CALNENIX.API.CustomerInfo.ICustomers)
             {
                 customers = (CALNENIX.API.CustomerInfo.ICustomers)tmpObject;
+                bool wasFromDatabase = _customerFromMilerelDatabase;
                 success = UpdateCustomer(input, customers);
+                if (!wasFromDatabase && _customerFromMilerelDatabase)
+                {
+                    customers = PerformDuplicateCheck(customers);
+                    customers[0].SSOCustomerTokenNeeded = false;
+                }
             }
             return success;
         }
