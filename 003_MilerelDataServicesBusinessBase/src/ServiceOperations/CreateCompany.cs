@@ -52,9 +52,9 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
             }
             else
             {
-                // Exactly one duplicate that has no SSO is reported as already registered,
+                // Exactly one duplicate that has SSO is reported as already registered,
                 // together with that duplicate's email.
-                if (saveCustomerResponse.HasDuplicates == true && saveCustomerResponse.HasSingleDuplicate == true && saveCustomerResponse.DoesDuplicateHasSSO != true)
+                if (saveCustomerResponse.HasDuplicates == true && saveCustomerResponse.HasSingleDuplicate == true && saveCustomerResponse.DoesDuplicateHasSSO == true)
                 {
                     saveCustomerOutputresponse.ShowDuplicateMessage = true;
                     saveCustomerOutputresponse.AlreadyRegisteredWithDifferentEmail = true;
@@ -70,8 +70,8 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                 }
                 else
                 {
-                    // Reached when the save failed and there were no duplicates, or when the only
-                    // duplicate has SSO. The validation issues are raised as a BusinessException.
+                    // Reached when the save failed and there were no duplicates.
+                    // The validation issues are raised as a BusinessException.
                     throw new BusinessException(milerelCompany.ValidationIssues);
                 }
             }
