@@ -41,16 +41,18 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                     int subLineNumber = ProductHelpers.GetNextOrderLineNumber(orderMaster.Details);
                     orderMaster.AddSubProduct(subLine.ProductId, parentLineNumber);
                     detail = (IOrderDetail)orderMaster.Details.FindObject("OrderLineNUmber", subLineNumber);
+                    string subShipVia = shipVia;
                     if (!string.IsNullOrEmpty(subLine.ShipViaCode))
                     {
-                        shipVia = subLine.ShipViaCode;
+                        subShipVia = subLine.ShipViaCode;
                     }
+                    string subRateCode = rateCode;
                     if (!string.IsNullOrEmpty(subLine.RateCode))
                     {
-                        rateCode = subLine.RateCode;
+                        subRateCode = subLine.RateCode;
                     }
                     SetOrderLineSpecifics(detail, subLine.ProductId, subLine.Quantity, subLine.ShipMasterCustomerID, subLine.ShipSubCustomerID, subLine.ShipAddressID,
-                        subLine.ShipAddressTypeCode, subLine.RateStructure, rateCode, subLine.BeginDate, subLine.EndDate, subLine.CouponCode, shipVia,
+                        subLine.ShipAddressTypeCode, subLine.RateStructure, subRateCode, subLine.BeginDate, subLine.EndDate, subLine.CouponCode, subShipVia,
                         subLine.DiscountCode, subLine.MarketCode, subLine.ListCode, subLine.KeyCode, subLine.DiscountAmount, subLine.ShippingAmount, subLine.BaseUnitPrice, subLine.AllowBackOrder);
                 }
             }
