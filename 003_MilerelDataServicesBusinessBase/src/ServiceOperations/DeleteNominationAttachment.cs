@@ -39,7 +39,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
             if (attachmentDocument == null)
             {
                 var error = string.Format(NominationAttachmentNotFoundError, input.AttachmentId);
-                Helpers.ValidationHelpers.CreateException(error);
+                throw Helpers.ValidationHelpers.CreateException(error);
             }
 
             nomination.Documents.Remove(attachmentDocument);
