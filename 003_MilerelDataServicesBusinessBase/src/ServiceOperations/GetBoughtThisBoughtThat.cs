@@ -21,7 +21,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
             IStoredProcedureRequest req = ProductHelpers.GetDefaultProductMarketingSPRequest(spName,
                 masterCustomerId, input.SubCustomerID, input.TopCount);
             req.InvocationParameters.Add(new StoredProcedureParameterItem("PRODUCT_ID", input.ProductID, System.Data.ParameterDirection.Input));
-            string sortBy = input.SortBy.ToLower().Trim();
+            string sortBy = (input.SortBy ?? string.Empty).ToLower().Trim();
             if (sortBy == "count")
             {
                 req.InvocationParameters.Add(new StoredProcedureParameterItem("SORT_RESULTS", 1, System.Data.ParameterDirection.Input));
