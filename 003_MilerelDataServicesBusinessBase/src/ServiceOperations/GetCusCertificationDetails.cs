@@ -58,20 +58,19 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                 ProductHelpers.OrgUnitId, 
                 NamespaceEnum.Certification, 
                 "CertificationCustomerCertifications");
-            // All four filters together must match exactly one certification; the application date
-            // is compared as its string form, so its format must match what the filter expects.
+            // All three filters together must match exactly one certification; the certification
+            // is selected by its id.
             certifications.Filter.Add("MasterCustomerId", input.MasterCustomerId);
             certifications.Filter.Add("SubCustomerId", input.SubCustomerId.ToString());
-            certifications.Filter.Add("CertificationCode", input.CertificationCode);
-            certifications.Filter.Add("ApplicationDate", input.ApplicationDate.ToString());
+            certifications.Filter.Add("CertificationId", input.CertificationId.ToString());
             certifications.Fill();
 
             // Zero or several matches both fail, so the caller never gets an arbitrary pick among
             // duplicates.
             if(certifications.Count != 1)
             {
-                // The message shows the input CertificationId, though that value is not one of the
-                // filters used above.
+                // The message shows the input CertificationId, which is one of the filters used
+                // above.
                 var errorMsg = string.Format(CertificationNotFoundErrorMsg, input.CertificationId, input.MasterCustomerId);
 
                 throw ValidationHelpers.CreateException(errorMsg);
