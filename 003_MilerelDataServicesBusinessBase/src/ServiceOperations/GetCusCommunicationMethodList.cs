@@ -25,9 +25,16 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
             customers.Filter.Add("MasterCustomerId", input.MasterCustomerId);
             customers.Filter.Add("SubCustomerId", input.SubCustomerId.ToString());
             customers.Fill();
-            // The assert only runs in debug builds; in release, no match makes customers[0] fail
+            // The assert only runs in debug builds; in release, no match gives an empty list
             // and several matches use the first.
             Debug.Assert(customers.Count == 1, "Should be just one customer");
+            if (customers.Count == 0)
+            {
+                return new GetCusCommunicationMethodListOutput
+                {
+                    CommunicationMethodList = new EntityCollection<CusCommunicationMethodInfo>()
+                };
+            }
             var customer = customers[0];
 
             var collection = new EntityCollection<CusCommunicationMethodInfo>();
