@@ -18,7 +18,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
             GetCusHistoricalOrderInput input = (GetCusHistoricalOrderInput)o;
             IStoredProcedureRequest req = ProductHelpers.GetDefaultProductMarketingSPRequest(
                 "OLS_GET_CUS_HISTORICAL_ORDERS", input.MasterCustomerID, input.SubCustomerID, input.TopCount);
-            string sortBy = input.SortBy.ToLower().Trim();
+            string sortBy = (input.SortBy ?? string.Empty).ToLower().Trim();
             if (sortBy == "date")
             {
                 req.InvocationParameters.Add(new StoredProcedureParameterItem("SORT_RESULTS", 1, System.Data.ParameterDirection.Input));
