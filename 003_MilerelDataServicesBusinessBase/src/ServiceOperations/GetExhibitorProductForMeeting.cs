@@ -39,7 +39,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                 DataTable oTable = res.DataSet.Tables[0];
                 DataRow oRow = oTable.Rows[0];
 
-                output.ExhibitorProductId = oRow.IsDBNull() ? (int?)null : Convert.ToInt32(oRow["ProductID"]);
+                output.ExhibitorProductId = oRow.IsNull("ProductID") ? (int?)null : Convert.ToInt32(oRow["ProductID"]);
                 output.ParentProduct = (String)oRow["ParentProduct"];
                 output.ProductCode = (String)oRow["ProductCode"];
             }
