@@ -67,6 +67,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
             catch (Exception ex)
             {
                 _logger.Error("Error encountered while getting hotel reservation url: {0}", ex.Message);
+                throw;
             }
             
             return output;
