@@ -646,7 +646,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                     groups.Add(new RenewalSpecialInterestGroup
                         {
                             ProductName = orderDetail.Product.ShortName,
-                            Price = orderDetail.BaseUnitPrice,
+                            Price = orderDetail.DisplayUnitPrice,
                             PriceFormatted = GetFormattedPrice(orderDetail.DisplayUnitPrice, currencyConverter.CurrencyCode, currencyConverter.CurrencySymbol, currencyConverter.CurrencyPrecision),
                             ProductId = orderDetail.ProductId,
                             OrderLineNumber = orderDetail.OrderLineNumber
