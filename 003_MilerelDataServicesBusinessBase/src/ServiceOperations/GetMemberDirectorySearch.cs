@@ -122,6 +122,12 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                     State = SpaceSplit[1];
                     Zip = "";
                 }
+                else if (count > 3 && !SpaceSplit[count - 1].Any(char.IsDigit)) // City, State
+                {
+                    City = string.Join(" ", SpaceSplit.Take(count - 1));
+                    State = SpaceSplit[count - 1];
+                    Zip = "";
+                }
                 else
                 {
                     Zip = SpaceSplit[0];
@@ -166,6 +172,12 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                 {
                     City = SpaceSplit[0];
                     State = SpaceSplit[1];
+                    Zip = "";
+                }
+                else if (count > 3 && !SpaceSplit[count - 1].Any(char.IsDigit)) // City, State
+                {
+                    City = string.Join(" ", SpaceSplit.Take(count - 1));
+                    State = SpaceSplit[count - 1];
                     Zip = "";
                 }
                 else
@@ -303,7 +315,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                                     }
 
                                                 invokingRequest = new CALNENIX.SqlObjects.StoredProcedureRequest("usp_Mbr_Directory_Access_Log");
-                                                if (masterCustomerId == null && subCustomerId == null)
+                                                if (string.IsNullOrEmpty(masterCustomerId) && string.IsNullOrEmpty(subCustomerId))
                                                 {
                                                     invokingRequest.InvocationParameters.Add(new CALNENIX.SqlObjects.StoredProcedureParameterItem("@IP_IP_ADDRESS", ipAddress, System.Data.ParameterDirection.Input));
                                                     invokingRequest.InvocationParameters.Add(new CALNENIX.SqlObjects.StoredProcedureParameterItem("@IP_MASTER_CUSTOMER_ID", "", System.Data.ParameterDirection.Input));
@@ -345,7 +357,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                                                     };
                                                 }
 
-                                    if (!vSP.SpecificAddress.Equals(""))
+                                    if (!string.IsNullOrEmpty(vSP.SpecificAddress))
                                     {
                                         GeoCodeAddressResponse latlong = GetLatLongFromAddress(GetCityStateZip(vSP.SpecificAddress));
 
