@@ -108,7 +108,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                 AutoSearch                   = ((dsMain.Tables[0].Rows[0]["AUTO_SEARCH_FLAG"]).GetNullAsEmptyString().ToUpper().Equals("Y") ? true : false),
                 DirectoryTitle               = (dsMain.Tables[0].Rows[0]["DIRECTORY_TITLE"]).GetNullAsEmptyString(),
                 DirectoryDescription         = (dsMain.Tables[0].Rows[0]["DIRECTORY_DESCRIPTION"]).GetNullAsEmptyString(),
-                MaxResultsPerSearch          = Convert.ToInt32((dsMain.Tables[0].Rows[0]["MAX_RESULTS_PER_SEARCH"]).GetNullAsEmptyString()),
+                MaxResultsPerSearch          = Convert.ToInt32((dsMain.Tables[0].Rows[0]["MAX_RESULTS_PER_SEARCH"]).GetNullAsZero()),
                 LocationSearchFlag           = ((dsMain.Tables[0].Rows[0]["LOCATION_SEARCH_FLAG"]).GetNullAsEmptyString().ToUpper().Equals("Y") ? true : false),
                 IncludeSearchOptionsFlag     = ((dsMain.Tables[0].Rows[0]["INCLUDE_SEARCH_OPTIONS_FLAG"]).GetNullAsEmptyString().ToUpper().Equals("Y") ? true : false),
                 EncryptQueryStringFlag       = ((dsMain.Tables[0].Rows[0]["ENCRYPT_QUERY_STRING_FLAG"]).GetNullAsEmptyString().ToUpper().Equals("Y") ? true : false),
