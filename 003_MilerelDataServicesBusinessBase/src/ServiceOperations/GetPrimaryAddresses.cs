@@ -44,7 +44,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                 strBuilder.Append(" ADDRESS_STATUS_CODE <> 'BAD' AND ");
             }
 
-            if (input.ActiveOnly.GetValueOrDefault(false))
+            if (!String.IsNullOrWhiteSpace(input.RecordType))
             {
                 strBuilder.Append("RECORD_TYPE = '" + EscapeSqlValue(input.RecordType) + "' AND ");
             }
