@@ -49,7 +49,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
 
             output.ReportURL = reportURL;
             output.Status = status;
-            output.ReportURL = errorMessage;
+            output.ReportURL = string.IsNullOrEmpty(reportURL) ? errorMessage : reportURL;
             output.OrgId = ProductHelpers.OrgId;
             output.OrgUnitId = ProductHelpers.OrgUnitId;
 
