@@ -450,7 +450,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                 }
 
                 oShoppingCartItem.ShipMasterCustomerId = lproduct.ShipMasterCustomerId;
-                oShoppingCartItem.ShipSubCustomerId = lproduct.ShipSubCustomerId.Value;
+                oShoppingCartItem.ShipSubCustomerId = lproduct.ShipSubCustomerId.GetValueOrDefault();
                 oShoppingCartItem.ShipLabelName = lproduct.ShipLabelName;
                 oShoppingCartItem.RateStructure = lproduct.RateStructure;
                 oShoppingCartItem.RateCode = lproduct.RateCode;
@@ -587,7 +587,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                     }
 
                     oShoppingCartItem.ShipMasterCustomerId = lproduct.ShipMasterCustomerId;
-                    oShoppingCartItem.ShipSubCustomerId = lproduct.ShipSubCustomerId.Value;
+                    oShoppingCartItem.ShipSubCustomerId = lproduct.ShipSubCustomerId.GetValueOrDefault();
                     oShoppingCartItem.QualifiedRateStructures = lproduct.QualifiedRateStructures;
 
                     // Add the information from the SubProductInfo entity
