@@ -36,7 +36,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
 
                 CALNENIX.API.CustomerInfo.ICustomerActivity activity;
 
-                if (data.ActivityId == 0 && data.ActivityId != null)
+                if (data.ActivityId == null || data.ActivityId == 0)
                 {
                     activity = activityCollection.AddNew();
                 }
@@ -67,7 +67,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                 {
                     activity.ActivityDate = DateTime.Now;
                     activity.MasterCustomerId = data.MasterCustomerId;
-                    activity.SubCustomerId = data.SubCustomerId.Value;
+                    activity.SubCustomerId = data.SubCustomerId.GetValueOrDefault();
                 }
                 activity.ActivityText = data.ActivityText;
                 activity.ResolvedFlag = (!string.IsNullOrEmpty(data.ResolvedFlag) && data.ResolvedFlag.Equals("Y")) ? true : false;
