@@ -129,6 +129,15 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
 							}
 						}
 					}
+					else
+					{
+						hasInvalidLength = true;
+						foreach (IIssue issue in customers.ValidationIssues)
+						{
+							InvalidLenghMessages.Append(issue.Message);
+							InvalidLenghMessages.AppendLine();
+						}
+					}
 				}
 
 				//If all validations succeed, pull up the updated customer information
@@ -454,6 +463,10 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
 												: formattedAddress;
 							pExistingPhoneRecord.CountryCode = country;
 							pStructPhone = SplitPhoneNumber(pExistingPhoneRecord.CountryCode, cleanStructPhone);
+							if (pStructPhone.IsError)
+							{
+								throw ValidationHelpers.CreateException(pStructPhone.ErrorMessage);
+							}
 
 							pExistingPhoneRecord.PhoneCountryCode = pStructPhone.PhoneCountryCode;
 							pExistingPhoneRecord.PhoneAreaCode = pStructPhone.AreaCode;
@@ -466,6 +479,10 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
 				else
 				{
 					pStructPhone = SplitPhoneNumber(country, formattedAddress);
+					if (pStructPhone.IsError)
+					{
+						throw ValidationHelpers.CreateException(pStructPhone.ErrorMessage);
+					}
 
 					pNewPhoneRecord = pCustomers[0].Communications.AddNew();
 
@@ -501,7 +518,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
 			string fieldName = "ALL";
 			string strCleanPhoneNumber = string.Empty;
 			string strPhoneNumber = string.Empty;
-			int maxLength = -1;
+			int maxLength = 0;
 
 			try
 			{
