@@ -339,7 +339,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                     AddModOperHelper.SetAddModOper(newOrderMasters, oReq);
                     ((IBusinessObjectCollection)newOrderMasters).Save();
 
-                    if (newOrderMasters.ValidationIssues.Count == 0)
+                    if (newOrderMasters.ValidationIssues.ErrorCount() == 0)
                     {
                         // if order amount is 0, then it is a free product with no payment/receipt needed
                         if (newOrderMasters[0].Details[0].BaseTotalAmount > 0)
@@ -463,7 +463,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
 
                 response.ProductName = newOrderMasters[0].Details[0].ProductDescription;
 
-                response.shipAddress = newOrderMasters[0].Details[0].ShipAddress.FormattedAddress;
+                response.shipAddress = newOrderMasters[0].Details[0].ShipAddress?.FormattedAddress;
                 response.ShipAddressID = newOrderMasters[0].Details[0].ShipAddressId;
                 response.TotalAmount = newOrderMasters[0].Details[0].BaseTotalAmount;
                 response.TotalShipping = newOrderMasters[0].Details[0].BaseShipAmount;
