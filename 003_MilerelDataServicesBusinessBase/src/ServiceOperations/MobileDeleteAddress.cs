@@ -126,8 +126,8 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                                         RemoveAllNonErrorValidationIssues(objCustomers);
 
                                         // The retry happens only when the first save reported
-                                        // errors; a failed first save with no errors is treated as
-                                        // success.
+                                        // errors; a failed first save with no errors is reported as
+                                        // a failure.
                                         if (!objCustomers.Save())
                                         {
                                             bException = true;
@@ -137,6 +137,16 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                                                 sbErrorMessage.Append(issue.Message);
                                                 sbErrorMessage.AppendLine();
                                             }
+                                        }
+                                    }
+                                    else
+                                    {
+                                        bException = true;
+
+                                        foreach (CALNENIX.API.Core.Validation.IIssue issue in objCustomers.ValidationIssues)
+                                        {
+                                            sbErrorMessage.Append(issue.Message);
+                                            sbErrorMessage.AppendLine();
                                         }
                                     }
                                 }
