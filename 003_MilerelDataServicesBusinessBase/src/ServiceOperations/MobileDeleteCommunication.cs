@@ -138,6 +138,18 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                                         }
                                     }
                                 }
+                                else
+                                {
+                                    bException = true;
+                                    sbErrorMessage.Append("Unable to save the customer.");
+                                    sbErrorMessage.AppendLine();
+
+                                    foreach (CALNENIX.API.Core.Validation.IIssue issue in objCustomers.ValidationIssues)
+                                    {
+                                        sbErrorMessage.Append(issue.Message);
+                                        sbErrorMessage.AppendLine();
+                                    }
+                                }
                             }                                     
 
                         }
