@@ -216,14 +216,14 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
 
         /// <summary>
         /// Returns a new contact for the row, or null when its booth contact id is already in the
-        /// list. A null id is read as 0, and a 0 id skips the duplicate check, so id-less rows are
-        /// added every time.
+        /// list. A null id is read as 0 and checked like any other id, so id-less rows give one
+        /// contact.
         /// </summary>
         MobileXbtContact BuildContact(EntityCollection<MobileXbtContact> xbtContactList, DataRow pRow)
         {
             MobileXbtContact contactItem = null;
             long? xbtBoothContactID = pRow["ORDER_XBT_BOOTH_CONTACT_ID"] == DBNull.Value ? 0 : Convert.ToInt64(pRow["ORDER_XBT_BOOTH_CONTACT_ID"].ToString());
-            if (xbtBoothContactID > 0 && (xbtContactList != null && xbtContactList.Count > 0))
+            if (xbtContactList != null && xbtContactList.Count > 0)
             {
                 contactItem = xbtContactList.Where(c => c.ID == xbtBoothContactID).FirstOrDefault();
                 if (contactItem == null)
@@ -259,13 +259,13 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
         }
         /// <summary>
         /// Returns a new product for the row, or null when its booth product id is already in the
-        /// list. A null or 0 id always yields a new product, the same as for contacts.
+        /// list. A null id is read as 0 and checked like any other id, the same as for contacts.
         /// </summary>
         MobileXbtProduct BuildProduct(EntityCollection<MobileXbtProduct> xbtProductList, DataRow pRow)
         {
             MobileXbtProduct productItem = null;
             long? xbtBoothproductID = pRow["ORDER_XBT_BOOTH_PRODUCT_ID"] == DBNull.Value ? 0 : Convert.ToInt64(pRow["ORDER_XBT_BOOTH_PRODUCT_ID"].ToString());
-            if (xbtBoothproductID > 0 && (xbtProductList != null && xbtProductList.Count > 0))
+            if (xbtProductList != null && xbtProductList.Count > 0)
             {
                 productItem = xbtProductList.Where(f => f.ID == xbtBoothproductID).FirstOrDefault();
                 if (productItem == null)
