@@ -39,6 +39,11 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
             return false;
         }
 
+        private static string GetCacheKey(MobileGetExhibitorDataInput dataInput)
+        {
+            return string.Format("{0}|{1}|{2}|{3}|{4}|{5:o}", dataInput.XbtID, dataInput.XbtParentProduct, dataInput.XbtProductCode, dataInput.StartIndex, dataInput.ItemsPerPage, dataInput.LastAccessDate);
+        }
+
         public BusinessEntity DoProcess(IBocStateProvider StateMgr, BusinessEntity o)
         {
             int opCount = 0;
@@ -49,9 +54,9 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
 
                 _logger.Debug(string.Format("{0}Inside 'DoProcess method of MobileGetExhibitorData' Service Operation{0}=============================", Environment.NewLine));
 
-                // The cache key is the show ID alone, so one cached response is shared by every
-                // request for that show until it expires.
-                response = (MobileGetExhibitorDataOutput1)HttpContext.Current.Cache.Get(dataInput.XbtID.ToString());
+                // The cache key combines the show ID with every other input, so one cached response
+                // is shared only by requests with identical inputs until it expires.
+                response = (MobileGetExhibitorDataOutput1)HttpContext.Current.Cache.Get(GetCacheKey(dataInput));
                 if (response != null)
                 {
                     return response;
@@ -91,7 +96,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
             if (ContextCacheEnabled())
             {
                 HttpContext.Current.Cache.Insert(
-                    dataInput.XbtID.ToString(),
+                    GetCacheKey(dataInput),
                     response,
                     null,
                     DateTime.UtcNow.AddHours(4),
