@@ -50,12 +50,11 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
             int RecordCount = 0;
             MobileGetExhibitorListingOutput1 exhibitorData;
             MobileGetExhibitorListingInput exhibitListingInput = (MobileGetExhibitorListingInput)o;
-            // The cache key holds only the exhibition id, for example
-            // "MobileGetExhibitorListing:1234". Start index, page size, parent product, product
-            // code and last access date are not part of it, so any later call for the same
-            // exhibition within four hours gets the first cached page, whatever paging it asks
-            // for.
-            var _lookUpKey = string.Format("{0}:{1}", "MobileGetExhibitorListing", exhibitListingInput.XbtID.ToString());
+            // The cache key holds the exhibition id, parent product, product code, start index,
+            // page size and last access date, so each distinct request is cached separately.
+            var _lookUpKey = string.Format("{0}:{1}:{2}:{3}:{4}:{5}:{6}", "MobileGetExhibitorListing", exhibitListingInput.XbtID.ToString(),
+                                            exhibitListingInput.XbtParentProduct, exhibitListingInput.XbtProductCode, exhibitListingInput.StartIndex,
+                                            exhibitListingInput.ItemsPerPage, exhibitListingInput.LastAccessDate.HasValue ? exhibitListingInput.LastAccessDate.Value.Ticks.ToString() : string.Empty);
             try
             {
                 _logger.Debug(string.Format("{0}Inside 'DoProcess method of MobileGetExhibitorData' Service Operation{0}=============================", Environment.NewLine));
