@@ -209,8 +209,8 @@
                         iEvent.YourPrice = iEvent.Price;
                     }
 
-                    iEvent.UTCStartDateTime = iEvent.StartDateTime.Value.ConvertFromTimeZoneToUTC(uTCEndDateTime);
-                    iEvent.UTCEndDateTime = iEvent.EndDateTime.Value.ConvertFromTimeZoneToUTC(uTCEndDateTime);
+                    if (iEvent.StartDateTime.HasValue) iEvent.UTCStartDateTime = iEvent.StartDateTime.Value.ConvertFromTimeZoneToUTC(uTCEndDateTime);
+                    if (iEvent.EndDateTime.HasValue) iEvent.UTCEndDateTime = iEvent.EndDateTime.Value.ConvertFromTimeZoneToUTC(uTCEndDateTime);
 
                     if (iEvent.IsConference == true)
                     {
