@@ -285,6 +285,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                     // Every track name is followed by ", ", and the trailing separator is removed
                     // after the loop. For example, two tracks give "Keynote, Lab".
                     iEvent.ConferenceTracks += sessionTrack + ", ";
+                    IApplicationCode trackCode = CALNENIX.API.CachedApplicationData.ApplicationDataCache.get_ApplicationCode("MTG", "SESSION_TRACK", sessionTrackRow["session_track_code"].GetNullAsEmptyString());
                     if (iEvent.ConferenceTrackList.IsNull())
                     {
                         //One to many mapping(ConferenceTrackList)
@@ -292,7 +293,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                     {
                         ConferenceTrackList = iEvent,
                         Tracks = sessionTrackRow["session_track_code"].GetNullAsEmptyString(),
-                        Descr = CALNENIX.API.CachedApplicationData.ApplicationDataCache.get_ApplicationCode("MTG","SESSION_TRACK",sessionTrackRow["session_track_code"].GetNullAsEmptyString()).Description
+                        Descr = trackCode != null ? trackCode.Description : string.Empty
                     }};
                     }
                     else
@@ -301,7 +302,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                         {
                             ConferenceTrackList = iEvent,
                             Tracks = sessionTrackRow["session_track_code"].GetNullAsEmptyString(),
-                            Descr = CALNENIX.API.CachedApplicationData.ApplicationDataCache.get_ApplicationCode("MTG","SESSION_TRACK",sessionTrackRow["session_track_code"].GetNullAsEmptyString()).Description
+                            Descr = trackCode != null ? trackCode.Description : string.Empty
                         });
                     }
 
