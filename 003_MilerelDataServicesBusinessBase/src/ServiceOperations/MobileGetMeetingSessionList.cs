@@ -120,6 +120,12 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
             return timeZoneId;
         }
 
+        private static string GetTrackDescription(string trackCode)
+        {
+            IApplicationCode trackData = ApplicationDataCache.ApplicationCode("MTG", "SESSION_TRACK", trackCode);
+            return trackData != null ? trackData.Description : string.Empty;
+        }
+
         /// <summary>
         /// Get SP Request
         /// </summary>
@@ -220,7 +226,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                         MainEntity.Track = new System.Data.Objects.DataClasses.EntityCollection<MobileTracks>{new MobileTracks
                                  {
                                       Tracks = oRow["session_track_code"].GetNullAsEmptyString(),
-                                      Descr =  ApplicationDataCache.ApplicationCode("MTG", "SESSION_TRACK", oRow["session_track_code"].GetNullAsEmptyString()).Description
+                                      Descr =  GetTrackDescription(oRow["session_track_code"].GetNullAsEmptyString())
                                  }}; 
                     }
 
@@ -273,7 +279,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                         MainEntity.Track.Add(new MobileTracks
                         {
                             Tracks = oRow["session_track_code"].GetNullAsEmptyString(),
-                            Descr = ApplicationDataCache.ApplicationCode("MTG", "SESSION_TRACK", oRow["session_track_code"].GetNullAsEmptyString()).Description
+                            Descr = GetTrackDescription(oRow["session_track_code"].GetNullAsEmptyString())
                         }); 
                     }
 
