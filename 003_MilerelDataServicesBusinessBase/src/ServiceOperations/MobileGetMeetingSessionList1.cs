@@ -89,10 +89,10 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                 // The sub customer id defaults to 0 when it is not supplied.
                 qrs = GetQRS(input.MasterCustomerId, input.SubCustomerId.GetValueOrDefault(0), input.QualifiedRateStructure);
 
-                // The key is the meeting id and the rate structure joined by a colon; meeting 42
-                // with structure "X" gives "42:X". Nothing else from the input is part of the key,
-                // so every request for that pair reads the same cached result.
-                cachekey = string.Format("{0}:{1}", input.MeetingID, qrs);
+                // The key is the meeting id, the rate structure, the page start, the page size, the
+                // member flag, the session date and the last access date joined by colons, so only
+                // requests that agree on all of these read the same cached result.
+                cachekey = string.Format("{0}:{1}:{2}:{3}:{4}:{5:o}:{6:o}", input.MeetingID, qrs, input.StartIndex, input.ItemsPerPage, isMember, input.SessionDate, input.LastAccessDate);
                 // A miss returns null, and the cast keeps it null, so the check below tells a hit
                 // from a miss.
                 output = (MobileGetMeetingSessionListOutput1)HttpContext.Current.Cache.Get(cachekey);
@@ -200,6 +200,12 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
             return timeZoneId;
         }
 
+        private string GetTrackDescription(string trackCode)
+        {
+            IApplicationCode applicationCode = ApplicationDataCache.ApplicationCode("MTG", "SESSION_TRACK", trackCode);
+            return applicationCode == null ? string.Empty : applicationCode.Description;
+        }
+
         /// <summary>
         /// Missing numeric inputs are sent as 0 and missing dates as DateTime.MinValue, so the
         /// procedure always receives every parameter.
@@ -304,7 +310,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                                 new MobileTracks1()
                                 {
                                     Tracks = oRow["session_track_code"].GetNullAsEmptyString(),
-                                    Descr =  ApplicationDataCache.ApplicationCode("MTG", "SESSION_TRACK", oRow["session_track_code"].GetNullAsEmptyString()).Description
+                                    Descr =  GetTrackDescription(oRow["session_track_code"].GetNullAsEmptyString())
                                 }
                             }
                         };
@@ -370,7 +376,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                         oSessionData.Track.Add(new MobileTracks1()
                         {
                             Tracks = oRow["session_track_code"].GetNullAsEmptyString(),
-                            Descr = ApplicationDataCache.ApplicationCode("MTG", "SESSION_TRACK", oRow["session_track_code"].GetNullAsEmptyString()).Description
+                            Descr = GetTrackDescription(oRow["session_track_code"].GetNullAsEmptyString())
                         });
                     }
 
