@@ -108,6 +108,11 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                 scords.Add(cords);
                 scords.Add(cords2);
                 obj.FloorPlan =  new System.Data.Objects.DataClasses.EntityCollection<MobileFloorPlan>() { new MobileFloorPlan() { Room = obj.Location, Image = "test.png", Coords =  scords} };
+                var existing = resultEntityCollection.FirstOrDefault(s => s.SessionID == obj.SessionID);
+                if (existing != null)
+                {
+                    obj = existing;
+                }
                 mcid = dr["master_customer_id"].GetNullAsEmptyString();
                 if (!string.IsNullOrEmpty(mcid))
                 {
@@ -129,7 +134,10 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                         });
                     }
                 }
-                resultEntityCollection.Add(obj);
+                if (existing == null)
+                {
+                    resultEntityCollection.Add(obj);
+                }
             }
             return resultEntityCollection;
         }
