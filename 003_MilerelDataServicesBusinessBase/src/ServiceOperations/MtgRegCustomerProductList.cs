@@ -135,10 +135,9 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                 if (alreadyRegisterMeetingInfo.Tables.Count > 0 && alreadyRegisterMeetingInfo.Tables[0].Rows.Count == 1)
                 {
                     // The stored amount and rate structure are kept only when the ship-to customer
-                    // is the ordering customer. A null ShipSubCustomerID never equals
-                    // SubCustomerID, so it takes the else branch even though the ship-to id
-                    // defaulted to the orderer.
-                    if (string.Equals(meeitingCustomerProductApiInput.MasterCustomerID, meeitingCustomerProductApiInput.ShipMasterCustomerID, StringComparison.InvariantCultureIgnoreCase) && meeitingCustomerProductApiInput.SubCustomerID == meeitingCustomerProductApiInput.ShipSubCustomerID)
+                    // is the ordering customer. The resolved ship-to ids are compared, so ids that
+                    // defaulted to the orderer count as the same customer.
+                    if (string.Equals(masterCustomerId, shipMasterCustomerId, StringComparison.InvariantCultureIgnoreCase) && subCustomerId == shipSubCustomerId)
                     {
                         output.OrderAmount = Convert.ToDecimal(alreadyRegisterMeetingInfo.Tables[0].Rows[0]["ACTUAL_TOTAL_AMOUNT"]);
                         output.OrderRateStructure = alreadyRegisterMeetingInfo.Tables[0].Rows[0]["RATE_STRUCTURE"].GetNullAsEmptyString();
