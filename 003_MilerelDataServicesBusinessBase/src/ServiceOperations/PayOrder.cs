@@ -60,8 +60,11 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                 }
 
                 decimal retBalAmt = 0;
-                retBalAmt = ShoppingCartHelper.GetOrderActualBalace(retOMCollection[0], true);
-                if (p.AddCCToOrderLine == true && retBalAmt == 0)
+                if (retOMCollection != null)
+                {
+                    retBalAmt = ShoppingCartHelper.GetOrderActualBalace(retOMCollection[0], true);
+                }
+                if (p.AddCCToOrderLine == true && retOMCollection != null && retBalAmt == 0)
                 {
                     retVal = false;
                 }
@@ -139,7 +142,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                         }
                     }
                 }
-                if (!retOMCollection.Save())
+                if (retOMCollection != null && !retOMCollection.Save())
                 {
                     if (retOMCollection[0].ValidationIssues.Count > 0)
                     {
