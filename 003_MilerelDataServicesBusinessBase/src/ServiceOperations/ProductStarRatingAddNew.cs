@@ -34,11 +34,11 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
 
             if (p.SubCustomerId >= 0)
             {
-                newPr.FlaggedBySubCustomerId = (int)p.SubCustomerId;
+                newPr.ReviewerSubCustomerId = (int)p.SubCustomerId;
             }
             else
             {
-                newPr.FlaggedBySubCustomerId = 0;
+                newPr.ReviewerSubCustomerId = 0;
             }
             newPr.StarRating = p.StarRating.Value;
             newPr.Comments = p.Comments;
