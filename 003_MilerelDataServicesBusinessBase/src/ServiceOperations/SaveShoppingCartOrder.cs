@@ -290,12 +290,12 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                                 {
                                     if (!master.AutoAdjust())
                                     {
-                                        _logger.Debug("could not adjust receipt due {0} to :", ValidationHelpers.GetValidationMessage(receipts.ValidationIssues));
-                                        foreach (IIssue issue in receipts.ValidationIssues)
+                                        _logger.Debug("could not adjust receipt due {0} to :", ValidationHelpers.GetValidationMessage(masters.ValidationIssues));
+                                        foreach (IIssue issue in masters.ValidationIssues)
                                         {
                                             if (issue.Message.Contains("Registration for the registered meeting or session is full. The registration cannot be processed"))
                                             {
-                                                ValidationHelpers.TransformValidationIssuesToEntitySet(receipts.ValidationIssues, output.CreateOrderVI, "Payment");
+                                                ValidationHelpers.TransformValidationIssuesToEntitySet(masters.ValidationIssues, output.CreateOrderVI, "Payment");
                                                 masters.Fill(master.OrderNumber);
                                                 master = masters[0];
                                                 master.CancelOrder(0);
