@@ -135,7 +135,8 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
 
                     if (structureIdx == 0)  //First Rate_Structure,lowest sort order rate code is default
                     {
-                        lowestSortOrder_RateCode = YourPriceItems[rateCodeIdx].RateCode; //YourPriceItems are already sorted by lowest sort order
+                        if (rateCodeIdx == 0)
+                            lowestSortOrder_RateCode = YourPriceItems[rateCodeIdx].RateCode; //YourPriceItems are already sorted by lowest sort order
                     }
                     else
                     {
