@@ -21,6 +21,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
             GeneralStringOutput results = null;
 
             results = new GeneralStringOutput();
+            bool saved = true;
 
             try
             {
@@ -59,8 +60,11 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                     tributeDetail.TributeAcknowledgementToCompanyName = input.TributeAcknowledgementToCompanyName;
                     tributeDetail.TributeMessage = input.TributeMessage;
                     tributeDetail.IsAddressValidated = tributeInput.OverrideValidation.GetValueOrDefault(false);
+                    saved = ValidationHelpers.SaveBusinessObjectCollection(orderFundRaisingDetails);
+                    if (!saved)
+                        break;
                 }
-                if(ValidationHelpers.SaveBusinessObjectCollection(orderFundRaisingDetails))
+                if(saved)
                     {
                         results.ReturnValue = "The Records save sucessfully.";
                     }
@@ -68,6 +72,13 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                    {
                       results.ReturnValue = orderFundRaisingDetails.ValidationIssues[0].Message;
                    }
+                    else if (!saved)
+                    {
+                        string messages = string.Empty;
+                        for (int i = 0; i < orderFundRaisingDetails.ValidationIssues.Count; i++)
+                            messages += orderFundRaisingDetails.ValidationIssues[i].Message + " ";
+                        throw ValidationHelpers.CreateException(messages.Trim());
+                    }
              
                 return results;
             }
