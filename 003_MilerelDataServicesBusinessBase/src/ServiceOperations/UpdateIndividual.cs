@@ -35,6 +35,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                 SaveCustomerOutput output = new SaveCustomerOutput();
                 output.MasterCustomerId = customers[0].MasterCustomerId;
                 output.SubCustomerId = customers[0].SubCustomerId;
+                output.operationResult = true;
                 return output;
             }
             else
@@ -58,6 +59,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                     SaveCustomerOutput output = new SaveCustomerOutput();
                     output.MasterCustomerId = customers[0].MasterCustomerId;
                     output.SubCustomerId = customers[0].SubCustomerId;
+                    output.operationResult = true;
                     return output;
                 }
                 else
