@@ -94,7 +94,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
             }
 
 
-            Output.operationResult = true;
+            Output.operationResult = iCustomers.Count > 0;
 
             return Output;
 
