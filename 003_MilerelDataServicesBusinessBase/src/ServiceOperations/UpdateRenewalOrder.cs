@@ -248,11 +248,12 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                 foreach (var zipLinkedProduct in zipLinkedProducts)
                 {
                     // Adds only chapters that have a product id and are not already in the chapter
-                    // list collected at the start under this membership line, such as an
-                    // always-renew chapter kept above.
+                    // list collected at the start under this membership line and not deleted above,
+                    // such as an always-renew chapter kept above.
                     if (zipLinkedProduct.ChapterProductId.HasValue &&
                         chapters.FirstOrDefault(x => x.ProductId == zipLinkedProduct.ChapterProductId &&
-                                                     x.RelatedLineNumber == orderDetail.OrderLineNumber) == null)
+                                                     x.RelatedLineNumber == orderDetail.OrderLineNumber &&
+                                                     !chaptersToDelete.Contains(x.OrderLineNumber)) == null)
                     {
                         orderMaster.AddComponent(zipLinkedProduct.ChapterProductId.Value, orderDetail.OrderLineNumber);
                     }
