@@ -101,7 +101,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
 
                 if (!response.IsNull())
                 {
-                    Helpers.SvcSSOClient.Current.SSOCustomerUpdateEmailbyUsername(input.VendorUsername, input.VendorPassword,
+                    Helpers.SvcSSOClient.Current.SSOCustomerUpdateUsername(input.VendorUsername, input.VendorPassword,
                         input.CustomerEmailAddress, input.OldUserName);
                 }
 
