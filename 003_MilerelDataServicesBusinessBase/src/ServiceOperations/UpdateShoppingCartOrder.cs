@@ -22,7 +22,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
             //Set Shipvia As well for sub-lines
             setProperty("ShipViaCode", ShipViaCode, oSubLine, false);
 
-            List<IOrderDetail> subLines = master.Details.Cast<IOrderDetail>().Where(detail => detail.RelatedLineNumber == oSubLine.OrderLineNumber && detail.IsNewObjectFlag).ToList();
+            List<IOrderDetail> subLines = master.Details.Cast<IOrderDetail>().Where(detail => detail.RelatedLineNumber == oSubLine.OrderLineNumber && detail.OrderLineNumber != detail.RelatedLineNumber && detail.IsNewObjectFlag).ToList();
 
             if (subLines.Count > 0)
             {
