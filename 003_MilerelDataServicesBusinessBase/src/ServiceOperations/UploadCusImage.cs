@@ -172,6 +172,13 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
             string actualFileName = fileNameKey.Substring(fileNameKey.IndexOf("_") + 1); // the real name     
             string serverRoot = Milerel.DataServices.Common.Helpers.Utils.GetDataServicesFileUploadPath();
 
+            string fullPath = Path.GetFullPath(Path.Combine(serverRoot, key, actualFileName));
+            string rootPath = Path.GetFullPath(serverRoot).TrimEnd(Path.DirectorySeparatorChar, Path.AltDirectorySeparatorChar) + Path.DirectorySeparatorChar;
+            if (Path.GetFileName(actualFileName) != actualFileName || !fullPath.StartsWith(rootPath, StringComparison.OrdinalIgnoreCase))
+            {
+                throw ValidationHelpers.CreateException(string.Format(InvalidFileNameMessage, fileNameKey));
+            }
+
             return Path.Combine(serverRoot, key, actualFileName);
         }
 
