@@ -110,7 +110,7 @@ namespace Milerel.DataServices.Business.BaseShadow.Base.ServiceOperations
                 if (alreadyRegisteredMeetingInfoDs.Tables.Count > 0 && alreadyRegisteredMeetingInfoDs.Tables[0].Rows.Count == 1)
                 {
 
-                    if (String.Equals(input.MasterCustomerID, input.ShipMasterCustomerID, StringComparison.InvariantCultureIgnoreCase) && input.SubCustomerID == input.ShipSubCustomerID)
+                    if (String.Equals(input.MasterCustomerID, masterCustomerID, StringComparison.InvariantCultureIgnoreCase) && input.SubCustomerID == subCustomerID)
                     {
                         output.OrderAmount = Convert.ToDecimal(alreadyRegisteredMeetingInfoDs.Tables[0].Rows[0]["ACTUAL_TOTAL_AMOUNT"]);
                         output.OrderRateStructure = alreadyRegisteredMeetingInfoDs.Tables[0].Rows[0]["RATE_STRUCTURE"].GetNullAsEmptyString();
