@@ -22,7 +22,7 @@ namespace Milerel.DataServices.Business.Base.DTOs
         /// SOAP-encoded mappings.
         /// </summary>
         [XmlArray("ExhibitorList")]
-        [XmlArrayItem(ElementName = "MobileExhibitorListing", Type = typeof(MobileGetExhibitorDataClass))]
+        [XmlArrayItem(ElementName = "MobileExhibitorListing", Type = typeof(MobileExhibitorListing))]
         [DataMember]
         [SoapIgnore]
         public List<MobileExhibitorListing> ExhibitorList { get; set; }
