@@ -13,10 +13,13 @@ namespace Milerel.DataServices.Business.Base.Helpers
         public static T GetOrAdd<T>(string key, Func<T> addFunc)
         {
             object cachedObject;
-            // The first read happens outside the lock, for speed when the key is already cached.
-            if (cache.TryGetValue(key, out cachedObject))
+            // The first read also happens under the lock, because another thread may be resizing the dictionary.
+            lock (cache)
             {
-                return (T)cachedObject;
+                if (cache.TryGetValue(key, out cachedObject))
+                {
+                    return (T)cachedObject;
+                }
             }
 
             lock (cache)
