@@ -1558,9 +1558,9 @@ namespace Milerel.DataServices.Business.Base.Helpers
                     BindingList<IBusinessObject> iBusinessObjects = (BindingList<IBusinessObject>)webProductInfos;
                     Collection<IBusinessObject> businesList = iBusinessObjects;
 
-                    // With only one row no listing items are built, and the output keeps its empty
-                    // ListingItems while TotalCount is 1.
-                    if (businesList.Count > 1)
+                    // When the cache returns no products, no listing items are built and the
+                    // output keeps its empty ListingItems.
+                    if (businesList.Count > 0)
                     {
                         IOrderedEnumerable<IBusinessObject> prodList;
                         if (SortAscending)
@@ -1619,10 +1619,9 @@ namespace Milerel.DataServices.Business.Base.Helpers
                     else if (pView.YourSaleEndDate >= ServerDateTime.Date)
                         meetingDetail.SalePriceEndDate = pView.YourSaleEndDate;
 
-                    // The symbol test uses the original argument, so a null currency, priced in
-                    // the base currency above, gets a looked-up symbol instead of the cached base
+                    // A null currency, priced in the base currency above, gets the cached base
                     // symbol.
-                    if (requestedCurrencyCode == BaseCurrency)
+                    if ((requestedCurrencyCode ?? BaseCurrency) == BaseCurrency)
                         meetingDetail.CurrencySymbol = BaseCurrencySymbol;
                     else
                         meetingDetail.CurrencySymbol = GetCurrencySymbol(requestedCurrencyCode);
@@ -1882,9 +1881,9 @@ namespace Milerel.DataServices.Business.Base.Helpers
                     // Changing Datatable to a list for easier filtering. Temporarily in the non-common space
                     List<string> products = queryResult.DataSet.Tables[1].AsEnumerable().Select(x => x["PRODUCT_ID"].ToString()).ToList();
 
-                    // The list and member rate structures are read from the new detail object, not
-                    // from the configured properties used everywhere else.
-                    ITmarWebProductViewList webProducts = ApplicationDataCache.GetWebEnabledProductsWithPriceFromCache(products.ToArray(), rateStructures.Trim().Split(new char[] { ',' }, StringSplitOptions.RemoveEmptyEntries), currencyCode, BaseCurrency, productDetailsOutput.ListRateStructure, productDetailsOutput.MemberRateStructure);
+                    // The list and member rate structures come from the configured properties used
+                    // everywhere else.
+                    ITmarWebProductViewList webProducts = ApplicationDataCache.GetWebEnabledProductsWithPriceFromCache(products.ToArray(), rateStructures.Trim().Split(new char[] { ',' }, StringSplitOptions.RemoveEmptyEntries), currencyCode, BaseCurrency, ListRateStructure, MemberRateStructure);
 
                     for (int i = 0; i < rows.Count; i++)
                     {
