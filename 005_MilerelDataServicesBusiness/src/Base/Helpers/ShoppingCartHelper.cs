@@ -491,7 +491,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
                 }
                 
                 ////Read Employer
-                if (master.ShipToCustomer.LiveRelationships != null )
+                if (master.ShipToCustomer != null && master.ShipToCustomer.LiveRelationships != null )
                 {
                     output.EmployerList = new EntityCollection<DataModel.EmployerDetail>();
                     // Only employment relationships where the related party is the employer are
@@ -957,7 +957,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
 
             tmpDetail.HidePaypalOption  = !detail.IsEligibleForPaypalPaymentOption;
 
-            tmpDetail.IsDonationProduct =(detail.Subsystem =="FND" || detail.Product.IsDonationFlag);
+            tmpDetail.IsDonationProduct =(detail.Subsystem =="FND" || (detail.Product != null && detail.Product.IsDonationFlag));
             _logger.Debug(@"adding components to the line");
 
             if (!string.IsNullOrEmpty(detail.ShipViaCodeString))
