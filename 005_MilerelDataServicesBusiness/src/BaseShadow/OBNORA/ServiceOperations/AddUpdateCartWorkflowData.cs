@@ -61,6 +61,8 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
 					request.UpdateParameters.Add("WEB_SHOPPING_CART_ITEM_WORKFLOW", "WEB_SHOPPING_CART_ITEM_ID", "pWEB_SHOPPING_CART_ITEM_ID", shoppingCartItemId);
 					request.UpdateParameters.Add("WEB_SHOPPING_CART_ITEM_WORKFLOW", "MODOPER", "pMODOPER", modOper);
 					request.QueryParameters.Add("WEB_SHOPPING_CART_ITEM_WORKFLOW", "WORKFLOW_ID", "pWORKFLOW_ID", webShoppingCartItemWorkflows[0].WorkflowId);
+					request.QueryParameters.Add("WEB_SHOPPING_CART_ITEM_WORKFLOW", "WORKFLOW_NAME", "pWORKFLOW_NAME", workflowName);
+					request.QueryParameters.Add("WEB_SHOPPING_CART_ITEM_WORKFLOW", "WEB_SHOPPING_CART_ITEM_ID", "pQRY_WEB_SHOPPING_CART_ITEM_ID", webShoppingCartItemWorkflows[0].WebShoppingCartItemId);
 					requests.Add(new QueryRequest(request));
 #endregion
 				}
