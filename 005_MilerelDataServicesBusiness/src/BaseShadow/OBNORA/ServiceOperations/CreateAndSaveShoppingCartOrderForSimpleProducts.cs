@@ -124,7 +124,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                 }
             }
 
-            // CreateCustomer always returns true, so status here only reflects the save further
+            // CreateCustomer always returns true, so status here is decided by the checks further
             // down.
             if (customers == null || customers.Count == 0)
             {
@@ -135,6 +135,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
             if (customers == null || customers.Count == 0)
             {
                 _logger.Error("Unable to create/retrieve customer");
+                status = false;
             }
             else
             {
@@ -293,6 +294,11 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
             {
                 customers = (ICustomers)cus;
                 status = UpdateCustomer(input, customers);
+                if (status && _customerFromMilerelDatabase)
+                {
+                    customers = PerformDuplicateCheck(customers);
+                    customers[0].SSOCustomerTokenNeeded = false;
+                }
             }
 
             return status;
@@ -472,7 +478,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                                     newCcInfo.ReceiptTypeCodeString = receipt.ReceiptTypeCodeString;
                                     newCcInfo.CCReferenceDecrypted = receipt.CCReferenceDecrypted;
                                     newCcInfo.CCExpirationDate = receipt.CCExpirationDate;
-                                    newCcInfo.Cvv2Number = receipt.Cvv2Number;
+                                    newCcInfo.Cvv2Number = string.Empty;
                                     newCcInfo.CCName = receipt.CCName;
                                     newCcInfo.CCAddress1 = receipt.CCAddress1;
                                     newCcInfo.CCCity = receipt.CCCity;
@@ -626,8 +632,8 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                 }
                 ValidationHelpers.RemovePropertyMissingIssues(customers.ValidationIssues);
                 // A customer that is already from the database skips the duplicate check. The
-                // result is assigned only to the local parameter, so the caller's collection is
-                // unchanged.
+                // result is assigned only to the local parameter, so RetrieveCustomerFromSessionState
+                // repeats the check to take it.
                 if (!_customerFromMilerelDatabase)
                 {
                     customers = PerformDuplicateCheck(customers);
