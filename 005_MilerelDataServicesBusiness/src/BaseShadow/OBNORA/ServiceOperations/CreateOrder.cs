@@ -61,16 +61,18 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                      orderMaster.AddSubProduct(subOrderLineParam.ProductId, orderLineNumber);
                      detail = (IOrderDetail)orderMaster.Details.FindObject("OrderLineNUmber", nextOrderLineNumber);
 
+                     string subLineShipVia = orderLineShipVia;
                      if (!string.IsNullOrEmpty(subOrderLineParam.ShipViaCode))
-                         orderLineShipVia = subOrderLineParam.ShipViaCode;
+                         subLineShipVia = subOrderLineParam.ShipViaCode;
 
+                     string subLineRateCode = orderLineRateCode;
                      if (!string.IsNullOrEmpty(subOrderLineParam.RateCode))
-                         orderLineRateCode = subOrderLineParam.RateCode;
+                         subLineRateCode = subOrderLineParam.RateCode;
 
                      SetOrderLineSpecifics(detail, subOrderLineParam.ProductId, subOrderLineParam.Quantity,
                          subOrderLineParam.ShipMasterCustomerID, subOrderLineParam.ShipSubCustomerID, subOrderLineParam.ShipAddressID, subOrderLineParam.ShipAddressTypeCode,
-                         subOrderLineParam.RateStructure, orderLineRateCode, subOrderLineParam.BeginDate, subOrderLineParam.EndDate, subOrderLineParam.CouponCode,
-                         orderLineShipVia, subOrderLineParam.DiscountCode, subOrderLineParam.MarketCode, subOrderLineParam.ListCode, subOrderLineParam.KeyCode,
+                         subOrderLineParam.RateStructure, subLineRateCode, subOrderLineParam.BeginDate, subOrderLineParam.EndDate, subOrderLineParam.CouponCode,
+                         subLineShipVia, subOrderLineParam.DiscountCode, subOrderLineParam.MarketCode, subOrderLineParam.ListCode, subOrderLineParam.KeyCode,
                          subOrderLineParam.DiscountAmount, subOrderLineParam.ShippingAmount, subOrderLineParam.BaseUnitPrice, subOrderLineParam.AllowBackOrder);
 
                  }
