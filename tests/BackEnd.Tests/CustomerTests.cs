@@ -55,12 +55,12 @@ namespace BackEnd.Tests
         [Fact]
         public void GetCusCertificationDetails_lists_requirements_with_their_options_and_refuses_an_unknown_application()
         {
-            var input = new GetCusCertificationDetailsInput { MasterCustomerId = Dana, CertificationCode = "CPA", ApplicationDate = new DateTime(2025, 3, 1) };
+            var input = new GetCusCertificationDetailsInput { MasterCustomerId = Dana, CertificationId = 71, CertificationCode = "CPA", ApplicationDate = new DateTime(2025, 3, 1) };
             var output = (CrtCusCertificationInfo)Program.Run("GetCusCertificationDetails", input);
             Assert.Equal(new[] { "R1", "R2", "R3" }, output.Requirements.Select(r => r.RequirementId));
             Assert.Equal(new[] { 2, 1, 0 }, output.Requirements.Select(r => r.Details.Count));
 
-            input.ApplicationDate = new DateTime(2025, 3, 2);
+            input.CertificationId = 73;
             Assert.Throws<DataServiceException>(() => Program.Run("GetCusCertificationDetails", input));
         }
 

@@ -45,8 +45,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
         }
 
         /// <summary>
-        /// Finds the certification by master and sub customer, certification code and application
-        /// date. It does not look it up by certification ID.
+        /// Finds the certification by master and sub customer and certification ID.
         /// </summary>
         private ICertificationCustomerCertification GetCertification(GetCusCertificationDetailsInput input)
         {
@@ -57,18 +56,15 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                 NamespaceEnum.Certification,
                 "CertificationCustomerCertifications");
             certifications.Filter.Add("MasterCustomerId", input.MasterCustomerId);
-            // Filter values are passed as strings, so the ID and the date are converted with
-            // ToString. The date text therefore follows the current culture's format.
+            // Filter values are passed as strings, so the IDs are converted with ToString.
             certifications.Filter.Add("SubCustomerId", input.SubCustomerId.ToString());
-            certifications.Filter.Add("CertificationCode", input.CertificationCode);
-            certifications.Filter.Add("ApplicationDate", input.ApplicationDate.ToString());
+            certifications.Filter.Add("CertificationId", input.CertificationId.ToString());
             certifications.Fill();
 
             // Validate certification.
             if (certifications.Count != 1)
             {
-                // The message shows input.CertificationId, which is not one of the filter keys
-                // above.
+                // The message shows input.CertificationId, which is one of the filter keys above.
                 string errorMessage = string.Format(CertificationNotFoundErrorMsg, input.CertificationId, input.MasterCustomerId);
                 throw ValidationHelpers.CreateException(errorMessage);
             }
