@@ -36,7 +36,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
             IOrderDetailECDInfoList dcdOrderDetails = (IOrderDetailECDInfoList)CALNENIX.Global.GetCollection(
                 ProductHelpers.OrgId,
                 ProductHelpers.OrgUnitId,
-                NamespaceEnum.Bocs,
+                NamespaceEnum.OrderInfo,
                 "OrderDetailECDInfoList");
 
             // Only lines shipped to the given master and sub customer, in the ECD subsystem, with
