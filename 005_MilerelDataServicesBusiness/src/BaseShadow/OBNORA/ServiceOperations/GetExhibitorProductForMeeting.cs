@@ -36,7 +36,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                 var dataTable = queryResult.DataSet.Tables[0];
                 var row = dataTable.Rows[0];
 
-                output.ExhibitorProductId = row.IsDBNull() ? (int?)null : Convert.ToInt32(row["ProductID"]);
+                output.ExhibitorProductId = row.IsNull("ProductID") ? (int?)null : Convert.ToInt32(row["ProductID"]);
                 output.ParentProduct = (string)row["ParentProduct"];
                 output.ProductCode = (string)row["ProductCode"];
             }
