@@ -616,7 +616,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                     var specialInterestGroup = new RenewalSpecialInterestGroup
                     {
                         ProductName = orderDetail.Product.ShortName,
-                        Price = orderDetail.BaseUnitPrice,
+                        Price = orderDetail.DisplayUnitPrice,
                         PriceFormatted = GetFormattedPrice(orderDetail.DisplayUnitPrice, currencyConverter.CurrencyCode, currencyConverter.CurrencySymbol, currencyConverter.CurrencyPrecision),
                         ProductId = orderDetail.ProductId,
                         OrderLineNumber = orderDetail.OrderLineNumber
