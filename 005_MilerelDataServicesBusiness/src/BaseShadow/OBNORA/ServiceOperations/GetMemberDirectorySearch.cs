@@ -515,7 +515,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
             catch (Exception ex)
             {
                 _logger.ErrorException("Exception thrown inside GetMemberDirectorySearch.DoProcess - " + ex.Message, ex);
-                o = new GetMemberDirectoryStructureOutput { ErrorCode = "SVCERROR", ErrorMessage = "Exception thrown inside GetMemberDirectorySearch" + ex.Message + " " + (ex.InnerException != null ? ex.InnerException.Message : "") };
+                o = new GetMemberDirectorySearchOutput { ErrorCode = "SVCERROR", ErrorMessage = "Exception thrown inside GetMemberDirectorySearch" + ex.Message + " " + (ex.InnerException != null ? ex.InnerException.Message : "") };
                 return o;
             }
             return new GetMemberDirectorySearchOutput();
