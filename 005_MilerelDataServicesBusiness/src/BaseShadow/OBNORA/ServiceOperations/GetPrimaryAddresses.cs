@@ -37,7 +37,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
             {
                 objSQL.Append(" ADDRESS_STATUS_CODE <> 'BAD' AND ");
             }
-            if (input.ActiveOnly ?? false)
+            if (!string.IsNullOrWhiteSpace(input.RecordType))
             {
                 objSQL.Append("RECORD_TYPE = " + "'"+EscapeSql(input.RecordType)+"'" + " AND ");
             }
