@@ -345,7 +345,7 @@ namespace BackEnd.Tests
         {
             var output = Run<GetReportURLOutput>("GetReportURL", new GetReportURLInput { Name = "Dues Statement", Instance = true });
             Assert.Equal("http://127.0.0.1:8080/reports/OBNORA/OBNORA/Dues%20Statement?instance=Y", output.ReportURL);
-            Assert.Equal("Dues Statement", output.Status);
+            Assert.Equal("OK", output.Status);
         }
 
         static StoredProcedureRequest Request(string name, bool function, params string[] nameValues)

@@ -45,11 +45,11 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
 
             GetReportURLOutput getReportURLOutput = new GetReportURLOutput();
 
-            // ReportURL is set twice, so the report path from the interface is what the caller
-            // receives, and Status holds the report name rather than the status.
-            getReportURLOutput.ReportURL = reportURL;
-            getReportURLOutput.Status = reportName;
+            // ReportURL is set twice, so the generated address is what the caller
+            // receives, and Status holds the status from the interface.
             getReportURLOutput.ReportURL = reportPath;
+            getReportURLOutput.Status = status;
+            getReportURLOutput.ReportURL = reportURL;
             getReportURLOutput.OrgId = ProductHelpers.OrgId;
             getReportURLOutput.OrgUnitId = ProductHelpers.OrgUnitId;
 
