@@ -57,7 +57,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
 
                         if (!bSaveCartItemfalg)
                         {
-                            output.Result = false;
+                            output.Result = output.Result ?? false;
                         }
                         else
                         {
@@ -184,6 +184,8 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                     _logger.Trace("oBadges.ValidationIssues: " + _sbValOutput.ToString());
                     output.Message = _sbValOutput.ToString();
                 }
+                else
+                    output.Result = true;
                 
             }
             return _bSaveCartItemfalg;
@@ -279,6 +281,12 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                                         foreach (CALNENIX.API.Core.Validation.IIssue issue in oBadges.ValidationIssues)
                                             _sbValOutput.AppendLine(issue.Message);
                                         _logger.Trace("   -->  Meeting Badges.Validation Issues: " + _sbValOutput.ToString());
+                                        if (!result || oBadges.ValidationIssues.ErrorCount() > 0)
+                                            throw ValidationHelpers.CreateException("Meeting Badges.Validation Issues: " + _sbValOutput.ToString());
+                                    }
+                                    else if (!result)
+                                    {
+                                        throw ValidationHelpers.CreateException("Meeting Badgeitem save failed");
                                     }
                                     else
                                     {
@@ -318,6 +326,12 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                                             foreach (CALNENIX.API.Core.Validation.IIssue issue in oBadges.ValidationIssues)
                                                 _sbValOutput.AppendLine(issue.Message);
                                             _logger.Trace("   -->  Session Badges.Validation Issues: " + _sbValOutput.ToString());
+                                            if (!result || oBadges.ValidationIssues.ErrorCount() > 0)
+                                                throw ValidationHelpers.CreateException("Session Badges.Validation Issues: " + _sbValOutput.ToString());
+                                        }
+                                        else if (!result)
+                                        {
+                                            throw ValidationHelpers.CreateException("Session Badgeitem save failed");
                                         }
                                         else
                                         {
