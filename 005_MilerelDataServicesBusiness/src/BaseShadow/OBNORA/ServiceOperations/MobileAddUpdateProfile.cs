@@ -136,6 +136,15 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                                 }
                             }
                         }
+                        else
+                        {
+                            isDataValidationError = true;
+                            foreach (IIssue issue in customers.ValidationIssues)
+                            {
+                                sbIssueMessages.Append(issue.Message);
+                                sbIssueMessages.AppendLine();
+                            }
+                        }
                     }             
                 }
 
@@ -451,6 +460,8 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                             phoneNumber = formattedAddress.StartsWith( communication.PhoneCountryCode) ? formattedAddress.Substring(communication.PhoneCountryCode.Length) : formattedAddress;
                             communication.CountryCode = country;
                             structPhone = SplitPhoneNumber(communication.CountryCode, phoneNumber);
+                            if (structPhone.IsError)
+                                throw ValidationHelpers.CreateException(structPhone.ErrorMessage);
 
                             communication.PhoneCountryCode = structPhone.PhoneCountryCode;
                             communication.PhoneAreaCode = structPhone.AreaCode;
@@ -463,6 +474,8 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                 else        // To insert a new record
                 {
                     structPhone = SplitPhoneNumber(country, formattedAddress);
+                    if (structPhone.IsError)
+                        throw ValidationHelpers.CreateException(structPhone.ErrorMessage);
 
                     customerCommunication = pCustomers[0].Communications.AddNew();
                     customerCommunication.CommTypeCodeString = customerCommunication.CommTypeCode.List[commTypeCode].ToCodeObject().Code;
@@ -497,7 +510,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
             string DEFAULT_PHONE_STRUCTURE = "ALL";
             string strCleanPhoneNumber = string.Empty;
             string remainingPhoneNumber = string.Empty;
-            int areaCodeMaxLength = -1;
+            int areaCodeMaxLength = 0;
             IApplicationCountries countries = null;
             IApplicationCountry tempCountry = null;
             string[] phoneAndExt;
