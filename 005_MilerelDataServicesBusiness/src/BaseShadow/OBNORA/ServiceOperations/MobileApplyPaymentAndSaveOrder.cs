@@ -355,7 +355,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                     newOrderMasters.Save();
 
                     //perform post save validation of both orders and receipt
-                    if (newOrderMasters.ValidationIssues.Count == 0)
+                    if (newOrderMasters.ValidationIssues.ErrorCount() == 0)
                     {
                         if (newOrderMasters[0].Details[0].BaseTotalAmount > 0)
                         {
@@ -480,7 +480,10 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
             if (newOrderMasters.Count > 0 && newOrderMasters[0].Details.Count > 0)
             {
                 mobileApplyPaymentAndSaveOrderOutput.ProductName = newOrderMasters[0].Details[0].ProductDescription;
-                mobileApplyPaymentAndSaveOrderOutput.shipAddress = newOrderMasters[0].Details[0].ShipAddress.FormattedAddress;
+                if (newOrderMasters[0].Details[0].ShipAddressId > 0)
+                {
+                    mobileApplyPaymentAndSaveOrderOutput.shipAddress = newOrderMasters[0].Details[0].ShipAddress.FormattedAddress;
+                }
                 mobileApplyPaymentAndSaveOrderOutput.ShipAddressID = newOrderMasters[0].Details[0].ShipAddressId;
                 mobileApplyPaymentAndSaveOrderOutput.TotalAmount = newOrderMasters[0].Details[0].BaseTotalAmount;
                 mobileApplyPaymentAndSaveOrderOutput.TotalShipping = newOrderMasters[0].Details[0].BaseShipAmount;
