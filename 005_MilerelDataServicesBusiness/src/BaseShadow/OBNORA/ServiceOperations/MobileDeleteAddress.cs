@@ -102,8 +102,8 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                             {
                                 AddModOperHelper.SetAddModOper(customers, input);
 
-                                // A first save that fails with only non-error issues sets nothing
-                                // here, so the call still counts as a success.
+                                // A first save that fails with only non-error issues is reported
+                                // as a failure with the collection's validation issues.
                                 if (!customers.Save())
                                 {
                                     if (customers.ValidationIssues.ErrorCount() > 0)
@@ -127,6 +127,15 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                                                 strBuilder.Append(issue.Message);
                                                 strBuilder.AppendLine();
                                             }
+                                        }
+                                    }
+                                    else
+                                    {
+                                        isError = true;
+                                        foreach (CALNENIX.API.Core.Validation.IIssue issue in customers.ValidationIssues)
+                                        {
+                                            strBuilder.Append(issue.Message);
+                                            strBuilder.AppendLine();
                                         }
                                     }
                                 }
