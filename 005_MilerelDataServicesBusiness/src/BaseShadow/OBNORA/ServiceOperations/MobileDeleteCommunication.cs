@@ -102,8 +102,8 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                             customers[0].Communications.Remove(customerCommunication);
                             AddModOperHelper.SetAddModOper(customers, input);
 
-                            // As with address deletion, a first save that fails only on warnings
-                            // is treated as a success.
+                            // A first save that fails only on warnings is reported as a failure,
+                            // since the removal was not persisted.
                             if (!customers.Save())
                             {
                                 if (customers.ValidationIssues.ErrorCount() > 0)
@@ -128,6 +128,15 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                                             strBuilder.Append(issue.Message);
                                             strBuilder.AppendLine();
                                         }
+                                    }
+                                }
+                                else
+                                {
+                                    isError = true;
+                                    foreach (CALNENIX.API.Core.Validation.IIssue issue in customers.ValidationIssues)
+                                    {
+                                        strBuilder.Append(issue.Message);
+                                        strBuilder.AppendLine();
                                     }
                                 }
                             }
