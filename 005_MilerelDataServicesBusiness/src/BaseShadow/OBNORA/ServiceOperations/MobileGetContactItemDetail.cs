@@ -63,9 +63,8 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                 // detail or follow-ups is returned.
                 if (result.Success && result.DataSet.Tables != null && result.DataSet.Tables.Count > 0 && result.DataSet.Tables[0].Rows.Count > 0)
                 {
-                    // ActivityId.Value is read here without a null check, so a missing id throws
-                    // even though 0 was sent to the procedure.
-                    output = this.GenerateMobileContactDetail(input.ActivityId.Value, result.DataSet.Tables[0]);
+                    // A missing ActivityId is read as 0, the same value that was sent to the procedure.
+                    output = this.GenerateMobileContactDetail(input.ActivityId.HasValue ? input.ActivityId.Value : 0, result.DataSet.Tables[0]);
                 }
             }
             catch (Exception ex)
