@@ -40,9 +40,9 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                 // is reported as NoDataFound, including a failed call.
                 if (_response.Success && _response.DataSet.Tables.Count > 0 && _response.DataSet.Tables[0].Rows.Count > 0)
                 {
-                    // The access time is the server's local time formatted as a short time, with
-                    // no date part.
-                    output.StrAccessDateTime = DateTime.Now.ToShortTimeString();
+                    // The access time is the server's local time formatted with both its date and
+                    // time parts.
+                    output.StrAccessDateTime = DateTime.Now.ToString();
                     output.ExhibitorList = BuildResponse(input.XbtID, input.XbtParentProduct, input.XbtProductCode, _response.DataSet.Tables[0]);
                     output.NoDataFound = false;
                 }
