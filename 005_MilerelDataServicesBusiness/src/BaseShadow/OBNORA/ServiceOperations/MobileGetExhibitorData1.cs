@@ -57,15 +57,15 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
 
             // Type cast the input object to dataobect
             MobileGetExhibitorDataInput _exhibitorInput = (MobileGetExhibitorDataInput)o;
+            string _cacheKey = string.Format("{0}|{1}|{2}|{3}|{4}|{5:o}", _exhibitorInput.XbtID, _exhibitorInput.XbtParentProduct, _exhibitorInput.XbtProductCode, _exhibitorInput.StartIndex, _exhibitorInput.ItemsPerPage, _exhibitorInput.LastAccessDate);
 
             try
             {
                 _logger.Debug(string.Format("{0}Inside 'DoProcess method of MobileGetExhibitorData' Service Operation{0}=============================", Environment.NewLine));
 
-                // The cache key is only the exhibition ID, so paging, product codes and last
-                // access date do not vary the key: a later call for another page of the same
-                // exhibition gets the first cached result for four hours.
-                _objOutput = (MobileGetExhibitorDataOutput1)HttpContext.Current.Cache.Get(_exhibitorInput.XbtID.ToString());
+                // The cache key combines the exhibition ID, product codes, paging and last
+                // access date, so each distinct request is cached separately for four hours.
+                _objOutput = (MobileGetExhibitorDataOutput1)HttpContext.Current.Cache.Get(_cacheKey);
                 if (_objOutput != null)
                 {
                     return _objOutput;
@@ -117,7 +117,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
             // Expiry is absolute, four hours in UTC, with no sliding renewal on hits.
             if (ContextCacheEnabled())
             {
-                HttpContext.Current.Cache.Insert(_exhibitorInput.XbtID.ToString(),
+                HttpContext.Current.Cache.Insert(_cacheKey,
                                         _objOutput,
                                         null,
                                         DateTime.UtcNow.AddHours(4),
