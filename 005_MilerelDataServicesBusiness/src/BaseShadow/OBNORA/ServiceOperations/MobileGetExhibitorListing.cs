@@ -39,10 +39,10 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
             int totalCount = 0;
             MobileGetExhibitorListingOutput1 output;
             var input = (MobileGetExhibitorListingInput)o;
-            // The cache key holds only the exhibition ID, so requests for the same exhibition with
-            // different parent product, product code, paging or last access date all share one
-            // cached result.
-            string cacheKey = string.Format("{0}:{1}", "MobileGetExhibitorListing", input.XbtID.ToString());
+            // The cache key holds the exhibition ID, parent product, product code, paging and last
+            // access date, so only identical requests share one cached result.
+            string cacheKey = string.Format("{0}:{1}:{2}:{3}:{4}:{5}:{6:o}", "MobileGetExhibitorListing", input.XbtID, input.XbtParentProduct, input.XbtProductCode, input.StartIndex, input.ItemsPerPage, input.LastAccessDate);
+            bool callFailed = false;
             try
             {
                 _logger.Debug(string.Format("{0}Inside 'DoProcess method of MobileGetExhibitorData' Service Operation{0}=============================", Environment.NewLine));
@@ -66,6 +66,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                 else
                 {
                     output.NodataFound = true;
+                    callFailed = !qRes.Success;
                 }
 
             }
@@ -78,7 +79,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
 
             // Runs only after the try block succeeds, so a failed call is never cached, but an
             // empty result is.
-            if (ContextCacheEnabled())
+            if (ContextCacheEnabled() && !callFailed)
             {
                 // Absolute expiry four hours after insertion, with no sliding renewal, so reads do
                 // not extend the entry's life.
