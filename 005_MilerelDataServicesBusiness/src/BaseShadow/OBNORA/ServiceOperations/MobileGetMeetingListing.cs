@@ -277,11 +277,12 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                 }
 
                 // convert to UTC
-                iEvent.UTCStartDateTime = iEvent.StartDateTime.Value.ConvertFromTimeZoneToUTC(timeZoneDesc);
+                if (iEvent.StartDateTime.HasValue)
+                    iEvent.UTCStartDateTime = iEvent.StartDateTime.Value.ConvertFromTimeZoneToUTC(timeZoneDesc);
                 // Both dates are converted using the time zone description (Option4), not the
-                // code. A null start_date or end_date throws at .Value, and that exception fails
-                // the whole request through the catch in DoProcess.
-                iEvent.UTCEndDateTime = iEvent.EndDateTime.Value.ConvertFromTimeZoneToUTC(timeZoneDesc);
+                // code. A null start_date or end_date leaves the matching UTC value unset.
+                if (iEvent.EndDateTime.HasValue)
+                    iEvent.UTCEndDateTime = iEvent.EndDateTime.Value.ConvertFromTimeZoneToUTC(timeZoneDesc);
 
                 // EventType is always overwritten here: "M" for conferences and "S" for everything
                 // else, whatever product_type_code held.
@@ -333,14 +334,14 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                             new MobileTracks
                         {
                             Tracks = drTrack["session_track_code"].GetNullAsEmptyString(),
-                            Descr = ApplicationDataCache.get_ApplicationCode("MTG", "SESSION_TRACK", drTrack["session_track_code"].GetNullAsEmptyString()).Description
+                            Descr = GetTrackDescription(drTrack["session_track_code"].GetNullAsEmptyString())
                         }                            
                         };
                     else
                         iEvent.ConferenceTrackList.Add(new MobileTracks
                         {
                             Tracks = drTrack["session_track_code"].GetNullAsEmptyString(),
-                            Descr = ApplicationDataCache.get_ApplicationCode("MTG", "SESSION_TRACK", drTrack["session_track_code"].GetNullAsEmptyString()).Description // bugid  218425
+                            Descr = GetTrackDescription(drTrack["session_track_code"].GetNullAsEmptyString()) // bugid  218425
                         });
                 }
                 // Only a trailing separator is trimmed. With no tracks the value stays empty,
@@ -512,6 +513,12 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                 oSpeaker = null;
             }
             return oSpeakersCollection;
+        }
+
+        private static string GetTrackDescription(string trackCode)
+        {
+            IApplicationCode trackAppCode = ApplicationDataCache.get_ApplicationCode("MTG", "SESSION_TRACK", trackCode);
+            return trackAppCode != null ? trackAppCode.Description : string.Empty;
         }
 
         /// <summary>
