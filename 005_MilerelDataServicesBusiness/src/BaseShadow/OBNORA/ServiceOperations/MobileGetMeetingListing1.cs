@@ -255,8 +255,14 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                 }
                 #region "Normalize Event Date properties based on the Timezone"
                 #region "UTC conversion of StartDate and EndDate according the TimeZone"
-                iEvent.UTCStartDateTime = iEvent.StartDateTime.Value.ConvertFromTimeZoneToUTC(utcOffset);
-                iEvent.UTCEndDateTime = iEvent.EndDateTime.Value.ConvertFromTimeZoneToUTC(utcOffset);
+                if (iEvent.StartDateTime.HasValue)
+                {
+                    iEvent.UTCStartDateTime = iEvent.StartDateTime.Value.ConvertFromTimeZoneToUTC(utcOffset);
+                }
+                if (iEvent.EndDateTime.HasValue)
+                {
+                    iEvent.UTCEndDateTime = iEvent.EndDateTime.Value.ConvertFromTimeZoneToUTC(utcOffset);
+                }
                 #endregion
                 #endregion
 
