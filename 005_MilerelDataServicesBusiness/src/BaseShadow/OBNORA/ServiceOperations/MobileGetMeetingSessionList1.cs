@@ -79,12 +79,13 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                     isMember = 1;
 
                 QRS = GetQRS(pMobileGetMeetingSessionListInput.MasterCustomerId, pMobileGetMeetingSessionListInput.SubCustomerId ?? 0, pMobileGetMeetingSessionListInput.QualifiedRateStructure);
-                CacheKey = string.Format("{0}:{1}", pMobileGetMeetingSessionListInput.MeetingID, QRS);
+                CacheKey = string.Format("{0}:{1}:{2}:{3}:{4}:{5:o}:{6:o}", pMobileGetMeetingSessionListInput.MeetingID, QRS,
+                                            pMobileGetMeetingSessionListInput.StartIndex, pMobileGetMeetingSessionListInput.ItemsPerPage, isMember,
+                                            pMobileGetMeetingSessionListInput.SessionDate, pMobileGetMeetingSessionListInput.LastAccessDate);
 
-                // The cache key holds only the meeting ID and the rate structure, for example
-                // meeting 1001 with structure "MEMBER" gives "1001:MEMBER". Any entry under that
-                // key is returned whatever the page, member flag, session date or last access date
-                // of this request.
+                // The cache key holds the meeting ID, the rate structure, the page, the member
+                // flag, the session date and the last access date, so an entry is returned only
+                // for a request with the same values.
                 pMobileGetMeetingSessionListOutput = (MobileGetMeetingSessionListOutput1)HttpContext.Current.Cache.Get(CacheKey);
                 if (pMobileGetMeetingSessionListOutput != null)
                     return pMobileGetMeetingSessionListOutput;
@@ -194,6 +195,12 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
             return TimeZone;
         }
 
+        private static string GetTrackDescription(string trackCode)
+        {
+            IApplicationCode code = ApplicationDataCache.get_ApplicationCode("MTG", "SESSION_TRACK", trackCode);
+            return code != null ? code.Description : string.Empty;
+        }
+
         /// <summary>
         /// Null inputs become 0, or DateTime.MinValue for dates, so every parameter is always sent.
         /// The total count is an output parameter, and the value passed in is ignored by the
@@ -287,7 +294,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                     {
                         SessionItem.Track = new List<MobileTracks1>() { 
                             new MobileTracks1 {Tracks = oRow["session_track_code"].GetNullAsEmptyString(),
-                                Descr = ApplicationDataCache.get_ApplicationCode("MTG", "SESSION_TRACK", oRow["session_track_code"].GetNullAsEmptyString()).Description
+                                Descr = GetTrackDescription(oRow["session_track_code"].GetNullAsEmptyString())
                             }
                         };
                     }
@@ -348,7 +355,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                             SessionItem.Track.Add(new MobileTracks1()
                             {
                                 Tracks = oRow["session_track_code"].GetNullAsEmptyString(),
-                                Descr = ApplicationDataCache.get_ApplicationCode("MTG", "SESSION_TRACK", oRow["session_track_code"].GetNullAsEmptyString()).Description
+                                Descr = GetTrackDescription(oRow["session_track_code"].GetNullAsEmptyString())
 
                             });
                         }
