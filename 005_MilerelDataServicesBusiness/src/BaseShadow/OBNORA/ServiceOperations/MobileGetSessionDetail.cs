@@ -28,7 +28,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
 
         /// <summary>
         /// Returns NoDataFound true when the procedure fails or returns no tables; otherwise one
-        /// MobileSession per row of the first table.
+        /// MobileSession per session in the first table.
         /// </summary>
         public BusinessEntity DoProcess(IBocStateProvider StateMgr, BusinessEntity o)
         {
@@ -81,9 +81,8 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
             {
                 _logger.ErrorException(string.Format("{0} Exception Occured in 'MobileGetSessionDetail' Service Operation{0}============================= The error description is : ", Environment.NewLine), ex);
                 _logger.Error("{0} Input Parameters for 'MobileGetSessionDetail' Service Operation are :{0}============================={0}{1}", Environment.NewLine, mosIP.ToSerializedXml());
-                // Unlike the other operations, the full exception text including the stack trace
-                // is passed to the caller.
-                throw ValidationHelpers.CreateException(ex.ToString());
+                // The details are logged above; the caller receives a general message only.
+                throw ValidationHelpers.CreateException("An error occurred in the 'MobileGetSessionDetail' service operation.");
             }
             return mosOP;
         }
@@ -118,6 +117,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                 // product_id goes through its string form, so any numeric column type parses as
                 // long.
                 item.SessionID = dr["product_id"] != System.DBNull.Value ? Convert.ToInt64(dr["product_id"].ToString()) : 0;
+                MobileSession existing = entityCollection.FirstOrDefault(s => s.SessionID == item.SessionID);
                 item.Title = dr["short_name"].GetNullAsEmptyString();
                 item.StartDateTime = dr["start_date"] != System.DBNull.Value ? Convert.ToString(Convert.ToDateTime(dr["start_date"])) : string.Empty;
                 item.EndDateTime = dr["end_date"] != System.DBNull.Value ? Convert.ToString(Convert.ToDateTime(dr["end_date"])) : string.Empty;
@@ -154,12 +154,17 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
 
                 mcid = dr["master_customer_id"].GetNullAsEmptyString();
 
+                // A later row for a session already collected only adds its speaker to that session.
+                if (existing != null)
+                {
+                    item = existing;
+                }
+
                 // Rows without a speaker id add no speaker, and SpeakerList stays null for them.
                 if (!(string.IsNullOrEmpty(mcid)))
                 {
-                    // Each row gets a new MobileSession, so the list is always null here and the
-                    // duplicate check below only ever sees an empty list; rows for the same
-                    // session with different speakers stay separate sessions.
+                    // Rows for a session already collected reuse its list, so the duplicate
+                    // check below skips a speaker already added to that session.
                     if (item.SpeakerList == null)
                     {
                         item.SpeakerList = new EntityCollection<MobileSpeaker>();
@@ -178,8 +183,11 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                         });
                     }
                 }
-                // One entry per data row, including repeated rows for the same session.
-                entityCollection.Add(item);
+                // One entry per session; repeated rows only add speakers.
+                if (existing == null)
+                {
+                    entityCollection.Add(item);
+                }
             }
             return entityCollection;
         }
