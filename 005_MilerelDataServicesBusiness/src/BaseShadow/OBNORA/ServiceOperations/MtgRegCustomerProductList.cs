@@ -177,8 +177,8 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                     if (price != null)
                     {
                         output.YourPrice = output.OrderAmount;
-                        output.YourPriceRateCode = output.YourPriceRateCode;
-                        output.YourPriceRateStructure = output.YourPriceRateStructure;
+                        output.YourPriceRateCode = price.RateCode;
+                        output.YourPriceRateStructure = price.RateStructure;
                         output.YourRateCodeDescr = GetRateCodeDescription(output.YourPriceRateCode, "MTG");
                         output.YourRateStructureDescr = price.RateStructureDescription;
                         output.TotalFreeBadges = price.TotalFreeBadges;
