@@ -78,7 +78,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
             oMasters.Count > 0)
          {
             IEnumerable<IOrderDetail> orderDetails = oMasters[0].Details.Cast<IOrderDetail>();
-            foreach (IOrderDetail orderLine in orderDetails.Where(dtl => dtl.RenewToCCFlag && _receiptLines.Contains(new Tuple<string, int>(dtl.OrderNumber, dtl.OrderLineNumber))).ToList())
+            foreach (IOrderDetail orderLine in orderDetails.Where(dtl => dtl.RenewToCCFlag && (_receiptLines.Contains(new Tuple<string, int>(dtl.OrderNumber, dtl.OrderLineNumber)) || _receiptLines.Contains(new Tuple<string, int>(dtl.OrderNumber, 0)))).ToList())
             {
                _logger.Trace("setting RenewToCCFlag & AutoPayMethodCodeString for line {0}", orderLine.OrderLineNumber.ToString());
                orderLine.RenewToCCFlag = true;
@@ -156,8 +156,8 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                oMasters = (IOrderMasters)results;
             }
 
-            decimal _sessionBalance = ShoppingCartHelper.GetOrderActualBalace(oMasters[0], true);
-            if (Input.AddCCToOrderLine == true && _sessionBalance == 0)
+            decimal _sessionBalance = oMasters == null ? 0 : ShoppingCartHelper.GetOrderActualBalace(oMasters[0], true);
+            if (oMasters != null && Input.AddCCToOrderLine == true && _sessionBalance == 0)
             {
                pOrder = false;
             }
@@ -243,7 +243,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                }
             }
 
-            if (!oMasters.Save())
+            if (oMasters != null && !oMasters.Save())
             {
                if (oMasters[0].ValidationIssues.Count > 0)
                {
