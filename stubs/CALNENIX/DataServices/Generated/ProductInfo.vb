@@ -215,6 +215,7 @@ Namespace CALNENIX.API.ProductInfo
         Property ProductStarRatingId As Long
         Property RatingTitle As String
         Property ReviewerMasterCustomerId As String
+        Property ReviewerSubCustomerId As Integer
         Property StarRating As Decimal
     End Interface
 
@@ -1410,6 +1411,14 @@ Namespace CALNENIX.API.Generated.ProductInfo
             End Get
             Set(ByVal value As String)
                 S.SetValue(Me, "ReviewerMasterCustomerId", value)
+            End Set
+        End Property
+        Private Property IProductStarRating_ReviewerSubCustomerId As Integer Implements Global.CALNENIX.API.ProductInfo.IProductStarRating.ReviewerSubCustomerId
+            Get
+                Return S.Value(Of Integer)(Me, "ReviewerSubCustomerId")
+            End Get
+            Set(ByVal value As Integer)
+                S.SetValue(Me, "ReviewerSubCustomerId", value)
             End Set
         End Property
         Private Property IProductStarRating_StarRating As Decimal Implements Global.CALNENIX.API.ProductInfo.IProductStarRating.StarRating

@@ -32,11 +32,11 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
          newRating.ReviewerMasterCustomerId = Input.MasterCustomerId;
          if (Input.SubCustomerId != null && Input.SubCustomerId >= 0)
          {
-            newRating.FlaggedBySubCustomerId = (int)Input.SubCustomerId;
+            newRating.ReviewerSubCustomerId = (int)Input.SubCustomerId;
          }
          else
          {
-            newRating.FlaggedBySubCustomerId = 0;
+            newRating.ReviewerSubCustomerId = 0;
          }
          newRating.StarRating = (decimal)(Int32)Input.StarRating;
          newRating.Comments = Input.Comments;
