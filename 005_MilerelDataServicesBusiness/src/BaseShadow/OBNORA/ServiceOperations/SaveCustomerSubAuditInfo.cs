@@ -35,9 +35,9 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
 			
             var custAuditDefaults = (ICustomerAuditDefaults)CALNENIX.Global.GetCollection(ProductHelpers.OrgId, ProductHelpers.OrgUnitId, CALNENIX.Enumerations.NamespaceEnum.CustomerInfo, "CustomerAuditDefaults");
             custAuditDefaults.Filter.Add("MasterCustomerId", input.MasterCustomerId);
-            // A null SubCustomerId becomes an empty filter string here, yet a new record gets 0,
-            // so a repeat call with null may not find the record it created.
-            custAuditDefaults.Filter.Add("SubCustomerId", input.SubCustomerId.ToString());
+            // A null SubCustomerId is looked up as 0, the same value a new record gets,
+            // so a repeat call with null finds the record it created.
+            custAuditDefaults.Filter.Add("SubCustomerId", (input.SubCustomerId ?? 0).ToString());
             custAuditDefaults.Fill();
             _logger.Trace("Trying getting the Customer Audit Defaults records for the provided master customer id {0} and subcustomer id {1}"
                 , input.MasterCustomerId, input.SubCustomerId ?? 0);
