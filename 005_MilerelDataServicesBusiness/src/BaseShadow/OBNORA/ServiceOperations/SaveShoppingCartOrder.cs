@@ -270,6 +270,9 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                                     {
                                         _logger.Error("could not save receipt due {0} to :", ValidationHelpers.GetValidationMessage(receipts.ValidationIssues));
 
+                                        //return receipt validation issues, including those for events which are full
+                                        ValidationHelpers.TransformValidationIssuesToEntitySet(receipts.ValidationIssues, output.CreateOrderVI, "Payment");
+
                                         //if any event is full, then we cancel order and return
                                         foreach (IIssue oIssue in receipts.ValidationIssues)
                                         {
@@ -280,9 +283,6 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                                             if (oIssue.Message.Contains
                                                         ("Registration for the registered meeting or session is full. The registration cannot be processed"))
                                             {
-                                                //return order as validation issues for event / events which are full
-                                                ValidationHelpers.TransformValidationIssuesToEntitySet(receipts.ValidationIssues, output.CreateOrderVI, "Payment");
-
                                                 //refetch order and delete events which are full
                                                 masters.Fill(master.OrderNumber);
                                                 // Masters was just refilled from storage, so the
@@ -625,12 +625,9 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                 {
                     bool renewToCardFlagSet = false;
 
-                    if (saveCardWithOrder)
-                    {
-                        //optimization - if renewtocc flag is already set, then card is saved
-                        //if there is renewtocardflag then save card until new token is received. 
-                        renewToCardFlagSet = master.Details.Cast<IOrderDetail>().Where(dtl => dtl.IsNewObjectFlag && (dtl.RenewToCCFlag || (dtl.Subsystem == "FND" && (dtl.ProductTypeCodeString == "PLEDGE" || dtl.OrderFundRaisingDetail != null && dtl.OrderFundRaisingDetail.RecurringGiftFlag)))).ToList().Count > 0;
-                    }
+                    //if renewtocc flag is already set, then card is saved
+                    //if there is renewtocardflag then save card until new token is received. 
+                    renewToCardFlagSet = master.Details.Cast<IOrderDetail>().Where(dtl => dtl.IsNewObjectFlag && (dtl.RenewToCCFlag || (dtl.Subsystem == "FND" && (dtl.ProductTypeCodeString == "PLEDGE" || dtl.OrderFundRaisingDetail != null && dtl.OrderFundRaisingDetail.RecurringGiftFlag)))).ToList().Count > 0;
 
                     if (saveCardWithOrder || renewToCardFlagSet)
                     {
