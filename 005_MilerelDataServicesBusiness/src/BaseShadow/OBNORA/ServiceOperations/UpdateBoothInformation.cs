@@ -86,6 +86,10 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
 
 
             }
+            else
+            {
+                throw new BusinessException("Order cannot be found for the given order number");
+            }
 
             Result.operationResult = true;
             return Result;
@@ -101,6 +105,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                 if (orderDetail.ParentDetail.Product.ExhibitionProduct.EnforceInventoryFlag)
                 {
                     CALNENIX.API.Core.IBusinessObject[] foundExhibitionProductBooths = null;
+                    bool boothAssigned = false;
 
                     ListDictionary criteria = new ListDictionary();
                     criteria.Add("BoothProductId", orderDetail.ProductId);
@@ -124,9 +129,20 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                             {
                                 //Assign the booth:
                                 orderDetail.AssignExhibitionBoothToOrder(exhibitionProductBooth.ExhibitionProductBoothId);
+                                boothAssigned = true;
                                 break;  // One booth assigned, no need to keep iterating
                             }
+                            else if (exhibitionProductBooth.OrderNumber == orderDetail.OrderNumber)
+                            {
+                                //The booth is already assigned to this order:
+                                boothAssigned = true;
+                            }
                         }
+                    }
+
+                    if (!boothAssigned)
+                    {
+                        throw new BusinessException("Requested booth is not available for assignment");
                     }
                 }
                 else  // Product is not inventoried
