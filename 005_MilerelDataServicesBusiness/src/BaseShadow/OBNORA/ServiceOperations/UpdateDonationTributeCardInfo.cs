@@ -35,6 +35,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
             TributeCardInput input = (TributeCardInput)o;
             GeneralStringOutput output = null;
             output = new GeneralStringOutput();
+            bool saved = true;
             try
             {
                 foreach (DonationTributeCardInfo info in input.TributeDetail)
@@ -47,8 +48,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                         throw ValidationHelpers.CreateException("OrderNumber can not be null.");
                     }
 
-                    // A fresh collection is fetched for each entry, so the field ends up holding
-                    // only the collection of the last entry.
+                    // A fresh collection is fetched for each entry and saved below.
                     orderFundRaisingDetails = (IOrderFundRaisingDetails)CALNENIX.Global.GetCollection(ProductHelpers.OrgId, ProductHelpers.OrgUnitId, NamespaceEnum.IOrder, "OrderFundRaisingDetails");
                     orderFundRaisingDetails.Filter.Add("OrderNumber", info.OrderNumber);
                     orderFundRaisingDetails.Filter.Add("OrderLineNumber", info.OrderLineNumber.ToString());
@@ -76,11 +76,15 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                     tributeDetail.TributeMessage = info.TributeMessage;
                     // With no OverrideValidation value the address is marked as not validated.
                     tributeDetail.IsAddressValidated = input.OverrideValidation.GetValueOrDefault(false);
+
+                    saved = ValidationHelpers.SaveBusinessObjectCollection(orderFundRaisingDetails);
+                    if (!saved)
+                        break;
                 }
 
-                // The save runs once after the loop on the last collection, so edits made for
-                // earlier entries in the same request are not part of it.
-                if (ValidationHelpers.SaveBusinessObjectCollection(orderFundRaisingDetails))
+                // Each entry's collection is saved inside the loop; the loop stops at the first
+                // failed save.
+                if (saved)
                 {
                     output.ReturnValue = "The Records save sucessfully.";
                 }
@@ -88,6 +92,13 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                 // true.
                 if (orderFundRaisingDetails.ValidationIssues.Count == 1)
                     output.ReturnValue = orderFundRaisingDetails.ValidationIssues[0].Message;
+                else if (!saved)
+                {
+                    string messages = string.Empty;
+                    for (int i = 0; i < orderFundRaisingDetails.ValidationIssues.Count; i++)
+                        messages += orderFundRaisingDetails.ValidationIssues[i].Message + " ";
+                    throw ValidationHelpers.CreateException(messages.Trim());
+                }
                 return output;
             }
             catch (Exception ex)
