@@ -52,8 +52,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
             //fill customer via master and sub customer ids
             customers.Fill(input.MasterCustomerId, input.SubCustomerId);
             
-            // When no customer matches, nothing is saved yet operationResult is still true and the
-            // ids stay unset.
+            // When no customer matches, nothing is saved and an exception is thrown.
             if (customers.Count > 0)
             {
                 if (input.BirthDate != null)
@@ -138,6 +137,10 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                 {
                     throw new BusinessException(customers.ValidationIssues);
                 }
+            }
+            else
+            {
+                throw new RuntimeException("Customer not found");
             }
 
             saveCustomerOutput.operationResult = true;
