@@ -80,8 +80,8 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                     // lineNumber is 3; it is then used as an index into Details after the
                     // sub-product is added.
                     lineNumber = ProductHelpers.GetNextOrderLineNumber(orderMaster[0].Details) - 1; //next line number - 1 = current line number (the data needed for return)
-                    // If the sub-product is not added, nothing is saved and the method still
-                    // reports success.
+                    // If the sub-product is not added, nothing is saved and an exception is
+                    // thrown.
                     subProductAdded = orderMaster[0].AddSubProduct(input.SubProductID, relatedLineNumber.Value);
 
                     if (subProductAdded)
@@ -125,6 +125,10 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                             // the whole order.
                             throw new BusinessException(orderMaster[0].Details[lineNumber].ValidationIssues);
                         }
+                    }
+                    else
+                    {
+                        throw new BusinessException("Cannot add sub-product to the related line");
                     }
                 }
                 else
