@@ -76,6 +76,15 @@ Namespace CALNENIX.StandIn
             Return AddLine(om, productId, parentLineNumber) IsNot Nothing
         End Function
 
+        ''' <summary>Deletes the order's line of the given number; False when the order has no such line.</summary>
+        Public Function OrderMaster_Delete(ByVal om As BusinessObject, ByVal lineNumber As Integer) As Boolean
+            Dim details As BusinessObjectCollection = CType(CType(om, IOrderMaster).Details, BusinessObjectCollection)
+            Dim line As IBusinessObject = FindObject(details, "OrderLineNumber", lineNumber)
+            If line Is Nothing Then Return False
+            details.Remove(line)
+            Return True
+        End Function
+
         Private Function AddLine(ByVal om As BusinessObject, ByVal productId As Long, ByVal parentLineNumber As Object) As IOrderDetail
             Dim product As DataRow = FirstRow("Products", "ProductId", productId)
             If product Is Nothing Then

@@ -2949,7 +2949,7 @@ Namespace CALNENIX.API.Generated.OrderInfo
             S.OrderMaster_CancelOrder(Me, p0)
         End Sub
         Private Function IOrderMaster_Delete(ByVal p0 As Integer) As Boolean Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.Delete
-            Return S.DeleteItem(Me)
+            Return S.OrderMaster_Delete(Me, p0)
         End Function
         Private Sub IOrderMaster_Dispose() Implements Global.CALNENIX.API.OrderInfo.IOrderMaster.Dispose
             S.OrderMaster_Dispose(Me)

@@ -306,7 +306,8 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                     }
                     
                     if (chapters.FirstOrDefault(x => x.ProductId == zipLinkedProduct.ChapterProductId.Value
-                                            && x.RelatedLineNumber == orderDetail.OrderLineNumber) == null)
+                                            && x.RelatedLineNumber == orderDetail.OrderLineNumber
+                                            && !removeChapters.Contains(x.OrderLineNumber)) == null)
                     {
                         orderMaster.AddComponent(zipLinkedProduct.ChapterProductId.Value, orderDetail.OrderLineNumber);
                     }
