@@ -137,10 +137,14 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                         input.OldUserName);
                 }
 
-                _logger.Error("Input Parameter : " + System.Environment.NewLine + (input.IsNull() ? "" : input.ToSerializedXml()));
+                _logger.Error("Input Parameter : " + System.Environment.NewLine + (input.IsNull() ? "" :
+                    "VendorUsername=" + input.VendorUsername +
+                    ", CustomerEmailAddress=" + input.CustomerEmailAddress +
+                    ", OldUserName=" + input.OldUserName +
+                    ", NewUserName=" + input.NewUserName));
                 _logger.ErrorException("Exception thrown inside UpdateSSOUsername.DoProcess - " + ex.Message, ex);
-                // The caller receives only this generic message; the input and the exception
-                // details go to the log.
+                // The caller receives only this generic message; the input (except the password)
+                // and the exception details go to the log.
                 throw ValidationHelpers.CreateException("Exception thrown while updating SSO username");
             }
 
