@@ -13,10 +13,13 @@ namespace Milerel.DataServices.Business.OBNORA.Helpers
         public static T GetOrAdd<T>(string key, Func<T> addFunc)
         {
             object value;
-            // Reading outside the lock is a fast path; the second check inside the lock stops two
+            // Reading under a short lock is a fast path; the second check inside the lock stops two
             // callers from both running addFunc.
-            if (cache.TryGetValue(key, out value))
-                return (T)value;
+            lock (cache)
+            {
+                if (cache.TryGetValue(key, out value))
+                    return (T)value;
+            }
             lock (cache)
             {
                 if (cache.TryGetValue(key, out value))
