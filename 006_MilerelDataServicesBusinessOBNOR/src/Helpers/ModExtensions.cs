@@ -24,7 +24,7 @@ namespace Milerel.DataServices.Business.OBNORA.Helpers
 
 		public static bool IsNull(this int? o)
 		{
-			return !o.HasValue && o > 0;
+			return !o.HasValue;
 		}
 
 		public static bool IsNull(this object o)
@@ -227,14 +227,14 @@ namespace Milerel.DataServices.Business.OBNORA.Helpers
 
 			// The value goes through its string form, so it must parse back as T. A value that
 			// does not gives null, not an exception.
-			string strValue = value.ToString();
+			string strValue = System.Convert.ToString(value, CultureInfo.InvariantCulture);
 			TypeConverter converter = TypeDescriptor.GetConverter(typeof(T));
 			if (converter.IsValid(strValue) == false)
 			{
 				return null;
 			}
 
-			return (T)converter.ConvertFrom(strValue);
+			return (T)converter.ConvertFromInvariantString(strValue);
 		}
 
 		/// <summary>
