@@ -594,7 +594,10 @@ namespace Milerel.DataServices.Business.OBNORA.Helpers
 						rateStructures.Trim().Split(new[] { ',' }, StringSplitOptions.RemoveEmptyEntries),
 						requestedCurrencyCode, BaseCurrency, ListRateStructure, MemberRateStructure);
 
-					var enuberableWebProducts = webProducts.Cast<ITmarWebProductView>();
+					var enuberableWebProducts = webProducts.Cast<ITmarWebProductView>().Where(p =>
+						(string.IsNullOrEmpty(p.LanguageShort) || p.LanguageShort == Language) &&
+						(string.IsNullOrEmpty(p.LanguageLong) || p.LanguageLong == Language) &&
+						(string.IsNullOrEmpty(p.CurrencyLockCode) || p.CurrencyLockCode.Equals(requestedCurrencyCode)));
 					IOrderedEnumerable<ITmarWebProductView> sortedWebProducts = null;
 
 					// Any sortType not listed here, including "" and the price sorts, leaves
@@ -620,8 +623,8 @@ namespace Milerel.DataServices.Business.OBNORA.Helpers
 								.ThenBy(t => t.MeetingEndTime);
 							break;
 					}
-					// The sorted branch reads every element by index without the language and
-					// currency-lock filter. The unsorted branch goes through the overload that
+					// The sorted branch reads every element by index from the sequence already
+					// filtered by language and currency lock. The unsorted branch goes through the overload that
 					// drops rows for other languages and for other locked currencies.
 					if (sortedWebProducts != null)
 						listing.ListingItems = FillProductListingItemFromWebProductInfo(sortedWebProducts, requestedCurrencyCode, 0, sortedWebProducts.Count());
@@ -1391,9 +1394,9 @@ namespace Milerel.DataServices.Business.OBNORA.Helpers
                     BindingList<IBusinessObject> webProductsBL = (BindingList<IBusinessObject>)webProducts;
 	                Collection<IBusinessObject> webProductCollection = webProductsBL;
 
-	                // Returns early with TotalCount set whenever the cache gave one product or
-	                // none.
-	                if (webProductCollection.Count <= 1) return listing;
+	                // Returns early with TotalCount set whenever the cache gave no
+	                // products.
+	                if (webProductCollection.Count == 0) return listing;
 	                // Duplicate views of a product in other languages are reduced before sorting
 	                // by CompareWebProductView.
 	                var webProductRemoveDup = ModExtensions.RemoveDuplicatesBasedOnLanguage(webProductCollection, Language);
@@ -1455,7 +1458,7 @@ namespace Milerel.DataServices.Business.OBNORA.Helpers
                         meetingDetail.SalePriceEndDate = p.YourSaleEndDate;
                     }
 
-                    meetingDetail.CurrencySymbol = requestedCurrencyCode == BaseCurrency ? BaseCurrencySymbol : GetCurrencySymbol(requestedCurrencyCode);
+                    meetingDetail.CurrencySymbol = (requestedCurrencyCode ?? BaseCurrency) == BaseCurrency ? BaseCurrencySymbol : GetCurrencySymbol(requestedCurrencyCode);
                 }
             }
         }
@@ -1939,6 +1942,7 @@ namespace Milerel.DataServices.Business.OBNORA.Helpers
                     priceToCompare = p.MinimumGroupMemberComparisonPrice;
                     
                 }
+                else
                 {
                     priceToCompare = p.MinimumGroupListComparisonPrice;
                 }
