@@ -510,9 +510,9 @@ namespace Milerel.DataServices.Business.OBNORA.Helpers
                     output.EmployerSubCustomerID = (Int16)master.EmployerSubCustomerId;
                     output.EmployerCustomerName = master.EmployerCustomer.LabelName;
                 }
-                // ShipToCustomer is dereferenced here without a null check, unlike the
-                // EmployerCustomer check just above.
-                if (master.ShipToCustomer.LiveRelationships != null)
+                // ShipToCustomer is checked for null here, like the EmployerCustomer check just
+                // above.
+                if (master.ShipToCustomer != null && master.ShipToCustomer.LiveRelationships != null)
                 {
                     output.EmployerList = new EntityCollection<EmployerDetail>();
                     foreach (ICustomerRelationship em in master.ShipToCustomer.LiveRelationships.Cast<ICustomerRelationship>().Where(em => em.RelationshipTypeString=="Employment" && em.ReciprocalCode.Code == "Employer").ToList())
@@ -1065,9 +1065,8 @@ namespace Milerel.DataServices.Business.OBNORA.Helpers
             }
 
             shopDetail.HidePaypalOption = !detail.IsEligibleForPaypalPaymentOption;
-            // This reads detail.Product without a null check, although earlier branches test
-            // product for null.
-            shopDetail.IsDonationProduct = detail.Subsystem == "FND" || detail.Product.IsDonationFlag;
+            // This checks detail.Product for null, as earlier branches test product for null.
+            shopDetail.IsDonationProduct = detail.Subsystem == "FND" || (detail.Product != null && detail.Product.IsDonationFlag);
 
             if (!string.IsNullOrEmpty(detail.ShipViaCodeString))
             {
