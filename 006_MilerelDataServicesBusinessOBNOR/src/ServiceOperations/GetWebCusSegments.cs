@@ -34,7 +34,7 @@ namespace Milerel.DataServices.Business.OBNORA.ServiceOperations
                 return null;
 
             // Prepare parameters
-            var segmentRuleCodes = input.SegmentRuleCodes.Split(new string[] { "," }, StringSplitOptions.RemoveEmptyEntries);
+            var segmentRuleCodes = (input.SegmentRuleCodes ?? string.Empty).Split(new string[] { "," }, StringSplitOptions.RemoveEmptyEntries);
 
             var request = new StringBuilder();
             
