@@ -50,7 +50,7 @@ namespace Milerel.DataServices.Business.OBNORA.ServiceOperations
                                         WC.Utilities.StringsEqual(item.RelationshipCodeString, oInput.ReciprocalCode, true) &&
                                         WC.Utilities.StringsEqual(item.ReciprocalCodeString, oInput.RelationshipCode, true) &&
                                         WC.Utilities.StringsEqual(item.RelatedMasterCustomerId, oInput.MasterCustomerIdToEndRelationship, true) &&
-                                        item.SubCustomerId == oInput.SubCustomerIdToEndRelationship &&
+                                        item.RelatedSubCustomerId == oInput.SubCustomerIdToEndRelationship &&
                                         item.ActiveFlag).FirstOrDefault();
 
                     // A relationship that starts in the future is left unchanged.
