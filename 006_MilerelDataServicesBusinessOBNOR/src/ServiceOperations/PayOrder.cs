@@ -59,15 +59,15 @@ namespace Milerel.DataServices.Business.OBNORA.ServiceOperations
                     orderMasters = (CALNENIX.API.OrderInfo.IOrderMasters)orders;
                 }
 
-                var remainingAmt = Helpers.ShoppingCartHelper.GetOrderActualBalace(orderMasters[0], true);
-
-                if (payOrderInput.AddCCToOrderLine == true && remainingAmt == 0)
+                if (orderMasters != null && orderMasters.Count > 0)  // if all the orders are already paid, orderMasters will return empty object
                 {
-                    Is0DollarOrder = false;
-                }
+                    var remainingAmt = Helpers.ShoppingCartHelper.GetOrderActualBalace(orderMasters[0], true);
 
-                if (orderMasters != null)  // if all the orders are already paid, orderMasters will return empty object
-                {
+                    if (payOrderInput.AddCCToOrderLine == true && remainingAmt == 0)
+                    {
+                        Is0DollarOrder = false;
+                    }
+
                     orderMasters[0].LinesRemovedDuringRenewal = payOrderInput.RemovedOrderLines;
                     for (int i = 0; i < orderMasters[0].Details.Count; i++)
                     {
@@ -143,9 +143,9 @@ namespace Milerel.DataServices.Business.OBNORA.ServiceOperations
                     }
                 }
 
-                if (!orderMasters.Save())
+                if (orderMasters != null && !orderMasters.Save())
                 {
-                    if (orderMasters[0].ValidationIssues.Count > 0)
+                    if (orderMasters.Count > 0 && orderMasters[0].ValidationIssues.Count > 0)
                     {
                         // use system default values wherever we can
                         for (int i = 0; i < orderMasters.ValidationIssues.Count; i++)
@@ -162,6 +162,11 @@ namespace Milerel.DataServices.Business.OBNORA.ServiceOperations
                             payOrderOutput.ErrorMessage = ValidationHelpers.GetValidationMessage(orderMasters.ValidationIssues);
                             payOrderOutput.Success = false;
                         }
+                    }
+                    else
+                    {
+                        payOrderOutput.ErrorMessage = ValidationHelpers.GetValidationMessage(orderMasters.ValidationIssues);
+                        payOrderOutput.Success = false;
                     }
                 }
             }
@@ -423,7 +428,7 @@ namespace Milerel.DataServices.Business.OBNORA.ServiceOperations
                 if (oMasters.Count > 0)
                 {
                     // go set up the renewal info
-                    foreach (IOrderDetail orderLine in oMasters[0].Details.Cast<IOrderDetail>().Where(dtl => dtl.RenewToCCFlag && _receiptLines.Contains(new Tuple<string,int>(dtl.OrderNumber, (int)dtl.OrderLineNumber))).ToList())
+                    foreach (IOrderDetail orderLine in oMasters[0].Details.Cast<IOrderDetail>().Where(dtl => dtl.RenewToCCFlag && (_receiptLines.Contains(new Tuple<string,int>(dtl.OrderNumber, (int)dtl.OrderLineNumber)) || _receiptLines.Contains(new Tuple<string,int>(dtl.OrderNumber, 0)))).ToList())
                     {
                         _logger.Trace("setting RenewToCCFlag & AutoPayMethodCodeString for line {0}", orderLine.OrderLineNumber.ToString());
                         orderLine.RenewToCCFlag = true;
