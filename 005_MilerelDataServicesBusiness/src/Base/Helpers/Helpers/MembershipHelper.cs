@@ -268,17 +268,17 @@ namespace Milerel.DataServices.Business.Base.Helpers.Helpers
                         {
                             if (string.Compare(productPricing.CurrencyCodeString, currencyConverter.CurrencyCode, StringComparison.OrdinalIgnoreCase) == 0)
                             {
+                                productPricingList.RemoveAll(x => x.RateCodeString == productPricing.RateCodeString && x.RateStructureString == productPricing.RateStructureString && string.Compare(x.CurrencyCodeString, currencyConverter.CurrencyCode, StringComparison.OrdinalIgnoreCase) != 0);
                                 productPricingList.Add(productPricing);
                             }
 
 
                             // A price in another currency is kept only when no price with the same
                             // rate code and structure is in the list yet. Example: if USD is
-                            // listed first and the converter uses EUR, the USD row goes in and a
-                            // later EUR row for the same rate is added too. Listed the other way
-                            // round, only the EUR row is kept. SingleOrDefault throws if two such
-                            // entries are already in the list.
-                            if (string.Compare(productPricing.CurrencyCodeString, currencyConverter.CurrencyCode, StringComparison.OrdinalIgnoreCase) != 0 && productPricingList.SingleOrDefault(x => x.RateCodeString == productPricing.RateCodeString && x.RateStructureString == productPricing.RateStructureString) == null)
+                            // listed first and the converter uses EUR, the USD row goes in and is
+                            // removed when the EUR row for the same rate comes. Listed the other
+                            // way round, only the EUR row is kept.
+                            if (string.Compare(productPricing.CurrencyCodeString, currencyConverter.CurrencyCode, StringComparison.OrdinalIgnoreCase) != 0 && !productPricingList.Any(x => x.RateCodeString == productPricing.RateCodeString && x.RateStructureString == productPricing.RateStructureString))
                             {
                                 productPricingList.Add(productPricing);
                             }
