@@ -300,7 +300,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
                 return null;
             }
 
-            string str = obj.ToString();
+            string str = Convert.ToString(obj, System.Globalization.CultureInfo.InvariantCulture);
             TypeConverter converter = TypeDescriptor.GetConverter(typeof(T));
             // Values the converter cannot parse give null rather than throwing, the same as
             // DBNull.
@@ -309,7 +309,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
                 return null;
             }
 
-            return (T)converter.ConvertFrom(str);
+            return (T)converter.ConvertFromInvariantString(str);
         }
 
         public static string GetString(this DataRow row, string columnName)
