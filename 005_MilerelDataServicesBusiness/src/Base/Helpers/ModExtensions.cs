@@ -255,13 +255,13 @@ namespace Milerel.DataServices.Business.Base.Helpers
             object obj = row[columnName];
             if (obj is DBNull)
                 return null;
-            var objString = obj.ToString();
+            var objString = Convert.ToString(obj, System.Globalization.CultureInfo.InvariantCulture);
             var converter = TypeDescriptor.GetConverter(typeof(T));
             // Values that the type converter cannot parse give null instead of throwing.
-            // Conversion goes through the current-culture string form.
+            // Conversion goes through the invariant-culture string form.
             if (!converter.IsValid(objString))
                 return null;
-            return (Nullable<T>)converter.ConvertFrom(objString);
+            return (Nullable<T>)converter.ConvertFromInvariantString(objString);
         }
 
         public static string GetString(this DataRow row, string columnName)
