@@ -23,7 +23,7 @@ namespace Milerel.DataServices.Business.Base.DTOs
         /// SOAP-encoded mappings.
         /// </summary>
         [XmlArray("ExhibitorList")]
-        [XmlArrayItem(ElementName = "MobileExhibitorListing", Type = typeof(MobileGetExhibitorDataClass1))]
+        [XmlArrayItem(ElementName = "MobileExhibitorListing", Type = typeof(MobileExhibitorListing1))]
         [DataMember]
         [SoapIgnore]
         public List<MobileExhibitorListing1> ExhibitorList { get; set; }
