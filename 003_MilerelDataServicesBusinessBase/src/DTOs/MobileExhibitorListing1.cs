@@ -15,7 +15,7 @@ namespace Milerel.DataServices.Business.Base.DTOs
     /// </summary>
     [Serializable]
     [DataContract(IsReference = true)]
-    class MobileExhibitorListing1
+    public class MobileExhibitorListing1
     {
         [DataMember]
         public string BoothNos { get; set; }

@@ -14,7 +14,7 @@ namespace Milerel.DataServices.Business.Base.DTOs
     /// </summary>
     [Serializable]
     [DataContract(IsReference = true)]
-    class MobileGetExhibitorListingOutput1 : BusinessEntity
+    public class MobileGetExhibitorListingOutput1 : BusinessEntity
     {
         [DataMember]
         public Nullable<DateTime> AccessDateTime { get; set; }
