@@ -14,7 +14,7 @@ namespace Milerel.DataServices.Business.Base.DTOs
     /// </summary>
     [Serializable]
     [DataContract(IsReference = true)]
-    class MobileExhibitorListing
+    public class MobileExhibitorListing
     {
         [DataMember]
         public string BoothNos { get; set; }

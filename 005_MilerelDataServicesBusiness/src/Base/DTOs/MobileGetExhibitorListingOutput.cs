@@ -13,7 +13,7 @@ namespace Milerel.DataServices.Business.Base.DTOs
     /// </summary>
     [Serializable]
     [DataContract(IsReference = true)]
-    class MobileGetExhibitorListingOutput : BusinessEntity
+    public class MobileGetExhibitorListingOutput : BusinessEntity
     {
         [DataMember]
         public Nullable<DateTime> AccessDateTime { get; set; }
