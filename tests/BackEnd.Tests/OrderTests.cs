@@ -221,6 +221,20 @@ namespace BackEnd.Tests
         }
 
         [Fact]
+        public void GetIndividualMembershipRenewalInfo_offers_the_rate_in_the_users_currency_when_it_is_priced_in_others_too()
+        {
+            var prices = CALNENIX.StandIn.Database.Data.Tables["ProductPricingList"];
+            var cad = prices.NewRow();
+            cad.ItemArray = new object[] { 500, "LIST", "STD", 200m, "CAD", new DateTime(2026, 1, 1) };
+            prices.Rows.InsertAt(cad, 0);
+            prices.Rows.Add(500, "LIST", "STD", 140m, "EUR", new DateTime(2026, 1, 1));
+
+            var output = (RenewalOutput)Program.Run("GetIndividualMembershipRenewalInfo", new RenewalInput { OrderNumber = "1000006", CurrencyCode = "USD" });
+
+            Assert.Equal(new[] { "STD 150.0 True", "2YR 280.0 False" }, output.NationalMemberships.Single().MembershipRates.Select(r => r.RateCode + " " + r.Price + " " + r.IsDefault));
+        }
+
+        [Fact]
         public void UpdateRenewalOrder_changes_rate_auto_renewal_gifts_and_chapters_of_the_stored_renewal_order()
         {
             var input = new UpdateRenewalOrderInput { OrderNumber = "1000006", CurrencyCode = "USD", AutoRenew = false };
