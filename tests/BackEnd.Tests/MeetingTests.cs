@@ -355,6 +355,22 @@ namespace BackEnd.Tests
             Assert.Equal(new decimal?[] { 50m, 0m }, output.ReviewItems.Select(r => r.AwardNominationFee));
         }
 
+        [Fact]
+        public void GetCustomerReviews_reads_the_review_dates_under_a_day_first_culture()
+        {
+            var culture = System.Threading.Thread.CurrentThread.CurrentCulture;
+            System.Threading.Thread.CurrentThread.CurrentCulture = new System.Globalization.CultureInfo("en-GB");
+            try
+            {
+                var output = Run<GetCustomerReviewsOutput>("GetCustomerReviews", new GetCustomerReviewsInput { MasterCustomerId = "000000100777", SubCustomerId = 0, PageNumber = 1, PageSize = 10, CurrencyCode = "USD", RateStructuresString = "LIST" });
+                Assert.Equal(new DateTime?[] { new DateTime(2027, 3, 15), new DateTime(2027, 3, 25) }, output.ReviewItems.Select(r => r.ReviewDueDate));
+            }
+            finally
+            {
+                System.Threading.Thread.CurrentThread.CurrentCulture = culture;
+            }
+        }
+
         // ---- committees and directory
 
         [Fact]
