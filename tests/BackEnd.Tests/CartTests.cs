@@ -285,6 +285,15 @@ namespace BackEnd.Tests
         }
 
         [Fact]
+        public void GetShoppingCartOrder_lists_a_line_whose_product_is_not_loaded()
+        {
+            var products = CALNENIX.StandIn.Database.Data.Tables["Products"];
+            products.Rows.Remove(products.Select("ProductId = 701")[0]);
+            var order = (ShoppingCartOrderSummaryOutput)Program.Run("GetShoppingCartOrder", new GetShoppingCartOrderInput { OrderNumber = "2000001" });
+            Assert.Equal("1:700x1=35.00;2:701x2=20.00", Lines(order));
+        }
+
+        [Fact]
         public void UpdateShoppingCartOrder_bills_one_line_later_and_leaves_the_rest_due_now()
         {
             var create = CartOrder();

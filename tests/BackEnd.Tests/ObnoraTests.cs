@@ -260,6 +260,15 @@ namespace BackEnd.Tests
         }
 
         [Fact]
+        public void GetReceiptOrdersSummary_lists_a_line_whose_product_is_not_loaded()
+        {
+            var products = CALNENIX.StandIn.Database.Data.Tables["Products"];
+            products.Rows.Remove(products.Select("ProductId = 801")[0]);
+            var summary = (ShoppingCartOrderSummaryOutput)Program.Run("GetReceiptOrdersSummary", new GetReceiptOrdersSummaryInput { ReceiptNumber = 50001 });
+            Assert.Equal(new short?[] { 1, 2 }, summary.Details.Select(d => d.OrderLineNumber));
+        }
+
+        [Fact]
         public void PayOrder_is_declined_unless_the_card_processor_approves_and_refuses_a_bad_line_number()
         {
             var input = new PayOrderInput
