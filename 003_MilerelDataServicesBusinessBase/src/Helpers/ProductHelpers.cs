@@ -618,7 +618,10 @@ namespace Milerel.DataServices.Business.Base.Helpers
                                                                                     rateStructures.Trim().Split(new char[] { ',' }, StringSplitOptions.RemoveEmptyEntries),
                                                                                     requestedCurrencyCode, BaseCurrency, ListRateStructure, MemberRateStructure);
 
-                    IEnumerable<ITmarWebProductView> webProducts = cachedWebProductInfo.Cast<ITmarWebProductView>();
+                    IEnumerable<ITmarWebProductView> webProducts = cachedWebProductInfo.Cast<ITmarWebProductView>().Where(p =>
+                        (string.IsNullOrEmpty(p.LanguageShort) || p.LanguageShort == Language) &&
+                        (string.IsNullOrEmpty(p.LanguageLong) || p.LanguageLong == Language) &&
+                        (string.IsNullOrEmpty(p.CurrencyLockCode) || p.CurrencyLockCode.Equals(requestedCurrencyCode)));
 
                     IOrderedEnumerable<ITmarWebProductView> pVInfo = null;
 
