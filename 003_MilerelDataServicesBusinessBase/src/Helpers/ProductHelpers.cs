@@ -1610,7 +1610,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
                         meetingDetail.SalePriceEndDate = pVInfo.YourSaleEndDate;
                     }
 
-                    meetingDetail.CurrencySymbol = requestedCurrencyCode == BaseCurrency ? BaseCurrencySymbol : GetCurrencySymbol(requestedCurrencyCode);
+                    meetingDetail.CurrencySymbol = (requestedCurrencyCode ?? BaseCurrency) == BaseCurrency ? BaseCurrencySymbol : GetCurrencySymbol(requestedCurrencyCode);
                 }
             }
         }
