@@ -564,7 +564,10 @@ namespace Milerel.DataServices.Business.Base.Helpers
                     // "A,,B" and "A,B" give the same lookup.
                     ITmarWebProductViewList webProductInfos = ApplicationDataCache.GetWebEnabledProductsWithPriceFromCache(productIDArray, rateStructures.Trim().Split(new char[] { ',' }, StringSplitOptions.RemoveEmptyEntries), requestedCurrencyCode, BaseCurrency, ListRateStructure, MemberRateStructure);
 
-                    IEnumerable<ITmarWebProductView> products = webProductInfos.Cast<ITmarWebProductView>();
+                    IEnumerable<ITmarWebProductView> products = webProductInfos.Cast<ITmarWebProductView>().Where(p =>
+                        (String.IsNullOrEmpty(p.LanguageShort) || p.LanguageShort == Language) &&
+                        (String.IsNullOrEmpty(p.LanguageLong) || p.LanguageLong == Language) &&
+                        (String.IsNullOrEmpty(p.CurrencyLockCode) || p.CurrencyLockCode.Equals(requestedCurrencyCode)));
                     IOrderedEnumerable<ITmarWebProductView> sortedproducts = null;
 
                     // Price sorts are not listed here. They go to
@@ -604,8 +607,8 @@ namespace Milerel.DataServices.Business.Base.Helpers
                     else
                     {
                         // Unsorted listings go through the overload that also drops rows in
-                        // another language or locked to another currency. The sorted branch above
-                        // does not apply that filter.
+                        // another language or locked to another currency, as the sorted branch
+                        // above does.
                         productListingOutput.ListingItems = FillProductListingItemFromWebProductInfo(webProductInfos, requestedCurrencyCode);
                     }
                 }
