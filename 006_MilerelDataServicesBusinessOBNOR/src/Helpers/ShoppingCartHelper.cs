@@ -3107,8 +3107,8 @@ namespace Milerel.DataServices.Business.OBNORA.Helpers
 
           foreach (string cpnCode in cpnCodes)
             {
-                // IsCouponOrderLevel is static shared state written by recordExists. It is read
-                // right after the lookup, so concurrent calls can see each other's values.
+                // IsCouponOrderLevel is per-thread state written by recordExists. It is read
+                // right after the lookup, on the same thread.
                 IsCouponOrderLevel = false;
 
                 coupon = string.Empty;
@@ -3258,7 +3258,9 @@ namespace Milerel.DataServices.Business.OBNORA.Helpers
             }
         }
 
-        private static bool IsCouponOrderLevel { get; set; }
+        [ThreadStatic]
+        private static bool _isCouponOrderLevel;
+        private static bool IsCouponOrderLevel { get { return _isCouponOrderLevel; } set { _isCouponOrderLevel = value; } }
 
         /// <summary>
         /// The first row's ORDER_SCOPE_RULE_CODE sets the order-level flag as a side effect. Market
