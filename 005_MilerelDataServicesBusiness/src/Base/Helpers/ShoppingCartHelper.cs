@@ -3164,7 +3164,9 @@ namespace Milerel.DataServices.Business.Base.Helpers
             }
         }
 
-        private static bool IsCouponOrderLevel { get; set; }
+        [ThreadStatic]
+        private static bool _isCouponOrderLevel;
+        private static bool IsCouponOrderLevel { get { return _isCouponOrderLevel; } set { _isCouponOrderLevel = value; } }
         /// <summary>
         /// This runs the given SQL and reports whether any row came back. As a side effect it sets
         /// IsCouponOrderLevel from the first row's ORDER_SCOPE_RULE_CODE column, when that column
