@@ -147,6 +147,10 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
 					{
 						foreach (CartItemQuestionnaire oQuestion in input.ShoppingCartItemQuestionnaires)
 						{
+							if (oQuestion.ProductId.GetValueOrDefault() != 0 && oQuestion.ProductId.Value != item.ProductId)
+							{
+								continue;
+							}
 							IWebShoppingCartItemQuestionnaire oItemQuestionnaire = oShoppingCartItem.CartItemQuestionnaires.AddNew();
 							oItemQuestionnaire.WebShoppingCartItemId = oShoppingCartItem.WebShoppingCartItemId;
 							oItemQuestionnaire.QuestionText = oQuestion.QuestionText;
