@@ -297,29 +297,6 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                     cartItem.OptedOutFlag = prodCartItem.OptedOutFlag.Value;
                 }
                 cartItem.ProductId = prodCartItem.ProductId;
-                //When the list contains just ids, the entire list should be deleted first from DB and then added. Currently this case will disallow this flow
-                if (!string.IsNullOrEmpty(pinput.RemovedChapters))
-                {
-                    // RemovedChapters is a comma-separated list of product ids compared as
-                    // strings. For example "101,205" removes children whose ProductId is 101 or
-                    // 205; spaces around ids would prevent a match.
-                    string[] chapters = pinput.RemovedChapters.Split(',');
-                    // Iterates backwards so removing an item does not shift the indexes still to
-                    // be visited.
-                    for (var i = pShoppingCartItems.Count - 1; i >= 0; i--)
-                    {
-                        var item = pShoppingCartItems[i];
-                        if (item.RelatedWebShoppingCartItemId == lPC)  //only checking for the items of cart item.Otherwise it could delete other workflow products
-                        {
-                            //User dint request for this item
-                            if (chapters.Contains(item.ProductId.ToString()))
-                            {
-                                //this item is unchecked..Got to remove from cart
-                                pShoppingCartItems.Remove(item);
-                            }
-                        }
-                    }
-                }
                 // A quantity or price that is zero, negative or missing leaves the Base default on
                 // the item instead of the input value.
                 if (prodCartItem.Quantity != null && prodCartItem.Quantity > 0)
@@ -599,12 +576,12 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                         sessionBenefitCartItem.RateStructure = sessionProductBenefit.RateStructure;
                         sessionBenefitCartItem.RateCode = sessionProductBenefit.RateCode;
                         sessionBenefitCartItem.Subsystem = sessionProductBenefit.Subsystem;
-                        // The order flag, the benefit flag and the product id come from the parent
-                        // sub-product, not from the benefit. Only the rate, subsystem, price,
-                        // delivery method and opt-out come from the benefit itself.
+                        // The order flag and the benefit flag come from the parent sub-product. The
+                        // product id, rate, subsystem, price, delivery method and opt-out come from
+                        // the benefit itself.
                         sessionBenefitCartItem.AddToOrderFlag = !(sessionProduct.DoNotAddToOrder.HasValue ? sessionProduct.DoNotAddToOrder.Value : false);
                         sessionBenefitCartItem.MbrSubBenefitFlag = sessionProduct.MbrSubBenefitFlag.HasValue ? sessionProduct.MbrSubBenefitFlag.Value : false;
-                        sessionBenefitCartItem.ProductId = sessionProduct.ProductId;
+                        sessionBenefitCartItem.ProductId = sessionProductBenefit.ProductId;
 
                         if (sessionProductBenefit.Price != null)
                         {
@@ -620,6 +597,32 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                         if (sessionProductBenefit.OptedOutFlag != null)
                         {
                             sessionBenefitCartItem.OptedOutFlag = sessionProductBenefit.OptedOutFlag.Value;
+                        }
+                    }
+                }
+
+                //When the list contains just ids, the entire list should be deleted first from DB and then added. Currently this case will disallow this flow
+                if (!string.IsNullOrEmpty(pinput.RemovedChapters))
+                {
+                    // RemovedChapters is a comma-separated list of product ids compared as
+                    // strings. For example "101,205" removes the chapter benefits (rows under this
+                    // item's sub-products) whose ProductId is 101 or 205; spaces around ids would
+                    // prevent a match.
+                    string[] chapters = pinput.RemovedChapters.Split(',');
+                    List<long> subItemIds = pShoppingCartItems.Cast<IWebShoppingCartItem>().Where(x => x.RelatedWebShoppingCartItemId == lPC).Select(x => x.WebShoppingCartItemId).ToList();
+                    // Iterates backwards so removing an item does not shift the indexes still to
+                    // be visited.
+                    for (var i = pShoppingCartItems.Count - 1; i >= 0; i--)
+                    {
+                        var item = pShoppingCartItems[i];
+                        if (subItemIds.Contains(item.RelatedWebShoppingCartItemId))  //only checking for the chapter benefits of cart item.Otherwise it could delete other workflow products
+                        {
+                            //User dint request for this item
+                            if (chapters.Contains(item.ProductId.ToString()))
+                            {
+                                //this item is unchecked..Got to remove from cart
+                                pShoppingCartItems.Remove(item);
+                            }
                         }
                     }
                 }
