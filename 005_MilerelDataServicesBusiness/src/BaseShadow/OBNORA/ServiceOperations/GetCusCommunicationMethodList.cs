@@ -27,8 +27,14 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
             customers.Filter.Add("MasterCustomerId", input.MasterCustomerId);
             customers.Filter.Add("SubCustomerId", input.SubCustomerId.ToString());
             customers.Fill();
-            // If no customer matches, indexing the empty collection fails here. If several match,
-            // only the first is used.
+            // If no customer matches, the list is empty. If several match, only the first is used.
+            if (customers.Count == 0)
+            {
+                return new GetCusCommunicationMethodListOutput
+                                {
+                                    CommunicationMethodList = new EntityCollection<CusCommunicationMethodInfo>()
+                                };
+            }
             ICustomer customer = customers[0];
 
             // Get communication method
