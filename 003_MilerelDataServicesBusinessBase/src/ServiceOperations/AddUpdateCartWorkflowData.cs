@@ -46,6 +46,8 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                     updateQueryRequest.UpdateParameters.Add("WEB_SHOPPING_CART_ITEM_WORKFLOW", "WEB_SHOPPING_CART_ITEM_ID", "pWEB_SHOPPING_CART_ITEM_ID", shoppingCartItemId);
                     updateQueryRequest.UpdateParameters.Add("WEB_SHOPPING_CART_ITEM_WORKFLOW", "MODOPER", "pMODOPER", operatorId);
                     updateQueryRequest.QueryParameters.Add("WEB_SHOPPING_CART_ITEM_WORKFLOW", "WORKFLOW_ID", "pWORKFLOW_ID", shoppingCartWorkflows[0].WorkflowId);
+                    updateQueryRequest.QueryParameters.Add("WEB_SHOPPING_CART_ITEM_WORKFLOW", "WORKFLOW_NAME", "pWORKFLOW_NAME", workflowName);
+                    updateQueryRequest.QueryParameters.Add("WEB_SHOPPING_CART_ITEM_WORKFLOW", "WEB_SHOPPING_CART_ITEM_ID", "pQRY_WEB_SHOPPING_CART_ITEM_ID", shoppingCartWorkflows[0].WebShoppingCartItemId);
                     queryRequestCollection.Add(new QueryRequest(updateQueryRequest));
                 }
                 else
