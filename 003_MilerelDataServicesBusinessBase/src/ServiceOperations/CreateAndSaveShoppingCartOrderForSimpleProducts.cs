@@ -111,6 +111,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
             if (customers == null || customers.Count == 0)
             {
                 _logger.Error("Unable to create/retrieve customer");
+                success = false;
             }
             else
             {
@@ -394,7 +395,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                                     ccInfo.ReceiptTypeCodeString = receipt.ReceiptTypeCodeString;
                                     ccInfo.CCReferenceDecrypted = receipt.CCReferenceDecrypted;
                                     ccInfo.CCExpirationDate = receipt.CCExpirationDate;
-                                    ccInfo.Cvv2Number = receipt.Cvv2Number;
+                                    ccInfo.Cvv2Number = string.Empty;
                                     ccInfo.CCName = receipt.CCName;
                                     ccInfo.CCAddress1 = receipt.CCAddress1;
                                     ccInfo.CCCity = receipt.CCCity;
