@@ -140,6 +140,22 @@ namespace BackEnd.Tests
         }
 
         [Fact]
+        public void AddListOfProductsToCart_adds_chapter_benefits_as_their_own_products_and_leaves_out_removed_chapters()
+        {
+            var input = new AddListOfProductsToCartInput { MasterCustomerId = "000300", SubCustomerId = 0, WorkflowId = "WF-JOIN-5", WorkflowName = "Join", RemovedChapters = "902" };
+            var membership = new CartItemProduct { ProductId = 500, Subsystem = "MBR", RateStructure = "LIST", RateCode = "STD", ShipMasterCustomerId = "000300", ShipSubCustomerId = 0 };
+            var sub = new CartItemSubProducts { ProductId = 510, Subsystem = "MBR", RateStructure = "LIST", RateCode = "STD" };
+            sub.ChapterBenifits.Add(new ChapterBenefitCartItem { ProductId = 901, Subsystem = "CHP", RateStructure = "LIST", RateCode = "STD" });
+            sub.ChapterBenifits.Add(new ChapterBenefitCartItem { ProductId = 902, Subsystem = "CHP", RateStructure = "LIST", RateCode = "STD" });
+            membership.SubProducts.Add(sub);
+            input.ProductList.Add(membership);
+
+            Program.Run("AddListOfProductsToCart", input);
+
+            Assert.Equal(new object[] { 500L, 510L, 901L }, Rows("WebShoppingCartItems", "MasterCustomerId = '000300'").Select(r => r["ProductId"]));
+        }
+
+        [Fact]
         public void Upload_updates_the_workflow_data_of_a_cart_item_or_adds_it()
         {
             string data = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") + ".xml");
