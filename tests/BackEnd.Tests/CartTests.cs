@@ -172,6 +172,23 @@ namespace BackEnd.Tests
         }
 
         [Fact]
+        public void Upload_updates_only_the_workflow_data_of_the_given_cart_item()
+        {
+            string data = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") + ".xml");
+            try
+            {
+                File.WriteAllText(data, "<submission step=\"2\" />");
+                Assert.Equal(0, Program.Main(new[] { "Upload", "WF-REG-7", "MeetingRegistration", "4001", data }));
+                File.WriteAllText(data, "<submission step=\"3\" />");
+                Assert.Equal(0, Program.Main(new[] { "Upload", "WF-REG-7", "MeetingRegistration", "4002", data }));
+            }
+            finally { File.Delete(data); }
+            CALNENIX.StandIn.Database.File = _database;
+            var rows = Rows("WEB_SHOPPING_CART_ITEM_WORKFLOW", "").Select(r => r["WEB_SHOPPING_CART_ITEM_ID"] + ":" + Encoding.UTF8.GetString((byte[])r["WORKFLOW_DATA"]));
+            Assert.Equal(new[] { "4002:<submission step=\"3\" />", "4001:<submission step=\"2\" />" }, rows);
+        }
+
+        [Fact]
         public void CalculateShippingAndTaxForCart_prices_the_cart_for_the_ship_to_place_and_refuses_an_empty_cart()
         {
             var output = (CalculateShippingAndTaxForCartOutput)Program.Run("CalculateShippingAndTaxForCart", new CalculateShippingAndTaxForCartInput { AnonymousUserID = "a1b2c3d4-guest", ShipToCountry = "USA", ShipToPostalCode = "10001" });
