@@ -127,6 +127,12 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                     city = address_elements[0];
                     state = address_elements[1];
                 }
+                else if (a_count > 3 && !address_elements[a_count - 1].Any(char.IsDigit))
+                {
+                    //a city with more than two words, and without a zip
+                    city = string.Join(" ", address_elements.Take(a_count - 1));
+                    state = address_elements[a_count - 1];
+                }
                 else
                 {
                     //if we are here, we only have 5 digit zip
@@ -179,6 +185,12 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                     //if we are here we still have a city with two words, and without a fivedigit zip
                     city = address_elements[0];
                     state = address_elements[1];
+                }
+                else if (a_count > 3 && !address_elements[a_count - 1].Any(char.IsDigit))
+                {
+                    //a city with more than two words, and without a zip
+                    city = string.Join(" ", address_elements.Take(a_count - 1));
+                    state = address_elements[a_count - 1];
                 }
                 else
                 {
@@ -370,7 +382,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                                     }
 
                                     //a specific address is geocoded and its latitude and longitude passed to the search
-                                    if (!input.SpecificAddress.Equals(""))
+                                    if (!string.IsNullOrEmpty(input.SpecificAddress))
                                     {
                                         geoCodeAddressReponse = GetLatLongFromAddress(GetCityStateZip(input.SpecificAddress));
                                         if (geoCodeAddressReponse.Status.Equals("F") && geoCodeAddressReponse.StatusCode.ToUpper().Equals("NO GEOCODE FOUND"))
