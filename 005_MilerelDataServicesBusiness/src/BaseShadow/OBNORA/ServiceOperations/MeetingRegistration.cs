@@ -400,7 +400,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                         oShoppingCartItem.PreferredCurrency = pinput.PreferredCurrencyCode;
 
                     oShoppingCartItem.ShipMasterCustomerId = CartItem.ShipMasterCustomerId;
-                    oShoppingCartItem.ShipSubCustomerId = CartItem.ShipSubCustomerId.Value;
+                    oShoppingCartItem.ShipSubCustomerId = CartItem.ShipSubCustomerId.GetValueOrDefault();
                     oShoppingCartItem.ShipLabelName = CartItem.ShipLabelName;
                     oShoppingCartItem.RateStructure = CartItem.RateStructure;
                     oShoppingCartItem.RateCode = CartItem.RateCode;
@@ -504,7 +504,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                             oShoppingCartItem.PreferredCurrency = pinput.PreferredCurrencyCode;
 
                         oShoppingCartItem.ShipMasterCustomerId = CartItem.ShipMasterCustomerId;
-                        oShoppingCartItem.ShipSubCustomerId = CartItem.ShipSubCustomerId.Value;
+                        oShoppingCartItem.ShipSubCustomerId = CartItem.ShipSubCustomerId.GetValueOrDefault();
                         oShoppingCartItem.QualifiedRateStructures = CartItem.QualifiedRateStructures;
                         oShoppingCartItem.RateStructure = SubItem.RateStructure;
                         oShoppingCartItem.RateCode = SubItem.RateCode;
