@@ -38,7 +38,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
 
                 addNewCustomerActivities = CALNENIX.Global.GetCollection(add.OrgId, add.OrgUnitId, NamespaceEnum.CustomerInfo, "CustomerActivities") as ICustomerActivities;
 
-                if (add.ActivityId == 0)
+                if (add.ActivityId == null || add.ActivityId == 0)
                 {
                     addNewCustomerActivity = addNewCustomerActivities.AddNew();
                 }
@@ -68,14 +68,11 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                 addNewCustomerActivity.StaffUserId = addNewCustomerActivity.StaffUserId.List[add.StaffUserId].ToCodeObject();
                 addNewCustomerActivity.PersonContacted = add.PersonContacted;
 
-                if (add.ActivityId.HasValue)
+                if (add.ActivityId == null || add.ActivityId == 0)
                 {
-                    if (add.ActivityId.Value == 0)
-                    {
-                        addNewCustomerActivity.ActivityDate = DateTime.Now;
-                        addNewCustomerActivity.MasterCustomerId = add.MasterCustomerId;
-                        addNewCustomerActivity.SubCustomerId = add.SubCustomerId.GetValueOrDefault();
-                    }
+                    addNewCustomerActivity.ActivityDate = DateTime.Now;
+                    addNewCustomerActivity.MasterCustomerId = add.MasterCustomerId;
+                    addNewCustomerActivity.SubCustomerId = add.SubCustomerId.GetValueOrDefault();
                 }
 
                 addNewCustomerActivity.ActivityText = add.ActivityText;
