@@ -22,14 +22,12 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
 
         public BusinessEntity DoProcess(IBocStateProvider StateMgr, BusinessEntity o)
         {
-            // ReturnValue stays null unless a reservation with a URL is found, including on every
-            // error path.
+            // ReturnValue stays null unless a reservation with a URL is found.
             var outputData = new GeneralStringOutput() { ReturnValue = null };
 
             try
             {
-                // The BusinessEntity passed in must be an OrderLine. Otherwise the cast throws,
-                // and the catch turns that into a null result.
+                // The BusinessEntity passed in must be an OrderLine. Otherwise the cast throws.
                 OrderLine orderDetail = (OrderLine)o;
 
                 if (String.IsNullOrEmpty(orderDetail.OrderNumber))
@@ -72,8 +70,8 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
             }
             catch (Exception ex)
             {
-                // Errors are logged and swallowed, not rethrown, so callers only see a null URL.
                 _logger.Error("Error encountered while getting hotel reservation url: {0}", ex.Message);
+                throw;
             }
 
             return outputData;
