@@ -44,10 +44,9 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
             var input = o as WebCusSegControlsInput;
             if (input == null) return null;
 
-            // An empty or comma-only SegmentRuleCodes yields no entries, so no rule code filter is
-            // added and every segment for the customer is returned. A null SegmentRuleCodes throws
-            // here.
-            var arrSegmentRuleCodes = input.SegmentRuleCodes.Split(new string[] { "," }, StringSplitOptions.RemoveEmptyEntries);
+            // A null, empty or comma-only SegmentRuleCodes yields no entries, so no rule code filter
+            // is added and every segment for the customer is returned.
+            var arrSegmentRuleCodes = (input.SegmentRuleCodes ?? string.Empty).Split(new string[] { "," }, StringSplitOptions.RemoveEmptyEntries);
             StringBuilder sbSql = new StringBuilder();
             string orgId = input.OrgId;
             string orgUnitId = input.OrgUnitId;
