@@ -41,9 +41,9 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                 return null;
             }
 
-            // A null SegmentRuleCodes throws here. Empty entries are dropped, so "A,,B," yields
-            // two codes and "" or "," yields none, which leaves the rule-code filter off.
-            String[] steps = cusSegmentControlsInput.SegmentRuleCodes.Split(new[] { "," }, StringSplitOptions.RemoveEmptyEntries);
+            // Empty entries are dropped, so "A,,B," yields two codes and null, "" or "," yields
+            // none, which leaves the rule-code filter off.
+            String[] steps = (cusSegmentControlsInput.SegmentRuleCodes ?? string.Empty).Split(new[] { "," }, StringSplitOptions.RemoveEmptyEntries);
             StringBuilder sb = new StringBuilder();
 
             //WEB_CUS_SEGMENT_CONTROL_VW is a admin slection for what level they want to input data for and what segments should appear
