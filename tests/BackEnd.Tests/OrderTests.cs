@@ -202,6 +202,14 @@ namespace BackEnd.Tests
             var receipt = Row("ARReceipts", "CCAuthorization IS NOT NULL");
             Assert.Equal(new object[] { 40m, "WEB-2026-12", "000000100234" }, new[] { receipt["ActualAmount"], receipt["BatchId"], receipt["MasterCustomerId"] });
         }
+
+        [Fact]
+        public void MobileApplyPaymentAndSaveOrder_pays_for_a_meeting_without_a_ship_address()
+        {
+            CardProcessor.Approve = true;
+            var paid = (MobileApplyPaymentAndSaveOrderOutput)Program.Run("MobileApplyPaymentAndSaveOrder", new MobileApplyPaymentAndSaveOrderInput { MasterCustomerID = "000000100234", SubCustomerID = 0, ProductID = 610, ConfirmOrder = true });
+            Assert.Equal(new object[] { "Annual Conference 2027", "************1111", null }, new object[] { paid.ProductName, paid.CCard, paid.shipAddress });
+        }
         [Fact]
         public void GetIndividualMembershipRenewalInfo_describes_the_renewal_with_its_rates_chapters_groups_and_offered_gifts()
         {
