@@ -433,6 +433,15 @@ namespace BackEnd.Tests
         }
 
         [Fact]
+        public void GetMemberDirectorySearch_searches_without_an_address()
+        {
+            var input = new GetMemberDirectorySearchInput { DirectoryId = 7, StartIndex = 1, PageSize = 10 };
+            input.Params.Add(new GetMemberDirectorySearchParam { ParamName = "IP_SEARCH_TEXT", ParamValue = "MA" });
+            input.Params.Add(new GetMemberDirectorySearchParam { ParamName = "IP_IDENTITY_MCID", ParamValue = "000000100234" });
+            Assert.Equal(2, Run<GetMemberDirectorySearchOutput>("GetMemberDirectorySearch", input).TotalCount);
+        }
+
+        [Fact]
         public void GetMemberDirectoryDetail_fills_each_section_from_its_result_table()
         {
             var input = new GetMemberDirectoryDetailInput { DirectoryId = 7 };
