@@ -52,9 +52,8 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                 {
                     if (oQueryResult.DataSet.Tables != null && oQueryResult.DataSet.Tables.Count > 0 && oQueryResult.DataSet.Tables[0].Rows.Count > 0)
                     {
-                        // ActivityId.Value throws here when the input had none; that case only
-                        // arises if the procedure returns rows for activity zero.
-                        oResult = GenerateMobileContactDetail(iInput.ActivityId.Value, oQueryResult.DataSet.Tables[0]);
+                        // A missing ActivityId is read as 0, the same value that was sent to the procedure.
+                        oResult = GenerateMobileContactDetail(iInput.ActivityId.HasValue ? iInput.ActivityId.Value : 0L, oQueryResult.DataSet.Tables[0]);
                     }
                 }
             }
