@@ -54,9 +54,8 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                 // list.
                 if (queryResult.Success && queryResult.DataSet.Tables.Count > 0 && queryResult.DataSet.Tables[0].Rows.Count > 0)
                 {
-                    // Only the local time of day is recorded here, with no date, and only when
-                    // rows came back.
-                    objMobileGetExhibitor.StrAccessDateTime = DateTime.Now.ToShortTimeString();
+                    // The local date and time are recorded here, and only when rows came back.
+                    objMobileGetExhibitor.StrAccessDateTime = DateTime.Now.ToString();
                     objMobileGetExhibitor.ExhibitorList = BuildResponse(input.XbtID, input.XbtParentProduct, input.XbtProductCode, queryResult.DataSet.Tables[0]);
                     objMobileGetExhibitor.NoDataFound = false;
                 }
