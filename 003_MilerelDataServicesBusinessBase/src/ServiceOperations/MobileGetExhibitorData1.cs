@@ -72,8 +72,8 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                 // tables or an empty first table all report NoDataFound instead of throwing.
                 if (queryResult.Success && queryResult.DataSet.Tables.Count > 0 && queryResult.DataSet.Tables[0].Rows.Count > 0)
                 {
-                    // Local server time, short time format only, with no date part.
-                    response.StrAccessDateTime = DateTime.Now.ToShortTimeString();
+                    // Local server time with both its date and time parts.
+                    response.StrAccessDateTime = DateTime.Now.ToString();
                     response.ExhibitorList = BuildResponse(dataInput.XbtID, dataInput.XbtParentProduct, dataInput.XbtProductCode, queryResult.DataSet.Tables[0]);
                     response.NoDataFound = false;
                 }
