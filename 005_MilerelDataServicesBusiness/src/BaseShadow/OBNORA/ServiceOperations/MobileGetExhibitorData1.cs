@@ -92,8 +92,8 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                 //The call has to be successful, should have returned data and the the primary queries has to have returned data      
                 if (result.Success && result.DataSet.Tables.Count > 0 && result.DataSet.Tables[0].Rows.Count > 0)
                 {
-                    // Local server time, short time format only, so the date part is not recorded.
-                    _objOutput.StrAccessDateTime = DateTime.Now.ToShortTimeString();
+                    // Local server time with both its date and time parts.
+                    _objOutput.StrAccessDateTime = DateTime.Now.ToString();
                     // Process and create the response object
                     _objOutput.ExhibitorList = BuildResponse(_exhibitorInput.XbtID, _exhibitorInput.XbtParentProduct, _exhibitorInput.XbtProductCode, result.DataSet.Tables[0]);
 
