@@ -55,6 +55,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
             var _lookUpKey = string.Format("{0}:{1}:{2}:{3}:{4}:{5}:{6}", "MobileGetExhibitorListing", exhibitListingInput.XbtID.ToString(),
                                             exhibitListingInput.XbtParentProduct, exhibitListingInput.XbtProductCode, exhibitListingInput.StartIndex,
                                             exhibitListingInput.ItemsPerPage, exhibitListingInput.LastAccessDate.HasValue ? exhibitListingInput.LastAccessDate.Value.Ticks.ToString() : string.Empty);
+            bool callFailed = false;
             try
             {
                 _logger.Debug(string.Format("{0}Inside 'DoProcess method of MobileGetExhibitorData' Service Operation{0}=============================", Environment.NewLine));
@@ -86,6 +87,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                 else
                 {
                     exhibitorData.NodataFound = true;
+                    callFailed = !response.Success;
                 }
 
             }
@@ -96,9 +98,9 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                 throw ValidationHelpers.CreateException(ex.ToString());
             }
 
-            // The insert runs only after success. An exception is rethrown from the catch, so
-            // failures are never cached.
-            if (ContextCacheEnabled())
+            // The insert runs only after success. An exception is rethrown from the catch and a
+            // call that reports failure is skipped, so failures are never cached.
+            if (ContextCacheEnabled() && !callFailed)
             {
                 // Absolute four-hour expiry with no sliding renewal; repeated hits do not extend
                 // the entry.
