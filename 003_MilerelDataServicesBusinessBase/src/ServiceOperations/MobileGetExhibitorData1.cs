@@ -49,6 +49,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
             int opCount = 0;
             MobileGetExhibitorDataOutput1 response;
             var dataInput = (MobileGetExhibitorDataInput)o;
+            bool callFailed = false;
             try
             {
 
@@ -80,6 +81,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                 else
                 {
                     response.NoDataFound = true;
+                    callFailed = !queryResult.Success;
                 }
             }
             catch (Exception ex)
@@ -92,8 +94,8 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
             }
 
             // Caching happens outside the try block, so only a response built without an exception
-            // is stored. A NoDataFound response is cached as well.
-            if (ContextCacheEnabled())
+            // is stored. A NoDataFound response is cached as well, unless the call reported failure.
+            if (ContextCacheEnabled() && !callFailed)
             {
                 HttpContext.Current.Cache.Insert(
                     GetCacheKey(dataInput),
