@@ -58,6 +58,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
             // Type cast the input object to dataobect
             MobileGetExhibitorDataInput _exhibitorInput = (MobileGetExhibitorDataInput)o;
             string _cacheKey = string.Format("{0}|{1}|{2}|{3}|{4}|{5:o}", _exhibitorInput.XbtID, _exhibitorInput.XbtParentProduct, _exhibitorInput.XbtProductCode, _exhibitorInput.StartIndex, _exhibitorInput.ItemsPerPage, _exhibitorInput.LastAccessDate);
+            bool callFailed = false;
 
             try
             {
@@ -102,6 +103,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                 else
                 {
                     _objOutput.NoDataFound = true;
+                    callFailed = !result.Success;
                 }
             }
             catch (Exception ex)
@@ -113,9 +115,10 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                 throw ValidationHelpers.CreateException(ex.ToString());
             }
 
-            // Runs only after a successful call; a thrown exception leaves the cache untouched.
-            // Expiry is absolute, four hours in UTC, with no sliding renewal on hits.
-            if (ContextCacheEnabled())
+            // Runs only after a successful call; a thrown exception or a call that reports failure
+            // leaves the cache untouched. Expiry is absolute, four hours in UTC, with no sliding
+            // renewal on hits.
+            if (ContextCacheEnabled() && !callFailed)
             {
                 HttpContext.Current.Cache.Insert(_cacheKey,
                                         _objOutput,
