@@ -75,6 +75,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
             int iRows = 0;
             string qrs;
             string cachekey;
+            bool callFailed = false;
             var input = (MobileGetMeetingSessionListInput)o;
 
             try
@@ -150,6 +151,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                     // A failed call or an empty data set is reported as no data rather than as an
                     // error.
                     output.NoDataFound = true;
+                    callFailed = !results.Success;
                 }
             }
             catch (Exception ex)
@@ -165,7 +167,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
 
             // This is reached only when the try block finished without throwing, so results with
             // NoDataFound set are cached too, while failures are never cached.
-            if (ContextCacheEnabled())
+            if (ContextCacheEnabled() && !callFailed)
             {
                 // Absolute expiry four hours from now in UTC with no sliding window, so repeated
                 // reads do not extend an entry's life.
