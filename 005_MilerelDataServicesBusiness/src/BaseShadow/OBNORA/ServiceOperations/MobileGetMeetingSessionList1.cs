@@ -69,6 +69,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
             int totalCount = 0;
             string QRS;
             string CacheKey;
+            bool callFailed = false;
 
             MobileGetMeetingSessionListInput pMobileGetMeetingSessionListInput = (MobileGetMeetingSessionListInput)o;
 
@@ -134,6 +135,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                 else
                 {
                     pMobileGetMeetingSessionListOutput.NoDataFound = true;
+                    callFailed = !spResult.Success;
                 }
             }
             catch (Exception ex)
@@ -155,11 +157,12 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                 throw ValidationHelpers.CreateException(ex.ToString());
             }
 
-            if (ContextCacheEnabled())
+            if (ContextCacheEnabled() && !callFailed)
             {
                 // Only reached when the stored procedure call and the build succeed, because the
-                // catch block always rethrows. A NoDataFound result is cached too. The four-hour
-                // expiry is absolute in UTC with no sliding, so reads do not extend it.
+                // catch block always rethrows and a call that reports failure is skipped. A
+                // NoDataFound result is cached too. The four-hour expiry is absolute in UTC with no
+                // sliding, so reads do not extend it.
                 HttpContext.Current.Cache.Insert(
                                 CacheKey,
                                 pMobileGetMeetingSessionListOutput,
