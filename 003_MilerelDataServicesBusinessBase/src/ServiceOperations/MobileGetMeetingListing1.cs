@@ -247,11 +247,16 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                     // used as the caller's price and no rate code or rate structure is set.
                     iEvent.YourPrice = iEvent.Price;
                 }
-                // Every meeting row needs both start_date and end_date, because .Value throws on a
-                // null date. The offset comes from Option4 of the time zone code, and it is empty
-                // when the row has no code.
-                iEvent.UTCStartDateTime = (iEvent.StartDateTime.Value).ConvertFromTimeZoneToUTC(strUTCOffset);
-                iEvent.UTCEndDateTime = (iEvent.EndDateTime.Value).ConvertFromTimeZoneToUTC(strUTCOffset);
+                // A null start_date or end_date leaves the matching UTC value unset. The offset
+                // comes from Option4 of the time zone code, and it is empty when the row has no code.
+                if (iEvent.StartDateTime.HasValue)
+                {
+                    iEvent.UTCStartDateTime = (iEvent.StartDateTime.Value).ConvertFromTimeZoneToUTC(strUTCOffset);
+                }
+                if (iEvent.EndDateTime.HasValue)
+                {
+                    iEvent.UTCEndDateTime = (iEvent.EndDateTime.Value).ConvertFromTimeZoneToUTC(strUTCOffset);
+                }
                 // EventType is always replaced here: "M" for a conference and "S" otherwise. The
                 // product_type_code read earlier never reaches the output.
                 if (iEvent.IsConference == true)
