@@ -248,14 +248,14 @@
                                 new MobileTracks()
                                 {
                                     Tracks = rowTrack["session_track_code"].GetNullAsEmptyString(),
-                                    Descr = ApplicationDataCache.get_ApplicationCode("MTG", "SESSION_TRACK", rowTrack["session_track_code"].GetNullAsEmptyString()).Description
+                                    Descr = GetTrackDescription(rowTrack["session_track_code"].GetNullAsEmptyString())
                                 }
                             };
                         }
                         else
                         {
                             string trackCode = rowTrack["session_track_code"].GetNullAsEmptyString();
-                            string trackDescr = ApplicationDataCache.get_ApplicationCode("MTG", "SESSION_TRACK", rowTrack["session_track_code"].GetNullAsEmptyString()).Description;
+                            string trackDescr = GetTrackDescription(rowTrack["session_track_code"].GetNullAsEmptyString());
 
                             var track = new MobileTracks()
                             {
@@ -404,6 +404,12 @@
                 }
 
                 return lstspeak;
+            }
+
+            private static string GetTrackDescription(string trackCode)
+            {
+                IApplicationCode trackAppCode = ApplicationDataCache.get_ApplicationCode("MTG", "SESSION_TRACK", trackCode);
+                return trackAppCode != null ? trackAppCode.Description : string.Empty;
             }
 
             private void CreateChildTableRelations(ref DataSet odsEvents)
