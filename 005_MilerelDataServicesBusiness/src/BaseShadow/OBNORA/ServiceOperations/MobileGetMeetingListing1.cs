@@ -310,7 +310,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                                 {
                                     ConferenceTrackList = iEvent,
                                     Tracks = drTracks["session_track_code"].GetNullAsEmptyString(),
-                                    Descr = ApplicationDataCache.get_ApplicationCode("MTG", "SESSION_TRACK", drTracks["session_track_code"].GetNullAsEmptyString()).Description
+                                    Descr = GetTrackDescription(drTracks["session_track_code"].GetNullAsEmptyString())
                                 }
                             };
                     }
@@ -320,7 +320,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                         {
                             ConferenceTrackList = iEvent,
                             Tracks = drTracks["session_track_code"].GetNullAsEmptyString(),
-                            Descr = ApplicationDataCache.get_ApplicationCode("MTG", "SESSION_TRACK", drTracks["session_track_code"].GetNullAsEmptyString()).Description
+                            Descr = GetTrackDescription(drTracks["session_track_code"].GetNullAsEmptyString())
                         });
                     }
                 }
@@ -467,6 +467,11 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
             return speakers;
         }
 
+        private static string GetTrackDescription(string trackCode)
+        {
+            IApplicationCode trackAppCode = ApplicationDataCache.get_ApplicationCode("MTG", "SESSION_TRACK", trackCode);
+            return trackAppCode != null ? trackAppCode.Description : string.Empty;
+        }
 
         private void CreateChildTableRelations(ref DataSet odsEvents)
         {
