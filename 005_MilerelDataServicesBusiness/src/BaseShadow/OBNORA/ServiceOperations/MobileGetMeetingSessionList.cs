@@ -128,6 +128,12 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
             return TimeZoneId;
         }
 
+        private static string GetTrackDescription(string trackCode)
+        {
+            IApplicationCode trackAppCode = ApplicationDataCache.get_ApplicationCode("MTG", "SESSION_TRACK", trackCode);
+            return trackAppCode != null ? trackAppCode.Description : string.Empty;
+        }
+
         /// <summary>
         /// Nulls are sent as 0 for ids and counts and DateTime.MinValue for dates, so the procedure
         /// receives no null inputs and must treat those values as unset.
@@ -218,7 +224,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                                             new MobileTracks 
                                             { 
                                                 Tracks = oRow["session_track_code"].GetNullAsEmptyString(),
-                                                Descr = ApplicationDataCache.get_ApplicationCode("MTG", "SESSION_TRACK", oRow["session_track_code"].GetNullAsEmptyString()).Description
+                                                Descr = GetTrackDescription(oRow["session_track_code"].GetNullAsEmptyString())
                                             }
                                         };
                     }
@@ -282,7 +288,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                             oSession.Track.Add(new MobileTracks
                             {
                                 Tracks = oRow["session_track_code"].GetNullAsEmptyString(),
-                                Descr = ApplicationDataCache.get_ApplicationCode("MTG", "SESSION_TRACK", oRow["session_track_code"].GetNullAsEmptyString()).Description
+                                Descr = GetTrackDescription(oRow["session_track_code"].GetNullAsEmptyString())
                             });
                         }
                     }
