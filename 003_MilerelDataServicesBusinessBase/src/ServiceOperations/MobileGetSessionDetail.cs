@@ -56,7 +56,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
             {
                 _logger.ErrorException($"{Environment.NewLine} Exception Occured in 'MobileGetSessionDetail' Service Operation" + $"{Environment.NewLine}============================= The error description is : ", ex);
                 _logger.Error($"{Environment.NewLine} Input Parameters for 'MobileGetSessionDetail' Service Operation are :" + $"{Environment.NewLine}============================={Environment.NewLine}{input.ToSerializedXml()}");
-                throw ValidationHelpers.CreateException(ex.ToString());
+                throw ValidationHelpers.CreateException("An error occurred in the 'MobileGetSessionDetail' service operation.");
             }
             return output;
         }
