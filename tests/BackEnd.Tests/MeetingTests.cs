@@ -209,6 +209,13 @@ namespace BackEnd.Tests
         }
 
         [Fact]
+        public void MobileGetSessionDetail_gives_one_session_with_all_its_speakers()
+        {
+            var output = Run<MobileGetSessionDetailOutput>("MobileGetSessionDetail", new MobileGetSessionDetailInput { sessionID = 8101, MasterCustomerId = "000000100234", SubCustomerId = 0 });
+            Assert.Equal(new[] { "000000200101", "000000200102" }, output.SessionDetail.Single().SpeakerList.Select(s => s.MasterCustomerID));
+        }
+
+        [Fact]
         public void MobileGetSessionList_lists_member_sessions_with_speakers()
         {
             var output = Run<MobileGetSessionListOutput>("MobileGetSessionList", new MobileGetSessionListInput { MeetingID = 810, IsMember = true, StartIndex = 0, ItemsPerPage = 10 });
