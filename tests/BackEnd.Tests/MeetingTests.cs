@@ -185,6 +185,20 @@ namespace BackEnd.Tests
         }
 
         [Fact]
+        public void Meeting_and_session_lists_leave_the_description_of_an_unknown_track_empty()
+        {
+            foreach (var r in CALNENIX.StandIn.Database.Data.Tables["ApplicationCodes"].Select("Type = 'SESSION_TRACK' AND Code = 'RES'")) r.Delete();
+            var meetings = new MobileGetMeetingListingInput { MasterCustomerId = "000000100234", SubCustomerId = 0, IsMember = true };
+            var expected = new[] { "Leadership", "" };
+            Assert.Equal(expected, Run<MobileGetMeetingListingOutput>("MobileGetMeetingListing", meetings).ICalMeetingList.Single().EventList.First().ConferenceTrackList.Select(t => t.Descr));
+            Assert.Equal(expected, Run<Dto.MobileGetMeetingListingOutput1>("MobileGetMeetingListing1", meetings).ICalMeetingList.Single().EventList.First().ConferenceTrackList.Select(t => t.Descr));
+
+            var sessions = new MobileGetMeetingSessionListInput { MeetingID = 810, IsMember = true, StartIndex = 1, ItemsPerPage = 5, MasterCustomerId = "000000100234", SubCustomerId = 0 };
+            Assert.Equal(expected, Run<MobileGetMeetingSessionListOutput>("MobileGetMeetingSessionList", sessions).SessionList.First().Track.Select(t => t.Descr));
+            Assert.Equal(expected, Run<Dto.MobileGetMeetingSessionListOutput1>("MobileGetMeetingSessionList1", sessions).SessionList.First().Track.Select(t => t.Descr));
+        }
+
+        [Fact]
         public void MobileGetMeetingSessionList_and_its_second_version_group_rows_by_session()
         {
             var input = new MobileGetMeetingSessionListInput { MeetingID = 810, IsMember = true, StartIndex = 1, MasterCustomerId = "000000100234", SubCustomerId = 0 };
