@@ -185,6 +185,15 @@ namespace BackEnd.Tests
         }
 
         [Fact]
+        public void MobileGetMeetingListing_and_its_second_version_take_a_meeting_without_dates()
+        {
+            foreach (var r in CALNENIX.StandIn.Database.Data.Tables["MOBILE2_GET_MTG_LIST"].Select("MTG_Product_id = 811")) { r["start_date"] = DBNull.Value; r["end_date"] = DBNull.Value; }
+            var input = new MobileGetMeetingListingInput { MasterCustomerId = "000000100234", SubCustomerId = 0, IsMember = true };
+            Assert.Null(Run<MobileGetMeetingListingOutput>("MobileGetMeetingListing", input).ICalMeetingList.Single().EventList.Last().UTCStartDateTime);
+            Assert.Null(Run<Dto.MobileGetMeetingListingOutput1>("MobileGetMeetingListing1", input).ICalMeetingList.Single().EventList.Last().UTCStartDateTime);
+        }
+
+        [Fact]
         public void Meeting_and_session_lists_leave_the_description_of_an_unknown_track_empty()
         {
             foreach (var r in CALNENIX.StandIn.Database.Data.Tables["ApplicationCodes"].Select("Type = 'SESSION_TRACK' AND Code = 'RES'")) r.Delete();
