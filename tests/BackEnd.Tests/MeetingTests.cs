@@ -224,6 +224,17 @@ namespace BackEnd.Tests
         }
 
         [Fact]
+        public void MobileGetMeetingSessionList1_keeps_each_page_apart()
+        {
+            var input = new MobileGetMeetingSessionListInput { MeetingID = 810, IsMember = true, StartIndex = 1, ItemsPerPage = 1, MasterCustomerId = "000000100234", SubCustomerId = 0 };
+            Assert.NotEmpty(Run<Dto.MobileGetMeetingSessionListOutput1>("MobileGetMeetingSessionList1", input).SessionDates);
+            input.StartIndex = 2;
+            var second = Run<Dto.MobileGetMeetingSessionListOutput1>("MobileGetMeetingSessionList1", input);
+            Assert.Equal(2, second.StartIndex);
+            Assert.Empty(second.SessionDates);
+        }
+
+        [Fact]
         public void MobileGetSessionDetail_prices_the_session_for_the_customer()
         {
             var output = Run<MobileGetSessionDetailOutput>("MobileGetSessionDetail", new MobileGetSessionDetailInput { sessionID = 8101, MasterCustomerId = "000000100234", SubCustomerId = 0 });
