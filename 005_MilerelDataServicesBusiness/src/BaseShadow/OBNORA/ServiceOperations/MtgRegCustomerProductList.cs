@@ -133,9 +133,9 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                 {
                     // The saved order amount and rate structure apply only when the requester
                     // registers themself; for someone else the current price and qualified
-                    // structures are shown instead. A null ShipSubCustomerID never equals
-                    // SubCustomerID, so this branch needs both ship fields supplied.
-                    if (string.Equals(request.MasterCustomerID, request.ShipMasterCustomerID, StringComparison.InvariantCultureIgnoreCase) && (request.SubCustomerID == request.ShipSubCustomerID))
+                    // structures are shown instead. The resolved ship-to ids are compared, so ids
+                    // that defaulted to the requester count as the same customer.
+                    if (string.Equals(request.MasterCustomerID, masterCustomerId, StringComparison.InvariantCultureIgnoreCase) && (request.SubCustomerID == subCustomerId))
                     {
                         output.OrderAmount = Convert.ToDecimal(registeredInfo.Tables[0].Rows[0]["ACTUAL_TOTAL_AMOUNT"]);
                         output.OrderRateStructure = registeredInfo.Tables[0].Rows[0]["RATE_STRUCTURE"].GetNullAsEmptyString();
