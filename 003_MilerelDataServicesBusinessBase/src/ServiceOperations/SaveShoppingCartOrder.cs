@@ -488,11 +488,9 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                     //set CC Renewal Flag if opted for credict card renewal and order is new only when there order line which are renewing or pledge lines for authorization.
                     bool setAutoRenewal = false;
 
-                    // Renewal is turned on only when the card is saved with the order and at least
-                    // one new line renews to card, is a pledge or is a recurring gift.
-                    if (saveCardWithOrder)
-                    {
-                        setAutoRenewal = master.Details
+                    // Renewal is turned on when at least one new line renews to card, is a pledge
+                    // or is a recurring gift, whether or not the card is saved with the order.
+                    setAutoRenewal = master.Details
                                     .Cast<IOrderDetail>()
                                     .Where(dtl => dtl.IsNewObjectFlag
                                     && (dtl.RenewToCCFlag || dtl.Subsystem == "FND" &&
@@ -503,7 +501,6 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                                      )
                                      )
                                     .Count() > 0;
-                    }
                     //Auto renewal is applicable only for Pledge or (Membership, Subscriptions with Related code and Renew indicator code)
 
                     if (saveCardWithOrder || setAutoRenewal)
