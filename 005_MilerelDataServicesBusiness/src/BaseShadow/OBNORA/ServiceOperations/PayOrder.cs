@@ -151,7 +151,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
          if (!string.IsNullOrEmpty(sessionId))
          {
             object results = ShoppingCartHelper.getCollectionFromSessionStateDB(StateMgr, sessionId);
-            if (results != null && results is IOrderMasters)
+            if (results != null && results is IOrderMasters && ((IOrderMasters)results).Count > 0)
             {
                oMasters = (IOrderMasters)results;
             }
@@ -259,6 +259,11 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                      output.ErrorMessage = ValidationHelpers.GetValidationMessage(oMasters.ValidationIssues);
                      output.Success = false;
                   }
+               }
+               else
+               {
+                  output.ErrorMessage = ValidationHelpers.GetValidationMessage(oMasters.ValidationIssues);
+                  output.Success = false;
                }
             }
          }
