@@ -53,7 +53,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                 getOMObj = ShoppingCartHelper.getCollectionFromSessionStateDB(StateMgr, stateKey);
                 if (getOMObj != null)
                 {
-                    if (getOMObj is IOrderMasters)
+                    if (getOMObj is IOrderMasters && ((IOrderMasters)getOMObj).Count > 0)
                     {
                         retOMCollection = (IOrderMasters)getOMObj;
                     }
@@ -159,6 +159,11 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                             returnValue.ErrorMessage = ValidationHelpers.GetValidationMessage(retOMCollection.ValidationIssues);
                             returnValue.Success = false;
                         }
+                    }
+                    else
+                    {
+                        returnValue.ErrorMessage = ValidationHelpers.GetValidationMessage(retOMCollection.ValidationIssues);
+                        returnValue.Success = false;
                     }
                 }
                 
@@ -345,7 +350,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                     var allLines = from IOrderDetail oDetail in oMasters[0].Details
                                    select oDetail;                 
                     // find lines for autorenewals
-                    var detailsForRenewal = allLines.Where(p1 => (p1.RenewToCCFlag && _receiptLines.Contains(new Tuple<string, int>(p1.OrderNumber, p1.OrderLineNumber)))).ToList();
+                    var detailsForRenewal = allLines.Where(p1 => (p1.RenewToCCFlag && (_receiptLines.Contains(new Tuple<string, int>(p1.OrderNumber, p1.OrderLineNumber)) || _receiptLines.Contains(new Tuple<string, int>(p1.OrderNumber, 0))))).ToList();
                     foreach (var line in detailsForRenewal)
                     {
                         _logger.Trace("setting RenewToCCFlag & AutoPayMethodCodeString for line {0}", line.OrderLineNumber.ToString());
