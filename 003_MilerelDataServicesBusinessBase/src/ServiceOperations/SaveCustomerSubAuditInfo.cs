@@ -27,7 +27,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
 
             var customerAuditDefaults = (CALNENIX.API.CustomerInfo.ICustomerAuditDefaults)Global.GetCollection(ProductHelpers.OrgId, ProductHelpers.OrgUnitId, NamespaceEnum.CustomerInfo, "CustomerAuditDefaults");
             customerAuditDefaults.Filter.Add("MasterCustomerId", input.MasterCustomerId);
-            customerAuditDefaults.Filter.Add("SubCustomerId", input.SubCustomerId.ToString());
+            customerAuditDefaults.Filter.Add("SubCustomerId", input.SubCustomerId.GetValueOrDefault(0).ToString());
             customerAuditDefaults.Fill();
 
             _logger.Trace($"Trying getting the Customer Audit Defaults records for the provided master customer id {input.MasterCustomerId} and subcustomer id {input.SubCustomerId.GetValueOrDefault(0)}");
