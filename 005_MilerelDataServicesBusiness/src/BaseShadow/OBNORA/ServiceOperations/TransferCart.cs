@@ -142,7 +142,8 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
 
                         if (i == 0)
                         {
-                            firstRateCode = yourPriceItems[j].RateCode;
+                            if (j == 0)
+                                firstRateCode = yourPriceItems[j].RateCode;
                         }
                         else if (j == 0)
                         {
