@@ -163,6 +163,28 @@ namespace BackEnd.Tests
         }
 
         [Fact]
+        public void OBNORAUpdateCustomerRelationships_ends_a_previous_main_contact_whose_sub_id_differs_from_the_employer()
+        {
+            var table = CALNENIX.StandIn.Database.Data.Tables["CustomerRelationships"];
+            var previous = table.Rows.Add();
+            previous.ItemArray = table.Rows[0].ItemArray;
+            previous["CustomerRelationshipId"] = 9;
+            previous["RelatedMasterCustomerId"] = "000000100602";
+            previous["RelatedSubCustomerId"] = 1;
+            previous.AcceptChanges();
+            var input = new OBNORAUpdateCustomerRelationshipsInput
+            {
+                OrganizationId = "OBNORA", OrganizationUnitId = "OBNORA", MasterCustomerId = "000000100601", SubCustomerId = 0,
+                RelatedMasterCustomerId = "000000100501", RelatedSubCustomerId = 0, RelationshipType = "EMPLOYMENT",
+                RelationshipCode = "MAIN_CONTACT", ReciprocalCode = "EMPLOYER", MasterCustomerIdToEndRelationship = "000000100602", SubCustomerIdToEndRelationship = 1,
+            };
+            Assert.True(((OBNORAUpdateCustomerRelationshipsOutput)Program.Run("OBNORAUpdateCustomerRelationships", input)).IsSuccess);
+
+            Assert.Equal<object>(DateTime.Today.AddDays(-1), previous["EndDate"]);
+            Assert.False((bool)previous["PrimaryContactFlag"]);
+        }
+
+        [Fact]
         public void OBNORAUpdateSurveyRelationships_keeps_ends_and_adds_the_survey_links_and_sets_the_title()
         {
             var input = new OBNORAUpdateSurveyRelationshipsInput
@@ -297,6 +319,18 @@ namespace BackEnd.Tests
             input.OrderLineNumbers = "three";
             var ex = Assert.Throws<DataServiceException>(() => Program.Run("PayOrder", input));
             Assert.Contains("Invalid order line number", ex.Message);
+        }
+
+        [Fact]
+        public void PayOrder_goes_on_to_the_payment_when_the_session_holds_no_order()
+        {
+            var input = new PayOrderInput
+            {
+                OrderSessionStateKey = "no-such-session", OrderNumber = "2000101", OrderLineNumbers = "3", MasterCustomerId = "000000100501", SubCustomerId = 0, ReceiptType = "VISA", CurrencyCode = "USD",
+                CreditCardNumber = "4111111111111111", Cvv2 = "123", ExpirationMonth = 8, ExpirationYear = 2029, NameOnCard = "Ann Acme",
+            };
+            var output = (PayOrderOutput)Program.Run("PayOrder", input);
+            Assert.Contains("declined", output.ErrorMessage);
         }
     }
 }
