@@ -78,6 +78,14 @@ namespace BackEnd.Tests
         }
 
         [Fact]
+        public void SaveCustomerSubAuditInfo_without_a_sub_customer_updates_the_record_of_sub_customer_0()
+        {
+            var saved = (GeneralBooleanOutput)Program.Run("SaveCustomerSubAuditInfo", new SaveCustomerSubAuditInfoInput { MasterCustomerId = Dana, IndustryCode = "MFG" });
+            Assert.True(saved.ReturnValue);
+            Assert.Equal("MFG", Rows("CustomerAuditDefaults", "MasterCustomerId = '" + Dana + "'").Single()["IndustryCode"]);
+        }
+
+        [Fact]
         public void GetBiographyInfo_gives_a_web_address_a_scheme_only_when_it_lacks_one()
         {
             var dana = (GetBiographyInfoOutput)Program.Run("GetBiographyInfo", new GetBiographyInfoInput { CustomerID = Dana, SubCustomerID = 0 });
