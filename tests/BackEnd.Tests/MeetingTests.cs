@@ -321,6 +321,15 @@ namespace BackEnd.Tests
             Assert.Equal("Order number is empty", ex.Message);
         }
 
+        [Fact]
+        public void UpdateBoothInformation_refuses_an_order_number_that_matches_no_order()
+        {
+            var input = new UpdateBoothInfoInput { OrderNumber = "2999999", OrderLineNumber = 2 };
+            input.BoothInfo.Add(new BoothItem { BoothNumber = "A-12" });
+            var ex = Assert.Throws<Milerel.DataServices.Common.Exceptions.BusinessException>(() => Program.Run("UpdateBoothInformation", input));
+            Assert.Contains("Order cannot be found", ex.Message);
+        }
+
         // ---- awards
 
         [Fact]
