@@ -48,7 +48,8 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                 return new SaveCustomerOutput()
                 {
                     MasterCustomerId = customers[0].MasterCustomerId,
-                    SubCustomerId = customers[0].SubCustomerId
+                    SubCustomerId = customers[0].SubCustomerId,
+                    operationResult = true
                 };
             }
             else
@@ -81,7 +82,8 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                     return new SaveCustomerOutput()
                     {
                         MasterCustomerId = customers[0].MasterCustomerId,
-                        SubCustomerId = customers[0].SubCustomerId
+                        SubCustomerId = customers[0].SubCustomerId,
+                        operationResult = true
                     };
                 }
                 else
