@@ -84,6 +84,12 @@ namespace BackEnd.Tests
         }
 
         [Fact]
+        public void UpdateOrder_refuses_a_sub_product_it_cannot_add()
+        {
+            Assert.Throws<BusinessException>(() => Program.Run("UpdateOrder", new UpdateOrderInput { OrderNumber = "1000001", RelatedLineNumber = 9, SubProductID = 740 }));
+        }
+
+        [Fact]
         public void GetCusDonationHistory_lists_the_active_donation_lines_in_the_date_range_and_OTHER_those_outside_fundraising()
         {
             var input = new GetCusDonationHistoryInput { BillMasterCustomerId = "000000100234", BillSubCustomerId = 0, OrderDateFrom = new DateTime(2026, 1, 1), OrderDateTo = new DateTime(2026, 12, 31) };
@@ -258,6 +264,16 @@ namespace BackEnd.Tests
             Assert.Equal(new[] { "500|1|1|280.0", "730|1|1|35.0", "750|1|1|15.0", "800||1|50.0", "820||1|30", "740|1|1|30.0" }, Lines("1000006"));
             Assert.Equal(new object[] { false, false, false }, CALNENIX.StandIn.Database.Data.Tables["OrderDetails"].Select("OrderNumber = '1000006' AND OrderLineNumber <= 3").Select(r => r["RenewToCCFlag"]));
         }
+
+        [Fact]
+        public void UpdateRenewalOrder_moving_the_ship_address_adds_back_the_chapter_the_new_address_links()
+        {
+            var input = new UpdateRenewalOrderInput { OrderNumber = "1000006", CurrencyCode = "USD", ShipMasterCustomerId = "000000100234", ShipSubCustomerId = 0, ShipAddressIdOld = 301, ShipAddressIdNew = 302 };
+            Program.Run("UpdateRenewalOrder", input);
+            CALNENIX.StandIn.Database.File = _database;
+            Assert.Equal(new[] { "500|1|1|150.0", "750|1|1|15.0", "730|1|1|35.0" }, Lines("1000006"));
+        }
+
         [Fact]
         public void GetCheckedoutOrderSummary_sums_the_top_level_lines_and_lists_the_orders_receipts_and_refuses_no_order()
         {

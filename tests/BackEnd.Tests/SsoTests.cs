@@ -266,6 +266,14 @@ namespace BackEnd.Tests
         }
 
         [Fact]
+        public void UpdateIndividual_reports_a_first_save_as_done_and_UpdateNameDemographic_refuses_an_unknown_customer()
+        {
+            Assert.True(Run<SaveCustomerOutput>("UpdateIndividual", new SaveCustomerInput { MasterCustomerId = "000000100001", SubCustomerId = 0, LastName = "Doe-Carter" }).operationResult);
+            var ex = Assert.Throws<RuntimeException>(() => Program.Run("UpdateNameDemographic", new UpdateNameDemographicInput { MasterCustomerId = "000000999999", SubCustomerId = 0, FirstName = "Janet" }));
+            Assert.Equal("Customer not found", ex.Message);
+        }
+
+        [Fact]
         public void CreateGDPRConsentService_changes_a_known_category_and_adds_a_new_one()
         {
             var input = new GDPRConsentInput();
