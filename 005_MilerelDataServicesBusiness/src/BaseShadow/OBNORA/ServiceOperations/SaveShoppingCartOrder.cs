@@ -675,7 +675,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                                             ccInfo.ReceiptTypeCodeString = receipt.ReceiptTypeCodeString;
                                             ccInfo.CCReferenceDecrypted = receipt.CCReferenceDecrypted;
                                             ccInfo.CCExpirationDate = receipt.CCExpirationDate;
-                                            ccInfo.Cvv2Number = receipt.Cvv2Number;
+                                            ccInfo.Cvv2Number = string.Empty;
                                             ccInfo.CCName = receipt.CCName;
                                             ccInfo.CCAddress1 = receipt.CCAddress1;
                                             ccInfo.CCCity = receipt.CCCity;
@@ -779,7 +779,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                                 ccInfo.ReceiptTypeCodeString = receipt.ReceiptTypeCodeString;
                                 ccInfo.CCReferenceDecrypted = receipt.CCReferenceDecrypted;
                                 ccInfo.CCExpirationDate = receipt.CCExpirationDate;
-                                ccInfo.Cvv2Number = receipt.Cvv2Number;
+                                ccInfo.Cvv2Number = string.Empty;
                                 ccInfo.CCName = receipt.CCName;
                                 ccInfo.CCAddress1 = receipt.CCAddress1;
                                 ccInfo.CCCity = receipt.CCCity;
