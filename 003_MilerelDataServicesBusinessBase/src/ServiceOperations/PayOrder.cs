@@ -123,7 +123,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                                         _logger.Debug("setting credit card properties on ccInfo_payOrder");
                                         existingLineCcInfo.ReceiptTypeCodeString = p.ReceiptType;
                                         existingLineCcInfo.CCReferenceDecrypted = p.CreditCardNumber;
-                                        existingLineCcInfo.Cvv2Number = p.Cvv2;
+                                        existingLineCcInfo.Cvv2Number = string.Empty;
                                         existingLineCcInfo.CCName = p.NameOnCard;
                                         existingLineCcInfo.CCExpirationDate = new DateTime((short)(p.ExpirationYear ?? 0), (short)(p.ExpirationMonth ?? 0),
                                         DateTime.DaysInMonth((short)(p.ExpirationYear ?? 0), (short)(p.ExpirationMonth ?? 0)));
@@ -375,7 +375,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                                     ccInfo.ReceiptTypeCodeString = arReceipt.ReceiptTypeCodeString;
                                     ccInfo.CCReferenceDecrypted = arReceipt.CCReferenceDecrypted;
                                     ccInfo.CCExpirationDate = arReceipt.CCExpirationDate;
-                                    ccInfo.Cvv2Number = arReceipt.Cvv2Number;
+                                    ccInfo.Cvv2Number = string.Empty;
                                     ccInfo.CCName = arReceipt.CCName;
                                     ccInfo.CCAddress1 = arReceipt.CCAddress1;
                                     ccInfo.CCCity = arReceipt.CCCity;
