@@ -101,7 +101,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                         lineCCInfo.ReceiptTypeCodeString = receipt.ReceiptTypeCodeString;
                         lineCCInfo.CCReferenceDecrypted = receipt.CCReferenceDecrypted;
                         lineCCInfo.CCExpirationDate = receipt.CCExpirationDate;
-                        lineCCInfo.Cvv2Number = receipt.Cvv2Number;
+                        lineCCInfo.Cvv2Number = string.Empty;
                         lineCCInfo.CCName = receipt.CCName;
                         lineCCInfo.CCAddress1 = receipt.CCAddress1;
                         lineCCInfo.CCCity = receipt.CCCity;
@@ -204,7 +204,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                               _logger.Debug("setting credit card properties on ccInfo_payOrder");
                               lineCCInfo.ReceiptTypeCodeString = Input.ReceiptType;
                               lineCCInfo.CCReferenceDecrypted = Input.CreditCardNumber;
-                              lineCCInfo.Cvv2Number = Input.Cvv2;
+                              lineCCInfo.Cvv2Number = string.Empty;
                               lineCCInfo.CCName = Input.NameOnCard;
                               lineCCInfo.CCExpirationDate = new
                                  DateTime((int)(Input.ExpirationYear == null ? 0 : (short)Input.ExpirationYear),
