@@ -112,7 +112,7 @@ namespace Milerel.DataServices.Business.OBNORA.ServiceOperations
                                             _logger.Debug("setting credit card properties on ccInfo_payOrder");
                                             lineCCInfo.ReceiptTypeCodeString = payOrderInput.ReceiptType;
                                             lineCCInfo.CCReferenceDecrypted = payOrderInput.CreditCardNumber;
-                                            lineCCInfo.Cvv2Number = payOrderInput.Cvv2;                                            
+                                            lineCCInfo.Cvv2Number = string.Empty;                                            
                                             lineCCInfo.CCName = payOrderInput.NameOnCard;
                                             lineCCInfo.CCExpirationDate =
                                                 new DateTime((int)(payOrderInput.ExpirationYear != null ? payOrderInput.ExpirationYear : 0),
@@ -450,7 +450,7 @@ namespace Milerel.DataServices.Business.OBNORA.ServiceOperations
                                      saveLineCCInfo.ReceiptTypeCodeString = receipt.ReceiptTypeCodeString;
                                      saveLineCCInfo.CCReferenceDecrypted = receipt.CCReferenceDecrypted;
                                      saveLineCCInfo.CCExpirationDate = receipt.CCExpirationDate;
-                                     saveLineCCInfo.Cvv2Number = receipt.Cvv2Number;
+                                     saveLineCCInfo.Cvv2Number = string.Empty;
                                      saveLineCCInfo.CCName = receipt.CCName;
                                      saveLineCCInfo.CCAddress1 = receipt.CCAddress1;
                                      saveLineCCInfo.CCCity = receipt.CCCity;
