@@ -205,7 +205,7 @@ Namespace UserDefinedInfo
             ' The Long key is turned into text for the filter. For example, 42 becomes "42". The
             ' filter names match the Name values given in InitializeSchema.
             Filter.Add("ProjectId", CType(ProjectId, String))
-            Filter.Add("StaffUserId", CType(StaffUserId, String))
+            Filter.Add("StaffUserId", StaffUserId)
             ' The parameterless Fill runs against the filter built above, so the two Add calls
             ' must come before it.
             Fill()
