@@ -170,7 +170,7 @@ Namespace UserDefinedInfo
                     .Unicode = False
                     .KeyPosition = 0
                     .AccessModifier = CALNENIX.Enumerations.AccessModifiers.Private
-                    .MaxLength = CInt(8000)
+                    .MaxLength = 8000
                 End With
                 .Add(objFirstName)
                 ' Property declaration for property LastName
@@ -188,7 +188,7 @@ Namespace UserDefinedInfo
                     .Unicode = False
                     .KeyPosition = 0
                     .AccessModifier = CALNENIX.Enumerations.AccessModifiers.Private
-                    .MaxLength = CInt(60)
+                    .MaxLength = 60
                 End With
                 .Add(objLastName)
                 ' Property declaration for property EmailAddress
@@ -207,7 +207,7 @@ Namespace UserDefinedInfo
                     .Unicode = False
                     .KeyPosition = 0
                     .AccessModifier = CALNENIX.Enumerations.AccessModifiers.Private
-                    .MaxLength = CInt(100)
+                    .MaxLength = 100
                 End With
                 .Add(objEmailAddress)
                 ' Property declaration for property MasterCustomerId
@@ -226,7 +226,7 @@ Namespace UserDefinedInfo
                     .KeyPosition = 0
                     .AccessModifier = CALNENIX.Enumerations.AccessModifiers.Private
                     ' The customer id holds at most 12 characters.
-                    .MaxLength = CInt(12)
+                    .MaxLength = 12
                 End With
                 .Add(objMasterCustomerId)
 
@@ -246,9 +246,9 @@ Namespace UserDefinedInfo
                     .KeyPosition = 0
                     .AccessModifier = CALNENIX.Enumerations.AccessModifiers.Private
                     ' The default of 0 lies inside the allowed range of 0 to 999.
-                    .DefaultValue = CInt(0)
-                    .MinValue = CInt(0)
-                    .MaxValue = CInt(999)
+                    .DefaultValue = 0
+                    .MinValue = 0
+                    .MaxValue = 999
                 End With
                 .Add(objSubcustomerId)
 
@@ -271,7 +271,7 @@ Namespace UserDefinedInfo
                     .AccessModifier = CALNENIX.Enumerations.AccessModifiers.Private
                     ' Operator names are limited to 20 characters, the same limit used for
                     ' ChangedBy.
-                    .MaxLength = CInt(20)
+                    .MaxLength = 20
                 End With
                 .Add(objAddedBy)
 
@@ -309,7 +309,7 @@ Namespace UserDefinedInfo
                     .Unicode = False
                     .KeyPosition = 0
                     .AccessModifier = CALNENIX.Enumerations.AccessModifiers.Private
-                    .MaxLength = CInt(20)
+                    .MaxLength = 20
                 End With
                 .Add(objChangedBy)
 

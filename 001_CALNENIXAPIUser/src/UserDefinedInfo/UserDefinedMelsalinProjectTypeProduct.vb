@@ -172,7 +172,7 @@ Namespace UserDefinedInfo
         .Unicode = False
         .KeyPosition = 0
         .AccessModifier = CALNENIX.Enumerations.AccessModifiers.Public
-        .DefaultValue = CInt(0)
+        .DefaultValue = 0
         .MinValue = 0
         ' Range is 0 to 999, and the default of 0 also serves when no subgroup is set.
         .MaxValue = 999

@@ -160,9 +160,9 @@ Namespace UserDefinedInfo
                 .KeyPosition = 2
                 .AccessModifier = AccessModifiers.ReadWrite
                 ' Sub customer ids range from 0 to 999 and default to 0.
-                .DefaultValue = CInt(0)
-                .MinValue = CInt(0)
-                .MaxValue = CInt(999)
+                .DefaultValue = 0
+                .MinValue = 0
+                .MaxValue = 999
             End With
             schema.Add(objProp02)
             Dim objProp03 As CALNENIX.API.Core.LongValuePropertyInfo = New CALNENIX.API.Core.LongValuePropertyInfo
@@ -180,7 +180,7 @@ Namespace UserDefinedInfo
                 .AccessModifier = AccessModifiers.ReadWrite
                 ' Marked auto-numbered; the range 0 to 999999999999 allows up to twelve digits.
                 .IsAutoNumbered = True
-                .DefaultValue = CInt(0)
+                .DefaultValue = 0
                 .MinValue = CLng(0)
                 .MaxValue = CLng(999999999999)
             End With
@@ -304,7 +304,7 @@ Namespace UserDefinedInfo
                 .Unicode = False
                 .KeyPosition = 0
                 .AccessModifier = AccessModifiers.ReadWrite
-                .DefaultValue = CInt(0)
+                .DefaultValue = 0
                 .MinValue = CLng(0)
                 .MaxValue = CLng(999999999999)
             End With
@@ -337,7 +337,7 @@ Namespace UserDefinedInfo
                 .Unicode = False
                 .KeyPosition = 0
                 .AccessModifier = AccessModifiers.ReadWrite
-                .DefaultValue = CInt(0)
+                .DefaultValue = 0
                 ' Allows ten integer digits and two decimals in either direction, so negative
                 ' amounts fit; for example, -1250.50 is within range.
                 .MinValue = -9999999999.99D

@@ -141,7 +141,7 @@ Namespace UserDefinedInfo
         .Unicode = False
         .KeyPosition = 2
         .AccessModifier = AccessModifiers.Assembly_Level
-        .DefaultValue = CInt(0)
+        .DefaultValue = 0
         ' SubcustomerId must lie between 0 and 999 and defaults to 0.
         .MinValue = 0%
         .MaxValue = 999%
@@ -163,7 +163,7 @@ Namespace UserDefinedInfo
         .Unicode = False
         .KeyPosition = 3
         .AccessModifier = AccessModifiers.Assembly_Level
-        .DefaultValue = CInt(0)
+        .DefaultValue = 0
         .MinValue = 0
         ' Twelve nines is beyond the Int32 range, so this limit only fits because the column is
         ' Int64.
@@ -189,7 +189,7 @@ Namespace UserDefinedInfo
         ' TeamId is marked auto-numbered, yet it is still part of the key and still filtered on in
         ' Fill.
         .IsAutoNumbered = True
-        .DefaultValue = CInt(0)
+        .DefaultValue = 0
         .MinValue = 0
         .MaxValue = 999999999999
       End With
@@ -405,7 +405,7 @@ Namespace UserDefinedInfo
         .Unicode = False
         .KeyPosition = 0
         .AccessModifier = AccessModifiers.Assembly_Level
-        .DefaultValue = CInt(0)
+        .DefaultValue = 0
         .MinValue = 0
         .MaxValue = 999999999999
       End With

@@ -141,7 +141,7 @@ Public Class UserDefinedSurveyContractParticipants
 			.Unicode = False
 			.KeyPosition = 2
 			.AccessModifier = AccessModifiers.Private
-			.DefaultValue = CInt(0)
+			.DefaultValue = 0
 			.MinValue = 0
 			.MaxValue = 999
 		End With
@@ -162,7 +162,7 @@ Public Class UserDefinedSurveyContractParticipants
 			.Unicode = False
 			.KeyPosition = 3
 			.AccessModifier = AccessModifiers.Private
-			.DefaultValue = CInt(0)
+			.DefaultValue = 0
 			.MinValue = 0
 			.MaxValue = 999999999999
 		End With
@@ -183,7 +183,7 @@ Public Class UserDefinedSurveyContractParticipants
 			.Unicode = False
 			.KeyPosition = 4
 			.AccessModifier = AccessModifiers.Private
-			.DefaultValue = CInt(0)
+			.DefaultValue = 0
 			.MinValue = 0
 			.MaxValue = 999999999999
 		End With
@@ -223,7 +223,7 @@ Public Class UserDefinedSurveyContractParticipants
 			.Unicode = False
 			.KeyPosition = 0
 			.AccessModifier = AccessModifiers.Private
-			.DefaultValue = CInt(0)
+			.DefaultValue = 0
 			.MinValue = 0
 			.MaxValue = 999
 		End With
@@ -451,7 +451,7 @@ Public Class UserDefinedSurveyContractParticipants
 			.Unicode = False
 			.KeyPosition = 0
 			.AccessModifier = AccessModifiers.Private
-			.DefaultValue = CInt(0)
+			.DefaultValue = 0
 			.MinValue = 0
 			.MaxValue = 999999999999
 		End With
