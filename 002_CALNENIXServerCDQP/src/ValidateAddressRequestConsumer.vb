@@ -58,7 +58,7 @@ Public Class ValidateAddressRequestConsumer
             Request = Me.CreateCDQPMessage(ValidateAddressMessage)
 
             'Execute the CDQP request
-            Response = Me.GetMilerelMessageResponse(ProcessCQDPMessage("ValidateAddress", Request).GetDataTable())
+            Response = Me.GetMilerelMessageResponse(ProcessCQDPMessage(Constants.Service_ValidationAddress, Request).GetDataTable())
 
         Finally
             ' Runs whether the engine call succeeded or threw, so a failed validation does not
