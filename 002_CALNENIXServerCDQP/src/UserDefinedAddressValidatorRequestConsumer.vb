@@ -6,7 +6,7 @@ Imports CALNENIX.Server.CDQP.Messages.GeoCoding
 ''' Public Service to validate address
 ''' </summary>
 ''' <remarks>
-''' 	Bug 33924: Add a new method to getting city, state info for such as OTTAWA, ON
+''' 	Add a new method to getting city, state info for such as OTTAWA, ON
 ''' </remarks>
 Public Class UserDefinedAddressValidatorRequestConsumer
     Inherits CALNENIX.Server.CDQP.CDQPBase
@@ -136,7 +136,7 @@ Public Class UserDefinedAddressValidatorRequestConsumer
 
     ''' <summary>
     ''' Get UserDefinedAddressValidationResponse from CDQP response data table
-    ''' Bug 33924: Add a new method to getting city, state info for such as OTTAWA, ON
+    ''' Add a new method to getting city, state info for such as OTTAWA, ON
     ''' </summary>
     ''' <param name="ResponseDataTable">CDQP response data table</param>
     ''' <returns></returns>

@@ -139,7 +139,7 @@ Public Class ValidateAddressRequestConsumer
         ' Without adding the row, the engine would receive an empty table.
         resultTable.Rows.Add(resultRow)
 
-        ' 07-15-11 Bug 23819: Enhancement to USPS Validation. Return the non-default residential delivery indicator (RDI) from CDQP
+        ' Enhancement to USPS Validation. Return the non-default residential delivery indicator (RDI) from CDQP
         Select message.Country
             ' Only these two country codes get "A P"; any other value, including an empty one,
             ' gets "A".
@@ -238,7 +238,7 @@ Public Class ValidateAddressRequestConsumer
                 ' engine ran.
                 .ValidatedDate = DateTime.Now
 
-                ' 07-15-11 Bug 23819: Enhancement to USPS Validation. Return the non-default residential delivery indicator (RDI) from CDQP
+                ' Enhancement to USPS Validation. Return the non-default residential delivery indicator (RDI) from CDQP
                 'Capture the Residential/Business Indicators
                 .RDI = GetCDQPResponse(DataRow, "RDI")
 
