@@ -20,7 +20,7 @@ Public Class UserDefinedAddressValidator_SetupStrategy
         ' Registers one consumer instance under the full type name of
         ' UserDefinedAddressValidationRequest, so the dispatcher sends requests with that key to
         ' its ProcessSync.
-        Dim addressValidTypeRequest As New UserDefinedAddressValidatorRequestConsumer()
-        CALNENIX.Messaging.Dispatching.DictionaryBasedMessageDispatchingStrategy.Instance.Associate(addressValidTypeRequest, GetType(UserDefinedAddressValidationRequest).FullName)
+        Dim userDefinedAddressValidatorConsumer As New UserDefinedAddressValidatorRequestConsumer()
+        CALNENIX.Messaging.Dispatching.DictionaryBasedMessageDispatchingStrategy.Instance.Associate(userDefinedAddressValidatorConsumer, GetType(UserDefinedAddressValidationRequest).FullName)
     End Sub
 End Class
