@@ -206,13 +206,11 @@ Public Class UserDefinedAddressValidatorRequestConsumer
                     ' Status.
                     If String.IsNullOrEmpty(.Status) = True Then
                         'User define column names
-                        Dim val_latitude As String = GetCDQPResponse(DataRow, "Latitude")
                         ' Parsed with the current culture. A missing column, an empty value or
                         ' unparsable text leaves 0, e.g. "45.4215" gives 45.4215, but "" gives 0.
-                        Decimal.TryParse(val_latitude, .Latitude)
+                        Decimal.TryParse(GetCDQPResponse(DataRow, "Latitude"), .Latitude)
 
-                        Dim val_longitude As String = GetCDQPResponse(DataRow, "Longitude")
-                        Decimal.TryParse(val_longitude, .Longitude)
+                        Decimal.TryParse(GetCDQPResponse(DataRow, "Longitude"), .Longitude)
 
                         ' Both the list and the database name are required. Otherwise
                         ' UserNeededColumnValues is not set at all.
