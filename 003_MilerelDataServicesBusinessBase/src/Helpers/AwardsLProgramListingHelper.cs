@@ -45,11 +45,11 @@ namespace Milerel.DataServices.Business.Base.Helpers
       _logger.Debug("Loading award programs information from DB using usp_WEB_GetAwardsListing");
       // Org and org unit are always sent. The other filters are passed only when set, so an unset
       // filter is not passed at all. The bypass flag goes as a yes/no value.
-      IQueryResult queryResult = CALNENIX.Global.App.Execute((IBaseRequest) new StoredProcedureRequest("usp_WEB_GetAwardsListing").AddInputParam("ip_org_id", (object) ProductHelpers.OrgId).AddInputParam("ip_org_unit_id", (object) ProductHelpers.OrgUnitId).AddInputParamIfNotNull("ip_award_id", (object) input.AwardId).AddInputParamIfNotNull("ip_program_type_code", (object) input.ProgramTypeCode).AddInputParamIfNotNull("ip_program_category_code", (object) input.ProgramCategoryCode).AddInputParamIfNotNull("ip_program_category_subcode", (object) input.ProgramCategorySubcode).AddInputParamIfNotNull("ip_program_type_code_filter", (object) input.ProgramTypeCodeFilter).AddInputParamIfNotNull("ip_program_category_code_filter", (object) input.ProgramCategoryCodeFilter).AddInputParamIfNotNull("ip_program_category_subcode_filter", (object) input.ProgramCategorySubcodeFilter).AddInputParamIfNotNull("ip_award_code_filter", (object) input.AwardCodeFilter).AddInputParamIfNotNull("ip_bypass_validation", (object) input.BypassValidation.ToYesNoValue()), new object[0]);
+      IQueryResult queryResult = CALNENIX.Global.App.Execute((IBaseRequest) new StoredProcedureRequest("usp_WEB_GetAwardsListing").AddInputParam("ip_org_id", ProductHelpers.OrgId).AddInputParam("ip_org_unit_id", ProductHelpers.OrgUnitId).AddInputParamIfNotNull("ip_award_id", input.AwardId).AddInputParamIfNotNull("ip_program_type_code", input.ProgramTypeCode).AddInputParamIfNotNull("ip_program_category_code", input.ProgramCategoryCode).AddInputParamIfNotNull("ip_program_category_subcode", input.ProgramCategorySubcode).AddInputParamIfNotNull("ip_program_type_code_filter", input.ProgramTypeCodeFilter).AddInputParamIfNotNull("ip_program_category_code_filter", input.ProgramCategoryCodeFilter).AddInputParamIfNotNull("ip_program_category_subcode_filter", input.ProgramCategorySubcodeFilter).AddInputParamIfNotNull("ip_award_code_filter", input.AwardCodeFilter).AddInputParamIfNotNull("ip_bypass_validation", input.BypassValidation.ToYesNoValue()), new object[0]);
       if (!queryResult.Success || queryResult.DataSet.Tables.Count == 0)
       {
         ProductHelpers.ThrowFriendlyMessage(queryResult, "GetAwardsProgramListing");
-        return (DataRowCollection) null;
+        return null;
       }
       // Only the first result table is read, with one row per award program.
       return queryResult.DataSet.Tables[0].Rows;
@@ -100,7 +100,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
       string[] strArray = input.RateStructuresString.Trim().Split(new char[1]{ ',' }, StringSplitOptions.RemoveEmptyEntries);
       // Awards without a product id are skipped, and Distinct sends each id only once. For
       // example, ids 5, 5 and 7 become "5" and "7".
-      string[] array = ((IEnumerable<AwardsProgramListingItem>) listingItems).Where<AwardsProgramListingItem>((Func<AwardsProgramListingItem, bool>) (item => item.AwardProductId.HasValue)).Select<AwardsProgramListingItem, string>((Func<AwardsProgramListingItem, string>) (item => item.AwardProductId.ToString())).Distinct<string>().ToArray<string>();
+      string[] array = listingItems.Where<AwardsProgramListingItem>(item => item.AwardProductId.HasValue).Select<AwardsProgramListingItem, string>(item => item.AwardProductId.ToString()).Distinct<string>().ToArray<string>();
       // With no product ids the cache is not queried and every price stays null.
       if (array.Length == 0)
       {
@@ -115,12 +115,12 @@ namespace Milerel.DataServices.Business.Base.Helpers
           long productId = productView.ProductId;
           // Several awards can share a product, and each of them gets the same prices. Awards
           // whose product is not in the cache result keep null prices.
-          foreach (AwardsProgramListingItem programListingItem in ((IEnumerable<AwardsProgramListingItem>) listingItems).Where<AwardsProgramListingItem>((Func<AwardsProgramListingItem, bool>) (item =>
+          foreach (AwardsProgramListingItem programListingItem in listingItems.Where<AwardsProgramListingItem>(item =>
           {
             long? awardProductId = item.AwardProductId;
             long num = productId;
             return awardProductId.GetValueOrDefault() == num && awardProductId.HasValue;
-          })))
+          }))
           {
             programListingItem.ListPrice = new decimal?(productView.ListPrice);
             programListingItem.ListComparisonPrice = new decimal?(productView.ListComparisonPrice);
