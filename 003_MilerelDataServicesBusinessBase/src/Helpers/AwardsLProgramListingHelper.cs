@@ -97,19 +97,19 @@ namespace Milerel.DataServices.Business.Base.Helpers
       _logger.Debug("Updating pricing info for items...");
       // Rate structures arrive comma-separated and empty entries are dropped, so "A,,B," gives A
       // and B. Trim is called directly on the string, so it must not be null.
-      string[] strArray = input.RateStructuresString.Trim().Split(new char[1]{ ',' }, StringSplitOptions.RemoveEmptyEntries);
+      string[] rateStructures = input.RateStructuresString.Trim().Split(new char[1]{ ',' }, StringSplitOptions.RemoveEmptyEntries);
       // Awards without a product id are skipped, and Distinct sends each id only once. For
       // example, ids 5, 5 and 7 become "5" and "7".
-      string[] array = listingItems.Where<AwardsProgramListingItem>(item => item.AwardProductId.HasValue).Select<AwardsProgramListingItem, string>(item => item.AwardProductId.ToString()).Distinct<string>().ToArray<string>();
+      string[] productIds = listingItems.Where<AwardsProgramListingItem>(item => item.AwardProductId.HasValue).Select<AwardsProgramListingItem, string>(item => item.AwardProductId.ToString()).Distinct<string>().ToArray<string>();
       // With no product ids the cache is not queried and every price stays null.
-      if (array.Length == 0)
+      if (productIds.Length == 0)
       {
         _logger.Debug("No product ids found for listingItems – done updating pricing info.");
       }
       else
       {
         _logger.Debug("Getting products pricing information from ApplicationDataCache.");
-        ITmarWebProductViewList productViewList = CALNENIX.API.CachedApplicationData.ApplicationDataCache.get_GetWebEnabledProductsWithPriceFromCache(array, strArray, input.CurrencyCode, ProductHelpers.BaseCurrency, ProductHelpers.ListRateStructure, ProductHelpers.MemberRateStructure);
+        ITmarWebProductViewList productViewList = CALNENIX.API.CachedApplicationData.ApplicationDataCache.get_GetWebEnabledProductsWithPriceFromCache(productIds, rateStructures, input.CurrencyCode, ProductHelpers.BaseCurrency, ProductHelpers.ListRateStructure, ProductHelpers.MemberRateStructure);
         foreach (ITmarWebProductView productView in (System.Collections.IEnumerable) productViewList)
         {
           long productId = productView.ProductId;
