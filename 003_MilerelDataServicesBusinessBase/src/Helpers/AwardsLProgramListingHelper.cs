@@ -118,8 +118,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
           foreach (AwardsProgramListingItem programListingItem in listingItems.Where<AwardsProgramListingItem>(item =>
           {
             long? awardProductId = item.AwardProductId;
-            long num = productId;
-            return awardProductId.GetValueOrDefault() == num && awardProductId.HasValue;
+            return awardProductId.GetValueOrDefault() == productId && awardProductId.HasValue;
           }))
           {
             programListingItem.ListPrice = new decimal?(productView.ListPrice);
