@@ -47,8 +47,7 @@ namespace Milerel.DataServices.Business.Base.Helpers.Helpers
             // for the current organisation and unit.
             var validCodes = this.AccountingBatchHelper.GetAllCurrencyCodesForECommerceBatch(ProductHelpers.OrgId, ProductHelpers.OrgUnitId);
             var currency = validCodes.FirstOrDefault(x => String.Compare(x.CurrencyCode, currencyCode, StringComparison.OrdinalIgnoreCase) == 0);
-            var result = currency != null;
-            return result;
+            return currency != null;
         }
 
         protected AccountingBatchHelper AccountingBatchHelper
