@@ -54,10 +54,8 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                     sbInvocation.Append(storedProcedureName);
                 }
                 sbInvocation.Append("(");
-                foreach (var aParam in oEntity.SPParameterList)
+                foreach (StoredProcedureParameter param in oEntity.SPParameterList)
                 {
-                    StoredProcedureParameter param = aParam;
-
                     if (blnFirst)
                     {
                         sbInvocation.Append(", ");
@@ -101,10 +99,8 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
             {
                 IStoredProcedureRequest request = new CALNENIX.SqlObjects.StoredProcedureRequest(oEntity.StoredProcedureName);
 
-                foreach (var aParam in oEntity.SPParameterList)
+                foreach (StoredProcedureParameter param in oEntity.SPParameterList)
                 {
-                    StoredProcedureParameter param = aParam;
-
                     switch ((int)param.Direction)
                     {
                         case 1:

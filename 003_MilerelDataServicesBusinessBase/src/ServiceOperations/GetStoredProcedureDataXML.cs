@@ -67,10 +67,8 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
 
                 
 
-                foreach (var aParam in oEntity.SPParameterList)
+                foreach (StoredProcedureParameter param in oEntity.SPParameterList)
                 {
-                    StoredProcedureParameter param = aParam;
-
                     if (blnFirst)
                     {
                         sbInvocation.Append(", ");
@@ -122,10 +120,8 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
             {
                 IStoredProcedureRequest request = new CALNENIX.SqlObjects.StoredProcedureRequest(oEntity.StoredProcedureName);
 
-                foreach (var aParam in oEntity.SPParameterList)
+                foreach (StoredProcedureParameter param in oEntity.SPParameterList)
                 {
-                    StoredProcedureParameter param = aParam;
-
                     switch ((int)param.Direction)
                     {
                         case 1:
