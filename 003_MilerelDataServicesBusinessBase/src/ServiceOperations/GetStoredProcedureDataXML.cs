@@ -122,12 +122,12 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
 
                 foreach (StoredProcedureParameter param in oEntity.SPParameterList)
                 {
-                    switch ((int)param.Direction)
+                    switch (param.Direction)
                     {
-                        case 1:
+                        case (int)ParameterDirection.Input:
                             parameterDirection = ParameterDirection.Input;
                             break;
-                        case 2:
+                        case (int)ParameterDirection.Output:
                             parameterDirection = ParameterDirection.Output;
                             break;
                     }
