@@ -31,22 +31,22 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
         {
             // A hard cast, so an input of any other type throws InvalidCastException.
             GetProductsByIDInput input = (GetProductsByIDInput)o;
-            string j_procedureName = "OLS_GET_CUS_RELATIONSHIP_SUGGESTED";
-            string j_masterCustomerId = input.MasterCustomerID;
-            IStoredProcedureRequest j_request = ProductHelpers.GetDefaultProductMarketingSPRequest(j_procedureName, j_masterCustomerId,
+            string procedureName = "OLS_GET_CUS_RELATIONSHIP_SUGGESTED";
+            string masterCustomerId = input.MasterCustomerID;
+            IStoredProcedureRequest spRequest = ProductHelpers.GetDefaultProductMarketingSPRequest(procedureName, masterCustomerId,
                                                                                      input.SubCustomerID != null ?(int?)input.SubCustomerID:null, input.TopCount);
             // PRODUCT_ID is added on top of the default marketing parameters built for the
             // procedure.
-            j_request.InvocationParameters.Add(new CALNENIX.SqlObjects.StoredProcedureParameterItem("PRODUCT_ID", input.ProductID, ParameterDirection.Input));
+            spRequest.InvocationParameters.Add(new CALNENIX.SqlObjects.StoredProcedureParameterItem("PRODUCT_ID", input.ProductID, ParameterDirection.Input));
             // An empty or null RateStructures value falls back to
             // ProductHelpers.DefaultRateStructures; an empty CurrencyCode falls back to the base
             // currency.
             string RS = string.IsNullOrEmpty(input.RateStructures) ? ProductHelpers.DefaultRateStructures : input.RateStructures; ;
             string CurrencyCode = string.IsNullOrEmpty(input.CurrencyCode) ? ProductHelpers.BaseCurrency : input.CurrencyCode;
 
-            var j_output = ProductHelpers.GenerateProductMarketing(new QueryRequest(j_request,null), CurrencyCode,
+            var output = ProductHelpers.GenerateProductMarketing(new QueryRequest(spRequest,null), CurrencyCode,
                                                                     RS, false);
-            return j_output;
+            return output;
         }
 
 
