@@ -265,14 +265,14 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                     string[] pProductIds = new string[1];
                     pProductIds[0] = SessionItem.SessionID.ToString();
 
-                    var CuuRC = ProductHelpers.BaseCurrency;
-                    var QLRC = ProductHelpers.ListRateStructure;
-                    var QMRC = ProductHelpers.MemberRateStructure;
+                    var currency = ProductHelpers.BaseCurrency;
+                    var listRateStructure = ProductHelpers.ListRateStructure;
+                    var memberRateStructure = ProductHelpers.MemberRateStructure;
 
                     // The rate structure may hold several codes separated by commas, and empty
                     // entries are dropped. For example "R1,,R2" gives { "R1", "R2" }. Only the
                     // outer whitespace of the whole string is trimmed.
-                    ITmarWebProductViewList wpv = CALNENIX.API.CachedApplicationData.ApplicationDataCache.get_GetWebEnabledProductsWithPriceFromCache(pProductIds, QRS.Trim().Split(new char[] { ',' }, StringSplitOptions.RemoveEmptyEntries), CuuRC, CuuRC, QLRC, QMRC);
+                    ITmarWebProductViewList wpv = CALNENIX.API.CachedApplicationData.ApplicationDataCache.get_GetWebEnabledProductsWithPriceFromCache(pProductIds, QRS.Trim().Split(new char[] { ',' }, StringSplitOptions.RemoveEmptyEntries), currency, currency, listRateStructure, memberRateStructure);
 
                     if (wpv.Count > 0)
                     {
