@@ -477,30 +477,30 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
         {
             if (odsEvents.Tables.Count > 0 && odsEvents.Tables[0] != null)
             {
-                var DReleations = odsEvents.Tables[0];
+                var eventTable = odsEvents.Tables[0];
 
                 DataRelation dt = null;
 
-                DReleations.PrimaryKey = new DataColumn[] { DReleations.Columns[0] };
+                eventTable.PrimaryKey = new DataColumn[] { eventTable.Columns[0] };
 
                 //Create Parent Child relations for Materials
                 if (odsEvents.Tables[1] != null)
                 {
-                    dt = new DataRelation("Materials", DReleations.Columns[0], odsEvents.Tables[1].Columns[0]);
+                    dt = new DataRelation("Materials", eventTable.Columns[0], odsEvents.Tables[1].Columns[0]);
                     odsEvents.Relations.Add(dt);
                 }
 
                 // Create Parent Child relations for Speakers
                 if (odsEvents.Tables[2] != null)
                 {
-                    dt = new DataRelation("Speakers", DReleations.Columns[0], odsEvents.Tables[2].Columns[0]);
+                    dt = new DataRelation("Speakers", eventTable.Columns[0], odsEvents.Tables[2].Columns[0]);
                     odsEvents.Relations.Add(dt);
                 }
 
                 // Create Parent Child relations for Sponsors
                 if (odsEvents.Tables[3] != null)
                 {
-                    dt = new DataRelation("Sponsors", DReleations.Columns[0], odsEvents.Tables[3].Columns[0]);
+                    dt = new DataRelation("Sponsors", eventTable.Columns[0], odsEvents.Tables[3].Columns[0]);
                     odsEvents.Relations.Add(dt);
                 }
 
@@ -509,7 +509,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                 {
 
                     odsEvents.Tables[4].PrimaryKey = new DataColumn[] { odsEvents.Tables[4].Columns[0], odsEvents.Tables[4].Columns[1] };
-                    dt = new DataRelation("Topics", DReleations.Columns[0], odsEvents.Tables[4].Columns[0]);
+                    dt = new DataRelation("Topics", eventTable.Columns[0], odsEvents.Tables[4].Columns[0]);
                     odsEvents.Relations.Add(dt);
 
                     dt = new DataRelation("Subtopics",
@@ -522,14 +522,14 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                 //Create Parent Child relations for Tracks
                 if (odsEvents.Tables[6] != null)
                 {
-                    dt = new DataRelation("Tracks", DReleations.Columns[0], odsEvents.Tables[6].Columns[0]);
+                    dt = new DataRelation("Tracks", eventTable.Columns[0], odsEvents.Tables[6].Columns[0]);
                     odsEvents.Relations.Add(dt);
                 }
 
                 //Create Parent Child relations for Additional Locations
                 if (odsEvents.Tables[7] != null)
                 {
-                    dt = new DataRelation("FacilityRooms", DReleations.Columns[0], odsEvents.Tables[7].Columns[0]);
+                    dt = new DataRelation("FacilityRooms", eventTable.Columns[0], odsEvents.Tables[7].Columns[0]);
                     odsEvents.Relations.Add(dt);
                 }
 
@@ -544,7 +544,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                 //Create parent child relations for QuickLinks
                 if (odsEvents.Tables[10] != null)
                 {
-                    dt = new DataRelation("QuickLinks", DReleations.Columns[0], odsEvents.Tables[10].Columns[0]);
+                    dt = new DataRelation("QuickLinks", eventTable.Columns[0], odsEvents.Tables[10].Columns[0]);
                     odsEvents.Relations.Add(dt);
                 }
             }
