@@ -296,7 +296,7 @@ namespace Milerel.DataServices.Business.OBNORA.Helpers
             }
             foreach (IIssue issue in issues)
             {
-                DataModel.ValidationIssue estteIssue = new DataModel.ValidationIssue()
+                DataModel.ValidationIssue validationIssue = new DataModel.ValidationIssue()
                 {
                     Key = issue.Key,
                     Caption = issue.Caption,
@@ -311,32 +311,32 @@ namespace Milerel.DataServices.Business.OBNORA.Helpers
                 string name = issue.GetType().Name.Split(".".ToCharArray())[issue.GetType().Name.Split(".".ToCharArray()).Length - 1];
                 if (name != null)
                 {
-                    estteIssue.Name = name;
+                    validationIssue.Name = name;
                 }
 
                 if (issue.Response != null)
                 {
-                    estteIssue.SelectedResponse = issue.Response.Value;
+                    validationIssue.SelectedResponse = issue.Response.Value;
                 }
                 // Lists every response option, not just the selected one. An option is flagged
                 // IsDefault when its value equals the issue's default response value.
-                estteIssue.ResponseOptions = new System.Data.Objects.DataClasses.EntityCollection<DataModel.ValidationIssueResponseOption>();
+                validationIssue.ResponseOptions = new System.Data.Objects.DataClasses.EntityCollection<DataModel.ValidationIssueResponseOption>();
                 IssueResponse defaultResponse = issue.Responses.DefaultResponse;
                 foreach (IssueResponse response in issue.Responses)
                 {
-                    var esttResponseOption = new DataModel.ValidationIssueResponseOption()
+                    var responseOption = new DataModel.ValidationIssueResponseOption()
                     {
                         Value = response.Value,
                         Text = response.Description,
                     };
                     if (defaultResponse != null && response.Value == defaultResponse.Value)
                     {
-                        esttResponseOption.IsDefault = true;
+                        responseOption.IsDefault = true;
                     }
-                    estteIssue.ResponseOptions.Add(esttResponseOption);
+                    validationIssue.ResponseOptions.Add(responseOption);
                 }
 
-                entitySet.Add(estteIssue);
+                entitySet.Add(validationIssue);
             }
         }
 
