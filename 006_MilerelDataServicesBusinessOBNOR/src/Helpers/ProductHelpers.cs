@@ -869,7 +869,7 @@ namespace Milerel.DataServices.Business.OBNORA.Helpers
 
         internal static string GetKeywordsForProductFromDB(int productId)
         {
-            var kywds = (IProductKeywords)Collections.Get<IProductKeywords>();
+            var kywds = Collections.Get<IProductKeywords>();
             kywds.Filter.Add("ProductId", QueryOperatorEnum.Equal, Convert.ToString(productId));
             kywds.Fill();
             IEnumerable<String> keywords = kywds.Cast<IProductKeyword>().Select(keyword => keyword.Keyword);
@@ -878,7 +878,7 @@ namespace Milerel.DataServices.Business.OBNORA.Helpers
 
         internal static EntityCollection<ProductSEOAdditionalMetadataItem> GetSEOAdditionalMetadata(Int32 productId)
         {
-            var metadata = (IProductSEOMetadataList)Collections.Get<IProductSEOMetadataList>();
+            var metadata = Collections.Get<IProductSEOMetadataList>();
             metadata.Filter.Add("ProductId", QueryOperatorEnum.Equal, Convert.ToString(productId));
             metadata.Fill();
             return Enumerable.Range(0, metadata.Count)

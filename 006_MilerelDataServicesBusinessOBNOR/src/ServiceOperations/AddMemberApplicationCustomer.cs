@@ -34,10 +34,9 @@ namespace Milerel.DataServices.Business.OBNORA.ServiceOperations
             try
             {
                 int webAppCustomerId;
-                // With both a cast and "as", the cast throws first on a wrong type, so input is
-                // never null from a type mismatch; a null entity still yields null and fails on
-                // the first property read.
-                AddMemberApplicationCustomerInput input = (AddMemberApplicationCustomerInput)o as AddMemberApplicationCustomerInput;
+                // The cast throws on a wrong type, so input is never null from a type mismatch;
+                // a null entity still yields null and fails on the first property read.
+                AddMemberApplicationCustomerInput input = (AddMemberApplicationCustomerInput)o;
 
 
                 // This operation has to run before the contact, union and signature operations,

@@ -34,9 +34,9 @@ namespace Milerel.DataServices.Business.OBNORA.ServiceOperations
             // prefixed with "Error: ".
             try
             {
-                // The direct cast throws before "as" is applied, so a mismatched type fails here
-                // rather than producing null.
-                CreateWebRequestAddressInput input = (CreateWebRequestAddressInput)o as CreateWebRequestAddressInput;
+                // The direct cast throws, so a mismatched type fails here rather than producing
+                // null.
+                CreateWebRequestAddressInput input = (CreateWebRequestAddressInput)o;
                 
                 // The address variant has its own procedure, separate from the e-mail variant of
                 // the same request.

@@ -33,9 +33,9 @@ namespace Milerel.DataServices.Business.OBNORA.ServiceOperations
             // All failures are reported as a plain Exception with an "Error: " prefix.
             try
             {
-                // The direct cast throws on a wrong type before "as" runs, so this never yields
-                // null from a type mismatch.
-                CreateWebRequestEmailInput input = (CreateWebRequestEmailInput)o as CreateWebRequestEmailInput;
+                // The direct cast throws on a wrong type, so this never yields null from a type
+                // mismatch.
+                CreateWebRequestEmailInput input = (CreateWebRequestEmailInput)o;
                 
                 // The e-mail variant sends no postal fields; the address variant uses a different
                 // procedure.

@@ -53,7 +53,7 @@ namespace Milerel.DataServices.Business.OBNORA.ServiceOperations
                     };
             if (!string.IsNullOrEmpty(collectionText))
             {
-                object orders = (object)Helpers.ShoppingCartHelper.getCollectionFromSessionStateDB(StateMgr, collectionText);
+                object orders = Helpers.ShoppingCartHelper.getCollectionFromSessionStateDB(StateMgr, collectionText);
                 if (orders != null && orders is CALNENIX.API.OrderInfo.IOrderMasters)
                 {
                     orderMasters = (CALNENIX.API.OrderInfo.IOrderMasters)orders;
