@@ -42,7 +42,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
 
                 int subCustomerId = 0;
                 if (getMeetingQuickInfoInput.SubCustomerID.HasValue)
-                    subCustomerId = (int)getMeetingQuickInfoInput.SubCustomerID.Value;
+                    subCustomerId = getMeetingQuickInfoInput.SubCustomerID.Value;
 
                 // An empty or null master customer id keeps the default rate structure.
                 if (extRateStructure.Length > 0)

@@ -44,7 +44,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                 string orderLineNumbers = string.Empty;
 
                 //get shopping cart order
-                object sessionValue = (object)ShoppingCartHelper.getCollectionFromSessionStateDB(StateMgr, input.OrderSessionStateKey);
+                object sessionValue = ShoppingCartHelper.getCollectionFromSessionStateDB(StateMgr, input.OrderSessionStateKey);
                 // A missing or wrong-typed session value also falls through to that empty output.
                 if (sessionValue != null && sessionValue is IOrderMasters)
                 {

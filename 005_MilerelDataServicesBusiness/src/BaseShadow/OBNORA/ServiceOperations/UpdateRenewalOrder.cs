@@ -657,9 +657,9 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
 
                                     if (inputBenefits.Count == 1) //existing user benefit
                                     {
-                                        existingMembership.UpdateableBenefitsOnSave.Add(Tuple.Create((long)(inputBenefits[0].ProductId ?? 0),
-                                                                             (Boolean)(inputBenefits[0].OptedOut ?? false),
-                                                                             (Boolean)(inputBenefits[0].TransferDeliveryMethod ?? false)));
+                                        existingMembership.UpdateableBenefitsOnSave.Add(Tuple.Create(inputBenefits[0].ProductId ?? 0,
+                                                                             inputBenefits[0].OptedOut ?? false,
+                                                                             inputBenefits[0].TransferDeliveryMethod ?? false));
                                         continue;
                                     }
                                     
@@ -679,9 +679,9 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
 
                                     if (inputBenefits.Count == 1) //existing user benefit
                                     {
-                                        var tuple = Tuple.Create((long)(inputBenefits[0].ProductId ?? 0),
-                                            (Boolean)(inputBenefits[0].OptedOut ?? false),
-                                            (Boolean)(inputBenefits[0].TransferDeliveryMethod ?? false));
+                                        var tuple = Tuple.Create(inputBenefits[0].ProductId ?? 0,
+                                            inputBenefits[0].OptedOut ?? false,
+                                            inputBenefits[0].TransferDeliveryMethod ?? false);
 
                                         var removalTuple = existingMembership.UpdateableBenefitsOnSave.FirstOrDefault(t => t.Item1 == inputBenefits[0].ProductId);
                                         if (removalTuple != null)
