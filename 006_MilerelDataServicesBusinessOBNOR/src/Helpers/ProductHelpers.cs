@@ -670,7 +670,7 @@ namespace Milerel.DataServices.Business.OBNORA.Helpers
 		            productDetail = GetNewListingItem(p.ProductId, p.ProductTypeCodeString, requestedCurrencyCode,
 		                                              rateStructures);
 
-		        	productDetail.OperationResult = 200;
+		        	productDetail.OperationResult = (int)ProductDetailOutputOperationResultCode.Success;
 		        	productDetail.ProductCode = p.ProductCode;
 					productDetail.ParentProduct = p.ParentProduct;
 		        	productDetail.ProductName = p.ShortName;
@@ -855,7 +855,7 @@ namespace Milerel.DataServices.Business.OBNORA.Helpers
 
 		    	// A redirect relation gives OperationResult 301 with its target id. Otherwise 404
 		    	// with no redirect id.
-		    	productDetail = new ProductListingDetailOutput { OperationResult = related301ProductId == null ? 404 : 301, RedirectProductID = (Int32?)related301ProductId };
+		    	productDetail = new ProductListingDetailOutput { OperationResult = related301ProductId == null ? 404 : (int)ProductDetailOutputOperationResultCode.ProductRedirected, RedirectProductID = (Int32?)related301ProductId };
 		    }
 
 			return productDetail;
