@@ -850,7 +850,7 @@ namespace Milerel.DataServices.Business.OBNORA.Helpers
 		    }
 		    else
 		    {
-                //Bug 89666 Check for 301 redirect relation
+                //Check for 301 redirect relation
                 long? related301ProductId = Get301RelatedProductId(productId);
 
 		    	// A redirect relation gives OperationResult 301 with its target id. Otherwise 404

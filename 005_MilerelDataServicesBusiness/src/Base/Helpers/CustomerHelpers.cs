@@ -306,7 +306,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
                     oldAddressDetails.ManualBadStatusFlag = true;
                     if (oldAddressDetails.BillToFlag) addressDetails.BillToFlag = oldAddressDetails.BillToFlag;
                     if (oldAddressDetails.ShipToFlag) addressDetails.ShipToFlag = oldAddressDetails.ShipToFlag;
-                    addressDetails.PrioritySeq = oldAddressDetails.PrioritySeq; //assign prioritySeq from the exiting address. Ref : #2172169( when there is a change in one field) 
+                    addressDetails.PrioritySeq = oldAddressDetails.PrioritySeq; //assign prioritySeq from the exiting address. ( when there is a change in one field) 
                     // When the old row had priority 0, the new row is set to 1 and then made
                     // primary. MakeAddressPrimary is expected to move it to the primary slot.
                     if (addressDetails.PrioritySeq == 0)
@@ -314,7 +314,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
                         addressDetails.PrioritySeq = 1; //if prioritySeq is 0 then make it to 1 and assign it as primary in case if the exiting record doesn't exists.
                         addressDetails.MakeAddressPrimary();
                     }
-                    oldAddressDetails.PrioritySeq = oldAddressDetails.PrioritySeq + 1; // Bad address record with old priority seq + 1 #2225108
+                    oldAddressDetails.PrioritySeq = oldAddressDetails.PrioritySeq + 1; // Bad address record with old priority seq + 1
                 }
                 if (!address.AddressTypeCode.IsNull())
                 {
@@ -780,7 +780,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
                     // save is retried once. The result of the retry is final.
                     if (ifSaveCanProceed)
                     {
-                        //Fix for PIXPROD-8513 - Validation issues are not properly piped servicer level
+                        //Validation issues are not properly piped servicer level
                         ValidationHelpers.SetDefaultResponses(oCustomers.ValidationIssues);
                         retSave = oCustomers.Save();
                     }

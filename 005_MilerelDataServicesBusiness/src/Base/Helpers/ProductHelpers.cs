@@ -338,7 +338,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
             productItem.Discontinued = pView.ProductStatusCodeString == "D";
             productItem.BackorderAvailable = pView.AllowBackOrdersFlag;
 
-            // NELS-1790: Limited quantity message
+            // Limited quantity message
             productItem.LimitedQuantityAvailable = pView.TotalAvailableInventory > 0 &&
                                     pView.InventoryLimitedQuantityThreshold > 0 &&
                                     pView.TotalAvailableInventory <= pView.InventoryLimitedQuantityThreshold;
@@ -751,13 +751,13 @@ namespace Milerel.DataServices.Business.Base.Helpers
                     {
                         productListingDetailOutput.PackageDiscountPercentage = pView.PackageDiscountPercent;
                     }
-                    // NELS-1933: Hide components (bundle) for online subscriptions
+                    // Hide components (bundle) for online subscriptions
                     if (pView.Subsystem != "SUB" || pView.ProductTypeCodeString != "U")
                     {
                         productListingDetailOutput.Components = UpdateProductComponents(Convert.ToString(productListingDetailOutput.ProductID));
                     }
 
-                    // NELS-2165: add related customers for inventory umbrellas
+                    // add related customers for inventory umbrellas
                     if (pView.Subsystem == "INV" && pView.ProductTypeCodeString == "U")
                     {
                         productListingDetailOutput.LinkedCustomers = MeetingHelper.GetRelatedCustomerList
@@ -871,7 +871,6 @@ namespace Milerel.DataServices.Business.Base.Helpers
                     select new ProductSEOAdditionalMetadataItem { Name = a.entity.Name, Content = a.entity.Content }).ToEntityCollection();
         }
 
-        // NELS-1933
         // We need special handling here, because the customer does not want orders for 
         // products with different currencies to be confused for eachother. A shopping cart contains a currency code 
         // for each item that has been added to the cart before checkout. The item later gets verified via this method. 
@@ -903,12 +902,12 @@ namespace Milerel.DataServices.Business.Base.Helpers
             productDetailItem.InventoryIsbn = pView.InventoryIsbn;
             productDetailItem.NextInventoryAvailableDate = pView.NextInvReceiptDate;
 
-            // NELS-1790: Limited quantity message
+            // Limited quantity message
             productDetailItem.LimitedQuantityAvailable = (pView.TotalAvailableInventory > 0 &&
                                     pView.InventoryLimitedQuantityThreshold > 0 &&
-                                    pView.TotalAvailableInventory <= pView.InventoryLimitedQuantityThreshold); // NELS-1940: Synced check with seed data
+                                    pView.TotalAvailableInventory <= pView.InventoryLimitedQuantityThreshold); // Synced check with seed data
 
-            // NELS-1937: quantity discounts
+            // quantity discounts
             productDetailItem.QuantityDiscounts = UpdateInventoryQuantityDiscounts(productDetailItem);
             productDetailItem.LinkedCustomers = MeetingHelper.GetRelatedCustomerList(Convert.ToInt64(productDetailItem.ProductID), "INV", false);
         }
@@ -1911,7 +1910,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
 
                         OptionSetup.MembersOnly = rows[i]["MEMBERS_ONLY_FLAG"].GetNullAsEmptyString() == "Y";
 
-                        // NELS-1883: Added SHORT_NAME and SHOPPING_CART_TAG columns in the option query to fix SHORT_NAME AND SHOPPING_CART_TAG from UmbrellaSetups
+                        // Added SHORT_NAME and SHOPPING_CART_TAG columns in the option query to fix SHORT_NAME AND SHOPPING_CART_TAG from UmbrellaSetups
                         if (queryResult.DataSet.Tables[1].Columns.Contains("SHOPPING_CART_TAG"))
                         {
                             OptionSetup.ShoppingCartTag = rows[i]["SHOPPING_CART_TAG"].GetNullAsEmptyString();
@@ -1975,10 +1974,10 @@ namespace Milerel.DataServices.Business.Base.Helpers
                                 OptionSetup.BackorderAvailable = rows[i]["ALLOW_BACKORDERS_FLAG"].GetNullAsEmptyString() == "Y";
                                 OptionSetup.NextInventoryAvailableDate = rows[i]["NEXT_INVENTORY_RECEIPT_DATE"].GetNullAsDateTime();
 
-                                // NELS-1790: Limited quantity message
+                                // Limited quantity message
                                 OptionSetup.LimitedQuantityAvailable = totalAvailableInventory > 0 &&
                                     limitedQuantityThreshold > 0 &&
-                                    totalAvailableInventory <= limitedQuantityThreshold; // NELS-1940: Synced check with seed data
+                                    totalAvailableInventory <= limitedQuantityThreshold; // Synced check with seed data
                             }
                             else if (OptionSetup.Subsystem == "MTG")
                             {
@@ -2137,7 +2136,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
             return products;
         }
 
-        // NELS-1806: fix possible null values
+        // fix possible null values
         public static string GetQualifiedRateStructure(string MCID, int SCID, string BillMCID, int BillSCID)
         {
            

@@ -326,7 +326,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
 
                 if (_logger.IsDebugEnabled)
                     _logger.Debug(@"setting summary properties for order {0}", master.OrderNumber);
-                //MEC-1556 - check whether free shipping flag is set to true so that client application can use
+                //check whether free shipping flag is set to true so that client application can use
                 //that information to offer free shipping message or coupon / market code etc.,
                 output.OrderNumber = master.OrderNumber;
                 output.QualifiedForFreeShipping = master.QualifiedForFreeShipping;
@@ -439,7 +439,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
 
                             details.Add(tmpDetail);
 
-                            //MEC-2307 total adjustment includes any allowances (ex - allowing an additional membership)
+                            //total adjustment includes any allowances (ex - allowing an additional membership)
                            output.TotalAdjustment = output.TotalAdjustment + detail.ActualAdjustment;
                         }
                     }
@@ -480,7 +480,6 @@ namespace Milerel.DataServices.Business.Base.Helpers
                 ValidationHelpers.TransformValidationIssuesToEntitySet(master.ValidationIssues, output.ShoppingCartOrderSummaryVI, @"Order");
             }
             output.TotalPrice = price;	
-            //MEC-562 
             if (master != null && CALNENIX.Global.App.ApplicationRuntimeParameters.MultipleConcurrentEmployers)
             {
                 if (master.EmployerCustomer != null)
@@ -638,7 +637,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
                     && detail.ProductDiscountList != null
                     && detail.ProductDiscountList.MarketCode == detail.MarketCode) 
                 { 
-                    // xAGC-10540 - It is a targeted discount with quantity and market-code discount
+                    // It is a targeted discount with quantity and market-code discount
                     couponOrDiscountCode = detail.MarketCode;
                     description = detail.MarketCode;
                     if (detail.MarketCodeInfo != null)
@@ -659,7 +658,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
                     systemFlag = true;
                 }
 
-                // xAGC-10540 - skip package-discount message as it is displayed in the cart
+                // skip package-discount message as it is displayed in the cart
 					if (detail.ProductDiscountId != "SYS_PCK_DISC") { 
                     if (_logger.IsDebugEnabled)
                         _logger.Debug(@"adding discount {0}", couponOrDiscountCode);
@@ -702,7 +701,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
                 addDiscount(@"AGENCY", @"Agency Discount", (detail.DisplayAgencyUnitDiscount * detail.OrderQuantity), true, output.CouponSavings);
             }
 
-            //MEC-2113 - Market code provides free ship via at master level. add it explicitly as the name doesn't show any coupon description.
+            //Market code provides free ship via at master level. add it explicitly as the name doesn't show any coupon description.
             if (detail.OrderMaster.FreeShippingQualificationTypeString == "MARKET_CODE")
             {
                 addDiscount(detail.OrderMaster.MarketCode, detail.OrderMaster.MarketCode, (detail.ActualFreeShipAmount * -1), false, output.CouponSavings);
@@ -748,7 +747,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
 
             IProduct product = detail.Product;
 
-            //14004: marking Inventory Item as back ordered or pre-ordered. 14401: marking Meeting items as waitlisted.
+            //marking Inventory Item as back ordered or pre-ordered. marking Meeting items as waitlisted.
             if (detail.Subsystem == "INV" && detail.LineStatusCodeString == @"B")
             {
                 // An INV line on backorder counts as pre-ordered only if its preorder date is set
@@ -764,7 +763,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
             }
             else if (detail.Subsystem == "ECD" && IsDCDPreorder(detail))
             {
-                // WEBCHANGE 647, 668, 3096: Setting ShoppingCartTagg when any digital content files are defined as preorder. 13651 : made sure files are not expired.
+                // Setting ShoppingCartTagg when any digital content files are defined as preorder. made sure files are not expired.
                 tmpDetail.ShoppingCartTag = "Pre-ordered";
             }
             tmpDetail.ProductURL = string.Empty;
@@ -804,7 +803,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
                 tmpDetail.ShipCustomerName = shipCustomer.LastFirstName;
             }
 
-            //mec-2579 need to display secondary's name when bill to primary is set to false and affiliate_management_flag is true
+            //need to display secondary's name when bill to primary is set to false and affiliate_management_flag is true
             //address is still of primary; so replace it with secondaryName
             if (affiliateManagement == true && shipCustomer != null && shipAddressDetailInfo != null) {
             if (shipCustomer.LabelName != shipAddressDetailInfo.LabelName) {
@@ -936,7 +935,6 @@ namespace Milerel.DataServices.Business.Base.Helpers
                 if (detail.AwardNominee != null)
                     tmpDetail.NomineeLastFirstName = detail.AwardNominee.NomineeLastFirstName;
             }
-            //MEC-2047
             else if (detail.Subsystem == "FND")
             {
                 if (detail.OrderFundRaisingDetail != null)
@@ -1412,11 +1410,11 @@ namespace Milerel.DataServices.Business.Base.Helpers
             if (!string.IsNullOrEmpty(BillingAddressPostalCode))
             {
                 receipt.set_ReadOnly(@"CCPostalCode", false);
-                receipt.CCPostalCode = BillingAddressPostalCode;  //mec-1981 - this is a required field with firm business rules for the payment gateway
+                receipt.CCPostalCode = BillingAddressPostalCode;  //this is a required field with firm business rules for the payment gateway
             }
         }
 
-        #region MEC-11081 Adding Paypal Info 
+        #region Adding Paypal Info 
         internal static void setPayPalReceipInfo(IARReceipt receipt, string PayPalToken, string PaypalPayorId, string PaypalTransactionId
             , string PayorName, string BillingAddressStreet, string BillingAddressCity, string BillingAddressState, string BillingAddressPostalCode, string BillingAddressCountryCode
             , string EmailAddress, string PhoneNumber, string IPAddress)
@@ -1577,7 +1575,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
                     // supplied.
                     if (ValidationHelpers.SetDefaultResponses(receipts.ValidationIssues) || ((additionalIssueResponses != null) && additionalIssueResponses.Count > 0))
                     {
-                        ////MEC-2307: there are scenarios where the client will want to supply credit card details
+                        ////there are scenarios where the client will want to supply credit card details
                         ////and then use a check instead - so this is needed to "unmask" the account number.
                         ValidationHelpers.SetResponses(receipts.ValidationIssues, additionalIssueResponses);
 
@@ -2355,7 +2353,6 @@ namespace Milerel.DataServices.Business.Base.Helpers
                         {
                             foreach (IWebShoppingCartItemQuestionnaire questionnaire in item.CartItemQuestionnaires)
                             {
-                                //MEC-2280
                                 IApplicationQuestionAnswer tmpOrderQuestion = tmpDetail.OrderQuestions.AddNew();
                                 tmpOrderQuestion.AnswerDate = questionnaire.AnswerDate;
                                 tmpOrderQuestion.AnswerSubcode = questionnaire.AnswerSubcode;
@@ -2429,7 +2426,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
         }
 
         /// <summary>
-        /// MEC-2359 - add badges selected in the members tab for meeting products 
+        /// add badges selected in the members tab for meeting products 
         /// </summary>
         /// <param name="detail"></param>
         /// <param name="badges"></param>
@@ -2564,7 +2561,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
                 }
 
 
-                dcdFlagAdded = false;//MEC-2701
+                dcdFlagAdded = false;
                 if (detail.Subsystem == "ECD" && detail.Product != null && detail.Product.DCDFiles.Count > 0)
                 {
                     _logger.Debug(@"adding digital content file information");
@@ -2581,7 +2578,6 @@ namespace Milerel.DataServices.Business.Base.Helpers
                         dcdFlagAdded = true;
                     }
 
-                    //MEC-2701
                     if (!dcdFlagAdded)
                     {
                         foreach (IDigitalContentDeliverySetup fileComponent in detail.Product.DCDFiles.Cast<IDigitalContentDeliverySetup>().Where(fileComponent => (fileComponent.ValidFrom <= App.ServerDateTime.Date) && (fileComponent.ValidTo == DateTime.MinValue || fileComponent.ValidTo >= App.ServerDateTime.Date) && (!fileComponent.DisplayCopyrightFlag || string.IsNullOrEmpty(fileComponent.CopyrightText)) ).ToList())
@@ -2657,7 +2653,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
 
             return orderBalance;
         }
-        //MEC-16274 - handles bill me later for subscription renewal. PONumber is readonly if bill me is false and PONumber validation is triggered just for the bill me later requirement.
+        //handles bill me later for subscription renewal. PONumber is readonly if bill me is false and PONumber validation is triggered just for the bill me later requirement.
         public static void handlePONumberRequiredIssue(IOrderMaster master)
         {
             _logger.Trace("inside handlePONumberRequiredIssue");
@@ -2788,7 +2784,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
                     }
 
                     _logger.Debug("order is saved. clearing session state order");
-                    //clear off any reference for previous order being in sessionstate. MEC-13523
+                    //clear off any reference for previous order being in sessionstate.
                     StateMgr.Set(sessionStateKey, string.Empty);
                     StateMgr.Save();
 
@@ -2811,7 +2807,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
             return false;
         }
         /// <summary>
-        /// MEC-2307 deletes the shopping cart lines.
+        /// deletes the shopping cart lines.
         /// based on shoppingcartitem id. keep the wishlist flagged items, if its a full cart deletion for the member.
         /// </summary>
         /// <param name="shoppingcartItemID"></param>
@@ -2834,7 +2830,6 @@ namespace Milerel.DataServices.Business.Base.Helpers
             {
                 StringBuilder sbSQl = new StringBuilder();
 
-                //MEC-3739 
                 sbSQl.AppendLine("DELETE CART ");
                 sbSQl.AppendLine("FROM WEB_SHOPPING_CART_ITEM CART ");
                 // The self-join on org, org unit and customer means that deleting through one
@@ -2847,7 +2842,6 @@ namespace Milerel.DataServices.Business.Base.Helpers
                 sbSQl.AppendLine("WHERE (CASE WHEN CART.RELATED_WEB_SHOPPING_CART_ITEM_ID = 0 THEN CART.WISH_LIST_FLAG ELSE (SELECT PARENT_CART.WISH_LIST_FLAG ");
                 sbSQl.Append("FROM WEB_SHOPPING_CART_ITEM PARENT_CART WHERE PARENT_CART.WEB_SHOPPING_CART_ITEM_ID = CART.RELATED_WEB_SHOPPING_CART_ITEM_ID) END) = 'N' ");
                 
-                //MEC-3586
                 if (!string.IsNullOrEmpty(workflowId))
                 {
                     // Each supplied workflow or segment value limits the delete to rows that share
@@ -2877,7 +2871,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
                     defaultfalseflag = false;
                 }
 
-                //MEC-3739 - above added some exta logic to be specific when someone has multiple cart items because of different workflows, but the API allows deletion of shoppingcart item w/o specifying the workflows.
+                //above added some exta logic to be specific when someone has multiple cart items because of different workflows, but the API allows deletion of shoppingcart item w/o specifying the workflows.
 
                 if (defaultfalseflag)
                 {
@@ -2898,7 +2892,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
 
         }
         /// <summary>
-        /// MEC-1151 this method updates few order properties that the code in NotReadyToSaveFlag mode didnt account for.
+        /// this method updates few order properties that the code in NotReadyToSaveFlag mode didnt account for.
         /// </summary>
         ///  <param name="master"></param>
         public static void UpdateOrderRelatedInfo( IOrderMaster master)
@@ -2936,7 +2930,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
 
 
         /// <summary>
-        /// MEC-2381 - update the member subscription benefit table
+        /// update the member subscription benefit table
         /// </summary>
         /// <param name="shoppingCartItemID"></param>
         /// <param name="orderNumber"></param>
@@ -2966,7 +2960,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
         }
 
         /// <summary>
-        /// MEC-2280 - update question answers with order information
+        /// update question answers with order information
         /// </summary>
         /// <param name="shoppingCartItemID"></param>
         /// <param name="orderNumber"></param>
@@ -2982,7 +2976,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
         }
 
         /// <summary>
-        /// MEC-2851 - update nominee nomination with order information
+        /// update nominee nomination with order information
         /// </summary>
         /// <param name="shoppingCartItemID"></param>
         /// <param name="orderNumber"></param>

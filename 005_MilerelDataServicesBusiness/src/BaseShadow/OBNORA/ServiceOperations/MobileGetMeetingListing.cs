@@ -160,7 +160,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                     IApplicationCode applicationTZCode = null;
                     // Option3 supplies the time zone code sent to clients, and Option4 supplies
                     // the description used for UTC conversion. An unknown code leaves both empty.
-                    applicationTZCode = ApplicationDataCache.get_ApplicationCode("MTG", "TIME_ZONE", odrEventRow["Time_Zone_Code"].GetNullAsEmptyString()); // bugid  218243
+                    applicationTZCode = ApplicationDataCache.get_ApplicationCode("MTG", "TIME_ZONE", odrEventRow["Time_Zone_Code"].GetNullAsEmptyString());
                     sTimeZoneCode = applicationTZCode != null ? applicationTZCode.Option3 : string.Empty;
                     timeZoneDesc = applicationTZCode != null ? applicationTZCode.Option4 : string.Empty;
                 }
@@ -321,7 +321,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                     }
                     else
                     {
-                        sEventTrack = drTrack["session_track_code"].GetNullAsEmptyString(); // bugid  218425
+                        sEventTrack = drTrack["session_track_code"].GetNullAsEmptyString();
                     }
 
                     // Each track is appended with a trailing ", ", and the last one is removed
@@ -341,7 +341,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                         iEvent.ConferenceTrackList.Add(new MobileTracks
                         {
                             Tracks = drTrack["session_track_code"].GetNullAsEmptyString(),
-                            Descr = GetTrackDescription(drTrack["session_track_code"].GetNullAsEmptyString()) // bugid  218425
+                            Descr = GetTrackDescription(drTrack["session_track_code"].GetNullAsEmptyString())
                         });
                 }
                 // Only a trailing separator is trimmed. With no tracks the value stays empty,

@@ -153,7 +153,6 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                         if (!primaryShipTo.HasValue)
                         {
                             //there's nothing we can do more about the chain of events
-                            //This means that Gift product doesn't satisfy Bug 24509
                             break;
                         }
                     }
