@@ -39,7 +39,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
         public BusinessEntity DoProcess(Persistence.IBocStateProvider StateMgr, BusinessEntity o)
         {
             MobileGetProfileInput poinput = null;
-            MobileGetProfileOutput godctMPOutput = null;
+            MobileGetProfileOutput output = null;
             IStoredProcedureRequest ospr = null;
             IQueryResult odRes = null;
             string strCommList = string.Empty;
@@ -49,7 +49,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
 
                 poinput = (MobileGetProfileInput)o;
 
-                godctMPOutput = new MobileGetProfileOutput();
+                output = new MobileGetProfileOutput();
                 ospr = new StoredProcedureRequest("MOBILE2_GET_PROFILE");
 
                 ospr.InvocationParameters.Add(
@@ -81,39 +81,39 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                 // an empty Entry as "not found" rather than expect an exception.
                 if (odRes.Success && !odRes.DataSet.Tables.IsNull() && odRes.DataSet.Tables.Count > 0 && odRes.DataSet.Tables[0].Rows.Count > 0)
                 {
-                    godctMPOutput.Entry.Add(GetFullProfile(poinput, odRes.DataSet));
-                    godctMPOutput.AddressTypeList = GetAppCodeList("CUS", "ADDRESS_TYPE");
-                    godctMPOutput.NamePrefixList = GetAppCodeList("CUS", "NAME_PREFIX");
-                    godctMPOutput.NamePrefixCodeList = GetAppCodeAndDescriptionList("CUS", "NAME_PREFIX");
-                    godctMPOutput.NameSuffixList = GetAppCodeList("CUS", "NAME_SUFFIX");
-                    godctMPOutput.NameSuffixCodeList = GetAppCodeAndDescriptionList("CUS", "NAME_SUFFIX");
-                    godctMPOutput.CommunicationLocationList = GetCommLocationList("PHONE");
-                    godctMPOutput.EmailLocationList = GetCommLocationList("EMAIL");
-                    godctMPOutput.URLLocationList = GetCommLocationList("WEB");
-                    godctMPOutput.DefaultCountry = ApplicationDataCache.get_ApplicationOrganization(ConfigHelper.DefaultOrganizationId).DefaultCountryCodeString;
+                    output.Entry.Add(GetFullProfile(poinput, odRes.DataSet));
+                    output.AddressTypeList = GetAppCodeList("CUS", "ADDRESS_TYPE");
+                    output.NamePrefixList = GetAppCodeList("CUS", "NAME_PREFIX");
+                    output.NamePrefixCodeList = GetAppCodeAndDescriptionList("CUS", "NAME_PREFIX");
+                    output.NameSuffixList = GetAppCodeList("CUS", "NAME_SUFFIX");
+                    output.NameSuffixCodeList = GetAppCodeAndDescriptionList("CUS", "NAME_SUFFIX");
+                    output.CommunicationLocationList = GetCommLocationList("PHONE");
+                    output.EmailLocationList = GetCommLocationList("EMAIL");
+                    output.URLLocationList = GetCommLocationList("WEB");
+                    output.DefaultCountry = ApplicationDataCache.get_ApplicationOrganization(ConfigHelper.DefaultOrganizationId).DefaultCountryCodeString;
 
                     // The primary address is the one with Priority_Seq 0. If there is none, the
                     // first address returned is used, so the phone default country follows the
                     // procedure's row order.
-                    var oMobileProfileAddresses = godctMPOutput.Entry.ElementAt(0).Addresses.Where(x => x.Primary == true).FirstOrDefault();
+                    var oMobileProfileAddresses = output.Entry.ElementAt(0).Addresses.Where(x => x.Primary == true).FirstOrDefault();
                     if (oMobileProfileAddresses == null)
                     {
-                        oMobileProfileAddresses = godctMPOutput.Entry.ElementAt(0).Addresses.FirstOrDefault();
+                        oMobileProfileAddresses = output.Entry.ElementAt(0).Addresses.FirstOrDefault();
                     }
                     if (oMobileProfileAddresses != null)
                     {
-                        godctMPOutput.DefaultCountryForPhone = oMobileProfileAddresses.Country;
+                        output.DefaultCountryForPhone = oMobileProfileAddresses.Country;
                     }
 
                     // An empty organization default country falls back to "USA" so the client
                     // always gets a value.
-                    if (string.IsNullOrEmpty(godctMPOutput.DefaultCountry))
-                        godctMPOutput.DefaultCountry = "USA";
+                    if (string.IsNullOrEmpty(output.DefaultCountry))
+                        output.DefaultCountry = "USA";
 
                     // With no addresses, or an address without a country code, the phone default
                     // country also becomes "USA".
-                    if (string.IsNullOrEmpty(godctMPOutput.DefaultCountryForPhone))
-                        godctMPOutput.DefaultCountryForPhone = "USA";
+                    if (string.IsNullOrEmpty(output.DefaultCountryForPhone))
+                        output.DefaultCountryForPhone = "USA";
                 }
             }
             catch (Exception ex)
@@ -129,7 +129,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                 throw ValidationHelpers.CreateException("Exception thrown while fetching user profile");
             }
 
-            return godctMPOutput;
+            return output;
         }
 
         private MobileFullProfile GetFullProfile(MobileGetProfileInput param, DataSet dsMain)
