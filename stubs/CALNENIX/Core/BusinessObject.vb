@@ -187,7 +187,7 @@ Namespace CALNENIX.API.Core
             If _lists.TryGetValue(p.Name, list) Then Return list
             Dim target As Type = If(p.Relationship.TargetCollectionInterface, p.Type)
             Dim t As Type = If(target.IsInterface, [Global].App.GetAPITypeForInterface(target), target)
-            Dim c As BusinessObjectCollection = CType(Activator.CreateInstance(t, New Object() {p.Name, CType(Me, IBusinessObject)}), BusinessObjectCollection)
+            Dim c As BusinessObjectCollection = CType(Activator.CreateInstance(t, New Object() {p.Name, Me}), BusinessObjectCollection)
             c.Filter.Reset()
             For Each pair As RelationshipPair In p.Relationship.Pairs
                 c.Filter.Add(pair.Target, Convert.ToString(Getter(pair.Source)))

@@ -158,7 +158,7 @@ Namespace CALNENIX.API.Core
         End Function
 
         Private Function NewItem(ByVal row As DataRow) As BusinessObject
-            Return CType(Activator.CreateInstance(ItemType, New Object() {CType(Me, IBusinessObjectCollection), row}), BusinessObject)
+            Return CType(Activator.CreateInstance(ItemType, New Object() {Me, row}), BusinessObject)
         End Function
 
         ''' <summary>Loads the rows of the table whose columns equal every filter value and that meet its SQL conditions.</summary>

@@ -74,7 +74,7 @@ Namespace CALNENIX.StandIn
             Dim row As DataRow = If(rows.FirstOrDefault(Function(r) System.Convert.ToString(r("CurrencyCode")) = Value(Of String)(receipt, "CurrencyCode")), rows.FirstOrDefault())
             If row Is Nothing Then Return Nothing
             Dim details As BusinessObjectCollection = CollectionFor(GetType(API.AccountingInfo.IARBatchDetail), receipt)
-            Return CType(Activator.CreateInstance(details.ItemType, New Object() {CType(details, IBusinessObjectCollection), row}), IBusinessObject)
+            Return CType(Activator.CreateInstance(details.ItemType, New Object() {details, row}), IBusinessObject)
         End Function
 
         Public Function ARReceiptType_IsCreditCardNumberValidForReceiptType(ByVal type As BusinessObject, ByVal cardNumber As String) As Boolean

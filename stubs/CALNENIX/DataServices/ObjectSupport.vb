@@ -235,7 +235,7 @@ Namespace CALNENIX.StandIn
             If st.Related.TryGetValue(name, o) AndAlso o IsNot Nothing Then Return CType(o, IBusinessObjectCollection)
             Dim t As Type = [Global].App.GetAPITypeForInterface(collectionInterface)
             If t Is Nothing Then Return Nothing
-            Dim c As BusinessObjectCollection = CType(t.GetConstructor(New Type() {GetType(String), GetType(IBusinessObject)}).Invoke(New Object() {name, CType(bo, IBusinessObject)}), BusinessObjectCollection)
+            Dim c As BusinessObjectCollection = CType(t.GetConstructor(New Type() {GetType(String), GetType(IBusinessObject)}).Invoke(New Object() {name, bo}), BusinessObjectCollection)
             If bo Is Nothing Then st.Related(name) = c : Return c
             For Each k As String In KeyColumns(TableOf(bo))
                 c.Filter.Add(k, bo.ColumnValue(k))
@@ -274,7 +274,7 @@ Namespace CALNENIX.StandIn
                 Loop
                 Dim ct As Type = If(g Is Nothing, Nothing, [Global].App.GetAPITypeForClass(g.Namespace & "." & g.Name & name))
                 If ct IsNot Nothing Then
-                    Dim bc As BusinessObjectCollection = CType(ct.GetConstructor(New Type() {GetType(String), GetType(IBusinessObject)}).Invoke(New Object() {name, CType(bo, IBusinessObject)}), BusinessObjectCollection)
+                    Dim bc As BusinessObjectCollection = CType(ct.GetConstructor(New Type() {GetType(String), GetType(IBusinessObject)}).Invoke(New Object() {name, bo}), BusinessObjectCollection)
                     For Each k As String In KeyColumns(TableOf(bo))
                         bc.Filter.Add(k, bo.ColumnValue(k))
                     Next
