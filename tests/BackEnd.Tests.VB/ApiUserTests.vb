@@ -28,7 +28,7 @@ Public Class ApiUserTests
     End Function
 
     <Fact>
-    Public Sub U1_UserTable_AddChangeRemoveSave_ReadBack()
+    Public Sub UserTable_AddChangeRemoveSave_ReadBack()
         Dim run = Host("IUserDefinedCourseSubCategories", "fill", "OrganizationId=OBN", "CourseCode=C200",
                        "add", "OrganizationId=OBN", "OrganizationUnitId=HQ", "CourseCode=C200", "CategoryCodeString=MTG", "SubscriptionCategoryCodeString=ANNUAL", "AddedBy=T",
                        "set", "0", "ChangedBy=T", "remove", "1", "save")
@@ -38,7 +38,7 @@ Public Class ApiUserTests
     End Sub
 
     <Fact>
-    Public Sub U1_Goals_PeriodCodes_AddedSavedReadBackRemoved()
+    Public Sub Goals_PeriodCodes_AddedSavedReadBackRemoved()
         Assert.Contains("save: ok", Host("IUserDefinedGoales", "add", "RepId=R1", "GoalPeriodString=Q", "QuarterString=Q2", "AddedBy=T", "save"))
         Dim run = Host("IUserDefinedGoales", "fill", "RepId=R1", "GoalId=1", "show", "GoalId,GoalPeriod,Quarter", "print", "remove", "0", "save")
         Assert.Equal({"[0] GoalId=1; GoalPeriod=Q; Quarter=Q2"}, Rows(run))
@@ -46,7 +46,7 @@ Public Class ApiUserTests
     End Sub
 
     <Fact>
-    Public Sub U2_CustomerUserDefinedColumns_ReadAndWritten()
+    Public Sub CustomerUserDefinedColumns_ReadAndWritten()
         Dim show = "UserDefinedDba,UserDefinedCharityYn,UserDefinedAcademicMajor,UserDefinedAnnualRevenue"
         Assert.Equal({"[0] UserDefinedDba=Lane Works Trading; UserDefinedCharityYn=False; UserDefinedAcademicMajor=BIO; UserDefinedAnnualRevenue=125000.50"},
                      Rows(Host("Customers", "fill", "MasterCustomerId=000001", "show", show, "print")))
@@ -57,14 +57,14 @@ Public Class ApiUserTests
     End Sub
 
     <Fact>
-    Public Sub U3_ChildListReachedFromParent()
+    Public Sub ChildListReachedFromParent()
         Dim run = Host("Customers", "fill", "MasterCustomerId=000001", "SubCustomerId=0", "child", "0", "UserDefinedAccountTeams", "show", "UserId,TeamRole", "print")
         Assert.Contains("child: UserDefinedAccountTeams = CALNENIX.API.User.UserDefinedInfo.UserDefinedAccountTeams, 2 rows", run)
         Assert.Equal({"[0] UserId=JSMITH; TeamRole=LEAD", "[1] UserId=KLEE; TeamRole=MBR"}, Rows(run))
     End Sub
 
     <Fact>
-    Public Sub U4_CodeList_StringToCode_DependentList()
+    Public Sub CodeList_StringToCode_DependentList()
         Dim run = Host("IUserDefinedCourseSubCategories", "fill", "CourseCode=C100", "codes", "0", "CategoryCode", "codes", "0", "SubscriptionCategoryCode",
                        "set", "1", "CategoryCodeString=MTG", "show", "CategoryCode", "print")
         Assert.Equal({"codes: CategoryCode (now 'MTG'), 2 valid", "  MTG - Meetings", "  EDU - Education",
@@ -74,7 +74,7 @@ Public Class ApiUserTests
     End Sub
 
     <Fact>
-    Public Sub U4_StateProperty_OffersOnlyTheStateCodes()
+    Public Sub StateProperty_OffersOnlyTheStateCodes()
         Dim run = Host("IUserDefinedXtblCountyZips", "add", "StateString=MN", "codes", "0", "State")
         Assert.Equal({"codes: State (now 'MN'), 2 valid", "  MN - Minnesota", "  NY - New York"}, run.Where(Function(l) l.StartsWith("codes") OrElse l.StartsWith("  ")).ToArray())
         Dim ex = Assert.Throws(Of Reflection.TargetInvocationException)(Sub() Host("IUserDefinedXtblCountyZips", "add", "StateString=MTG"))
@@ -82,7 +82,7 @@ Public Class ApiUserTests
     End Sub
 
     <Fact>
-    Public Sub U5_StandardInterfaces_Hand_Out_001s_Classes()
+    Public Sub StandardInterfaces_Hand_Out_001s_Classes()
         Assert.Contains("collection: CALNENIX.API.User.CustomerInfo.Customers (items: CALNENIX.API.User.CustomerInfo.Customer)", Host("ICustomers"))
         Assert.Equal(GetType(CALNENIX.API.User.CustomerInfo.Customer), CALNENIX.Global.App.GetAPITypeForInterface(GetType(CALNENIX.API.CustomerInfo.ICustomer)))
         Assert.IsType(Of CALNENIX.API.User.CustomerInfo.Customers)(CALNENIX.Global.GetCollection("", "", NamespaceEnum.CustomerInfo, "Customers"))

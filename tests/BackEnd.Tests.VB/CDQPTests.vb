@@ -30,7 +30,7 @@ Public Class CDQPTests
     End Function
 
     <Fact>
-    Public Sub C1_ValidateAddress_CorrectsFromTheTable_SplitsTheZip_AndCounts()
+    Public Sub ValidateAddress_CorrectsFromTheTable_SplitsTheZip_AndCounts()
         Dim counters As New AddressValidationPerformanceMonitors()
         Dim calls = counters.AddressValidationsPerSecond.RawValue, timed = counters.AverageAddressValidationsTimeBase.RawValue
 
@@ -43,21 +43,21 @@ Public Class CDQPTests
     End Sub
 
     <Fact>
-    Public Sub C1_OutputCasingY_AnswersInLowerCase()
+    Public Sub OutputCasingY_AnswersInLowerCase()
         Dim r As ValidateAddressResponse = Send(New ValidateAddressRequest With {.CDQPSetupInfo = Setup("Y"), .AddressLine1 = "123  Main St", .City = "Mpls", .State = "MN", .PostalCode = "55401", .Country = "USA"})
 
         Assert.Equal(("123 main st", "minneapolis", "hennepin"), (r.AddressLine1, r.City, r.USA_County))
     End Sub
 
     <Fact>
-    Public Sub C2_GeoCode_GivesThePlacesCoordinates()
+    Public Sub GeoCode_GivesThePlacesCoordinates()
         Dim r As GeoCodeAddressResponse = Send(New GeoCodeAddressRequest With {.CDQPSetupInfo = Setup(), .AddressLine1 = "500 Pine St", .City = "Seattle", .State = "WA", .PostalCode = "98101"})
 
         Assert.Equal((47.6101D, -122.3344D), (r.Latitude, r.Longitude))
     End Sub
 
     <Fact>
-    Public Sub C3_DuplicateMatching_KeepsTheCandidatesThatMatch()
+    Public Sub DuplicateMatching_KeepsTheCandidatesThatMatch()
         Dim request As New DuplicateMatchingRequest With {.CDQPSetupInfo = Setup(), .RecordType = "I", .FirstName = "John", .LastName = "Smith",
             .AddressLine1 = "123 Main St.", .PostalCode = "55401", .EmailAddress = "jsmith@example.com"}
         request.CDQPSetupInfo.DedupCDQPServiceName = "DedupIndividual"
@@ -70,7 +70,7 @@ Public Class CDQPTests
     End Sub
 
     <Fact>
-    Public Sub C4_UserDefinedValidation_TakesServiceDatabaseAndColumnsFromTheRequest()
+    Public Sub UserDefinedValidation_TakesServiceDatabaseAndColumnsFromTheRequest()
         Dim request As New UserDefinedAddressValidationRequest With {.CDQPSetupInfo = Setup(), .City = "Chicago", .State = "IL", .Country = "USA",
             .UserDefinedAddressValidatorServiceName = "ValidateAddressZipInfo", .UserDefinedAddressValidatorDBName = "ZIPINFO", .UserNeedColumnNames = "AreaCode,TimeZone"}
         request.CDQPSetupInfo.OutputRecordType = "A P"
