@@ -44,7 +44,7 @@ Public Class Certifications
             Dim oPropertyInfoList As IPropertyInfoList
 
             oSchema = Me.Schema
-            oSchema.DatabaseObjectType = DatabaseObjectTypeEnum.Unknown
+            oSchema.DatabaseObjectType = DatabaseObjectTypeEnum.Table
             oPropertyInfoList = oSchema.PropertyInfoList
 
 
