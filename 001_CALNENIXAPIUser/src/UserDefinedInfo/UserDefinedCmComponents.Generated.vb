@@ -148,9 +148,9 @@ Namespace UserDefinedInfo
                 ' order. Every other column uses 0, meaning it is not part of the key.
                 .KeyPosition = 1
                 .AccessModifier = AccessModifiers.Read
-                ' Auto-numbered and read-only here, so callers do not set the key. The default 0
+                ' Not auto-numbered, so callers set it to the existing parent change. The default 0
                 ' stands until a number is assigned.
-                .IsAutoNumbered = True
+                .IsAutoNumbered = False
                 .DefaultValue = 0
                 .MinValue = 0
                 .MaxValue = 999999999999
