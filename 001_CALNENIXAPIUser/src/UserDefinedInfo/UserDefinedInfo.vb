@@ -83,7 +83,9 @@ Public Class UserDefinedSklStaffSkills
     End Function
 
     Public Function CreateNew() As IUserDefinedSklStaffSkill Implements IUserDefinedSklStaffSkills.CreateNew
-        Return CType(MyBase.BaseCreateNew(), IUserDefinedSklStaffSkill)
+        Dim NewItem As IUserDefinedSklStaffSkill = CType(MyBase.BaseCreateNew(), IUserDefinedSklStaffSkill)
+        NewItem.AddedOn = System.DateTime.Now
+        Return NewItem
     End Function
 
     Public Overridable Overloads Sub Remove(ByVal Item As IUserDefinedSklStaffSkill) Implements IUserDefinedSklStaffSkills.Remove
@@ -208,8 +210,8 @@ Public Class UserDefinedSklStaffSkills
             .KeyPosition = 0
             .AccessModifier = CALNENIX.Enumerations.AccessModifiers.[ReadOnly]
             ' DateTime.Now is read once, when this schema is built, so every record that takes
-            ' this default gets that same moment. A schema built at 09:00 still gives 09:00 to a
-            ' record created at 10:00.
+            ' this default gets that same moment. CreateNew therefore sets AddedOn to the time
+            ' each record is created.
             .DefaultValue = System.DateTime.Now
         End With
         Schema.Add(Property_AddedOn)
