@@ -83,7 +83,9 @@ Public Class UserDefinedMelsalinStaffDirectCodes
     End Function
 
     Public Overloads Function CreateNew() As IUserDefinedMelsalinStaffDirectCode Implements IUserDefinedMelsalinStaffDirectCodes.CreateNew
-        Return CType(BaseCreateNew(), IUserDefinedMelsalinStaffDirectCode)
+        Dim newItem As IUserDefinedMelsalinStaffDirectCode = CType(BaseCreateNew(), IUserDefinedMelsalinStaffDirectCode)
+        newItem.AddedOn = DateTime.Now
+        Return newItem
     End Function
 
     Public Overridable Overloads Sub Remove(ByVal Item As IUserDefinedMelsalinStaffDirectCode) Implements IUserDefinedMelsalinStaffDirectCodes.Remove
@@ -109,8 +111,8 @@ Public Class UserDefinedMelsalinStaffDirectCodes
             .Add(New CALNENIX.API.Core.DateValuePropertyInfo() With {.Name = "BeginDate", .ColumnName = "BEGIN_DATE", .Type = GetType(DateTime), .PropertyType = PropertyTypeEnum.DataProperty, .Caption = "Begin Date", .Description = "Begin Date", .IsValueType = True, .IsRequired = False, .Unicode = False, .KeyPosition = 0, .AccessModifier = CALNENIX.Enumerations.AccessModifiers.All})
             .Add(New CALNENIX.API.Core.DateValuePropertyInfo() With {.Name = "EndDate", .ColumnName = "END_DATE", .Type = GetType(DateTime), .PropertyType = PropertyTypeEnum.DataProperty, .Caption = "End Date", .Description = "End Date", .IsValueType = True, .IsRequired = False, .Unicode = False, .KeyPosition = 0, .AccessModifier = CALNENIX.Enumerations.AccessModifiers.All})
             .Add(New CALNENIX.API.Core.StringValuePropertyInfo() With {.Name = "AddedBy", .ColumnName = "ADDOPER", .Type = GetType([String]), .PropertyType = PropertyTypeEnum.DataProperty, .Caption = "Added By", .Description = "Added By", .IsValueType = True, .IsRequired = True, .Unicode = False, .KeyPosition = 0, .AccessModifier = CALNENIX.Enumerations.AccessModifiers.All, .MaxLength = 20})
-            ' DateTime.Now is read when InitializeSchema runs, not when a row is created, so every
-            ' new row built from this schema defaults to that same moment.
+            ' DateTime.Now is read when InitializeSchema runs, not when a row is created, so
+            ' CreateNew sets AddedOn on each new item when it is created.
             .Add(New CALNENIX.API.Core.DateValuePropertyInfo() With {.Name = "AddedOn", .ColumnName = "ADDDATE", .Type = GetType(DateTime), .PropertyType = PropertyTypeEnum.DataProperty, .Caption = "Added On", .Description = "Added On", .IsValueType = True, .IsRequired = True, .Unicode = False, .KeyPosition = 0, .AccessModifier = CALNENIX.Enumerations.AccessModifiers.All, .DefaultValue = DateTime.Now})
             .Add(New CALNENIX.API.Core.StringValuePropertyInfo() With {.Name = "ChangedBy", .ColumnName = "MODOPER", .Type = GetType([String]), .PropertyType = PropertyTypeEnum.DataProperty, .Caption = "Modified By", .Description = "Modified By", .IsValueType = True, .IsRequired = False, .Unicode = False, .KeyPosition = 0, .AccessModifier = CALNENIX.Enumerations.AccessModifiers.All, .MaxLength = 20})
             .Add(New CALNENIX.API.Core.DateValuePropertyInfo() With {.Name = "ChangedOn", .ColumnName = "MODDATE", .Type = GetType(DateTime), .PropertyType = PropertyTypeEnum.DataProperty, .Caption = "Modified On", .Description = "Modified On", .IsValueType = True, .IsRequired = False, .Unicode = False, .KeyPosition = 0, .AccessModifier = CALNENIX.Enumerations.AccessModifiers.All})
