@@ -89,7 +89,9 @@ Namespace UserDefinedInfo
 
 		Function CreateNew() As IUserDefinedPelvinexSpecProj Implements IUserDefinedPelvinexSpecProjs.CreateNew
 			' New items are built by the base class from this collection's schema and item type.
-			Return DirectCast(MyBase.BaseCreateNew, IUserDefinedPelvinexSpecProj)
+			Dim NewItem As IUserDefinedPelvinexSpecProj = DirectCast(MyBase.BaseCreateNew, IUserDefinedPelvinexSpecProj)
+			NewItem.AddedOn = DateTime.Now
+			Return NewItem
 		End Function
 
 		Public Overridable Overloads Sub Remove(Item As IUserDefinedPelvinexSpecProj) Implements IUserDefinedPelvinexSpecProjs.Remove
@@ -234,8 +236,8 @@ Namespace UserDefinedInfo
                             .MaxLength = 20
                         }
                         Schema.Add(AddedByProp)
-                        ' DateTime.Now is read once, when this schema is built, so every row that
-                        ' takes this default gets that same moment and not its own creation time.
+                        ' DateTime.Now is read once, when this schema is built, so CreateNew sets
+                        ' AddedOn to the time each row is created.
                         Dim AddedOnProp = New DateValuePropertyInfo With {
                             .Name = "AddedOn",
                             .ColumnName = "ADDDATE",
