@@ -127,7 +127,9 @@ Namespace UserDefinedInfo
         Public Function CreateNew() As IUserDefinedSklGroupAssignment Implements IUserDefinedSklGroupAssignments.CreateNew
             ' The cast holds only while the concrete item type implements
             ' IUserDefinedSklGroupAssignment.
-            Return CType(BaseCreateNew(), IUserDefinedSklGroupAssignment)
+            Dim oItem As IUserDefinedSklGroupAssignment = CType(BaseCreateNew(), IUserDefinedSklGroupAssignment)
+            oItem.AddedOn = Date.Now
+            Return oItem
         End Function
 
 
