@@ -292,7 +292,7 @@ Namespace UserDefinedInfo
                 .KeyPosition = 0,
                 .AccessModifier = AccessModifiers.ReadWrite
             }
-            cdp.Parameters.Add(New CodeParameter("Subsystem", "", False))
+            cdp.Parameters.Add(New CodeParameter("Subsystem", "USR", False))
             cdp.Parameters.Add(New CodeParameter("Type", "SKILL_ASSESSMENTS", False))
             cdp.Parameters.Add(New CodeParameter("Code", "SKILL_ASSESSMENT", True))
             sch.Add(cdp)
