@@ -105,6 +105,7 @@ Namespace UserDefinedInfo
       ' IUserDefinedWebApplicationCustomer. The new item is not put in the collection; AddNew does
       ' that.
       CreateNew = DirectCast(BaseCreateNew(), IUserDefinedWebApplicationCustomer)
+      CreateNew.AddedOn = System.DateTime.Now
 
     End Function
 
@@ -698,8 +699,8 @@ Namespace UserDefinedInfo
         .Unicode = false
         .KeyPosition = 0
         .AccessModifier = CALNENIX.Enumerations.AccessModifiers.ReadWrite
-        ' Now is read once, when this schema is built, not when each record is created. Every
-        ' record made later gets that build time unless AddedOn is set explicitly.
+        ' Now is read once, when this schema is built, not when each record is created, so
+        ' CreateNew sets AddedOn to the time each record is created.
         .DefaultValue = System.DateTime.Now
       End With
 
