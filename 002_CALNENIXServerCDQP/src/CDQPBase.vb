@@ -57,8 +57,9 @@ Public Class CDQPBase
     ''' Nothing on failure rather than an exception.
     ''' </summary>
     Public Overridable Function ProcessCQDPMessage(ServiceName As String, Request As G1.Message) As G1.Message
+        Dim server As G1.Server = Nothing
+        Dim serverConnected As Boolean = False
         Try
-            Dim server As G1.Server
             Dim service As G1.Service
             Dim response As G1.Message
 
@@ -74,6 +75,7 @@ Public Class CDQPBase
 
             DiagnosticsServices.DiagnosticsLogging.Info(DiagnosticsEventCategory.Logging, "Before connecting to PBBI Server")
             server.Connect()
+            serverConnected = True
             DiagnosticsServices.DiagnosticsLogging.Info(DiagnosticsEventCategory.Logging, "After connecting to PBBI Server")
             _IsConnected = True
 
@@ -89,12 +91,20 @@ Public Class CDQPBase
             If server IsNot Nothing Then
                 DiagnosticsServices.DiagnosticsLogging.Info(DiagnosticsEventCategory.Logging, "Before Disconnecting from service")
                 server.Disconnect()
+                serverConnected = False
                 DiagnosticsServices.DiagnosticsLogging.Info(DiagnosticsEventCategory.Logging, "After Disconnecting from service")
             End If
 
             Return response
         Catch ex As Exception
             DiagnosticsServices.DiagnosticsLogging.Error(DiagnosticsEventCategory.Logging, ex, "An error occurred while processing an address validation request. The exception reported can be found within.")
+            If serverConnected Then
+                Try
+                    server.Disconnect()
+                Catch disconnectEx As Exception
+                    DiagnosticsServices.DiagnosticsLogging.Error(DiagnosticsEventCategory.Logging, disconnectEx, "An error occurred while disconnecting from the server.")
+                End Try
+            End If
             Return Nothing
         End Try
     End Function
