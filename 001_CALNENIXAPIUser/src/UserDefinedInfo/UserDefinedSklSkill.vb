@@ -153,7 +153,7 @@ Public Class UserDefinedSklSkills
 				' assessment chosen.
 				.KeyPosition = 0
 				.AccessModifier = Enumerations.AccessModifiers.Database
-				.Parameters.Add(New CodeParameter("Subsystem", "", false))
+				.Parameters.Add(New CodeParameter("Subsystem", "USR", false))
 				.Parameters.Add(New CodeParameter("Type", "SKILL_ASSESSMENTS", false))
 				.Parameters.Add(new CodeParameter("Code", "ASSESSMENT", true))
 			End With
