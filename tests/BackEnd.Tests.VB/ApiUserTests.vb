@@ -119,6 +119,14 @@ Public Class ApiUserTests
     End Sub
 
     <Fact>
+    Public Sub SkillCategory_IsASubcodeOfTheChosenAssessment()
+        Dim group = Host("IUserDefinedSklGroupSkills", "add", "SkillAssessmentString=LEAD", "SkillCategoryString=COACH", "codes", "0", "SkillCategory")
+        Dim skill = Host("IUserDefinedSklSkills", "add", "AssessmentString=LEAD", "CategoryString=COACH", "codes", "0", "Category")
+        Assert.Equal({"codes: SkillCategory (now 'COACH'), 1 valid", "codes: Category (now 'COACH'), 1 valid"},
+                     group.Concat(skill).Where(Function(l) l.StartsWith("codes")).ToArray())
+    End Sub
+
+    <Fact>
     Public Sub Item_OutOfRangeIndex_IsNothing_AndTheHostSaysSo()
         Dim ex = Assert.Throws(Of ArgumentException)(Sub() Host("IUserDefinedCourseSubCategories", "fill", "CourseCode=C100", "set", "9", "ChangedBy=T"))
         Assert.Equal("no row 9 (the list has 2)", ex.Message)
