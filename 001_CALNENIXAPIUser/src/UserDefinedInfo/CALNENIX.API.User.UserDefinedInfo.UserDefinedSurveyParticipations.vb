@@ -129,7 +129,9 @@ Namespace UserDefinedInfo
 		''' </summary>
 		''' --------------------------------------------------------------------------------------------
 		Public Overloads Function CreateNew() As IUserDefinedSurveyParticipation Implements IUserDefinedSurveyParticipations.CreateNew
-			Return CType(MyBase.BaseCreateNew(), IUserDefinedSurveyParticipation)
+			Dim oItem As IUserDefinedSurveyParticipation = CType(MyBase.BaseCreateNew(), IUserDefinedSurveyParticipation)
+			oItem.AddedOn = Date.Now
+			Return oItem
 		End Function
 
 		''' --------------------------------------------------------------------------------------------
@@ -326,7 +328,7 @@ Namespace UserDefinedInfo
 				.KeyPosition = 0
 				.AccessModifier = CALNENIX.Enumerations.AccessModifiers.Read_Write
 				' Date.Now is read when this schema is built, not when a record is created, so
-				' every record made from this schema starts with that same time.
+				' CreateNew sets AddedOn to the time each record is created.
 				.DefaultValue = Date.Now
 			End With
 			oSchema.Add(oDateProperty)

@@ -286,7 +286,9 @@ Namespace UserDefinedInfo
 		End Function
 
 		Public Shadows Function CreateNew() As IUserDefinedOppNote Implements IUserDefinedOppNotes.CreateNew
-			Return CType(MyBase.BaseCreateNew(), IUserDefinedOppNote)
+			Dim oItem As IUserDefinedOppNote = CType(MyBase.BaseCreateNew(), IUserDefinedOppNote)
+			oItem.AddedOn = Date.Now
+			Return oItem
 		End Function
 
 		Public Overridable Shadows Sub Remove(ByVal Item As IUserDefinedOppNote) Implements IUserDefinedOppNotes.Remove
@@ -463,8 +465,8 @@ Namespace UserDefinedInfo
 				.Unicode = False
 				.KeyPosition = 0
 				.AccessModifier = AccessModifiers.Internal
-				' Date.Now is read when InitializeSchema runs, not when a row is added, so every
-				' default taken from here carries the moment the schema was built.
+				' Date.Now is read when InitializeSchema runs, not when a row is added, so
+				' CreateNew sets AddedOn to the time each row is created.
 				.DefaultValue = Date.Now
 			End With
 			oSchema.Add(oDatePropertyInfo)

@@ -318,7 +318,9 @@ Public Class UserDefinedOrderNotesConvs
     End Function
     Public Overloads Function CreateNew() As IUserDefinedOrderNotesConv _
         Implements IUserDefinedOrderNotesConvs.CreateNew
-        Return MyBase.BaseCreateNew
+        Dim objItem As IUserDefinedOrderNotesConv = MyBase.BaseCreateNew
+        objItem.AddedOn = Date.Now
+        Return objItem
     End Function
     Public Overloads Overridable Sub Remove(ByVal Item As IUserDefinedOrderNotesConv) _
         Implements IUserDefinedOrderNotesConvs.Remove
@@ -430,8 +432,8 @@ Public Class UserDefinedOrderNotesConvs
             .Unicode = False
             .KeyPosition = 0
             .AccessModifier = AccessModifiers.ReadWrite
-            ' Date.Now is read once, when this schema is built, so that moment is the default and
-            ' not the time each row is created.
+            ' Date.Now is read once, when this schema is built, so CreateNew sets AddedOn to the
+            ' time each row is created.
             .DefaultValue = Date.Now
         End With
         sch.Add(pi4)

@@ -118,7 +118,9 @@ Namespace UserDefinedInfo
         Public Shadows Function CreateNew() As CALNENIX.API.User.UserDefinedInfo.IUserDefinedMmLibrarySvcCodes Implements CALNENIX.API.User.UserDefinedInfo.IUserDefinedMmLibrarySvcCodees.CreateNew
             ' DirectCast throws if the object created by the base does not implement the item
             ' interface.
-            Return DirectCast(MyBase.BaseCreateNew, CALNENIX.API.User.UserDefinedInfo.IUserDefinedMmLibrarySvcCodes)
+            Dim NewItem As CALNENIX.API.User.UserDefinedInfo.IUserDefinedMmLibrarySvcCodes = DirectCast(MyBase.BaseCreateNew, CALNENIX.API.User.UserDefinedInfo.IUserDefinedMmLibrarySvcCodes)
+            NewItem.AddedOn = System.DateTime.Now
+            Return NewItem
         End Function
 
         '--------------------------------------------------------------------
@@ -216,8 +218,8 @@ Namespace UserDefinedInfo
                 .Unicode = False
                 .KeyPosition = 0
                 .AccessModifier = AccessModifiers.Public
-                ' DateTime.Now is read once, when the schema is built, so every record that takes
-                ' this default gets the schema's build time, not its own creation time.
+                ' DateTime.Now is read once, when the schema is built, so CreateNew sets AddedOn to
+                ' the time each record is created.
                 .DefaultValue = System.DateTime.Now
             End With
             CurrentSchema.Add(EnterDateProperty)

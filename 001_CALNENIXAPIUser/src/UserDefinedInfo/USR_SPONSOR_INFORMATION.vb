@@ -89,7 +89,9 @@ Namespace UserDefinedInfo
         End Function
 
         Public Overloads Function CreateNew() As IUserDefinedSponsorInformation Implements IUserDefinedSponsorInformations.CreateNew
-            Return DirectCast(BaseCreateNew(), IUserDefinedSponsorInformation)
+            Dim objItem As IUserDefinedSponsorInformation = DirectCast(BaseCreateNew(), IUserDefinedSponsorInformation)
+            objItem.AddedOn = DateTime.Now
+            Return objItem
         End Function
 
         Public Overridable Overloads Sub Remove(ByVal Item As IUserDefinedSponsorInformation) Implements IUserDefinedSponsorInformations.Remove

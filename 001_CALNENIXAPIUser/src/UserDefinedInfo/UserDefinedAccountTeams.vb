@@ -153,7 +153,9 @@ Namespace UserDefinedInfo
         Public Shadows Function CreateNew() As IUserDefinedAccountTeam Implements IUserDefinedAccountTeams.CreateNew
             ' BaseCreateNew builds an instance of the resolved item type; DirectCast throws
             ' InvalidCastException if that type does not implement IUserDefinedAccountTeam.
-            Return DirectCast(MyBase.BaseCreateNew, IUserDefinedAccountTeam)
+            Dim NewItem As IUserDefinedAccountTeam = DirectCast(MyBase.BaseCreateNew, IUserDefinedAccountTeam)
+            NewItem.AddedOn = Date.Now
+            Return NewItem
         End Function
 
         ''' <summary>

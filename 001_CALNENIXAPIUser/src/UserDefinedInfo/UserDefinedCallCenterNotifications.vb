@@ -114,7 +114,9 @@ Namespace UserDefinedInfo
         End Function
 
         Public Shadows Function CreateNew() As IUserDefinedCallCenterNotification Implements IUserDefinedCallCenterNotifications.CreateNew
-            Return DirectCast(MyBase.BaseCreateNew(), IUserDefinedCallCenterNotification)
+            Dim New_Item As IUserDefinedCallCenterNotification = DirectCast(MyBase.BaseCreateNew(), IUserDefinedCallCenterNotification)
+            New_Item.AddedOn = DateTime.Now
+            Return New_Item
         End Function
 
         Public Overridable Shadows Sub Remove(ByVal Item As IUserDefinedCallCenterNotification) Implements IUserDefinedCallCenterNotifications.Remove
@@ -244,8 +246,8 @@ Namespace UserDefinedInfo
                 .Unicode = False
                 .KeyPosition = 0
                 .AccessModifier = CALNENIX.Enumerations.AccessModifiers.Public
-                ' DateTime.Now is read once, when this schema is built, so every row gets that
-                ' same instant as its default rather than its own creation time.
+                ' DateTime.Now is read once, when this schema is built, so CreateNew sets AddedOn to
+                ' the time each row is created.
                 .DefaultValue = DateTime.Now
             End With
             New_Schema.Add(Temp_DatePropertyInfo)

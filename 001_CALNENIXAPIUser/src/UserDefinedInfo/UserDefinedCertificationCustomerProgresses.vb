@@ -87,7 +87,9 @@ Public Class UserDefinedCertificationCustomerProgresses
   ''' collection.
   ''' </summary>
   Public Overloads Function CreateNew() As IUserDefinedCertificationCustomerProgress Implements IUserDefinedCertificationCustomerProgresses.CreateNew
-    Return CType(MyBase.BaseCreateNew(), IUserDefinedCertificationCustomerProgress)
+    Dim oItem As IUserDefinedCertificationCustomerProgress = CType(MyBase.BaseCreateNew(), IUserDefinedCertificationCustomerProgress)
+    oItem.AddedOn = Date.Now
+    Return oItem
   End Function
   Public Overridable Overloads Sub Remove(ByVal Item As IUserDefinedCertificationCustomerProgress) Implements IUserDefinedCertificationCustomerProgresses.Remove
     MyBase.Remove(Item)
@@ -359,7 +361,8 @@ Public Class UserDefinedCertificationCustomerProgresses
       .Unicode = False
       .KeyPosition = 0
       .AccessModifier = AccessModifiers.Public
-      ' Date.Now is read once, when this schema is built, not each time an item is created.
+      ' Date.Now is read once, when this schema is built, so CreateNew sets AddedOn to the time
+      ' each item is created.
       .DefaultValue = Date.Now
     End With
     CType(oSchema, IPropertyInfoList).Add(oAddedOnProperty)

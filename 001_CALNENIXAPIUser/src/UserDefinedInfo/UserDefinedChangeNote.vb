@@ -75,7 +75,9 @@ Namespace UserDefinedInfo
     ''' <returns>IUserDefinedChangeNote interface</returns>
     ''' <remarks>To add the object to the collection, call this collections .Add(MyNewUserDefinedChangeNote) method</remarks>
     Public Function CreateNew() As IUserDefinedChangeNote Implements IUserDefinedChangeNotes.CreateNew
-        Return CType(Me.BaseCreateNew, IUserDefinedChangeNote)
+        Dim NewItem As IUserDefinedChangeNote = CType(Me.BaseCreateNew, IUserDefinedChangeNote)
+        NewItem.AddedOn = Date.Now
+        Return NewItem
     End Function
 
     ''' ------------------------------------------------------------------------------------------------------------------

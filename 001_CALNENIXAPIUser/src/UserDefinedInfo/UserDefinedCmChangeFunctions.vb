@@ -99,7 +99,9 @@ Namespace UserDefinedInfo
     ''' The new item is not put in the list. Use AddNew or Add to include it.
     ''' </summary>
     Public Overloads Function CreateNew() As IUserDefinedCmChangeFunction Implements IUserDefinedCmChangeFunctions.CreateNew
-      Return CType(MyBase.BaseCreateNew(), IUserDefinedCmChangeFunction)
+      Dim newItem As IUserDefinedCmChangeFunction = CType(MyBase.BaseCreateNew(), IUserDefinedCmChangeFunction)
+      newItem.AddedOn = System.DateTime.Now
+      Return newItem
     End Function
 
     ''' <summary>
@@ -369,8 +371,8 @@ Namespace UserDefinedInfo
         .Unicode = False
         .KeyPosition = 0
         .AccessModifier = AccessModifiers.Friend
-        ' DateTime.Now is read once, when this schema is built, so this default holds that single
-        ' moment and not the time each record is created.
+        ' DateTime.Now is read once, when this schema is built, so CreateNew sets AddedOn to the
+        ' time each record is created.
         .DefaultValue = System.DateTime.Now
       End With
       s.Add(addedOnInfo)

@@ -93,7 +93,9 @@ Namespace UserDefinedInfo
     End Function
 
     Public Function CreateNew() As IUserDefinedCmChangeIssue Implements IUserDefinedCmChangeIssues.CreateNew
-      Return DirectCast(BaseCreateNew(), IUserDefinedCmChangeIssue)
+      Dim oItem As IUserDefinedCmChangeIssue = DirectCast(BaseCreateNew(), IUserDefinedCmChangeIssue)
+      oItem.AddedOn = Date.Now
+      Return oItem
     End Function
 
     Public Overridable Overloads Sub Remove(ByVal Item As IUserDefinedCmChangeIssue) Implements IUserDefinedCmChangeIssues.Remove
@@ -271,8 +273,8 @@ Namespace UserDefinedInfo
         .Unicode = False
         .KeyPosition = 0
         .AccessModifier = AccessModifiers.Private
-        ' Date.Now is read once, when this schema is built, not each time a row is created. Every
-        ' new row that takes this default gets that same moment.
+        ' Date.Now is read once, when this schema is built, not each time a row is created, so
+        ' CreateNew sets AddedOn to the time each row is created.
         .DefaultValue = Date.Now
       End With
 

@@ -84,7 +84,9 @@ Public Class UserDefinedCmChangeUpdates
 	End Function
 
 	Public Overloads Function CreateNew() As IUserDefinedCmChangeUpdate Implements IUserDefinedCmChangeUpdates.CreateNew
-		Return DirectCast(MyBase.BaseCreateNew, IUserDefinedCmChangeUpdate)
+		Dim NewItem As IUserDefinedCmChangeUpdate = DirectCast(MyBase.BaseCreateNew, IUserDefinedCmChangeUpdate)
+		NewItem.AddedOn = System.DateTime.Now
+		Return NewItem
 	End Function
 
 	Public Overridable Overloads Sub Remove(ByVal Item As IUserDefinedCmChangeUpdate) Implements IUserDefinedCmChangeUpdates.Remove

@@ -97,7 +97,9 @@ Namespace UserDefinedInfo
     Public Shadows Function CreateNew() As IUserDefinedCmComponent Implements IUserDefinedCmComponents.CreateNew
       ' DirectCast throws InvalidCastException if the base creates an object that does not
       ' implement IUserDefinedCmComponent.
-      Return DirectCast(MyBase.BaseCreateNew(), IUserDefinedCmComponent)
+      Dim NewItem As IUserDefinedCmComponent = DirectCast(MyBase.BaseCreateNew(), IUserDefinedCmComponent)
+      NewItem.AddedOn = Date.Now
+      Return NewItem
     End Function
 
     Public Overridable Overloads Sub Remove(ByVal Item As IUserDefinedCmComponent) Implements IUserDefinedCmComponents.Remove

@@ -86,7 +86,9 @@ Public Class UserDefinedCmStakeholders
     End Function
 
     Public Overloads Function CreateNew() As IUserDefinedCmStakeholder Implements IUserDefinedCmStakeholders.CreateNew
-        Return CType(BaseCreateNew(), IUserDefinedCmStakeholder)
+        Dim oItem As IUserDefinedCmStakeholder = CType(BaseCreateNew(), IUserDefinedCmStakeholder)
+        oItem.AddedOn = Date.Now
+        Return oItem
     End Function
 
     Public Overridable Overloads Sub Remove(ByVal Item As IUserDefinedCmStakeholder) Implements IUserDefinedCmStakeholders.Remove

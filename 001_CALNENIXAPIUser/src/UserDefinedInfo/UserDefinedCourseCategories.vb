@@ -78,7 +78,9 @@ Namespace UserDefinedInfo
         End Function
 
         Public Shadows Function CreateNew() As IUserDefinedCourseCategory Implements IUserDefinedCourseCategories.CreateNew
-            Return CType(BaseCreateNew, IUserDefinedCourseCategory)
+            Dim oItem As IUserDefinedCourseCategory = CType(BaseCreateNew, IUserDefinedCourseCategory)
+            oItem.AddedOn = Date.Now
+            Return oItem
         End Function
 
         Overridable Shadows Sub Remove(ByVal Item As IUserDefinedCourseCategory) Implements IUserDefinedCourseCategories.Remove

@@ -119,7 +119,9 @@ Namespace UserDefinedInfo
         ''' </summary>
         Public Shadows Function CreateNew() As IUserDefinedCourseDocument Implements IUserDefinedCourseDocuments.CreateNew
 
-            Return CType(MyBase.BaseCreateNew(), IUserDefinedCourseDocument)
+            Dim NewItem As IUserDefinedCourseDocument = CType(MyBase.BaseCreateNew(), IUserDefinedCourseDocument)
+            NewItem.AddedOn = Date.Now
+            Return NewItem
 
         End Function
 

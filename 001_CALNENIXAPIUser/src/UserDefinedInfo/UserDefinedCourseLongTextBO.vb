@@ -101,7 +101,9 @@ Namespace UserDefinedInfo
     ''' unchanged until Add is called.
     ''' </summary>
     Public Function CreateNew() As IUserDefinedCourseLongText Implements IUserDefinedCourseLongTextList.CreateNew
-        Return DirectCast(MyBase.BaseCreateNew(), IUserDefinedCourseLongText)
+        Dim NewItem As IUserDefinedCourseLongText = DirectCast(MyBase.BaseCreateNew(), IUserDefinedCourseLongText)
+        NewItem.AddedOn = Date.Now
+        Return NewItem
     End Function
 
     Public Overridable Overloads Sub Remove(ByVal Item As IUserDefinedCourseLongText) Implements IUserDefinedCourseLongTextList.Remove
@@ -257,8 +259,8 @@ Namespace UserDefinedInfo
                 .Unicode = False
                 .KeyPosition = 0
                 .AccessModifier = Enumerations.AccessModifiers.ReadWrite
-                ' Date.Now is read once, when this schema is built, so every item created from it
-                ' gets that same moment as its default.
+                ' Date.Now is read once, when this schema is built, so CreateNew sets AddedOn to the
+                ' time each item is created.
                 .DefaultValue = Date.Now
             End With
             tSchema.Add(AddedOn)

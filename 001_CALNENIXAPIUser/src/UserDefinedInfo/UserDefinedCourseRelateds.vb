@@ -94,7 +94,9 @@ Public Class UserDefinedCourseRelateds
   End Function
 
   Public Function CreateNew() As IUserDefinedCourseRelated Implements IUserDefinedCourseRelateds.CreateNew
-    Return MyBase.BaseCreateNew()
+    Dim oItem As IUserDefinedCourseRelated = MyBase.BaseCreateNew()
+    oItem.AddedOn = Date.Now
+    Return oItem
   End Function
 
   Public Overridable Sub Remove(ByVal Item As IUserDefinedCourseRelated) Implements IUserDefinedCourseRelateds.Remove
@@ -252,8 +254,8 @@ Public Class UserDefinedCourseRelateds
       .Unicode = False
       .KeyPosition = 0
       .AccessModifier = Enumerations.AccessModifiers.ImmediateParent
-      ' Date.Now is read once, when the schema is built, so this default is the build time and not
-      ' the time each record is created.
+      ' Date.Now is read once, when the schema is built, so CreateNew sets AddedOn to the time
+      ' each record is created.
       .DefaultValue = Date.Now
     End With
     schema.Add(propInfoAddedOn)

@@ -90,7 +90,9 @@ Namespace UserDefinedInfo
     End Function
 
     Public Function CreateNew() As IUserDefinedCourseShortText Implements IUserDefinedCourseShortTextList.CreateNew
-      Return CType(MyBase.BaseCreateNew(), IUserDefinedCourseShortText)
+      Dim oItem As IUserDefinedCourseShortText = CType(MyBase.BaseCreateNew(), IUserDefinedCourseShortText)
+      oItem.AddedOn = System.DateTime.Now
+      Return oItem
     End Function
 
     Public Overridable Sub Remove(ByVal Item As IUserDefinedCourseShortText) Implements IUserDefinedCourseShortTextList.Remove
@@ -235,7 +237,8 @@ Namespace UserDefinedInfo
         .Unicode = False
         .KeyPosition = 0
         .AccessModifier = AccessModifiers.PublicReadPublicWrite
-        ' The default is taken once, when this schema is built, not when each entry is added.
+        ' The default is taken once, when this schema is built, so CreateNew sets AddedOn to the
+        ' time each entry is created.
         .DefaultValue = System.DateTime.Now
       End With
       oSchema.Add(oDateProp)

@@ -109,7 +109,9 @@ Namespace UserDefinedInfo
     ''' </summary>
     Public Shadows Function CreateNew() As IUserDefinedCourseSubCategory Implements IUserDefinedCourseSubCategories.CreateNew
 
-      Return CType(MyBase.BaseCreateNew, IUserDefinedCourseSubCategory)
+      Dim NewItem As IUserDefinedCourseSubCategory = CType(MyBase.BaseCreateNew, IUserDefinedCourseSubCategory)
+      NewItem.AddedOn = DateTime.Now
+      Return NewItem
 
     End Function
 
@@ -247,8 +249,8 @@ Namespace UserDefinedInfo
         .Unicode = False
         .KeyPosition = 0
         .AccessModifier = AccessModifiers.ReadWrite
-        ' DateTime.Now is read once, when this schema is built, so every new record defaults
-        ' AddedOn to that same moment rather than to its own creation time.
+        ' DateTime.Now is read once, when this schema is built, so CreateNew sets AddedOn to
+        ' the time each record is created.
         .DefaultValue = DateTime.Now
       End With
       iSchema.Add(coladddate)
