@@ -104,7 +104,9 @@ Namespace UserDefinedInfo
         End Function
 
         Public Overloads Function CreateNew() As IUserDefinedCustomerActivityOrder Implements IUserDefinedCustomerActivityOrders.CreateNew
-            Return CType(MyBase.BaseCreateNew(), IUserDefinedCustomerActivityOrder)
+            Dim objItem As IUserDefinedCustomerActivityOrder = CType(MyBase.BaseCreateNew(), IUserDefinedCustomerActivityOrder)
+            objItem.AddedOn = Now
+            Return objItem
         End Function
 
         Public Overridable Overloads Sub Remove(ByVal Item As IUserDefinedCustomerActivityOrder) Implements IUserDefinedCustomerActivityOrders.Remove
@@ -223,8 +225,8 @@ Namespace UserDefinedInfo
                 .Unicode = False
                 .KeyPosition = 0
                 .AccessModifier = Enumerations.AccessModifiers.Public
-                ' Now is read once, when the schema is built. This default is that moment, not
-                ' each record's own creation time.
+                ' Now is read once, when the schema is built, so CreateNew sets AddedOn to the time
+                ' each record is created.
                 .DefaultValue = Now
             End With
             objSchema.Add(datetimeProperty)

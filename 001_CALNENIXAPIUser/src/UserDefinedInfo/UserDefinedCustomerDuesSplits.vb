@@ -96,7 +96,9 @@ Public Class UserDefinedCustomerDuesSplits
   End Function
 
   Public Function CreateNew() As IUserDefinedCustomerDuesSplit Implements IUserDefinedCustomerDuesSplits.CreateNew
-    Return CType(MyBase.BaseCreateNew, IUserDefinedCustomerDuesSplit)
+    Dim newItem As IUserDefinedCustomerDuesSplit = CType(MyBase.BaseCreateNew, IUserDefinedCustomerDuesSplit)
+    newItem.AddedOn = System.DateTime.Now
+    Return newItem
   End Function
 
   Public Overridable Sub Remove(ByVal Item As IUserDefinedCustomerDuesSplit) Implements IUserDefinedCustomerDuesSplits.Remove
@@ -384,8 +386,8 @@ Public Class UserDefinedCustomerDuesSplits
       .Unicode = False
       .KeyPosition = 0
       .AccessModifier = AccessModifiers.Public
-      ' Now is read once, when this schema is built, so the value held here is that build time.
-      ' For example, a schema built at 9:00 still holds 9:00 for a record added at 11:00.
+      ' Now is read once, when this schema is built, so CreateNew sets AddedOn to the time each
+      ' record is created.
       .DefaultValue = System.DateTime.Now
     End With
     schema.PropertyInfos.Add(propInfo)

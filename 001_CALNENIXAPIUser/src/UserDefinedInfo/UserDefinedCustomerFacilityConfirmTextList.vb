@@ -113,7 +113,9 @@ Namespace UserDefinedInfo
         End Function
 
         Public Function CreateNew() As IUserDefinedCustomerFacilityConfirmText Implements IUserDefinedCustomerFacilityConfirmTextList.CreateNew
-            Return CType(MyBase.BaseCreateNew(), IUserDefinedCustomerFacilityConfirmText)
+            Dim newItem As IUserDefinedCustomerFacilityConfirmText = CType(MyBase.BaseCreateNew(), IUserDefinedCustomerFacilityConfirmText)
+            newItem.AddedOn = Date.Now
+            Return newItem
         End Function
 
         Public Overridable Sub Remove(ByVal Item As IUserDefinedCustomerFacilityConfirmText) Implements IUserDefinedCustomerFacilityConfirmTextList.Remove
@@ -258,8 +260,8 @@ Namespace UserDefinedInfo
                 .Unicode = False
                 .KeyPosition = 0
                 .AccessModifier = AccessModifiers.Private
-                ' Date.Now is evaluated once, when this schema is built. Every item that takes the
-                ' default gets that same moment, not its own creation time.
+                ' Date.Now is evaluated once, when this schema is built, so CreateNew sets AddedOn to
+                ' the time each item is created.
                 .DefaultValue = Date.Now
             End With
             CType(colSchema, IPropertyInfoList).Add(pid)

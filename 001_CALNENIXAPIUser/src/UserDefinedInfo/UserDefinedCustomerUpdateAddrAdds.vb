@@ -98,7 +98,9 @@ Namespace UserDefinedInfo
         Public Function CreateNew() As IUserDefinedCustomerUpdateAddrAdd Implements IUserDefinedCustomerUpdateAddrAdds.CreateNew
             ' This builds an item of the registered item type without adding it. Use AddNew to
             ' create and add in one step.
-            Return CType(MyBase.BaseCreateNew(), IUserDefinedCustomerUpdateAddrAdd)
+            Dim oItem As IUserDefinedCustomerUpdateAddrAdd = CType(MyBase.BaseCreateNew(), IUserDefinedCustomerUpdateAddrAdd)
+            oItem.AddedOn = Now
+            Return oItem
         End Function
 
         Public Overridable Sub Remove(ByVal Item As IUserDefinedCustomerUpdateAddrAdd) Implements IUserDefinedCustomerUpdateAddrAdds.Remove
@@ -501,8 +503,8 @@ Namespace UserDefinedInfo
                 .Unicode = False
                 .KeyPosition = 0
                 .AccessModifier = AccessModifiers.Public
-                ' Now is read once, when this schema is built, so every item gets that same moment
-                ' as its default and not the time the item itself is created.
+                ' Now is read once, when this schema is built, so CreateNew sets AddedOn to the time
+                ' each item is created.
                 .DefaultValue = Now
             End With
             oSchema.Add(oAddedOn)

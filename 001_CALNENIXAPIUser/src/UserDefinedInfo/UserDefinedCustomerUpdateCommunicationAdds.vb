@@ -184,7 +184,9 @@ End Function
 ''' <remarks></remarks>
 Public Function CreateNew() As IUserDefinedCustomerUpdateCommunicationAdd Implements IUserDefinedCustomerUpdateCommunicationAdds.CreateNew
 
-	Return CType(MyBase.BaseCreateNew(), IUserDefinedCustomerUpdateCommunicationAdd)
+	Dim myItem As IUserDefinedCustomerUpdateCommunicationAdd = CType(MyBase.BaseCreateNew(), IUserDefinedCustomerUpdateCommunicationAdd)
+	myItem.AddedOn = System.DateTime.Now
+	Return myItem
 
 End Function
 
@@ -497,8 +499,8 @@ Protected Overrides Sub InitializeSchema()
 	.Unicode = False
 	.KeyPosition = 0
 	.AccessModifier = Enumerations.AccessModifiers.ReadStrict
-	' Now is read when this line runs, so the default holds the local time the schema was built,
-	' not the time each entry is created.
+	' Now is read when this line runs, so the default holds the local time the schema was built;
+	' CreateNew sets AddedOn to the time each entry is created.
 	.DefaultValue = System.DateTime.Now
 	End With
 	mySchema.Add(myAddedOn)

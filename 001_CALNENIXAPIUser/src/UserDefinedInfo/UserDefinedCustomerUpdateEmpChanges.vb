@@ -105,7 +105,9 @@ Namespace UserDefinedInfo
         Public Overloads Function CreateNew() As IUserDefinedCustomerUpdateEmpChange Implements IUserDefinedCustomerUpdateEmpChanges.CreateNew
             ' This creates an item of the type registered for the item interface. AddNew follows
             ' it with Add, so use AddNew when the item should end up in this collection.
-            Return CType(MyBase.BaseCreateNew(), IUserDefinedCustomerUpdateEmpChange)
+            Dim NewItem As IUserDefinedCustomerUpdateEmpChange = CType(MyBase.BaseCreateNew(), IUserDefinedCustomerUpdateEmpChange)
+            NewItem.AddedOn = Date.Now
+            Return NewItem
         End Function
 
         Public Overridable Overloads Sub Remove(ByVal Item As IUserDefinedCustomerUpdateEmpChange) Implements IUserDefinedCustomerUpdateEmpChanges.Remove
@@ -1033,9 +1035,8 @@ Namespace UserDefinedInfo
                 .KeyPosition = Nothing
                 .AccessModifier = CALNENIX.Enumerations.AccessModifiers.ReadWrite
                 ' Date.Now is read once, when InitializeSchema runs, and that single value is
-                ' stored as the default. So the default is the moment this schema was built, not
-                ' the moment a later record is created. AddedOn is required, while ChangedOn below
-                ' has no default at all.
+                ' stored as the default, so CreateNew sets AddedOn to the time each record is
+                ' created. AddedOn is required, while ChangedOn below has no default at all.
                 .DefaultValue = Date.Now
             End With
             schema.Add(addedOnProperty)

@@ -84,7 +84,9 @@ Public Class UserDefinedCustomerUpdateEmpRemoves
 
     Public Shadows Function CreateNew() As IUserDefinedCustomerUpdateEmpRemove Implements IUserDefinedCustomerUpdateEmpRemoves.CreateNew
         ' The created item is not added here; AddNew adds it with a separate Add call.
-        Return DirectCast(MyBase.BaseCreateNew(), IUserDefinedCustomerUpdateEmpRemove)
+        Dim oItem As IUserDefinedCustomerUpdateEmpRemove = DirectCast(MyBase.BaseCreateNew(), IUserDefinedCustomerUpdateEmpRemove)
+        oItem.AddedOn = Date.Now
+        Return oItem
     End Function
 
     Public Overridable Sub Remove(ByVal Item As IUserDefinedCustomerUpdateEmpRemove) Implements IUserDefinedCustomerUpdateEmpRemoves.Remove
@@ -452,9 +454,8 @@ Public Class UserDefinedCustomerUpdateEmpRemoves
             .Unicode = False
             .KeyPosition = 0
             .AccessModifier = Enumerations.AccessModifiers.Private
-            ' Date.Now is read once, when this schema is built, not when each row is created.
-            ' Every new row made from this schema gets that same build time as its default AddedOn
-            ' unless it is set explicitly.
+            ' Date.Now is read once, when this schema is built, not when each row is created, so
+            ' CreateNew sets AddedOn to the time each row is created.
             .DefaultValue = Date.Now
         End With
         oSchema.Add(oAuditDate)

@@ -105,7 +105,9 @@ Public Class UserDefinedCustomerUpdateEmpTransfers
     ''' Add to make it part of the collection.
     ''' </summary>
     Public Function CreateNew() As IUserDefinedCustomerUpdateEmpTransfer Implements IUserDefinedCustomerUpdateEmpTransfers.CreateNew
-        Return MyBase.BaseCreateNew
+        Dim NewItem As IUserDefinedCustomerUpdateEmpTransfer = MyBase.BaseCreateNew
+        NewItem.AddedOn = Date.Now
+        Return NewItem
     End Function
 
     Public Overridable Sub Remove(ByVal Item As IUserDefinedCustomerUpdateEmpTransfer) Implements IUserDefinedCustomerUpdateEmpTransfers.Remove
@@ -796,9 +798,8 @@ Public Class UserDefinedCustomerUpdateEmpTransfers
             .Unicode = False
             .KeyPosition = 0
             .AccessModifier = AccessModifiers.Name
-            ' Date.Now is read once, when this schema is built, not when each record is created.
-            ' The default therefore stays at the moment of schema creation for as long as this
-            ' schema object is used.
+            ' Date.Now is read once, when this schema is built, not when each record is created, so
+            ' CreateNew sets AddedOn to the time each record is created.
             .DefaultValue = Date.Now
         End With
 

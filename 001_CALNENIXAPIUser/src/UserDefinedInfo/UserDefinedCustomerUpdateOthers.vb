@@ -97,7 +97,9 @@ Namespace UserDefinedInfo
         Public Function CreateNew() As IUserDefinedCustomerUpdateOther Implements IUserDefinedCustomerUpdateOthers.CreateNew
             ' Builds an item of the schema's type without adding it to this collection. Use AddNew
             ' to also append it.
-            Return (CType(MyBase.BaseCreateNew, IUserDefinedCustomerUpdateOther))
+            Dim newItem As IUserDefinedCustomerUpdateOther = CType(MyBase.BaseCreateNew, IUserDefinedCustomerUpdateOther)
+            newItem.AddedOn = Date.Now
+            Return newItem
         End Function
 
         Public Overridable Sub Remove(ByVal Item As IUserDefinedCustomerUpdateOther) Implements IUserDefinedCustomerUpdateOthers.Remove
@@ -262,8 +264,8 @@ Namespace UserDefinedInfo
                 .Unicode = False
                 .KeyPosition = 0
                 .AccessModifier = AccessModifiers.Public
-                ' Date.Now is read once, when this schema is built, so this default is that
-                ' moment, not the time each row is created.
+                ' Date.Now is read once, when this schema is built, so CreateNew sets AddedOn to
+                ' the time each row is created.
                 .DefaultValue = Date.Now
 
             End With

@@ -99,7 +99,9 @@ Public Class UserDefinedCustomerUpdates
     Public Function CreateNew() As IUserDefinedCustomerUpdate Implements IUserDefinedCustomerUpdates.CreateNew
         ' BaseCreateNew builds an instance of the item type set in InitializeClass; it is not
         ' added to the collection here.
-        Return CType(MyBase.BaseCreateNew, IUserDefinedCustomerUpdate)
+        Dim newItem As IUserDefinedCustomerUpdate = CType(MyBase.BaseCreateNew, IUserDefinedCustomerUpdate)
+        newItem.AddedOn = Date.Now
+        Return newItem
     End Function
 
     Public Overridable Overloads Sub Remove(ByVal Item As IUserDefinedCustomerUpdate) Implements IUserDefinedCustomerUpdates.Remove
@@ -291,8 +293,8 @@ Public Class UserDefinedCustomerUpdates
             .Unicode = False
             .KeyPosition = 0
             .AccessModifier = AccessModifiers.Read
-            ' Date.Now is read once, when the schema is built, so this default holds that moment
-            ' and not the time each later row is created.
+            ' Date.Now is read once, when the schema is built, so CreateNew sets AddedOn to the
+            ' time each row is created.
             .DefaultValue = Date.Now
             schema.Add(.Clone)
         End With

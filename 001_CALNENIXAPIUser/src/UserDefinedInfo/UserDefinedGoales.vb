@@ -105,7 +105,9 @@ Namespace UserDefinedInfo
 		End Function
 
 		Public Overloads Function CreateNew() As IUserDefinedGoals Implements IUserDefinedGoales.CreateNew
-			Return CType(BaseCreateNew(), IUserDefinedGoals)
+			Dim newItem As IUserDefinedGoals = CType(BaseCreateNew(), IUserDefinedGoals)
+			newItem.AddedOn = DateTime.Now
+			Return newItem
 		End Function
 
 		Public Overridable Overloads Sub Remove(ByVal Item As IUserDefinedGoals) Implements IUserDefinedGoales.Remove

@@ -78,7 +78,9 @@ Namespace UserDefinedInfo
         Public Overloads Function CreateNew() As IUserDefinedHierarchyView Implements IUserDefinedHierarchyViewList.CreateNew
             ' The new record comes from the base class and is cast to the item interface, so the
             ' base must create an instance of the registered item type.
-            Return DirectCast(MyBase.BaseCreateNew(), IUserDefinedHierarchyView)
+            Dim oItem As IUserDefinedHierarchyView = DirectCast(MyBase.BaseCreateNew(), IUserDefinedHierarchyView)
+            oItem.AddedOn = Date.Now
+            Return oItem
         End Function
 
         Public Overridable Overloads Sub Remove(ByVal Item As IUserDefinedHierarchyView) Implements IUserDefinedHierarchyViewList.Remove
@@ -283,8 +285,8 @@ Namespace UserDefinedInfo
                 .Unicode = False
                 .KeyPosition = 0
                 .AccessModifier = Global.CALNENIX.Enumerations.AccessModifiers.Private
-                ' Date.Now is read once, when this schema is built, so this default is that moment
-                ' and not the time each record is created.
+                ' Date.Now is read once, when this schema is built, so CreateNew sets AddedOn to the
+                ' time each record is created.
                 .DefaultValue = Date.Now
             End With
             oSchema.Add(oProp)

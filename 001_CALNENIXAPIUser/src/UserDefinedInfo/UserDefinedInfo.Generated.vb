@@ -70,7 +70,9 @@ Public Class UserDefinedMelsalinProjectWorks
     End Function
 
     Public Function CreateNew() As IUserDefinedMelsalinProjectWork Implements IUserDefinedMelsalinProjectWorks.CreateNew
-        Return CType(MyBase.BaseCreateNew(), IUserDefinedMelsalinProjectWork)
+        Dim objItem As IUserDefinedMelsalinProjectWork = CType(MyBase.BaseCreateNew(), IUserDefinedMelsalinProjectWork)
+        objItem.AddedOn = Date.Now
+        Return objItem
     End Function
 
     Public Overridable Sub Remove(ByVal Item As IUserDefinedMelsalinProjectWork) Implements IUserDefinedMelsalinProjectWorks.Remove

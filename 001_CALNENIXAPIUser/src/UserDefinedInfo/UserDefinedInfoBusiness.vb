@@ -381,7 +381,9 @@ Namespace UserDefinedInfo
         End Function
 
         Public Overloads Function CreateNew() As IUserDefinedCourseKeyword Implements IUserDefinedCourseKeywords.CreateNew
-            Return CType(MyBase.BaseCreateNew, IUserDefinedCourseKeyword)
+            Dim newItem As IUserDefinedCourseKeyword = CType(MyBase.BaseCreateNew, IUserDefinedCourseKeyword)
+            newItem.AddedOn = System.DateTime.Now
+            Return newItem
         End Function
 
         Public Overridable Overloads Sub Remove(ByVal Item As IUserDefinedCourseKeyword) Implements IUserDefinedCourseKeywords.Remove
@@ -544,8 +546,8 @@ Namespace UserDefinedInfo
                 .Unicode = False
                 .KeyPosition = CType(0, Short)
                 .AccessModifier = CALNENIX.Enumerations.AccessModifiers.Public
-                ' DateTime.Now is read once, when this schema is built. Every row defaulted from
-                ' this schema gets that same moment, not the time the row itself was created.
+                ' DateTime.Now is read once, when this schema is built, so CreateNew sets AddedOn
+                ' to the time each row is created.
                 .DefaultValue = System.DateTime.Now
             End With
             ps.Add(dvpi)

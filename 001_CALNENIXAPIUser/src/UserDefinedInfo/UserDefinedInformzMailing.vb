@@ -125,7 +125,9 @@ Namespace UserDefinedInfo
         Public Shadows Function CreateNew() As UserDefinedInfo.IUserDefinedInformzMailing Implements UserDefinedInfo.IUserDefinedInformzMailings.CreateNew
 
             ' The base creates the item, and the cast exposes it through the mailing interface.
-            Return CType(MyBase.BaseCreateNew(), UserDefinedInfo.IUserDefinedInformzMailing)
+            Dim oItem As UserDefinedInfo.IUserDefinedInformzMailing = CType(MyBase.BaseCreateNew(), UserDefinedInfo.IUserDefinedInformzMailing)
+            oItem.AddedOn = Date.Now
+            Return oItem
 
         End Function
 
@@ -318,8 +320,8 @@ Namespace UserDefinedInfo
                 .Unicode = False
                 .KeyPosition = 0
                 .AccessModifier = CALNENIX.Enumerations.AccessModifiers.Internal
-                ' Date.Now is evaluated once, when this schema is built, so every new record gets
-                ' that same moment as its default rather than its own creation time.
+                ' Date.Now is evaluated once, when this schema is built, so CreateNew sets AddedOn
+                ' to the time each record is created.
                 .DefaultValue = Date.Now
 
             End With

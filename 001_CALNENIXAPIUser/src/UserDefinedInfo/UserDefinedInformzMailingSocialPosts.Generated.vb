@@ -155,7 +155,9 @@ Public Class UserDefinedInformzMailingSocialPosts
     Public Function CreateNew() As IUserDefinedInformzMailingSocialPost Implements IUserDefinedInformzMailingSocialPosts.CreateNew
         ' CType throws InvalidCastException if the base returns an object that does not implement
         ' the item interface.
-        Return CType(MyBase.BaseCreateNew(), IUserDefinedInformzMailingSocialPost)
+        Dim NewItem As IUserDefinedInformzMailingSocialPost = CType(MyBase.BaseCreateNew(), IUserDefinedInformzMailingSocialPost)
+        NewItem.AddedOn = Date.Now
+        Return NewItem
     End Function
 
 	''' <summary>
@@ -302,7 +304,7 @@ Public Class UserDefinedInformzMailingSocialPosts
                 .KeyPosition = 0
                 .AccessModifier = AccessModifiers.Assembly
                 ' Date.Now is evaluated once, when InitializeSchema runs, not each time a row is
-                ' created.
+                ' created, so CreateNew sets AddedOn to the time each row is created.
                 .DefaultValue = Date.Now
             End With
             Schema.Add(AddedOn)

@@ -86,7 +86,9 @@ Public Class UserDefinedLocalPosters
   End Function
 
   Public Shadows Function CreateNew() As IUserDefinedLocalPoster Implements IUserDefinedLocalPosters.CreateNew
-    Return CType(MyBase.BaseCreateNew(), IUserDefinedLocalPoster)
+    Dim newItem As IUserDefinedLocalPoster = CType(MyBase.BaseCreateNew(), IUserDefinedLocalPoster)
+    newItem.AddedOn = Date.Now
+    Return newItem
   End Function
 
   Public Overridable Overloads Sub Remove(ByVal Item As IUserDefinedLocalPoster) Implements IUserDefinedLocalPosters.Remove
@@ -271,8 +273,8 @@ Public Class UserDefinedLocalPosters
       .Unicode = False
       .KeyPosition = 0
       .AccessModifier = AccessModifiers.ReadOnly
-      ' Date.Now is read once, when the schema is built, so this default is the schema build time,
-      ' not the time each row is added.
+      ' Date.Now is read once, when the schema is built, so CreateNew sets AddedOn to the time
+      ' each row is created.
       .DefaultValue = Date.Now
     End With
     src.Add(d)

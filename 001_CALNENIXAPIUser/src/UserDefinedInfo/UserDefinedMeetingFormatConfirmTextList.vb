@@ -93,7 +93,9 @@ Public Class UserDefinedMeetingFormatConfirmTextList
 
     Public Function CreateNew() As CALNENIX.API.User.UserDefinedInfo.IUserDefinedMeetingFormatConfirmText Implements CALNENIX.API.User.UserDefinedInfo.IUserDefinedMeetingFormatConfirmTextList.CreateNew
 
-        Return CType(MyBase.BaseCreateNew, CALNENIX.API.User.UserDefinedInfo.IUserDefinedMeetingFormatConfirmText)
+        Dim objItem As CALNENIX.API.User.UserDefinedInfo.IUserDefinedMeetingFormatConfirmText = CType(MyBase.BaseCreateNew, CALNENIX.API.User.UserDefinedInfo.IUserDefinedMeetingFormatConfirmText)
+        objItem.AddedOn = Date.Now
+        Return objItem
 
     End Function
 
@@ -249,8 +251,8 @@ Public Class UserDefinedMeetingFormatConfirmTextList
         ' Add PropertyInfo:
         objSchema.Add(objAddedBy)
 
-        ' Date.Now is read once, when this schema is built, not when each row is added. Every new
-        ' item defaults to that same moment until a value is set.
+        ' Date.Now is read once, when this schema is built, not when each row is added, so
+        ' CreateNew sets AddedOn to the time each item is created.
         objAddedOn = New CALNENIX.API.Core.DateValuePropertyInfo
         With objAddedOn
             ' Set PropertyInfo values:

@@ -77,7 +77,9 @@ Public Class UserDefinedMeetingMissingProductes
 	End Function
 
 	Public Function CreateNew() As IUserDefinedMeetingMissingProducts Implements IUserDefinedMeetingMissingProductes.CreateNew
-		Return CType(MyBase.BaseCreateNew(), IUserDefinedMeetingMissingProducts)
+		Dim objItem As IUserDefinedMeetingMissingProducts = CType(MyBase.BaseCreateNew(), IUserDefinedMeetingMissingProducts)
+		objItem.AddedOn = DateTime.Now
+		Return objItem
 	End Function
 
 
@@ -296,8 +298,8 @@ Public Class UserDefinedMeetingMissingProductes
 			.Unicode = False
 			.KeyPosition = 0
 			.AccessModifier = AccessModifiers.Private
-			' DateTime.Now is read once, when this line runs. Records that use this schema later
-			' get that same moment as their default, not their own creation time.
+			' DateTime.Now is read once, when this line runs, so CreateNew sets AddedOn to the
+			' time each record is created.
 			.DefaultValue = DateTime.Now
 
 		End With

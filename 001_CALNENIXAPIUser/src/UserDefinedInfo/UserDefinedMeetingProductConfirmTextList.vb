@@ -227,8 +227,8 @@ Public Class UserDefinedMeetingProductConfirmTextList
     	.Unicode = False
     	.KeyPosition = 0
     	.AccessModifier = AccessModifiers.Friend
-    	' Now is read once, when this schema is built. The default is that fixed moment, not a
-    	' fresh time for each row.
+    	' Now is read once, when this schema is built, so CreateNew sets AddedOn to the time
+    	' each row is created.
     	.DefaultValue = Now
     End With
     schema.Add(aDatePropertyInfo)
@@ -391,7 +391,9 @@ Public Class UserDefinedMeetingProductConfirmTextList
 	''' </summary>
 	''' <remarks></remarks>
 	Public Overloads Function CreateNew() As IUserDefinedMeetingProductConfirmText Implements IUserDefinedMeetingProductConfirmTextList.CreateNew
-		Return CType(BaseCreateNew(), IUserDefinedMeetingProductConfirmText)
+		Dim newItem As IUserDefinedMeetingProductConfirmText = CType(BaseCreateNew(), IUserDefinedMeetingProductConfirmText)
+		newItem.AddedOn = Now
+		Return newItem
 	End Function
 
 	''' <summary>

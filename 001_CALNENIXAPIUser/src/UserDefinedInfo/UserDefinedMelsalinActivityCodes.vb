@@ -87,7 +87,9 @@ Namespace UserDefinedInfo
         Public Overloads Function CreateNew() As IUserDefinedMelsalinActivityCode Implements IUserDefinedMelsalinActivityCodes.CreateNew
             ' The cast throws if the created object does not implement
             ' IUserDefinedMelsalinActivityCode.
-            Return CType(BaseCreateNew(), IUserDefinedMelsalinActivityCode)
+            Dim NewItem As IUserDefinedMelsalinActivityCode = CType(BaseCreateNew(), IUserDefinedMelsalinActivityCode)
+            NewItem.AddedOn = Date.Now
+            Return NewItem
         End Function
 
         ''' <summary>
@@ -249,7 +251,7 @@ Namespace UserDefinedInfo
                 .KeyPosition = 0
                 .AccessModifier = Enumerations.AccessModifiers.Public
                 ' Date.Now is read when this method runs, so the default is the moment the schema
-                ' was built.
+                ' was built; CreateNew sets AddedOn to the time each item is created.
                 .DefaultValue = Date.Now
             End With
             CType(Schema, IPropertyInfoList).Add(AddedOnProperty)

@@ -125,7 +125,9 @@ Namespace UserDefinedInfo
 		End Function
 
 		Public Function CreateNew() As IUserDefinedMelsalinProductRateRole Implements IUserDefinedMelsalinProductRateRoles.CreateNew
-			Return DirectCast(MyBase.BaseCreateNew(), IUserDefinedMelsalinProductRateRole)
+			Dim myItem As IUserDefinedMelsalinProductRateRole = DirectCast(MyBase.BaseCreateNew(), IUserDefinedMelsalinProductRateRole)
+			myItem.AddedOn = Now
+			Return myItem
 		End Function
 
 		Public Overridable Overloads Sub Remove(ByVal Item As IUserDefinedMelsalinProductRateRole) Implements IUserDefinedMelsalinProductRateRoles.Remove
@@ -255,7 +257,8 @@ New CALNENIX.API.Core.StringValuePropertyInfo With {.Name = "AddedBy", _
 .AccessModifier = AccessModifiers.Public, _
 .MaxLength = 20})
 
-            ' Now is read when this schema is built, not when each row is created.
+            ' Now is read when this schema is built, not when each row is created, so CreateNew
+            ' sets AddedOn to the time each row is created.
             Call mySchema.Add( _
 New CALNENIX.API.Core.DateValuePropertyInfo With {.Name = "AddedOn", _
 .ColumnName = "ADDDATE", _

@@ -80,7 +80,9 @@ Namespace UserDefinedInfo
         ''' business object.
         ''' </summary>
         Public Shadows Function CreateNew() As IUserDefinedMelsalinProjectActivity Implements IUserDefinedMelsalinProjectActivities.CreateNew
-            Return DirectCast(BaseCreateNew(), IUserDefinedMelsalinProjectActivity)
+            Dim NewItem As IUserDefinedMelsalinProjectActivity = DirectCast(BaseCreateNew(), IUserDefinedMelsalinProjectActivity)
+            NewItem.AddedOn = DateTime.Now
+            Return NewItem
         End Function
 
         Public Overridable Sub Remove(ByVal Item As IUserDefinedMelsalinProjectActivity) Implements IUserDefinedMelsalinProjectActivities.Remove
@@ -186,8 +188,8 @@ Namespace UserDefinedInfo
                 .Unicode = False
                 .KeyPosition = Nothing
                 .AccessModifier = CALNENIX.Enumerations.AccessModifiers.PublicReadWrite
-                ' DateTime.Now is evaluated once, when this schema is built, so the default is
-                ' that moment and not the time each record is created.
+                ' DateTime.Now is evaluated once, when this schema is built, so CreateNew sets
+                ' AddedOn to the time each record is created.
                 .DefaultValue = DateTime.Now
             End With
             mSchema.Add(AddedOnPropInfo)
