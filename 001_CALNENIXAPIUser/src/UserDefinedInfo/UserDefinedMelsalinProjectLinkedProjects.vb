@@ -117,7 +117,9 @@ Namespace UserDefinedInfo
 
 			' Option Strict Off lets the base result convert to the item interface implicitly, so
 			' a wrong type fails only at run time.
-			Return MyBase.BaseCreateNew()
+			Dim newItem As IUserDefinedMelsalinProjectLinkedProject = MyBase.BaseCreateNew()
+			newItem.AddedOn = Date.Now
+			Return newItem
 
 		End Function
 
@@ -238,8 +240,8 @@ Namespace UserDefinedInfo
             .Unicode = False
             .KeyPosition = 0
             .AccessModifier = AccessModifiers.ReadWritable
-            ' Date.Now is read once, when this schema is built, so the default is that moment and
-            ' not the time each record is created.
+            ' Date.Now is read once, when this schema is built, so CreateNew sets AddedOn to the
+            ' time each record is created.
             .DefaultValue = Date.Now
           End With
           schema.Add(datProp)

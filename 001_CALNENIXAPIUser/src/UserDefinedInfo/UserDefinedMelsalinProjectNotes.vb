@@ -96,7 +96,9 @@ Namespace UserDefinedInfo
     ''' Creates an item but does not add it to the list. Use AddNew or Add for that.
     ''' </summary>
     Public Overloads Function CreateNew() As IUserDefinedMelsalinProjectNote Implements IUserDefinedMelsalinProjectNotes.CreateNew
-      Return CType(BaseCreateNew(), IUserDefinedMelsalinProjectNote)
+      Dim NewItem As IUserDefinedMelsalinProjectNote = CType(BaseCreateNew(), IUserDefinedMelsalinProjectNote)
+      NewItem.AddedOn = Date.Now()
+      Return NewItem
     End Function
 
     Public Overridable Overloads Sub Remove(ByVal Item As IUserDefinedMelsalinProjectNote) Implements IUserDefinedMelsalinProjectNotes.Remove

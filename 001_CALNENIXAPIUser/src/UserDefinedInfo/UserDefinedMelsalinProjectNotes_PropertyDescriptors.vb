@@ -170,8 +170,8 @@ Partial Public Class UserDefinedMelsalinProjectNotes
       .Unicode = False
       .KeyPosition = 0
       .AccessModifier = Enumerations.AccessModifiers.Private
-      ' Date.Now is read once, when InitializeSchema runs. The default is therefore the schema
-      ' build time, not the time each note is created.
+      ' Date.Now is read once, when InitializeSchema runs, so CreateNew sets AddedOn to the
+      ' time each note is created.
       .DefaultValue = Date.Now()
     End With
     Schema.Add(CType(AddedOnInfo, IPropertyInfo))

@@ -135,7 +135,9 @@ Namespace UserDefinedInfo
 
         ''' <exclude />
         Public Shadows Function CreateNew() As IUserDefinedMelsalinProjectPricing Implements IUserDefinedMelsalinProjectPricingList.CreateNew
-            Return CType(MyBase.BaseCreateNew(), IUserDefinedMelsalinProjectPricing)
+            Dim NewItem As IUserDefinedMelsalinProjectPricing = CType(MyBase.BaseCreateNew(), IUserDefinedMelsalinProjectPricing)
+            NewItem.AddedOn = System.DateTime.Now
+            Return NewItem
         End Function
 
         ''' <exclude />
@@ -345,7 +347,7 @@ Namespace UserDefinedInfo
                 .KeyPosition = 0
                 .AccessModifier = AccessModifiers.Read
                 ' DateTime.Now is evaluated here, once, when the schema is built, and not each
-                ' time a record is created.
+                ' time a record is created, so CreateNew sets AddedOn on each new record.
                 .DefaultValue = System.DateTime.Now
             End With
             Schema.Add(AddedOnInfo)

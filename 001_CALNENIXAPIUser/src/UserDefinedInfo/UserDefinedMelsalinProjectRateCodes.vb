@@ -193,7 +193,9 @@ Namespace UserDefinedInfo
 	''' -----------------------------------------------------------------------------
     Public Overloads Function CreateNew() As IUserDefinedMelsalinProjectRateCode Implements IUserDefinedMelsalinProjectRateCodes.CreateNew
         ' The base class builds the instance from the item type resolved in InitializeClass.
-        Return CType(MyBase.BaseCreateNew(), IUserDefinedMelsalinProjectRateCode)
+        Dim oItem As IUserDefinedMelsalinProjectRateCode = CType(MyBase.BaseCreateNew(), IUserDefinedMelsalinProjectRateCode)
+        oItem.AddedOn = DateTime.Now
+        Return oItem
     End Function
 
     ''' -----------------------------------------------------------------------------
@@ -452,7 +454,7 @@ Namespace UserDefinedInfo
             .KeyPosition = 0
             .AccessModifier = AccessModifiers.Private
             ' DateTime.Now is read once, at the moment this schema is built, and that single value
-            ' is stored as the default.
+            ' is stored as the default, so CreateNew sets AddedOn to the time each item is created.
             .DefaultValue = DateTime.Now
         End With
         oSchema.Add(oAddedOn)

@@ -100,7 +100,9 @@ Namespace UserDefinedInfo
 
     'CreateNew method
     Public Function CreateNew() As IUserDefinedMelsalinProjectService Implements IUserDefinedMelsalinProjectServices.CreateNew
-      Return DirectCast(MyBase.BaseCreateNew(), IUserDefinedMelsalinProjectService)
+      Dim oItem As IUserDefinedMelsalinProjectService = DirectCast(MyBase.BaseCreateNew(), IUserDefinedMelsalinProjectService)
+      oItem.AddedOn = Date.Now
+      Return oItem
     End Function
 
     ' Remove method
@@ -196,8 +198,8 @@ Namespace UserDefinedInfo
         .Unicode = False
         .KeyPosition = 0
         .AccessModifier = CType(1, AccessModifiers)
-        ' Date.Now is read once, here, while the schema is built. The default is therefore the
-        ' time the schema was initialized, not the time a row is created.
+        ' Date.Now is read once, here, while the schema is built, so CreateNew sets AddedOn to
+        ' the time each row is created.
         .DefaultValue = Date.Now
       End With
       oSchema.Add(oAddedOn)

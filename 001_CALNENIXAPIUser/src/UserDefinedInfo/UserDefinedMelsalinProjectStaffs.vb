@@ -79,7 +79,9 @@ Namespace UserDefinedInfo
         End Function
 
         Public Function CreateNew() As IUserDefinedMelsalinProjectStaff Implements IUserDefinedMelsalinProjectStaffs.CreateNew
-            Return BaseCreateNew()
+            Dim oItem As IUserDefinedMelsalinProjectStaff = BaseCreateNew()
+            oItem.AddedOn = Date.Now
+            Return oItem
         End Function
 
         Public Overridable Sub Remove(ByVal Item As IUserDefinedMelsalinProjectStaff) Implements IUserDefinedMelsalinProjectStaffs.Remove
@@ -173,7 +175,7 @@ Namespace UserDefinedInfo
                 .KeyPosition = 0
                 .AccessModifier = AccessModifiers.Private
                 ' Date.Now is read once, when this schema is built, and not again for each new
-                ' row.
+                ' row, so CreateNew sets AddedOn to the time each row is created.
                 .DefaultValue = Date.Now
             End With
             oSchema.Add(oAddedOn)

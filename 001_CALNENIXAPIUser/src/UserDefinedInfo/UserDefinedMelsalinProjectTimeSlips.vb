@@ -98,7 +98,9 @@ Namespace UserDefinedInfo
     End Function
 
     Public Function CreateNew() As IUserDefinedMelsalinProjectTimeSlip Implements IUserDefinedMelsalinProjectTimeSlips.CreateNew
-      Return CType(MyBase.BaseCreateNew(), IUserDefinedMelsalinProjectTimeSlip)
+      Dim newItem As IUserDefinedMelsalinProjectTimeSlip = CType(MyBase.BaseCreateNew(), IUserDefinedMelsalinProjectTimeSlip)
+      newItem.AddedOn = System.DateTime.Now
+      Return newItem
     End Function
 
 #End Region
@@ -678,8 +680,8 @@ Namespace UserDefinedInfo
         .Unicode = False
         .KeyPosition = CALNENIX.Enumerations.KeyPositionEnum.IsNotKey
         .AccessModifier = Enumerations.AccessModifiers.ReadOnly
-        ' DateTime.Now is read once, at the moment this schema is built, so the default held here
-        ' is that moment and not the time a later slip is created.
+        ' DateTime.Now is read once, at the moment this schema is built, so CreateNew sets
+        ' AddedOn to the time each slip is created.
         .DefaultValue = System.DateTime.Now
       End With
       newSchema.Add(addedOnInfo)

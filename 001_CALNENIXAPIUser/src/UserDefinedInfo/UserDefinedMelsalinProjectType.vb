@@ -84,7 +84,9 @@ Namespace UserDefinedInfo
 		End Function
 
 		Public Function CreateNew() As UserDefinedInfo.IUserDefinedMelsalinProjectType Implements UserDefinedInfo.IUserDefinedMelsalinProjectTypes.CreateNew
-			Return CType(BaseCreateNew(), IUserDefinedMelsalinProjectType)
+			Dim oItem As UserDefinedInfo.IUserDefinedMelsalinProjectType = CType(BaseCreateNew(), IUserDefinedMelsalinProjectType)
+			oItem.AddedOn = System.DateTime.Now
+			Return oItem
 		End Function
 
 		Public Overridable Overloads Sub Remove(ByVal Item As IUserDefinedMelsalinProjectType) Implements UserDefinedInfo.IUserDefinedMelsalinProjectTypes.Remove
@@ -204,8 +206,8 @@ Namespace UserDefinedInfo
 				.Unicode = False
 				.KeyPosition = 0
 				.AccessModifier = CALNENIX.Enumerations.AccessModifiers.AmPrivate
-				' DateTime.Now is read once, when the schema is built, so this default is that
-				' moment and not the time each record is created.
+				' DateTime.Now is read once, when the schema is built, so CreateNew sets AddedOn
+				' to the time each record is created.
 				.DefaultValue = System.DateTime.Now
 			End With
 			oSchema.Add(p4)

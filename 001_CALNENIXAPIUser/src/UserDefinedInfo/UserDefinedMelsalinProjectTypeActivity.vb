@@ -135,7 +135,9 @@ Namespace UserDefinedInfo
         ''' Create a new UserDefinedMelsalinProjectTypeActivity
         ''' </summary>
         Public Function CreateNew() As IUserDefinedMelsalinProjectTypeActivity Implements IUserDefinedMelsalinProjectTypeActivities.CreateNew
-            Return BaseCreateNew()
+            Dim objItem As IUserDefinedMelsalinProjectTypeActivity = BaseCreateNew()
+            objItem.AddedOn = Date.Now
+            Return objItem
         End Function
 
         ''' <summary>
@@ -268,8 +270,8 @@ Namespace UserDefinedInfo
                 .Unicode = False
                 .KeyPosition = 0
                 .AccessModifier = Enumerations.AccessModifiers.Assembly
-                ' Date.Now is read once, while this schema is being built, so the default is the
-                ' time the schema was built and not the time each row is created.
+                ' Date.Now is read once, while this schema is being built, so CreateNew sets AddedOn
+                ' to the time each row is created.
                 .DefaultValue = Date.Now
 
             End With

@@ -85,7 +85,9 @@ Namespace UserDefinedInfo
     End Function
 
     Public Function CreateNew() As IUserDefinedMelsalinProjectTypeProduct Implements IUserDefinedMelsalinProjectTypeProducts.CreateNew
-      Return CType(MyBase.BaseCreateNew(), IUserDefinedMelsalinProjectTypeProduct)
+      Dim NewItem As IUserDefinedMelsalinProjectTypeProduct = CType(MyBase.BaseCreateNew(), IUserDefinedMelsalinProjectTypeProduct)
+      NewItem.AddedOn = System.DateTime.Now
+      Return NewItem
     End Function
 
     Public Overridable Sub Remove(ByVal Item As IUserDefinedMelsalinProjectTypeProduct) Implements IUserDefinedMelsalinProjectTypeProducts.Remove
@@ -210,7 +212,8 @@ Namespace UserDefinedInfo
         .Unicode = False
         .KeyPosition = 0
         .AccessModifier = CALNENIX.Enumerations.AccessModifiers.Public
-        ' DateTime.Now is read once, when this schema is built, not each time a row is created.
+        ' DateTime.Now is read once, when this schema is built, not each time a row is created,
+        ' so CreateNew sets AddedOn to the time each row is created.
         .DefaultValue = System.DateTime.Now
       End With
       Schema.Add(PropertyInfoAddedOn)

@@ -95,7 +95,9 @@ Namespace UserDefinedInfo
         ''' The new item is not added to the collection; use AddNew for that.
         ''' </summary>
         Public Function CreateNew() As IUserDefinedMelsalinProjectTypeRole Implements IUserDefinedMelsalinProjectTypeRoles.CreateNew
-            Return MyBase.BaseCreateNew()
+            Dim oItem As IUserDefinedMelsalinProjectTypeRole = MyBase.BaseCreateNew()
+            oItem.AddedOn = Date.Now()
+            Return oItem
         End Function
 
 
@@ -196,8 +198,8 @@ Namespace UserDefinedInfo
                 .Unicode = False
                 .KeyPosition = 0
                 .AccessModifier = AccessModifiers.GetOnly
-                ' Date.Now is read once, when the schema is built, so every new row gets that same
-                ' moment as its default, not the time the row itself is created.
+                ' Date.Now is read once, when the schema is built, so CreateNew sets AddedOn to the
+                ' time each row is created.
                 .DefaultValue = Date.Now()
             End With
             oSchema.Add(dProperty)

@@ -105,7 +105,9 @@ Namespace UserDefinedInfo
     End Function
 
     Public Overloads Function CreateNew() As IUserDefinedMelsalinProjectTypeService Implements IUserDefinedMelsalinProjectTypeServices.CreateNew
-        Return CType(Me.BaseCreateNew, IUserDefinedMelsalinProjectTypeService)
+        Dim newItem As IUserDefinedMelsalinProjectTypeService = CType(Me.BaseCreateNew, IUserDefinedMelsalinProjectTypeService)
+        newItem.AddedOn = Date.Now
+        Return newItem
     End Function
 
     Public Overridable Sub Remove(ByVal Item As IUserDefinedMelsalinProjectTypeService) Implements IUserDefinedMelsalinProjectTypeServices.Remove
@@ -214,8 +216,8 @@ Namespace UserDefinedInfo
                 .Unicode = False
                 .KeyPosition = 0
                 .AccessModifier = CALNENIX.Enumerations.AccessModifiers.Private
-                ' Date.Now is read once, when this schema is built. The default is that moment,
-                ' not the time each item is created.
+                ' Date.Now is read once, when this schema is built, so CreateNew sets AddedOn to
+                ' the time each item is created.
                 .DefaultValue = Date.Now
             End With
 

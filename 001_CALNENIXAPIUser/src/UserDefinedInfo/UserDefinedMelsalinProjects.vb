@@ -92,7 +92,9 @@ Namespace UserDefinedInfo
     ''' CreateNew alone does not.
     ''' </summary>
     Public Overloads Function CreateNew() As IUserDefinedMelsalinProject Implements IUserDefinedMelsalinProjects.CreateNew
-      Return CType(MyBase.BaseCreateNew, IUserDefinedMelsalinProject)
+      Dim NewItem As IUserDefinedMelsalinProject = CType(MyBase.BaseCreateNew, IUserDefinedMelsalinProject)
+      NewItem.AddedOn = DateTime.Now
+      Return NewItem
     End Function
 
     ''' <summary>
@@ -719,9 +721,8 @@ Namespace UserDefinedInfo
         .Unicode = False
         .KeyPosition = 0
         .AccessModifier = Enumerations.AccessModifiers.ReadOnly
-        ' DateTime.Now is read once, when this schema is built, so the default holds that moment
-        ' and not the time each row is created. A schema built well before a row is added gives
-        ' that row the earlier time.
+        ' DateTime.Now is read once, when this schema is built, so CreateNew sets AddedOn to the
+        ' time each row is created.
         .DefaultValue = DateTime.Now
       End With
       m_schema.Add(m_pinfoDateValue)

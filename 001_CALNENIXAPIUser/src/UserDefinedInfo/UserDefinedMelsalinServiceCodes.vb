@@ -115,7 +115,9 @@ Namespace UserDefinedInfo
         Public Function CreateNew() As UserDefinedInfo.IUserDefinedMelsalinServiceCode _
                     Implements UserDefinedInfo.IUserDefinedMelsalinServiceCodes.CreateNew
             ' This only creates the item. It is not in the collection until Add is called.
-            Return CType(BaseCreateNew(), UserDefinedInfo.IUserDefinedMelsalinServiceCode)
+            Dim newItem As UserDefinedInfo.IUserDefinedMelsalinServiceCode = CType(BaseCreateNew(), UserDefinedInfo.IUserDefinedMelsalinServiceCode)
+            newItem.AddedOn = Date.Now
+            Return newItem
         End Function
 
         Public Overridable Overloads Sub Remove(ByVal Item As UserDefinedInfo.IUserDefinedMelsalinServiceCode) _
@@ -268,8 +270,8 @@ Namespace UserDefinedInfo
                 .Unicode = False
                 .KeyPosition = 0
                 .AccessModifier = AccessModifiers.Protected
-                ' Date.Now is read once, when this schema is built, so every later row that takes
-                ' this default gets that same moment rather than its own creation time.
+                ' Date.Now is read once, when this schema is built, so CreateNew sets AddedOn to
+                ' the time each row is created.
                 .DefaultValue = Date.Now
             End With
             om.Add(addedOnInfo)

@@ -79,7 +79,9 @@ Namespace UserDefinedInfo
 
 		Public Function CreateNew() As IUserDefinedMelsalinStaffProjectRole Implements IUserDefinedMelsalinStaffProjectRoles.CreateNew
 			' Only builds an item. It is not in the collection until Add is called.
-			Return CType(MyBase.BaseCreateNew(), IUserDefinedMelsalinStaffProjectRole)
+			Dim newItem As IUserDefinedMelsalinStaffProjectRole = CType(MyBase.BaseCreateNew(), IUserDefinedMelsalinStaffProjectRole)
+			newItem.AddedOn = DateTime.Now
+			Return newItem
 		End Function
 
 		Public Overridable Overloads Sub Remove(ByVal Item As IUserDefinedMelsalinStaffProjectRole) Implements IUserDefinedMelsalinStaffProjectRoles.Remove
@@ -189,8 +191,8 @@ Namespace UserDefinedInfo
 				.Unicode = False
 				.KeyPosition = 0
 				.AccessModifier = Enumerations.AccessModifiers.Public
-				' DateTime.Now is read once, when this schema is built. The default is therefore
-				' that moment's time, not the time each row is created.
+				' DateTime.Now is read once, when this schema is built, so CreateNew sets AddedOn
+				' to the time each row is created.
 				.DefaultValue = DateTime.Now
 			End With
 			CType(schema, IPropertyInfoList).Add(addedOnInfo)

@@ -99,7 +99,9 @@ Public Class UserDefinedMelsalinTempProjectbillings
     Overloads Function CreateNew() As IUserDefinedMelsalinTempProjectbilling Implements IUserDefinedMelsalinTempProjectbillings.CreateNew
         ' DirectCast throws InvalidCastException if the base creates an object that does not
         ' implement IUserDefinedMelsalinTempProjectbilling.
-        Return DirectCast(BaseCreateNew(), IUserDefinedMelsalinTempProjectbilling)
+        Dim oItem As IUserDefinedMelsalinTempProjectbilling = DirectCast(BaseCreateNew(), IUserDefinedMelsalinTempProjectbilling)
+        oItem.AddedOn = DateTime.Now
+        Return oItem
     End Function
 
     Public Overridable Overloads Sub Remove(Item As IUserDefinedMelsalinTempProjectbilling) Implements IUserDefinedMelsalinTempProjectbillings.Remove

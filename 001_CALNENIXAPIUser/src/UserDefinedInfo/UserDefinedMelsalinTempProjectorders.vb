@@ -111,7 +111,9 @@ Namespace UserDefinedInfo
         Public Overloads Function CreateNew() As IUserDefinedMelsalinTempProjectorder _
                     Implements IUserDefinedMelsalinTempProjectorders.CreateNew
 
-            Return MyBase.BaseCreateNew()
+            Dim NewItem As IUserDefinedMelsalinTempProjectorder = MyBase.BaseCreateNew()
+            NewItem.AddedOn = Date.Now
+            Return NewItem
         End Function
 #End Region
 
@@ -258,8 +260,8 @@ Namespace UserDefinedInfo
                 .KeyPosition = 0
                 .AccessModifier = AccessModifiers.ReadOnly
 
-                ' Date.Now is read once, when this schema is built, so every row created from it
-                ' defaults to that same moment rather than to the time the row itself is made.
+                ' Date.Now is read once, when this schema is built, so CreateNew sets AddedOn to
+                ' the time each row is created.
                 .DefaultValue = Date.Now
 
             End With

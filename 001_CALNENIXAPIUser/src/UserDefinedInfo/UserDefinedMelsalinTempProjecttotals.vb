@@ -105,7 +105,9 @@ Public Class UserDefinedMelsalinTempProjecttotals
     ''' AddNew to include it.
     ''' </summary>
     Public Function CreateNew() As IUserDefinedMelsalinTempProjecttotal Implements IUserDefinedMelsalinTempProjecttotals.CreateNew
-        Return CType(MyBase.BaseCreateNew(), IUserDefinedMelsalinTempProjecttotal)
+        Dim NewItem As IUserDefinedMelsalinTempProjecttotal = CType(MyBase.BaseCreateNew(), IUserDefinedMelsalinTempProjecttotal)
+        NewItem.AddedOn = System.DateTime.Now
+        Return NewItem
     End Function
 
     Public Overridable Overloads Sub Remove(ByVal Item As IUserDefinedMelsalinTempProjecttotal) Implements IUserDefinedMelsalinTempProjecttotals.Remove
@@ -509,8 +511,8 @@ Public Class UserDefinedMelsalinTempProjecttotals
             .Unicode = False
             .KeyPosition = 0
             .AccessModifier = AccessModifiers.IsPublic
-            ' DateTime.Now is read once, when this schema is built. The default therefore holds
-            ' that moment, not the time each row is created.
+            ' DateTime.Now is read once, when this schema is built, so CreateNew sets AddedOn
+            ' to the time each row is created.
             .DefaultValue = System.DateTime.Now
         End With
         aSchema.Add(AddedOn)

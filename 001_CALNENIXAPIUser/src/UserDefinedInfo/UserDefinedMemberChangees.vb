@@ -106,7 +106,9 @@ Namespace UserDefinedInfo
         ''' </summary>
         ''' <returns>A reference to the newly created object.</returns>
         Public Overloads Function CreateNew() As IUserDefinedMemberChanges Implements IUserDefinedMemberChangees.CreateNew
-            Return CType(MyBase.BaseCreateNew(), IUserDefinedMemberChanges)
+            Dim objItem As IUserDefinedMemberChanges = CType(MyBase.BaseCreateNew(), IUserDefinedMemberChanges)
+            objItem.AddedOn = System.DateTime.Now
+            Return objItem
         End Function
 
         ''' <summary>
@@ -254,8 +256,8 @@ Namespace UserDefinedInfo
                 .Unicode = False
                 .KeyPosition = 0
                 .AccessModifier = AccessModifiers.ReadWrite
-                ' DateTime.Now is read once, when this schema is built, so the default is that
-                ' moment rather than the time each record is created.
+                ' DateTime.Now is read once, when this schema is built, so CreateNew sets AddedOn
+                ' to the time each record is created.
                 .DefaultValue = System.DateTime.Now
             End With
             schema.Add(objProp07)

@@ -75,7 +75,9 @@ Public Class UserDefinedMembershipDuesHistories
   End Function
 
   Public Overloads Function CreateNew() As IUserDefinedMembershipDuesHistory Implements IUserDefinedMembershipDuesHistories.CreateNew
-    Return DirectCast(MyBase.BaseCreateNew, IUserDefinedMembershipDuesHistory)
+    Dim oItem As IUserDefinedMembershipDuesHistory = DirectCast(MyBase.BaseCreateNew, IUserDefinedMembershipDuesHistory)
+    oItem.AddedOn = Date.Now
+    Return oItem
   End Function
 
   Public Overridable Overloads Sub Remove(ByVal Item As IUserDefinedMembershipDuesHistory) Implements IUserDefinedMembershipDuesHistories.Remove
@@ -215,8 +217,8 @@ Public Class UserDefinedMembershipDuesHistories
       .Unicode = False
       .KeyPosition = 0
       .AccessModifier = CALNENIX.Enumerations.AccessModifiers.ReadWrite
-      ' Date.Now is read once, when this schema is built, so the default is that moment and not
-      ' the time each row is created.
+      ' Date.Now is read once, when this schema is built, so CreateNew sets AddedOn to the time
+      ' each row is created.
       .DefaultValue = Date.Now
     End With
     oSchema.Add(oAddedOn)

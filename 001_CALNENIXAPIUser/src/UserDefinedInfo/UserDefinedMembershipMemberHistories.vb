@@ -101,7 +101,9 @@ Public Class UserDefinedMembershipMemberHistories
   End Function
 
 	Public Shadows Function CreateNew() As IUserDefinedMembershipMemberHistory Implements IUserDefinedMembershipMemberHistories.CreateNew
-		Return CType(MyBase.BaseCreateNew(), IUserDefinedMembershipMemberHistory)
+		Dim newItem As IUserDefinedMembershipMemberHistory = CType(MyBase.BaseCreateNew(), IUserDefinedMembershipMemberHistory)
+		newItem.AddedOn = DateTime.Now
+		Return newItem
 	End Function
 
   Public Shadows Sub Remove(ByVal Item As IUserDefinedMembershipMemberHistory) Implements IUserDefinedMembershipMemberHistories.Remove

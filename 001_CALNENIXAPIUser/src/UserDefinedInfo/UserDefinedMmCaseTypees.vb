@@ -133,7 +133,9 @@ Namespace UserDefinedInfo
 		''' </summary>
 		''' <returns>An UserDefinedMmCaseTypes object.</returns>
 		Public Overloads Function CreateNew() As IUserDefinedMmCaseTypes Implements IUserDefinedMmCaseTypees.CreateNew
-			Return CType(MyBase.BaseCreateNew(), IUserDefinedMmCaseTypes)
+			Dim newItem As IUserDefinedMmCaseTypes = CType(MyBase.BaseCreateNew(), IUserDefinedMmCaseTypes)
+			newItem.AddedOn = Date.Now
+			Return newItem
 		End Function
 
 #End Region
@@ -247,7 +249,7 @@ Namespace UserDefinedInfo
 				.KeyPosition = 0
 				.AccessModifier = CALNENIX.Enumerations.AccessModifiers.Public
 				' Date.Now is read once, when this schema is built, and that single instant is the
-				' stored default.
+				' stored default, so CreateNew sets AddedOn to the time each item is created.
 				.DefaultValue = Date.Now
 			End With
 			Schema.Add(datProperty)
