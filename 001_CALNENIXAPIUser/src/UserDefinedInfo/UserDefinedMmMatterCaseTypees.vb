@@ -132,7 +132,9 @@ Namespace UserDefinedInfo
 		''' <remarks>Does not add the object to the collection</remarks>
 		Public Overloads Function CreateNew() As IUserDefinedMmMatterCaseTypes Implements IUserDefinedMmMatterCaseTypees.CreateNew
 
-			Return DirectCast(MyBase.BaseCreateNew, UserDefinedInfo.IUserDefinedMmMatterCaseTypes)
+			Dim NewItem As IUserDefinedMmMatterCaseTypes = DirectCast(MyBase.BaseCreateNew, UserDefinedInfo.IUserDefinedMmMatterCaseTypes)
+			NewItem.AddedOn = Now
+			Return NewItem
 		End Function
 
 		''' <summary>
@@ -300,7 +302,8 @@ Namespace UserDefinedInfo
 				.Unicode = False
 				.KeyPosition = 0
 				.AccessModifier = AccessModifiers.Public
-				' Now is read once, when this schema is built, not each time a record is made.
+				' Now is read once, when this schema is built, so CreateNew sets AddedOn when each
+				' record is made.
 				.DefaultValue = Now
 
 			End With

@@ -93,6 +93,7 @@ Namespace UserDefinedInfo
 		' DirectCast throws InvalidCastException if the base creates an object that does not
 		' implement the item interface.
 		CreateNew = DirectCast(MyBase.BaseCreateNew, IUserDefinedMmMemberMatters)
+		CreateNew.AddedOn = Date.Now
 	End Function
 
 	' removing
@@ -439,8 +440,8 @@ Namespace UserDefinedInfo
 		    .KeyPosition = 0,
 		    .AccessModifier = AccessModifiers.Public
 		}
-		' Date.Now is evaluated once, when this schema is built, so every new row defaults to that
-		' same moment rather than to its own creation time.
+		' Date.Now is evaluated once, when this schema is built, so CreateNew sets AddedOn to each
+		' new row's own creation time.
 		DatePi.DefaultValue = Date.Now
 		Schema.Add(DatePi)
 

@@ -90,7 +90,9 @@ Namespace UserDefinedInfo
 		End Function
 
 		Public Overloads Function CreateNew() As IUserDefinedOppDeliverable Implements IUserDefinedOppDeliverables.CreateNew
-			Return CType(MyBase.BaseCreateNew, IUserDefinedOppDeliverable)
+			Dim newItem As IUserDefinedOppDeliverable = CType(MyBase.BaseCreateNew, IUserDefinedOppDeliverable)
+			newItem.AddedOn = DateTime.Now
+			Return newItem
 		End Function
 
 		Public Overridable Overloads Sub Remove(ByVal Item As IUserDefinedOppDeliverable) Implements IUserDefinedOppDeliverables.Remove
@@ -264,8 +266,8 @@ Namespace UserDefinedInfo
       schema.Add(tsProp)
 
 
-      ' DateTime.Now is read once, when InitializeSchema runs. The default is that moment, not the
-      ' time each record is added.
+      ' DateTime.Now is read once, when InitializeSchema runs, so CreateNew sets AddedOn to the time
+      ' each record is added.
       Dim tsdateProp As CALNENIX.API.Core.DateValuePropertyInfo = New CALNENIX.API.Core.DateValuePropertyInfo() With {.Name = "AddedOn", _
       .ColumnName = "ADDDATE", _
       .Type = GetType(DateTime), _

@@ -100,7 +100,9 @@ Namespace UserDefinedInfo
 
 		#Region " CreateNew Method "
 		Public Overloads Function CreateNew() As CALNENIX.API.User.UserDefinedInfo.IUserDefinedOppObjectives Implements CALNENIX.API.User.UserDefinedInfo.IUserDefinedOppObjectivees.CreateNew
-			Return CType(MyBase.BaseCreateNew, CALNENIX.API.User.UserDefinedInfo.IUserDefinedOppObjectives)
+			Dim objItem As CALNENIX.API.User.UserDefinedInfo.IUserDefinedOppObjectives = CType(MyBase.BaseCreateNew, CALNENIX.API.User.UserDefinedInfo.IUserDefinedOppObjectives)
+			objItem.AddedOn = Date.Now
+			Return objItem
 		End Function
 		#End Region
 
@@ -288,8 +290,8 @@ Namespace UserDefinedInfo
 				.Unicode = False
 				.KeyPosition = 0
 				.AccessModifier = CType(1, CALNENIX.Enumerations.AccessModifiers)
-				' Date.Now is read once, when this schema is built, so every row that takes this
-				' default gets that same moment rather than its own creation time.
+				' Date.Now is read once, when this schema is built, so CreateNew sets AddedOn to
+				' each row's own creation time.
 				.DefaultValue = Date.Now
 			End With
 			objSchema.Add(prop14)

@@ -89,7 +89,9 @@ Namespace UserDefinedInfo
     End Function
 
     Public Function CreateNew() As IUserDefinedOppRelationship Implements IUserDefinedOppRelationships.CreateNew
-      Return CType(MyBase.BaseCreateNew(), IUserDefinedOppRelationship)
+      Dim NewItem As IUserDefinedOppRelationship = CType(MyBase.BaseCreateNew(), IUserDefinedOppRelationship)
+      NewItem.AddedOn = DateTime.Now
+      Return NewItem
     End Function
 
     Public Overridable Overloads Sub Remove(ByVal Item As IUserDefinedOppRelationship) Implements IUserDefinedOppRelationships.Remove
@@ -306,8 +308,8 @@ Namespace UserDefinedInfo
         .Unicode = False
         .KeyPosition = 0
         .AccessModifier = AccessModifiers.Protected
-        ' DateTime.Now is read once, when this schema is built, so every item that takes this
-        ' default gets that same moment rather than its own creation time.
+        ' DateTime.Now is read once, when this schema is built, so CreateNew sets AddedOn to each
+        ' item's own creation time.
         .DefaultValue = DateTime.Now
       End With
       s.Add(AddedOnProperty)

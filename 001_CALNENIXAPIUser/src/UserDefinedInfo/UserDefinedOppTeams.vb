@@ -86,7 +86,9 @@ Namespace UserDefinedInfo
     End Function
 
     Public Function CreateNew() As IUserDefinedOppTeam Implements IUserDefinedOppTeams.CreateNew
-      Return CType(BaseCreateNew(), IUserDefinedOppTeam)
+      Dim newItem As IUserDefinedOppTeam = CType(BaseCreateNew(), IUserDefinedOppTeam)
+      newItem.AddedOn = DateTime.Now
+      Return newItem
     End Function
 
     Public Overridable Overloads Sub Remove(ByVal Item As IUserDefinedOppTeam) Implements IUserDefinedOppTeams.Remove
@@ -346,8 +348,8 @@ Namespace UserDefinedInfo
         .Unicode = False
         .KeyPosition = 0
         .AccessModifier = AccessModifiers.Assembly_Level
-        ' DateTime.Now is read once, when this schema is built, so every new row defaults to that
-        ' same moment and not to its own creation time.
+        ' DateTime.Now is read once, when this schema is built, so CreateNew sets AddedOn to each
+        ' new row's own creation time.
         .DefaultValue = DateTime.Now
       End With
       mySchema.Add(propInfoDate)

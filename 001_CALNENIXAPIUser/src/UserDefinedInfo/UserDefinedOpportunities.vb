@@ -119,7 +119,9 @@ Namespace UserDefinedInfo
    ''' of AddNew must call Add themselves.
    ''' </summary>
    Public Overloads Function CreateNew() As IUserDefinedOpportunity Implements IUserDefinedOpportunities.CreateNew
-      Return CType(BaseCreateNew(), IUserDefinedOpportunity)
+      Dim oItem As IUserDefinedOpportunity = CType(BaseCreateNew(), IUserDefinedOpportunity)
+      oItem.AddedOn = System.DateTime.Now
+      Return oItem
    End Function
    ''' <summary>
    ''' Removes the given item through the base collection.
@@ -230,8 +232,8 @@ Namespace UserDefinedInfo
             .Unicode = False
             .KeyPosition = 0
             .AccessModifier = CALNENIX.Enumerations.AccessModifiers.Open
-            ' DateTime.Now is read once, at the moment this schema is built. The default held here
-            ' is that fixed moment, not the time a later row is created.
+            ' DateTime.Now is read once, at the moment this schema is built, so CreateNew sets
+            ' AddedOn to the time each row is created.
             .DefaultValue = CType(System.DateTime.Now, System.DateTime)
         End With
         oSchema.Add(oAddedOn)

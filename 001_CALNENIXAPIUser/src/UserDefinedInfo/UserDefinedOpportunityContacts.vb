@@ -105,7 +105,9 @@ Public Class UserDefinedOpportunityContacts
 #Region " CreateNew "
 
 	Public Function CreateNew() As IUserDefinedOpportunityContact Implements IUserDefinedOpportunityContacts.CreateNew
-		Return CType(MyBase.BaseCreateNew(), IUserDefinedOpportunityContact)
+		Dim oItem As IUserDefinedOpportunityContact = CType(MyBase.BaseCreateNew(), IUserDefinedOpportunityContact)
+		oItem.AddedOn = DateTime.Now
+		Return oItem
 	End Function
 
 #End Region
@@ -336,8 +338,8 @@ Public Class UserDefinedOpportunityContacts
 			.Unicode = False
 			.KeyPosition = 0
 			.AccessModifier = Global.CALNENIX.Enumerations.AccessModifiers.Public
-			' DateTime.Now is read once, when this schema is built, so the default is that moment
-			' and not each row's own creation time.
+			' DateTime.Now is read once, when this schema is built, so CreateNew sets AddedOn to
+			' each row's own creation time.
 			.DefaultValue = DateTime.Now
 		End With
 		oSchema.Add(oAddedOn)

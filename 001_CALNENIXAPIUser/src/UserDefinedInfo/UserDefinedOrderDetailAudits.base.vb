@@ -96,7 +96,9 @@ Public Class UserDefinedOrderDetailAudits
   ' CreateNew() method
   Public Overloads Function CreateNew() As IUserDefinedOrderDetailAudit Implements IUserDefinedOrderDetailAudits.CreateNew
     ' CreateNew makes an item without adding it to this collection; AddNew creates and adds.
-    Return CType(MyBase.BaseCreateNew(), IUserDefinedOrderDetailAudit)
+    Dim NewItem As IUserDefinedOrderDetailAudit = CType(MyBase.BaseCreateNew(), IUserDefinedOrderDetailAudit)
+    NewItem.AddedOn = Date.Now
+    Return NewItem
   End Function
 
   ' Remove() method
@@ -283,8 +285,8 @@ Public Class UserDefinedOrderDetailAudits
       .Unicode = False
       .KeyPosition = 0
       .AccessModifier = CALNENIX.Enumerations.AccessModifiers.Public
-      ' Date.Now is read once, when this schema is built, so every new row gets that same moment
-      ' as its default rather than the time the row is added.
+      ' Date.Now is read once, when this schema is built, so CreateNew sets AddedOn to the time each
+      ' row is added.
       .DefaultValue = Date.Now
     End With
     oSchema.Add(AddedOn_PropertyInfo)

@@ -124,7 +124,9 @@ Namespace UserDefinedInfo
 		'''	A strongly type CreateNew method that returns the appropriate object type.
 		''' </summary>
 		Public Function CreateNew() As IUserDefinedPelvinexAudit Implements IUserDefinedPelvinexAudits.CreateNew
-			Return CType(MyBase.BaseCreateNew, IUserDefinedPelvinexAudit)
+			Dim newItem As IUserDefinedPelvinexAudit = CType(MyBase.BaseCreateNew, IUserDefinedPelvinexAudit)
+			newItem.AddedOn = Date.Now
+			Return newItem
 		End Function
 
 		''' <summary>

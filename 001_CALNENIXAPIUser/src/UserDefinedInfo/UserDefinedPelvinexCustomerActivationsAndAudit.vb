@@ -109,7 +109,9 @@ Namespace UserDefinedInfo
         Public Overloads Function CreateNew() As IUserDefinedPelvinexCustomerActivation Implements IUserDefinedPelvinexCustomerActivations.CreateNew
             ' DirectCast raises InvalidCastException if the type mapped for the item interface in
             ' InitializeClass does not implement IUserDefinedPelvinexCustomerActivation.
-            Return DirectCast(Me.BaseCreateNew(), IUserDefinedPelvinexCustomerActivation)
+            Dim newItem As IUserDefinedPelvinexCustomerActivation = DirectCast(Me.BaseCreateNew(), IUserDefinedPelvinexCustomerActivation)
+            newItem.AddedOn = Now
+            Return newItem
         End Function
 
         Public Overridable Overloads Sub Remove(ByVal Item As IUserDefinedPelvinexCustomerActivation) Implements IUserDefinedPelvinexCustomerActivations.Remove
@@ -294,8 +296,8 @@ Namespace UserDefinedInfo
                 .IsRequired = True
                 .Unicode = False
                 .KeyPosition = 0
-                ' Now is read once, when this schema is built, so the default is that moment, not
-                ' the moment a row is created.
+                ' Now is read once, when this schema is built, so CreateNew sets AddedOn to the
+                ' moment each row is created.
                 .DefaultValue = Now
                 .AccessModifier = Enumerations.AccessModifiers.AllPublic
             End With

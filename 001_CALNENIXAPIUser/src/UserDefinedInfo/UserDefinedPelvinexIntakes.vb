@@ -84,7 +84,9 @@ Public Class UserDefinedPelvinexIntakes
     End Function
     
     Public Overloads Function CreateNew() As IUserDefinedPelvinexIntake Implements IUserDefinedPelvinexIntakes.CreateNew
-        Return CType(MyBase.BaseCreateNew(), IUserDefinedPelvinexIntake)
+        Dim NewItem As IUserDefinedPelvinexIntake = CType(MyBase.BaseCreateNew(), IUserDefinedPelvinexIntake)
+        NewItem.AddedOn = Date.Now
+        Return NewItem
     End Function
     
     Public Overridable Overloads Sub Remove(ByVal Item As IUserDefinedPelvinexIntake) Implements IUserDefinedPelvinexIntakes.Remove
@@ -243,8 +245,8 @@ Public Class UserDefinedPelvinexIntakes
              .Unicode =  False
              .keyposition = 0
              .AccessModifier = CALNENIX.Enumerations.AccessModifiers.Public
-            ' Date.Now is read once, when this schema is built, not each time a record is created.
-            ' The default is therefore the schema build time.
+            ' Date.Now is read once, when this schema is built, so CreateNew sets AddedOn each time
+            ' a record is created.
             .DefaultValue = Date.Now
         End With
         CType(si, IPropertyInfoList).Add(AddedOn)

@@ -124,7 +124,9 @@ Public Class UserDefinedPelvinexPlanLocations
 
    Public Overloads Function CreateNew() As IUserDefinedPelvinexPlanLocation Implements IUserDefinedPelvinexPlanLocations.CreateNew
       ' The cast throws if the object created does not implement IUserDefinedPelvinexPlanLocation.
-      Return CType(MyBase.BaseCreateNew, IUserDefinedPelvinexPlanLocation)
+      Dim newItem As IUserDefinedPelvinexPlanLocation = CType(MyBase.BaseCreateNew, IUserDefinedPelvinexPlanLocation)
+      newItem.AddedOn = DateTime.Now
+      Return newItem
    End Function
 
    Public Overridable Overloads Sub Remove(ByVal Item As IUserDefinedPelvinexPlanLocation) Implements IUserDefinedPelvinexPlanLocations.Remove
@@ -411,8 +413,8 @@ Public Class UserDefinedPelvinexPlanLocations
             .Unicode = False
             .KeyPosition = 0
             .AccessModifier = Enumerations.AccessModifiers.ReadWrite
-            ' DateTime.Now is read once, when this schema is built, and not when each item is
-            ' created. Every item that relies on this default gets that same local time.
+            ' DateTime.Now is read once, when this schema is built, so CreateNew sets AddedOn when
+            ' each item is created.
             .DefaultValue = DateTime.Now
          End With
          .Add(addedOnInfo)

@@ -102,7 +102,9 @@ Namespace UserDefinedInfo
 
         Public Shadows Function CreateNew() As IUserDefinedPelvinexPlanNote Implements IUserDefinedPelvinexPlanNotes.CreateNew
             ' Creates an item without adding it to the collection.
-            Return MyBase.BaseCreateNew
+            Dim NewItem As IUserDefinedPelvinexPlanNote = MyBase.BaseCreateNew
+            NewItem.AddedOn = Date.Now
+            Return NewItem
         End Function
 
 
@@ -264,8 +266,8 @@ Namespace UserDefinedInfo
                 .Unicode = False
                 .KeyPosition = 0
                 .AccessModifier = AccessModifiers.Private
-                ' Date.Now is read once, when this schema is built, not when each note is created.
-                ' Every note therefore gets the same build-time default.
+                ' Date.Now is read once, when this schema is built, so CreateNew sets AddedOn when
+                ' each note is created.
                 .DefaultValue = Date.Now
             End With
             Schema.Add(AddedOnInfo)

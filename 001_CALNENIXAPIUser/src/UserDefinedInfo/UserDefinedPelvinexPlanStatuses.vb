@@ -101,7 +101,9 @@ Namespace UserDefinedInfo
     End Function
 
     Public Shadows Function CreateNew() As IUserDefinedPelvinexPlanStatus Implements IUserDefinedPelvinexPlanStatuses.CreateNew
-      Return CType(MyBase.BaseCreateNew, IUserDefinedPelvinexPlanStatus)
+      Dim oItem As IUserDefinedPelvinexPlanStatus = CType(MyBase.BaseCreateNew, IUserDefinedPelvinexPlanStatus)
+      oItem.AddedOn = System.DateTime.Now
+      Return oItem
     End Function
 
     Public Overridable Sub Remove(ByVal Item As IUserDefinedPelvinexPlanStatus) Implements IUserDefinedPelvinexPlanStatuses.Remove
@@ -311,8 +313,8 @@ Namespace UserDefinedInfo
         .Unicode = False
         .KeyPosition = 0
         .AccessModifier = CALNENIX.Enumerations.AccessModifiers.ReadWrite
-        ' DateTime.Now is read once, when InitializeSchema runs, so this default is the schema's
-        ' setup time, not each record's creation time.
+        ' DateTime.Now is read once, when InitializeSchema runs, so CreateNew sets AddedOn to each
+        ' record's creation time.
         .DefaultValue = System.DateTime.Now
       End With
       oSchema.Add(oAddedOn)

@@ -102,7 +102,9 @@ Namespace UserDefinedInfo
         
 		Public Overloads Function CreateNew() As IUserDefinedPelvinexPlan Implements IUserDefinedPelvinexPlans.CreateNew
 			' The created item is not yet in the collection. AddNew creates and adds in one step.
-			Return CType(MyBase.BaseCreateNew, IUserDefinedPelvinexPlan)
+			Dim objItem As IUserDefinedPelvinexPlan = CType(MyBase.BaseCreateNew, IUserDefinedPelvinexPlan)
+			objItem.AddedOn = Date.Now
+			Return objItem
         End Function
         
         Public Overridable Shadows Sub Remove(ByVal Item As IUserDefinedPelvinexPlan) Implements IUserDefinedPelvinexPlans.Remove

@@ -95,7 +95,9 @@ Namespace UserDefinedInfo
         End Function
 
         Public Overloads Function CreateNew() As IUserDefinedPelvinexSpecNote Implements IUserDefinedPelvinexSpecNotes.CreateNew
-            Return CType(MyBase.BaseCreateNew, IUserDefinedPelvinexSpecNote)
+            Dim NewItem As IUserDefinedPelvinexSpecNote = CType(MyBase.BaseCreateNew, IUserDefinedPelvinexSpecNote)
+            NewItem.AddedOn = Date.Now
+            Return NewItem
         End Function
 
         Public Overridable Sub Remove(ByVal Item As IUserDefinedPelvinexSpecNote) Implements IUserDefinedPelvinexSpecNotes.Remove
@@ -208,8 +210,8 @@ Namespace UserDefinedInfo
                 .Unicode = False
                 .KeyPosition = 0
                 .AccessModifier = Enumerations.AccessModifiers.Public
-                ' Date.Now is read once, when this schema is built, not when each note is created.
-                ' Notes that never set AddedOn get the schema-build time.
+                ' Date.Now is read once, when this schema is built, so CreateNew sets AddedOn when
+                ' each note is created.
                 .DefaultValue = Date.Now
             End With
             Schema.Add(AddedOn)

@@ -89,7 +89,9 @@ Public Class UserDefinedPelvinexSpecTasks
     '------------------------------------------------------------------------------
     Public Shadows Function CreateNew() As IUserDefinedPelvinexSpecTask Implements IUserDefinedPelvinexSpecTasks.CreateNew
         ' Makes an item of the resolved item type without adding it to this collection.
-        Return CType(MyBase.BaseCreateNew, IUserDefinedPelvinexSpecTask)
+        Dim NewItem As IUserDefinedPelvinexSpecTask = CType(MyBase.BaseCreateNew, IUserDefinedPelvinexSpecTask)
+        NewItem.AddedOn = Date.Now
+        Return NewItem
     End Function
     '------------------------------------------------------------------------------
     Public Overridable Overloads Sub Remove(ByVal Item As IUserDefinedPelvinexSpecTask) Implements IUserDefinedPelvinexSpecTasks.Remove
@@ -230,8 +232,8 @@ Public Class UserDefinedPelvinexSpecTasks
             .Unicode = False
             .KeyPosition = 0
             .AccessModifier = AccessModifiers.Public
-            ' Date.Now is read once, when this schema is built, so the default is that moment
-            ' rather than the time each task is created.
+            ' Date.Now is read once, when this schema is built, so CreateNew sets AddedOn to the
+            ' time each task is created.
             .DefaultValue = Date.Now
         End With
         Schema.Add(AddedOnProperty)

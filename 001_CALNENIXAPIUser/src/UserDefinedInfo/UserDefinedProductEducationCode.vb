@@ -106,7 +106,9 @@ Public Class UserDefinedProductEducationCodes
 	End Function
 
 	Public Shadows Function CreateNew() As IUserDefinedProductEducationCode Implements IUserDefinedProductEducationCodes.CreateNew
-		Return CType(BaseCreateNew(), IUserDefinedProductEducationCode)
+		Dim NewItem As IUserDefinedProductEducationCode = CType(BaseCreateNew(), IUserDefinedProductEducationCode)
+		NewItem.AddedOn = Date.Now
+		Return NewItem
 	End Function
 
 	Public Overridable Sub Remove(ByVal Item As IUserDefinedProductEducationCode) Implements IUserDefinedProductEducationCodes.Remove
@@ -212,8 +214,8 @@ Public Class UserDefinedProductEducationCodes
 			.Unicode = False
 			.KeyPosition = 0
 			.AccessModifier = AccessModifiers.ReadWrite
-			' Date.Now is read once, when this schema is built, so every new record defaults to
-			' that moment rather than to its own creation time.
+			' Date.Now is read once, when this schema is built, so CreateNew sets AddedOn to each
+			' new record's own creation time.
 			.DefaultValue = Date.Now
 		End With
 		Schema.Add(AddedOn)

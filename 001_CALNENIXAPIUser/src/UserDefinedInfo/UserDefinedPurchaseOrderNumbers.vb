@@ -81,7 +81,9 @@ Namespace UserDefinedInfo
     End Function
 
     Public Function CreateNew() As IUserDefinedPurchaseOrderNumber Implements IUserDefinedPurchaseOrderNumbers.CreateNew
-      Return CType(MyBase.BaseCreateNew, IUserDefinedPurchaseOrderNumber)
+      Dim newItem As IUserDefinedPurchaseOrderNumber = CType(MyBase.BaseCreateNew, IUserDefinedPurchaseOrderNumber)
+      newItem.AddedOn = DateTime.Now
+      Return newItem
     End Function
 
     Public Overridable Overloads Sub Remove(ByVal Item As IUserDefinedPurchaseOrderNumber) Implements IUserDefinedPurchaseOrderNumbers.Remove
@@ -254,7 +256,7 @@ Namespace UserDefinedInfo
         .Unicode = False
         .KeyPosition = 0
         .AccessModifier = AccessModifiers.PublicReadOnly
-        ' DateTime.Now is read once, when the schema is built. The default is that moment, not the
+        ' DateTime.Now is read once, when the schema is built, so CreateNew sets AddedOn to the
         ' moment each record is created.
         .DefaultValue = DateTime.Now
       End With

@@ -96,7 +96,9 @@ Namespace UserDefinedInfo
         End Function
 
         Public Overloads Function CreateNew() As IUserDefinedRegCategoryDefinitionCriteria Implements IUserDefinedRegCategoryDefinitionCriterias.CreateNew
-            Return DirectCast(MyBase.BaseCreateNew(), IUserDefinedRegCategoryDefinitionCriteria)
+            Dim newItem As IUserDefinedRegCategoryDefinitionCriteria = DirectCast(MyBase.BaseCreateNew(), IUserDefinedRegCategoryDefinitionCriteria)
+            newItem.AddedOn = Date.Now
+            Return newItem
         End Function
 
         ''' <summary>
@@ -315,8 +317,8 @@ Namespace UserDefinedInfo
                 .Unicode = False
                 .KeyPosition = 0
                 .AccessModifier = AccessModifiers.Read
-                ' Date.Now is evaluated once, when this schema is built. The default is therefore
-                ' the time InitializeSchema ran, not the time each entry is created.
+                ' Date.Now is evaluated once, when this schema is built, so CreateNew sets AddedOn
+                ' to the time each entry is created.
                 .DefaultValue = Date.Now
             End With
             userDefinedRegCategoryDefinitionCriteriaSchema.Add(addedOn)

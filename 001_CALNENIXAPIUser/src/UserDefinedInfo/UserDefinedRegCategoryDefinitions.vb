@@ -86,7 +86,9 @@ Namespace UserDefinedInfo
 		End Function
 
 		Public Overloads Function CreateNew() As IUserDefinedRegCategoryDefinition Implements IUserDefinedRegCategoryDefinitions.CreateNew
-			Return CType(Me.BaseCreateNew(), IUserDefinedRegCategoryDefinition)
+			Dim objItem As IUserDefinedRegCategoryDefinition = CType(Me.BaseCreateNew(), IUserDefinedRegCategoryDefinition)
+			objItem.AddedOn = Date.Now
+			Return objItem
 		End Function
 
 		Public Overridable Overloads Sub Remove(ByVal Item As IUserDefinedRegCategoryDefinition) Implements IUserDefinedRegCategoryDefinitions.Remove
@@ -240,8 +242,8 @@ Namespace UserDefinedInfo
 				.Unicode = False
 				.KeyPosition = 0
 				.AccessModifier = AccessModifiers.Public
-				' Date.Now is read once when this schema is built, so every record that takes this
-				' default gets that moment rather than its own creation time.
+				' Date.Now is read once when this schema is built, so CreateNew sets AddedOn to each
+				' record's own creation time.
 				.DefaultValue = Date.Now
 			End With
 			objySchema.Add(objAddedOnProp)
