@@ -81,7 +81,9 @@ Namespace UserDefinedInfo
 
 
     Public Shadows Function CreateNew() As IUserDefinedRegistrationCategory Implements IUserDefinedRegistrationCategories.CreateNew
-      Return DirectCast(MyBase.BaseCreateNew(), IUserDefinedRegistrationCategory)
+      Dim NewItem As IUserDefinedRegistrationCategory = DirectCast(MyBase.BaseCreateNew(), IUserDefinedRegistrationCategory)
+      NewItem.AddedOn = Date.Now
+      Return NewItem
     End Function
 
 
@@ -257,8 +259,8 @@ Namespace UserDefinedInfo
         .Unicode = False
         .KeyPosition = 0
         .AccessModifier = AccessModifiers.Protected
-        ' Date.Now is evaluated when this schema is built, so the default holds that moment, not
-        ' the time a row is created.
+        ' Date.Now is evaluated when this schema is built, so CreateNew sets AddedOn to the time a
+        ' row is created.
         .DefaultValue = Date.Now
       End With
       Schema.Add(AddedOnInfo)

@@ -218,8 +218,8 @@ Public Class UserDefinedSalesReps
       .Unicode = False 
       .KeyPosition = 0
       .AccessModifier = Enumerations.AccessModifiers.ReadOnly
-      ' Date.Now is read once, when the schema is built, so every new record gets that build-time
-      ' value as its default rather than its own creation time.
+      ' Date.Now is read once, when the schema is built, so CreateNew sets AddedOn to each new
+      ' record's own creation time.
       .DefaultValue = Date.Now
     End With
     m_Schema.PropertyInfoList.Add(dProperty)
@@ -321,7 +321,9 @@ Public Class UserDefinedSalesReps
 
   Public Overloads Function CreateNew() As IUserDefinedSalesRep Implements IUserDefinedSalesReps.CreateNew
     ' The base creates the item from the schema; the result is cast to the rep interface.
-    Return CType(MyBase.BaseCreateNew, IUserDefinedSalesRep)
+    Dim newItem As IUserDefinedSalesRep = CType(MyBase.BaseCreateNew, IUserDefinedSalesRep)
+    newItem.AddedOn = Date.Now
+    Return newItem
   End Function
 
   Public Overridable Overloads Sub Remove(ByVal Item As IUserDefinedSalesRep) Implements IUserDefinedSalesReps.Remove

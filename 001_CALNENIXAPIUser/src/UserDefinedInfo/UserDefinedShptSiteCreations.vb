@@ -133,7 +133,9 @@ Namespace UserDefinedInfo
        Implements IUserDefinedShptSiteCreations.CreateNew
       ' The new object is cast to the item interface. It is not in the collection until Add is
       ' called.
-      Return CType(MyBase.BaseCreateNew(), IUserDefinedShptSiteCreation)
+      Dim oItem As IUserDefinedShptSiteCreation = CType(MyBase.BaseCreateNew(), IUserDefinedShptSiteCreation)
+      oItem.AddedOn = System.DateTime.Now
+      Return oItem
     End Function
 
     ''' <summary>
@@ -305,8 +307,8 @@ Namespace UserDefinedInfo
         .Unicode = False
         .KeyPosition = 0
         .AccessModifier = AccessModifiers.Public
-        ' DateTime.Now is read once, when InitializeSchema runs. Every record that takes this
-        ' default therefore gets that same moment, not its own creation time.
+        ' DateTime.Now is read once, when InitializeSchema runs, so CreateNew sets AddedOn to each
+        ' record's own creation time.
         .DefaultValue = System.DateTime.Now
       End With
       oSchema.Add(oAddedOnPropertyInfo)

@@ -80,7 +80,9 @@ Namespace UserDefinedInfo
 		End Function
 
 		Public Overloads Function CreateNew() As IUserDefinedSirCodingGuideBundles Implements IUserDefinedSirCodingGuideBundlees.CreateNew
-			Return CType(MyBase.BaseCreateNew, IUserDefinedSirCodingGuideBundles)
+			Dim oItem As IUserDefinedSirCodingGuideBundles = CType(MyBase.BaseCreateNew, IUserDefinedSirCodingGuideBundles)
+			oItem.AddedOn = Date.Now
+			Return oItem
 		End Function
 
 		Public Overloads Overridable Sub Remove(ByVal Item As IUserDefinedSirCodingGuideBundles) Implements IUserDefinedSirCodingGuideBundlees.Remove

@@ -75,7 +75,9 @@ Public Class UserDefinedSirGalaDonationProductes
     Public Function CreateNew() As CALNENIX.API.User.UserDefinedInfo.IUserDefinedSirGalaDonationProducts Implements CALNENIX.API.User.UserDefinedInfo.IUserDefinedSirGalaDonationProductes.CreateNew
         ' If the registered item type does not implement IUserDefinedSirGalaDonationProducts, this
         ' cast throws InvalidCastException.
-        Return CType(MyBase.BaseCreateNew(), IUserDefinedSirGalaDonationProducts)
+        Dim newItem As IUserDefinedSirGalaDonationProducts = CType(MyBase.BaseCreateNew(), IUserDefinedSirGalaDonationProducts)
+        newItem.AddedOn = DateTime.Now
+        Return newItem
 	End Function
 
     Public Overridable Sub Remove(ByVal Item As CALNENIX.API.User.UserDefinedInfo.IUserDefinedSirGalaDonationProducts) Implements CALNENIX.API.User.UserDefinedInfo.IUserDefinedSirGalaDonationProductes.Remove
@@ -195,8 +197,8 @@ Public Class UserDefinedSirGalaDonationProductes
                 .Unicode = False
                 .KeyPosition = 0
                 .AccessModifier = CALNENIX.Enumerations.AccessModifiers.Private
-                ' DateTime.Now is read once here, when the schema is built. The default is that
-                ' fixed moment, not the time each record is created.
+                ' DateTime.Now is read once here, when the schema is built, so CreateNew sets
+                ' AddedOn to the time each record is created.
                 .DefaultValue = DateTime.Now
             End With
 		    List.Add(p5)

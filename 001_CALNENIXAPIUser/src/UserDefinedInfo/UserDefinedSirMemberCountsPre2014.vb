@@ -83,7 +83,9 @@ Namespace UserDefinedInfo
         End Function
 
         Public Shadows Function CreateNew() As IUserDefinedSirMemberCountsPre2014 Implements IUserDefinedSirMemberCountsPre2014s.CreateNew
-            Return DirectCast(BaseCreateNew(), IUserDefinedSirMemberCountsPre2014)
+            Dim NewItem As IUserDefinedSirMemberCountsPre2014 = DirectCast(BaseCreateNew(), IUserDefinedSirMemberCountsPre2014)
+            NewItem.AddedOn = DateTime.Now()
+            Return NewItem
         End Function
 
         Public Overridable Overloads Sub Remove(ByVal Item As IUserDefinedSirMemberCountsPre2014) Implements IUserDefinedSirMemberCountsPre2014s.Remove
@@ -188,8 +190,8 @@ Namespace UserDefinedInfo
                 .Unicode = False
                 .KeyPosition = 0
                 .AccessModifier = AccessModifiers.Private
-                ' DateTime.Now is read once, when this schema is built, so the default is that
-                ' moment and not the time each row is created.
+                ' DateTime.Now is read once, when this schema is built, so CreateNew sets AddedOn to
+                ' the time each row is created.
                 .DefaultValue = DateTime.Now()
             End With
             itemSchema.Add(UserDefinedSirMemberCountsPre2014_AddedOn)

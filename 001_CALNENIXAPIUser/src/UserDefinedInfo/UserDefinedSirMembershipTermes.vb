@@ -82,7 +82,9 @@ Namespace UserDefinedInfo
 		End Function
 		
 		Public Function CreateNew() As IUserDefinedSirMembershipTerms Implements IUserDefinedSirMembershipTermes.CreateNew
-			Return CType(MyBase.BaseCreateNew, IUserDefinedSirMembershipTerms)
+			Dim newItem As IUserDefinedSirMembershipTerms = CType(MyBase.BaseCreateNew, IUserDefinedSirMembershipTerms)
+			newItem.AddedOn = DateTime.Now
+			Return newItem
 		End Function		
 		
 		Public Overridable Sub Remove(ByVal Item As IUserDefinedSirMembershipTerms) Implements IUserDefinedSirMembershipTermes.Remove
@@ -186,8 +188,8 @@ Namespace UserDefinedInfo
 				.Unicode = False
 				.KeyPosition = 0
 				.AccessModifier = AccessModifiers.ReadWrite
-				' DateTime.Now is read once, when this schema is built, not each time a row is
-				' created.
+				' DateTime.Now is read once, when this schema is built, so CreateNew sets AddedOn
+				' each time a row is created.
 				.DefaultValue = DateTime.Now									
 			End With
 			schema.PropertyInfoList.Add(p)	

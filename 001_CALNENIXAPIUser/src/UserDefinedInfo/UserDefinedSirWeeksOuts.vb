@@ -94,7 +94,9 @@ Namespace UserDefinedInfo
 
 		Public Overloads Function CreateNew() As IUserDefinedSirWeeksOut Implements IUserDefinedSirWeeksOuts.CreateNew
 			' The base creates the item from _ItemType, which InitializeClass resolves.
-			Return CType(MyBase.BaseCreateNew(), IUserDefinedSirWeeksOut)
+			Dim newItem As IUserDefinedSirWeeksOut = CType(MyBase.BaseCreateNew(), IUserDefinedSirWeeksOut)
+			newItem.AddedOn = System.DateTime.Now
+			Return newItem
 		End Function
 
 		Public Overridable Sub Remove(ByVal Item As IUserDefinedSirWeeksOut) Implements IUserDefinedSirWeeksOuts.Remove

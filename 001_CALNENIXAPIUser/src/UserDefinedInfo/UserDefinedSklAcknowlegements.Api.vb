@@ -123,7 +123,9 @@ Inherits CALNENIX.API.Core.BusinessObjectCollection
     ''' <remarks>To persist the item it must be added to the collection.</remarks>
     Function CreateNew() As IUserDefinedSklAcknowlegement Implements IUserDefinedSklAcknowlegements.CreateNew
       ' The item is not part of the collection until it is passed to Add.
-      Return DirectCast(BaseCreateNew(), IUserDefinedSklAcknowlegement)
+      Dim newItem As IUserDefinedSklAcknowlegement = DirectCast(BaseCreateNew(), IUserDefinedSklAcknowlegement)
+      newItem.AddedOn = Now()
+      Return newItem
     End Function
     
     ''' <summary>

@@ -97,7 +97,9 @@ Namespace UserDefinedInfo
         End Function
 
         Public Function CreateNew() As IUserDefinedSklGroupSkill Implements IUserDefinedSklGroupSkills.CreateNew
-            Return CType(BaseCreateNew(), IUserDefinedSklGroupSkill)
+            Dim newItem As IUserDefinedSklGroupSkill = CType(BaseCreateNew(), IUserDefinedSklGroupSkill)
+            newItem.AddedOn = Date.Now
+            Return newItem
         End Function
 
         Public Overridable Sub Remove(ByVal Item As IUserDefinedSklGroupSkill) Implements IUserDefinedSklGroupSkills.Remove

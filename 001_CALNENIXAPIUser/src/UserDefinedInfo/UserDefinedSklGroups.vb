@@ -77,7 +77,9 @@ Namespace UserDefinedInfo
 		End Function
 
 		Public Shadows Function CreateNew() As IUserDefinedSklGroup Implements IUserDefinedSklGroups.CreateNew
-			Return DirectCast(MyBase.BaseCreateNew, IUserDefinedSklGroup)
+			Dim newItem As IUserDefinedSklGroup = DirectCast(MyBase.BaseCreateNew, IUserDefinedSklGroup)
+			newItem.AddedOn = DateTime.Now
+			Return newItem
 		End Function
 
 		Public Overridable Overloads Sub Remove(ByVal Item As IUserDefinedSklGroup) Implements IUserDefinedSklGroups.Remove
@@ -187,8 +189,8 @@ Namespace UserDefinedInfo
 				.Unicode = False
 				.KeyPosition = 0
 				.AccessModifier = AccessModifiers.ReadOnly
-				' DateTime.Now is read once, when this schema is built. Every new row therefore
-				' gets that moment as its default, not its own creation time.
+				' DateTime.Now is read once, when this schema is built, so CreateNew sets AddedOn to
+				' each new row's own creation time.
 				.DefaultValue = DateTime.Now
 			End With
 			schema.Add(propAddedOn)

@@ -78,7 +78,9 @@ Public Class UserDefinedSklSkills
 	Public Shadows Function CreateNew() As IUserDefinedSklSkill _
 					Implements IUserDefinedSklSkills.CreateNew
 
-		Return DirectCast(MyBase.BaseCreateNew(), IUserDefinedSklSkill)
+		Dim NewItem As IUserDefinedSklSkill = DirectCast(MyBase.BaseCreateNew(), IUserDefinedSklSkill)
+		NewItem.AddedOn = DateTime.Now
+		Return NewItem
 	End Function
 
 

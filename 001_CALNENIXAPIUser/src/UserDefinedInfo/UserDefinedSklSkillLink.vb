@@ -73,7 +73,9 @@ Namespace UserDefinedInfo
             Return Me(Add(CreateNew))
         End Function
         Public Shadows Function CreateNew() As IUserDefinedSklSkillLink Implements IUserDefinedSklSkillLinks.CreateNew
-            Return DirectCast(MyBase.BaseCreateNew, IUserDefinedSklSkillLink)
+            Dim newItem As IUserDefinedSklSkillLink = DirectCast(MyBase.BaseCreateNew, IUserDefinedSklSkillLink)
+            newItem.AddedOn = Date.Now
+            Return newItem
         End Function
         Public Overridable Shadows Sub Remove(ByVal Item As IUserDefinedSklSkillLink) Implements IUserDefinedSklSkillLinks.Remove
             MyBase.Remove(Item)
@@ -241,8 +243,8 @@ Namespace UserDefinedInfo
                 .Unicode = False
                 .KeyPosition = 0
                 .AccessModifier = AccessModifiers.Public
-                ' Date.Now is read once when this schema is built, so the default is that moment,
-                ' not the time each item is created.
+                ' Date.Now is read once when this schema is built, so CreateNew sets AddedOn to the
+                ' time each item is created.
                 .DefaultValue = Date.Now
             End With
             theSchema.Add(addedOnInfo)

@@ -139,7 +139,9 @@ Namespace UserDefinedInfo
 		End Function
 
 		Public Overloads Function CreateNew() As IUserDefinedSklStaffAcknowledgement Implements IUserDefinedSklStaffAcknowledgements.CreateNew
-			Return CType(MyBase.BaseCreateNew, IUserDefinedSklStaffAcknowledgement)
+			Dim NewItem As IUserDefinedSklStaffAcknowledgement = CType(MyBase.BaseCreateNew, IUserDefinedSklStaffAcknowledgement)
+			NewItem.AddedOn = DateTime.Now
+			Return NewItem
 		End Function
 
 		Public Overridable Overloads Sub Remove(ByVal Item As IUserDefinedSklStaffAcknowledgement) Implements IUserDefinedSklStaffAcknowledgements.Remove
@@ -255,8 +257,8 @@ Namespace UserDefinedInfo
 				.Unicode = False
 				.KeyPosition = 0
 				.AccessModifier = AccessModifiers.Friend
-				' DateTime.Now is read once, when this schema is built, so every record created
-				' later gets that same moment as its default, not its own creation time.
+				' DateTime.Now is read once, when this schema is built, so CreateNew sets AddedOn to
+				' each record's own creation time.
 				.DefaultValue = DateTime.Now
 			End With
 			Schema.Add(DateProp)

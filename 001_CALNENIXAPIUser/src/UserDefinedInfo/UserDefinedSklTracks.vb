@@ -89,7 +89,9 @@ Namespace UserDefinedInfo
 		''' Creates a new object without adding it to the collection
 		''' </summary>
 		Public Function CreateNew() As IUserDefinedSklTrack Implements IUserDefinedSklTracks.CreateNew
-			Return CType(BaseCreateNew(), IUserDefinedSklTrack)
+			Dim oItem As IUserDefinedSklTrack = CType(BaseCreateNew(), IUserDefinedSklTrack)
+			oItem.AddedOn = DateTime.Now
+			Return oItem
 		End Function
 
 		''' <summary>
@@ -210,8 +212,8 @@ Namespace UserDefinedInfo
 				.Unicode = False
 				.KeyPosition = 0
 				.AccessModifier = AccessModifiers.Public
-				' DateTime.Now is read when this schema is built, so the default is that moment,
-				' not the time each record is created.
+				' DateTime.Now is read when this schema is built, so CreateNew sets AddedOn to the
+				' time each record is created.
 				.DefaultValue = DateTime.Now
 			End With
 			oSchema.Add(oAddedOn)

@@ -91,7 +91,9 @@ Namespace UserDefinedInfo
         End Function
 
         Public Function CreateNew() As IUserDefinedSnapshotTermMapping Implements IUserDefinedSnapshotTermMappings.CreateNew
-            Return MyBase.BaseCreateNew()
+            Dim oItem As IUserDefinedSnapshotTermMapping = MyBase.BaseCreateNew()
+            oItem.AddedOn = Date.Now
+            Return oItem
         End Function
 
         Public Overridable Sub Remove(ByVal Item As IUserDefinedSnapshotTermMapping) Implements IUserDefinedSnapshotTermMappings.Remove
@@ -237,8 +239,8 @@ Namespace UserDefinedInfo
                 .Unicode = False
                 .KeyPosition = 0
                 .AccessModifier = Enumerations.AccessModifiers.ReadWrite
-                ' Date.Now is read once, when this schema is built, so the default is the schema's
-                ' build time and not the moment each record is created.
+                ' Date.Now is read once, when this schema is built, so CreateNew sets AddedOn to the
+                ' moment each record is created.
                 .DefaultValue = Date.Now
             End With
             oSchema.Add(oAddedOnProperty)

@@ -83,7 +83,9 @@ Public Class UserDefinedStaffQuickLinks
   End Function
 
   Public Shadows Function CreateNew() As IUserDefinedStaffQuickLink Implements IUserDefinedStaffQuickLinks.CreateNew
-    Return CType(MyBase.BaseCreateNew(), IUserDefinedStaffQuickLink)
+    Dim newItem As IUserDefinedStaffQuickLink = CType(MyBase.BaseCreateNew(), IUserDefinedStaffQuickLink)
+    newItem.AddedOn = Date.Now
+    Return newItem
   End Function
 
   Public Overridable Overloads Sub Remove(ByVal Item As IUserDefinedStaffQuickLink) Implements IUserDefinedStaffQuickLinks.Remove
@@ -213,7 +215,7 @@ Public Class UserDefinedStaffQuickLinks
       .Unicode = False
       .KeyPosition = 0
       .AccessModifier = AccessModifiers.Private
-      ' Date.Now is read when this line runs, so the default is the time the schema is built, not
+      ' Date.Now is read when this line runs, as the schema is built, so CreateNew sets AddedOn to
       ' the time each link is created.
       .DefaultValue = Date.Now
     End With

@@ -155,7 +155,9 @@ Namespace UserDefinedInfo
         Public Function CreateNew() As IUserDefinedSurveyCodaProduct Implements IUserDefinedSurveyCodaProducts.CreateNew
             ' DirectCast throws InvalidCastException if the created object does not implement
             ' IUserDefinedSurveyCodaProduct.
-            Return DirectCast(Me.BaseCreateNew(), IUserDefinedSurveyCodaProduct)
+            Dim NewItem As IUserDefinedSurveyCodaProduct = DirectCast(Me.BaseCreateNew(), IUserDefinedSurveyCodaProduct)
+            NewItem.AddedOn = DateTime.Now
+            Return NewItem
         End Function
 
 
@@ -302,8 +304,8 @@ Namespace UserDefinedInfo
                 .Unicode = False
                 .KeyPosition = 0
                 .AccessModifier = CALNENIX.Enumerations.AccessModifiers.Private
-                ' DateTime.Now is read once, when this schema is built. The default is that fixed
-                ' moment, not the time each record is created.
+                ' DateTime.Now is read once, when this schema is built, so CreateNew sets AddedOn to
+                ' the time each record is created.
                 .DefaultValue = DateTime.Now
 
             End With

@@ -86,7 +86,9 @@ Public Class UserDefinedSurveyContractParticipants
 	End Function
 
 	Public Overloads Function CreateNew() As IUserDefinedSurveyContractParticipant Implements IUserDefinedSurveyContractParticipants.CreateNew
-		Return CType(MyBase.BaseCreateNew(), IUserDefinedSurveyContractParticipant)
+		Dim oItem As IUserDefinedSurveyContractParticipant = CType(MyBase.BaseCreateNew(), IUserDefinedSurveyContractParticipant)
+		oItem.AddedOn = Date.Now
+		Return oItem
 	End Function
 #End Region
 #Region " Remove "

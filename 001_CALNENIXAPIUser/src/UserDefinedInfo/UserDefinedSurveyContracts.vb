@@ -86,7 +86,9 @@ Namespace UserDefinedInfo
   End Function
 
   Public Overloads Function CreateNew() As IUserDefinedSurveyContract Implements IUserDefinedSurveyContracts.CreateNew
-    Return CType(MyBase.BaseCreateNew, IUserDefinedSurveyContract)
+    Dim newItem As IUserDefinedSurveyContract = CType(MyBase.BaseCreateNew, IUserDefinedSurveyContract)
+    newItem.AddedOn = Now
+    Return newItem
   End Function
 
   Public Overridable Overloads Sub Remove(ByVal Item As CALNENIX.API.User.UserDefinedInfo.IUserDefinedSurveyContract) Implements IUserDefinedSurveyContracts.Remove
@@ -476,8 +478,8 @@ Namespace UserDefinedInfo
         .Unicode = False
         .KeyPosition = 0
         .AccessModifier = Enumerations.AccessModifiers.Public
-        ' Now is read once, when this schema is built, so every new item gets that moment as its
-        ' default AddedOn, not the time the item itself was created.
+        ' Now is read once, when this schema is built, so CreateNew sets AddedOn to the time each
+        ' item is created.
         .DefaultValue = Now
       End With
       .Add(propAddedOn)

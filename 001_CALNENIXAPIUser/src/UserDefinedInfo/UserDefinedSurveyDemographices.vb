@@ -160,7 +160,9 @@ Namespace UserDefinedInfo
         Public Function CreateNew() As IUserDefinedSurveyDemographics Implements IUserDefinedSurveyDemographices.CreateNew
             ' The item is created but not yet added; a caller must still pass it to Add for it to
             ' join the collection.
-            Return CType(MyBase.BaseCreateNew(), IUserDefinedSurveyDemographics)
+            Dim NewItem As IUserDefinedSurveyDemographics = CType(MyBase.BaseCreateNew(), IUserDefinedSurveyDemographics)
+            NewItem.AddedOn = Date.Now
+            Return NewItem
         End Function
 
 #End Region
@@ -347,8 +349,8 @@ Namespace UserDefinedInfo
                 .Unicode = False
                 .KeyPosition = 0
                 .AccessModifier = AccessModifiers.Public
-                ' Date.Now is evaluated once, when this schema is built, so the default is the
-                ' schema build time rather than the time each row is created.
+                ' Date.Now is evaluated once, when this schema is built, so CreateNew sets AddedOn
+                ' to the time each row is created.
                 .DefaultValue = Date.Now
             End With
             schema.Add(AddedOnProperty)

@@ -91,7 +91,9 @@ Namespace UserDefinedInfo
 		End Function
 
 		Public Overloads Function CreateNew() As IUserDefinedSurveyDescription  Implements IUserDefinedSurveyDescriptions.CreateNew 
-			Return CType(BaseCreateNew(), IUserDefinedSurveyDescription)
+			Dim oItem As IUserDefinedSurveyDescription = CType(BaseCreateNew(), IUserDefinedSurveyDescription)
+			oItem.AddedOn = Date.Now
+			Return oItem
 		End Function
 
 		Public Overridable Overloads Sub Remove(ByVal Item As IUserDefinedSurveyDescription) Implements IUserDefinedSurveyDescriptions.Remove
@@ -219,8 +221,8 @@ Namespace UserDefinedInfo
 					.Unicode = False
 					.KeyPosition = 0
 					.AccessModifier = AccessModifiers.Private
-					' Date.Now is read once when this schema is built, so the default is that
-					' moment, not the time each row is added.
+					' Date.Now is read once when this schema is built, so CreateNew sets AddedOn to
+					' the time each row is added.
 					.DefaultValue = Date.Now
 				End With
 				.Add(oAuditAddedOn)
