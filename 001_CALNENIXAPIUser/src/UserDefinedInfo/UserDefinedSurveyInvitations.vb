@@ -95,7 +95,9 @@ Namespace UserDefinedInfo
 		''' created object does not implement IUserDefinedSurveyInvitation.
 		''' </summary>
 		Public Shadows Function CreateNew () As IUserDefinedSurveyInvitation Implements IUserDefinedSurveyInvitations.CreateNew
-			Return DirectCast(MyBase.BaseCreateNew, IUserDefinedSurveyInvitation)
+			Dim NewItem As IUserDefinedSurveyInvitation = DirectCast(MyBase.BaseCreateNew, IUserDefinedSurveyInvitation)
+			NewItem.AddedOn = Date.Now
+			Return NewItem
         End Function
 		
 		Public Overridable Overloads Sub Remove (ByVal Item As IUserDefinedSurveyInvitation) Implements IUserDefinedSurveyInvitations.Remove
@@ -325,8 +327,8 @@ Namespace UserDefinedInfo
 				.Unicode = False
 				.KeyPosition = 0
 				.AccessModifier = CALNENIX.Enumerations.AccessModifiers.Internal
-				' Date.Now is read once, when this schema is built. The default is that moment,
-				' not the time each row is created.
+				' Date.Now is read once, when this schema is built, so CreateNew sets AddedOn to the
+				' time each row is created.
 				.DefaultValue = Date.Now
 			End With
             s.Add(pi11)

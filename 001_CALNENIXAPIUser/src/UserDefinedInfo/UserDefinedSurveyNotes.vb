@@ -81,7 +81,9 @@ Public Class UserDefinedSurveyNotes
     ''' collection.
     ''' </summary>
     Public Shadows Function CreateNew() As IUserDefinedSurveyNote Implements IUserDefinedSurveyNotes.CreateNew
-        Return DirectCast(BaseCreateNew(), IUserDefinedSurveyNote)
+        Dim oItem As IUserDefinedSurveyNote = DirectCast(BaseCreateNew(), IUserDefinedSurveyNote)
+        oItem.AddedOn = Date.Now
+        Return oItem
     End Function
     Public Overridable Sub Remove(ByVal Item As IUserDefinedSurveyNote) Implements IUserDefinedSurveyNotes.Remove
         MyBase.Remove(Item)

@@ -323,7 +323,9 @@ Namespace UserDefinedInfo
         End Function
 
         Public Overloads Function CreateNew() As IUserDefinedSurveyQuestLink Implements IUserDefinedSurveyQuestLinks.CreateNew
-            Return DirectCast(MyBase.BaseCreateNew(), IUserDefinedSurveyQuestLink)
+            Dim newItem As IUserDefinedSurveyQuestLink = DirectCast(MyBase.BaseCreateNew(), IUserDefinedSurveyQuestLink)
+            newItem.AddedOn = Date.Now
+            Return newItem
         End Function
 
         Public Overridable Overloads Sub Remove(ByVal Item As IUserDefinedSurveyQuestLink) Implements IUserDefinedSurveyQuestLinks.Remove
@@ -483,8 +485,8 @@ Namespace UserDefinedInfo
                 .Unicode = False
                 .KeyPosition = 0
                 .AccessModifier = AccessModifiers.Blocked
-                ' Date.Now is read once, when this schema is built. The default is that fixed
-                ' moment, not the time each row is created.
+                ' Date.Now is read once, when this schema is built, so CreateNew sets AddedOn to the
+                ' time each row is created.
                 .DefaultValue = Date.Now
             End With
             aSchema.Add(aAddedOn)

@@ -134,7 +134,9 @@ Public Overridable Function Add(ByVal Item As IUserDefinedSurveyPublishDate) As 
 
         ' The base class creates the item, and this cast returns it through the typed item
         ' interface.
-        Return CType(BaseCreateNew, IUserDefinedSurveyPublishDate)
+        Dim NewItem As IUserDefinedSurveyPublishDate = CType(BaseCreateNew, IUserDefinedSurveyPublishDate)
+        NewItem.AddedOn = Date.Now
+        Return NewItem
 
     End Function
 
@@ -293,7 +295,7 @@ Public Overridable Sub Remove(ByVal Item As IUserDefinedSurveyPublishDate) Imple
             .Unicode = False
             .KeyPosition = 0
             .AccessModifier = AccessModifiers.Public
-            ' Date.Now is read when the schema is built, not when each record is created.
+            ' Date.Now is read when the schema is built, so CreateNew sets AddedOn per record.
             .DefaultValue = Date.Now
         End With
         Schema.Add(AddedOn)

@@ -114,7 +114,9 @@ Public Class UserDefinedSurveyUtProducts
     End Function
 
     Public Overloads Function CreateNew() As IUserDefinedSurveyUtProduct Implements IUserDefinedSurveyUtProducts.CreateNew
-        Return DirectCast(MyBase.BaseCreateNew, IUserDefinedSurveyUtProduct)
+        Dim oItem As IUserDefinedSurveyUtProduct = DirectCast(MyBase.BaseCreateNew, IUserDefinedSurveyUtProduct)
+        oItem.AddedOn = System.DateTime.Now
+        Return oItem
     End Function
 
     Public Overridable Overloads Sub Remove(ByVal Item As IUserDefinedSurveyUtProduct) Implements IUserDefinedSurveyUtProducts.Remove
@@ -243,8 +245,8 @@ Public Class UserDefinedSurveyUtProducts
                 .IsValueType = True
                 .IsRequired = True
                 .Unicode = False
-                ' DateTime.Now is read once, when this schema is built, so this default is that
-                ' moment and not the time each record is created.
+                ' DateTime.Now is read once, when this schema is built, so CreateNew sets AddedOn to
+                ' the time each record is created.
                 .DefaultValue = System.DateTime.Now
                 .KeyPosition = 0
                 .AccessModifier = AccessModifiers.Internal

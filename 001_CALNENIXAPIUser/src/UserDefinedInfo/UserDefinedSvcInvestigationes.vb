@@ -76,7 +76,9 @@ Namespace UserDefinedInfo
 		Public Overloads Function CreateNew() As IUserDefinedSvcInvestigations Implements IUserDefinedSvcInvestigationes.CreateNew
 			' This only creates the item; it is not in the list until Add is called, as AddNew
 			' does.
-			Return DirectCast(MyBase.BaseCreateNew(), IUserDefinedSvcInvestigations)
+			Dim newItem As IUserDefinedSvcInvestigations = DirectCast(MyBase.BaseCreateNew(), IUserDefinedSvcInvestigations)
+			newItem.AddedOn = Now
+			Return newItem
 		End Function
 		Public Overridable Overloads Sub Remove(ByVal Item As IUserDefinedSvcInvestigations) Implements IUserDefinedSvcInvestigationes.Remove
 			' Removal is handed to the base collection.
@@ -384,8 +386,8 @@ Namespace UserDefinedInfo
 				.Unicode = False
 				.KeyPosition = 0
 				.AccessModifier = CALNENIX.Enumerations.AccessModifiers.Read
-				' Now is read once when this schema is built, so every record that takes this
-				' default gets that same moment, not its own creation time.
+				' Now is read once when this schema is built, so CreateNew sets AddedOn to each
+				' record's own creation time.
 				.DefaultValue = Now
 			End With
 			ListSchema.Add(d9)

@@ -108,6 +108,7 @@ Namespace UserDefinedInfo
     Public Shadows Function CreateNew() As IUserDefinedSvcPesmgmtProcessed Implements IUserDefinedSvcPesmgmtProcesseds.CreateNew
       ' The new object is not in the collection until it is passed to Add.
       CreateNew = CType(BaseCreateNew(), IUserDefinedSvcPesmgmtProcessed)
+      CreateNew.AddedOn = Date.Now
     End Function
 
     ''' <summary>
@@ -260,8 +261,8 @@ Namespace UserDefinedInfo
         .Unicode = False
         .KeyPosition = 0
         .AccessModifier = Enumerations.AccessModifiers.Protected
-        ' Date.Now is read once, when this schema is built. Every row that takes this default gets
-        ' that same moment rather than its own insert time.
+        ' Date.Now is read once, when this schema is built, so CreateNew sets AddedOn to each row's
+        ' own insert time.
         .DefaultValue = Date.Now
       End With
       _Schema.Add(Item7)

@@ -113,7 +113,9 @@ Namespace UserDefinedInfo
         End Function
 
         Public Overloads Function CreateNew() As IUserDefinedTranscriptCourseConfirmText Implements IUserDefinedTranscriptCourseConfirmTextList.CreateNew
-            Return CType(MyBase.BaseCreateNew(), IUserDefinedTranscriptCourseConfirmText)
+            Dim oItem As IUserDefinedTranscriptCourseConfirmText = CType(MyBase.BaseCreateNew(), IUserDefinedTranscriptCourseConfirmText)
+            oItem.AddedOn = System.DateTime.Now
+            Return oItem
         End Function
 
 #End Region
@@ -303,8 +305,8 @@ Namespace UserDefinedInfo
                 .Unicode = False
                 .KeyPosition = 0
                 .AccessModifier = Enumerations.AccessModifiers.Override
-                ' DateTime.Now is read once, when this schema is built. The default therefore
-                ' holds the build time of the schema, not the moment each item is created.
+                ' DateTime.Now is read once, when this schema is built, so CreateNew sets AddedOn to
+                ' the moment each item is created.
                 .DefaultValue = System.DateTime.Now
             End With
             oSchema.Add(oDateValuePropertyInfo)

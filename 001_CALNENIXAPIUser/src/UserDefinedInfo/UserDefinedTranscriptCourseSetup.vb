@@ -288,7 +288,9 @@ Public Overridable Overloads Function AddNew() As IUserDefinedTranscriptCourseSe
 End Function
 
 Public Overloads Function CreateNew() As IUserDefinedTranscriptCourseSetupFacilities Implements IUserDefinedTranscriptCourseSetupFacilitiees.CreateNew
-  Return CType(MyBase.BaseCreateNew, IUserDefinedTranscriptCourseSetupFacilities)
+  Dim NewItem As IUserDefinedTranscriptCourseSetupFacilities = CType(MyBase.BaseCreateNew, IUserDefinedTranscriptCourseSetupFacilities)
+  NewItem.AddedOn = System.DateTime.Now
+  Return NewItem
 End Function
 
 Public Overridable Overloads Sub Remove(ByVal Item As IUserDefinedTranscriptCourseSetupFacilities) Implements IUserDefinedTranscriptCourseSetupFacilitiees.Remove

@@ -86,7 +86,9 @@ Public Class UserDefinedTranscriptCourseSetupList
 	End Function
 
 	Public Function CreateNew() As IUserDefinedTranscriptCourseSetup Implements IUserDefinedTranscriptCourseSetupList.CreateNew
-		Return DirectCast(MyBase.BaseCreateNew(), IUserDefinedTranscriptCourseSetup)
+		Dim NewItem As IUserDefinedTranscriptCourseSetup = DirectCast(MyBase.BaseCreateNew(), IUserDefinedTranscriptCourseSetup)
+		NewItem.AddedOn = DateTime.Now
+		Return NewItem
 	End Function
 
 	''' <summary>

@@ -63,7 +63,9 @@ Namespace UserDefinedInfo
         ''' comes from BaseCreateNew.
         ''' </summary>
         Public Shadows Function CreateNew() As IUserDefinedUnpaidOrders Implements IUserDefinedUnpaidOrderes.CreateNew
-            Return CType(BaseCreateNew(), IUserDefinedUnpaidOrders)
+            Dim oItem As IUserDefinedUnpaidOrders = CType(BaseCreateNew(), IUserDefinedUnpaidOrders)
+            oItem.AddedOn = System.DateTime.Now
+            Return oItem
         End Function
 
         Public Overridable Overloads Sub Remove(ByVal Item As IUserDefinedUnpaidOrders) Implements IUserDefinedUnpaidOrderes.Remove
@@ -200,8 +202,8 @@ Namespace UserDefinedInfo
                 .Unicode =  False
                 .KeyPosition = 0
                 .AccessModifier = CALNENIX.Enumerations.AccessModifiers.None
-                ' DateTime.Now is read once, when this schema is built. Every row that takes the
-                ' default gets that same moment, not the time the row itself was created.
+                ' DateTime.Now is read once, when this schema is built, so CreateNew sets AddedOn to
+                ' the time each row is created.
                 .DefaultValue = System.DateTime.Now
             End With
             oSchema.Add(oAddedOn)

@@ -90,7 +90,9 @@ Namespace UserDefinedInfo
     ''' base CreateNew instead.
     ''' </summary>
     Public Shadows Function CreateNew() As IUserDefinedWebApplicationContact Implements IUserDefinedWebApplicationContacts.CreateNew
-      Return DirectCast(MyBase.BaseCreateNew(), IUserDefinedWebApplicationContact)
+      Dim newItem As IUserDefinedWebApplicationContact = DirectCast(MyBase.BaseCreateNew(), IUserDefinedWebApplicationContact)
+      newItem.AddedOn = Now
+      Return newItem
     End Function
 
     Public Overridable Overloads Sub Remove(Item As IUserDefinedWebApplicationContact) Implements IUserDefinedWebApplicationContacts.Remove
@@ -301,8 +303,8 @@ Namespace UserDefinedInfo
         .Unicode = False
         .KeyPosition = 0
         .AccessModifier = Enumerations.AccessModifiers.Friend
-        ' Now is read once, when this schema is built, not each time a row is created. New rows
-        ' receive that earlier time unless AddedOn is set.
+        ' Now is read once, when this schema is built, so CreateNew sets AddedOn each time a row is
+        ' created.
         .DefaultValue = Now
       End With
       schema.Add(propAddedOn)

@@ -85,7 +85,9 @@ Public Class UserDefinedWebApplicationPeoples
     End Function
 
     Public Function CreateNew() As IUserDefinedWebApplicationPeople Implements IUserDefinedWebApplicationPeoples.CreateNew
-        Return CType(MyBase.BaseCreateNew(), IUserDefinedWebApplicationPeople)
+        Dim oItem As IUserDefinedWebApplicationPeople = CType(MyBase.BaseCreateNew(), IUserDefinedWebApplicationPeople)
+        oItem.AddedOn = DateTime.Now
+        Return oItem
     End Function
 
     Public Overridable Overloads Sub Remove(ByVal Item As IUserDefinedWebApplicationPeople) Implements IUserDefinedWebApplicationPeoples.Remove
@@ -355,8 +357,8 @@ Public Class UserDefinedWebApplicationPeoples
             .Unicode = False
             .KeyPosition = 0
             .AccessModifier = AccessModifiers.PrivateSet
-            ' DefaultValue is evaluated once, when InitializeSchema runs, so every new row gets
-            ' the time the schema was built, not the time the row was created.
+            ' DefaultValue is evaluated once, when InitializeSchema runs, so CreateNew sets AddedOn
+            ' to the time each row is created.
             .DefaultValue = DateTime.Now
         End With
         oSchema.Add(oAddedOnProp)

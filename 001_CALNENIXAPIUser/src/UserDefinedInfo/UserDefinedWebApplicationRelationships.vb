@@ -83,7 +83,9 @@ Public Class UserDefinedWebApplicationRelationships
 	End Function
 
 	Public Shadows Function CreateNew() As IUserDefinedWebApplicationRelationship Implements IUserDefinedWebApplicationRelationships.CreateNew
-		Return CType(MyBase.BaseCreateNew(), IUserDefinedWebApplicationRelationship)
+		Dim oItem As IUserDefinedWebApplicationRelationship = CType(MyBase.BaseCreateNew(), IUserDefinedWebApplicationRelationship)
+		oItem.AddedOn = System.DateTime.Now
+		Return oItem
 	End Function
 
 	Public Overridable Sub Remove(ByVal Item As IUserDefinedWebApplicationRelationship) Implements IUserDefinedWebApplicationRelationships.Remove

@@ -87,7 +87,9 @@ Namespace UserDefinedInfo
         End Function
 
         Public Function CreateNew() As IUserDefinedWebApplicationTerm Implements IUserDefinedWebApplicationTerms.CreateNew
-            Return CType(MyBase.BaseCreateNew, IUserDefinedWebApplicationTerm)
+            Dim objItem As IUserDefinedWebApplicationTerm = CType(MyBase.BaseCreateNew, IUserDefinedWebApplicationTerm)
+            objItem.AddedOn = Date.Now
+            Return objItem
         End Function
 
         Public Overridable Shadows Sub Remove(ByVal Item As IUserDefinedWebApplicationTerm) Implements IUserDefinedWebApplicationTerms.Remove
@@ -178,8 +180,8 @@ Namespace UserDefinedInfo
                 .Unicode = False
                 .KeyPosition = 0
                 .AccessModifier = AccessModifiers.Public
-                ' Date.Now is read once, when this schema is built, so the default holds that
-                ' moment and not the time a row is created.
+                ' Date.Now is read once, when this schema is built, so CreateNew sets AddedOn to the
+                ' time each row is created.
                 .DefaultValue = Date.Now
             End With
             SchemaInfo.Add(objDateValuePI)

@@ -95,7 +95,9 @@ Namespace UserDefinedInfo
 		' Strongly Typed CreateNew()
 		'
 		Public Overloads Function CreateNew() As IUserDefinedWebApplicationUnion Implements IUserDefinedWebApplicationUnions.CreateNew
-			Return CType(MyBase.BaseCreateNew, IUserDefinedWebApplicationUnion)
+			Dim NewItem As IUserDefinedWebApplicationUnion = CType(MyBase.BaseCreateNew, IUserDefinedWebApplicationUnion)
+			NewItem.AddedOn = System.DateTime.Now
+			Return NewItem
 		End Function
 		'
 		' Remove From Collection
@@ -202,8 +204,8 @@ Namespace UserDefinedInfo
 				.Unicode = False
 				.KeyPosition = 0	' IK ! Matches column(s) with the same name and KeyPosition <> 0.
 				.AccessModifier = AccessModifiers.Protected
-				' DateTime.Now is read once, when this schema is built, not each time a record is
-				' created.
+				' DateTime.Now is read once, when this schema is built, so CreateNew sets AddedOn
+				' each time a record is created.
 				.DefaultValue = System.DateTime.Now
 			End With
 			Schema.Add(PropInfoAddedOn)

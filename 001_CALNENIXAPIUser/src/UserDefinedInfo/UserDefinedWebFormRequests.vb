@@ -88,7 +88,9 @@ Namespace UserDefinedInfo
         ''' step.
         ''' </summary>
         Public Function CreateNew() As IUserDefinedWebFormRequest Implements IUserDefinedWebFormRequests.CreateNew
-            Return DirectCast(MyBase.BaseCreateNew(), IUserDefinedWebFormRequest)
+            Dim NewItem As IUserDefinedWebFormRequest = DirectCast(MyBase.BaseCreateNew(), IUserDefinedWebFormRequest)
+            NewItem.AddedOn = Date.Now
+            Return NewItem
         End Function
 
         ''' <summary>
@@ -363,8 +365,8 @@ Namespace UserDefinedInfo
                 .Unicode = False
                 .KeyPosition = 0
                 .AccessModifier = Enumerations.AccessModifiers.ReadOnly
-                ' Date.Now is read once, when this schema is built. The default is therefore that
-                ' moment, not each item's own creation time.
+                ' Date.Now is read once, when this schema is built, so CreateNew sets AddedOn to
+                ' each item's own creation time.
                 .DefaultValue = Date.Now
             End With
             sch.Add(AddedOn)

@@ -108,7 +108,9 @@ Public Class UserDefinedWebPasswordChronicles
   Public Function CreateNew() As IUserDefinedWebPasswordChronicle Implements IUserDefinedWebPasswordChronicles.CreateNew
     ' CType throws InvalidCastException if the created object does not implement
     ' IUserDefinedWebPasswordChronicle.
-    Return CType(Me.BaseCreateNew, IUserDefinedWebPasswordChronicle)
+    Dim NewItem As IUserDefinedWebPasswordChronicle = CType(Me.BaseCreateNew, IUserDefinedWebPasswordChronicle)
+    NewItem.AddedOn = Date.Now
+    Return NewItem
   End Function
 
   Public Overridable Sub Remove(ByVal Item As IUserDefinedWebPasswordChronicle) Implements IUserDefinedWebPasswordChronicles.Remove
@@ -238,8 +240,8 @@ Public Class UserDefinedWebPasswordChronicles
       .Unicode = False
       .KeyPosition = 0
       .AccessModifier = AccessModifiers.Public
-      ' Date.Now is read once, when this schema is built. The default holds that moment, not the
-      ' time each row is created.
+      ' Date.Now is read once, when this schema is built, so CreateNew sets AddedOn to the time each
+      ' row is created.
       .DefaultValue = Date.Now
     End With
     Schema.Add(AddedOnPropertyInfo)

@@ -101,7 +101,9 @@ Namespace UserDefinedInfo
 
 
 		Public Overloads Function CreateNew() As IUserDefinedWebRegion Implements IUserDefinedWebRegions.CreateNew
-			Return CType(BaseCreateNew(), IUserDefinedWebRegion)
+			Dim NewItem As IUserDefinedWebRegion = CType(BaseCreateNew(), IUserDefinedWebRegion)
+			NewItem.AddedOn = Date.Now
+			Return NewItem
 		End Function
 
 		Public Overridable Overloads Sub Remove(ByVal Item As IUserDefinedWebRegion) Implements IUserDefinedWebRegions.Remove
@@ -244,8 +246,8 @@ Namespace UserDefinedInfo
 				.Unicode = False
 				.KeyPosition = 0
 				.AccessModifier = AccessModifiers.PublicReadOnly
-				' Date.Now is read once, when this schema is built, so every record using the
-				' default gets that same moment.
+				' Date.Now is read once, when this schema is built, so CreateNew sets AddedOn to
+				' each record's own creation time.
 				.DefaultValue = Date.Now
 			End With
 

@@ -335,7 +335,9 @@ Namespace UserDefinedInfo
 
 		Public Shadows Function CreateNew() As IUserDefinedXtblCountyZip Implements IUserDefinedXtblCountyZips.CreateNew
 			' Returns the base's new object typed as IUserDefinedXtblCountyZip.
-			Return DirectCast(MyBase.BaseCreateNew(), IUserDefinedXtblCountyZip)
+			Dim NewItem As IUserDefinedXtblCountyZip = DirectCast(MyBase.BaseCreateNew(), IUserDefinedXtblCountyZip)
+			NewItem.AddedOn = DateTime.Now
+			Return NewItem
 		End Function
 
 		Public Overridable Shadows Sub Remove(ByVal Item As IUserDefinedXtblCountyZip) Implements IUserDefinedXtblCountyZips.Remove
@@ -471,8 +473,8 @@ Namespace UserDefinedInfo
 				.Unicode = False
 				.KeyPosition = 0
 				.AccessModifier = AccessModifiers.ReadWrite
-				' DateTime.Now is read once, when this schema is built, so this default holds that
-				' moment rather than the time each row is created.
+				' DateTime.Now is read once, when this schema is built, so CreateNew sets AddedOn to
+				' the time each row is created.
 				.DefaultValue = DateTime.Now
 			End With
 			schema.Add(AddedOnProperty)

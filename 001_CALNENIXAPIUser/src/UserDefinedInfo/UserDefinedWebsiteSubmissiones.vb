@@ -107,7 +107,9 @@ Namespace UserDefinedInfo
 		End Function
 
 		Public Function CreateNew() As IUserDefinedWebsiteSubmissions Implements IUserDefinedWebsiteSubmissiones.CreateNew
-			Return CType(MyBase.BaseCreateNew(), IUserDefinedWebsiteSubmissions)
+			Dim newItem As IUserDefinedWebsiteSubmissions = CType(MyBase.BaseCreateNew(), IUserDefinedWebsiteSubmissions)
+			newItem.AddedOn = Now()
+			Return newItem
 		End Function
 
 #End Region
