@@ -119,6 +119,15 @@ Public Class ApiUserTests
     End Sub
 
     <Fact>
+    Public Sub AddNew_StampsAddedOnWhenTheRecordIsCreated_NotWhenTheListWasMade()
+        Dim type = CALNENIX.Global.App.GetAPITypeForInterface(GetType(CALNENIX.API.User.UserDefinedInfo.IUserDefinedCourseSubCategories))
+        Dim list = CType(Activator.CreateInstance(type, New Object() {"OBN", "HQ"}), CALNENIX.API.User.UserDefinedInfo.IUserDefinedCourseSubCategories)
+        Threading.Thread.Sleep(50)
+        Dim created = Date.Now
+        Assert.InRange(list.AddNew().AddedOn, created, Date.Now)
+    End Sub
+
+    <Fact>
     Public Sub SkillCategory_IsASubcodeOfTheChosenAssessment()
         Dim group = Host("IUserDefinedSklGroupSkills", "add", "SkillAssessmentString=LEAD", "SkillCategoryString=COACH", "codes", "0", "SkillCategory")
         Dim skill = Host("IUserDefinedSklSkills", "add", "AssessmentString=LEAD", "CategoryString=COACH", "codes", "0", "Category")
