@@ -115,8 +115,8 @@ Public Class UserDefinedOppTaskViewList
     ' The table name refers to a database view, not a base table.
     oSchema.DatabaseObjectType = Core.DatabaseObjectTypeEnum.View
 
-        Dim pi9 As New Core.StringValuePropertyInfo
-                With pi9
+        Dim piMasterCustomerId As New Core.StringValuePropertyInfo
+                With piMasterCustomerId
                     .Name = "MasterCustomerId"
                     .ColumnName = "MASTER_CUSTOMER_ID"
                     .Type = GetType(String)
@@ -136,9 +136,9 @@ Public Class UserDefinedOppTaskViewList
                     .MaxLength = 12
                     
                 End With
-                oSchema.Add(pi9)
-        Dim pi14 As New Core.IntegerValuePropertyInfo
-                With pi14
+                oSchema.Add(piMasterCustomerId)
+        Dim piSubcustomerId As New Core.IntegerValuePropertyInfo
+                With piSubcustomerId
                     .Name = "SubcustomerId"
                     .ColumnName = "SUB_CUSTOMER_ID"
                     .Type = GetType(Integer)
@@ -157,9 +157,9 @@ Public Class UserDefinedOppTaskViewList
                     .MaxValue = 999
                     
                 End With
-                oSchema.Add(pi14)
-        Dim pi711 As New Core.StringValuePropertyInfo
-                With pi711
+                oSchema.Add(piSubcustomerId)
+        Dim piContactMid As New Core.StringValuePropertyInfo
+                With piContactMid
                     .Name = "ContactMid"
                     .ColumnName = "CONTACT_MID"
                     .Type = GetType(String)
@@ -174,9 +174,9 @@ Public Class UserDefinedOppTaskViewList
                     .MaxLength = 12
                     
                 End With
-                oSchema.Add(pi711)
-        Dim pi685 As New Core.IntegerValuePropertyInfo
-                With pi685
+                oSchema.Add(piContactMid)
+        Dim piContactSid As New Core.IntegerValuePropertyInfo
+                With piContactSid
                     .Name = "ContactSid"
                     .ColumnName = "CONTACT_SID"
                     .Type = GetType(Integer)
@@ -193,9 +193,9 @@ Public Class UserDefinedOppTaskViewList
                     .MaxValue = 999
                     
                 End With
-                oSchema.Add(pi685)
-        Dim pi423 As New Core.LongValuePropertyInfo
-                With pi423
+                oSchema.Add(piContactSid)
+        Dim piOpportunityId As New Core.LongValuePropertyInfo
+                With piOpportunityId
                     .Name = "OpportunityId"
                     .ColumnName = "OPPORTUNITY_ID"
                     .Type = GetType(Long)
@@ -214,9 +214,9 @@ Public Class UserDefinedOppTaskViewList
                     .MaxValue = 999999999999
                     
                 End With
-                oSchema.Add(pi423)
-        Dim pi664 As New Core.StringValuePropertyInfo
-                With pi664
+                oSchema.Add(piOpportunityId)
+        Dim piOpportunityType As New Core.StringValuePropertyInfo
+                With piOpportunityType
                     .Name = "OpportunityType"
                     .ColumnName = "OPPORTUNITY_TYPE"
                     .Type = GetType(String)
@@ -231,9 +231,9 @@ Public Class UserDefinedOppTaskViewList
                     .MaxLength = 24
                     
                 End With
-                oSchema.Add(pi664)
-        Dim pi487 As New Core.StringValuePropertyInfo
-                With pi487
+                oSchema.Add(piOpportunityType)
+        Dim piOpportunityCode As New Core.StringValuePropertyInfo
+                With piOpportunityCode
                     .Name = "OpportunityCode"
                     .ColumnName = "OPPORTUNITY_CODE"
                     .Type = GetType(String)
@@ -248,9 +248,9 @@ Public Class UserDefinedOppTaskViewList
                     .MaxLength = 8000
                     
                 End With
-                oSchema.Add(pi487)
-        Dim pi581 As New Core.StringValuePropertyInfo
-                With pi581
+                oSchema.Add(piOpportunityCode)
+        Dim piOpportunityStatus As New Core.StringValuePropertyInfo
+                With piOpportunityStatus
                     .Name = "OpportunityStatus"
                     .ColumnName = "OPPORTUNITY_STATUS"
                     .Type = GetType(String)
@@ -265,9 +265,9 @@ Public Class UserDefinedOppTaskViewList
                     .MaxLength = 24
                     
                 End With
-                oSchema.Add(pi581)
-        Dim pi61 As New Core.StringValuePropertyInfo
-                With pi61
+                oSchema.Add(piOpportunityStatus)
+        Dim piDescription As New Core.StringValuePropertyInfo
+                With piDescription
                     .Name = "Description"
                     .ColumnName = "DESCRIPTION"
                     .Type = GetType(String)
@@ -282,9 +282,9 @@ Public Class UserDefinedOppTaskViewList
                     .MaxLength = 8000
                     
                 End With
-                oSchema.Add(pi61)
-        Dim pi16 As New Core.DateValuePropertyInfo
-                With pi16
+                oSchema.Add(piDescription)
+        Dim piDateAdded As New Core.DateValuePropertyInfo
+                With piDateAdded
                     .Name = "DateAdded"
                     .ColumnName = "DATE_ADDED"
                     ' No date property sets a DefaultValue, unlike the integer, long and Boolean
@@ -300,9 +300,9 @@ Public Class UserDefinedOppTaskViewList
                     .AccessModifier = CALNENIX.Enumerations.AccessModifiers.MustSetDuringCreate
                     
                 End With
-                oSchema.Add(pi16)
-        Dim pi418 As New Core.StringValuePropertyInfo
-                With pi418
+                oSchema.Add(piDateAdded)
+        Dim piLeadSource As New Core.StringValuePropertyInfo
+                With piLeadSource
                     .Name = "LeadSource"
                     .ColumnName = "LEAD_SOURCE"
                     .Type = GetType(String)
@@ -317,9 +317,9 @@ Public Class UserDefinedOppTaskViewList
                     .MaxLength = 24
                     
                 End With
-                oSchema.Add(pi418)
-        Dim pi489 As New Core.DateValuePropertyInfo
-                With pi489
+                oSchema.Add(piLeadSource)
+        Dim piOpportunityDate As New Core.DateValuePropertyInfo
+                With piOpportunityDate
                     .Name = "OpportunityDate"
                     .ColumnName = "OPPORTUNITY_DATE"
                     .Type = GetType(Date)
@@ -333,9 +333,9 @@ Public Class UserDefinedOppTaskViewList
                     .AccessModifier = CALNENIX.Enumerations.AccessModifiers.MustSetDuringCreate
                     
                 End With
-                oSchema.Add(pi489)
-        Dim pi488 As New Core.DateValuePropertyInfo
-                With pi488
+                oSchema.Add(piOpportunityDate)
+        Dim piCloseDate As New Core.DateValuePropertyInfo
+                With piCloseDate
                     .Name = "CloseDate"
                     .ColumnName = "CLOSE_DATE"
                     .Type = GetType(Date)
@@ -349,9 +349,9 @@ Public Class UserDefinedOppTaskViewList
                     .AccessModifier = CALNENIX.Enumerations.AccessModifiers.MustSetDuringCreate
                     
                 End With
-                oSchema.Add(pi488)
-        Dim pi92 As New Core.StringValuePropertyInfo
-                With pi92
+                oSchema.Add(piCloseDate)
+        Dim piProbability As New Core.StringValuePropertyInfo
+                With piProbability
                     .Name = "Probability"
                     .ColumnName = "PROBABILITY"
                     ' Probability is typed as String with up to 24 characters, not as a numeric
@@ -368,9 +368,9 @@ Public Class UserDefinedOppTaskViewList
                     .MaxLength = 24
                     
                 End With
-                oSchema.Add(pi92)
-        Dim pi519 As New Core.StringValuePropertyInfo
-                With pi519
+                oSchema.Add(piProbability)
+        Dim piProjectBudget As New Core.StringValuePropertyInfo
+                With piProjectBudget
                     .Name = "ProjectBudget"
                     .ColumnName = "PROJECT_BUDGET"
                     .Type = GetType(String)
@@ -387,9 +387,9 @@ Public Class UserDefinedOppTaskViewList
                     .MaxLength = 6
                     
                 End With
-                oSchema.Add(pi519)
-        Dim pi156 As New Core.StringValuePropertyInfo
-                With pi156
+                oSchema.Add(piProjectBudget)
+        Dim piReferredByName As New Core.StringValuePropertyInfo
+                With piReferredByName
                     .Name = "ReferredByName"
                     .ColumnName = "REFERRED_BY_NAME"
                     .Type = GetType(String)
@@ -404,9 +404,9 @@ Public Class UserDefinedOppTaskViewList
                     .MaxLength = 8000
                     
                 End With
-                oSchema.Add(pi156)
-        Dim pi435 As New Core.StringValuePropertyInfo
-                With pi435
+                oSchema.Add(piReferredByName)
+        Dim piReferredByMid As New Core.StringValuePropertyInfo
+                With piReferredByMid
                     .Name = "ReferredByMid"
                     .ColumnName = "REFERRED_BY_MID"
                     .Type = GetType(String)
@@ -421,9 +421,9 @@ Public Class UserDefinedOppTaskViewList
                     .MaxLength = 12
                     
                 End With
-                oSchema.Add(pi435)
-        Dim pi463 As New Core.IntegerValuePropertyInfo
-                With pi463
+                oSchema.Add(piReferredByMid)
+        Dim piReferredBySid As New Core.IntegerValuePropertyInfo
+                With piReferredBySid
                     .Name = "ReferredBySid"
                     .ColumnName = "REFERRED_BY_SID"
                     .Type = GetType(Integer)
@@ -440,9 +440,9 @@ Public Class UserDefinedOppTaskViewList
                     .MaxValue = 999
                     
                 End With
-                oSchema.Add(pi463)
-        Dim pi453 As New Core.StringValuePropertyInfo
-                With pi453
+                oSchema.Add(piReferredBySid)
+        Dim piNextStep As New Core.StringValuePropertyInfo
+                With piNextStep
                     .Name = "NextStep"
                     .ColumnName = "NEXT_STEP"
                     .Type = GetType(String)
@@ -457,9 +457,9 @@ Public Class UserDefinedOppTaskViewList
                     .MaxLength = 24
                     
                 End With
-                oSchema.Add(pi453)
-        Dim pi454 As New Core.DateValuePropertyInfo
-                With pi454
+                oSchema.Add(piNextStep)
+        Dim piNextStepUpdateDate As New Core.DateValuePropertyInfo
+                With piNextStepUpdateDate
                     .Name = "NextStepUpdateDate"
                     .ColumnName = "NEXT_STEP_UPDATE_DATE"
                     .Type = GetType(Date)
@@ -473,9 +473,9 @@ Public Class UserDefinedOppTaskViewList
                     .AccessModifier = CALNENIX.Enumerations.AccessModifiers.MustSetDuringCreate
                     
                 End With
-                oSchema.Add(pi454)
-        Dim pi569 As New Core.StringValuePropertyInfo
-                With pi569
+                oSchema.Add(piNextStepUpdateDate)
+        Dim piStaffUserId As New Core.StringValuePropertyInfo
+                With piStaffUserId
                     .Name = "StaffUserId"
                     .ColumnName = "STAFF_USER_ID"
                     .Type = GetType(String)
@@ -490,9 +490,9 @@ Public Class UserDefinedOppTaskViewList
                     .MaxLength = 80
                     
                 End With
-                oSchema.Add(pi569)
-        Dim pi144 As New Core.LongValuePropertyInfo
-                With pi144
+                oSchema.Add(piStaffUserId)
+        Dim piCustomerActivityId As New Core.LongValuePropertyInfo
+                With piCustomerActivityId
                     .Name = "CustomerActivityId"
                     ' The property name CustomerActivityId differs from the column name
                     ' CUS_ACTIVITY_ID. Filters and lookups by name must use the property name.
@@ -513,9 +513,9 @@ Public Class UserDefinedOppTaskViewList
                     .MaxValue = 999999999999
                     
                 End With
-                oSchema.Add(pi144)
-        Dim pi518 As New Core.StringValuePropertyInfo
-                With pi518
+                oSchema.Add(piCustomerActivityId)
+        Dim piPersonContacted As New Core.StringValuePropertyInfo
+                With piPersonContacted
                     .Name = "PersonContacted"
                     .ColumnName = "PERSON_CONTACTED"
                     .Type = GetType(String)
@@ -530,9 +530,9 @@ Public Class UserDefinedOppTaskViewList
                     .MaxLength = 80
                     
                 End With
-                oSchema.Add(pi518)
-        Dim pi110 As New Core.StringValuePropertyInfo
-                With pi110
+                oSchema.Add(piPersonContacted)
+        Dim piCallTypeCode As New Core.StringValuePropertyInfo
+                With piCallTypeCode
                     .Name = "CallTypeCode"
                     .ColumnName = "CALL_TYPE_CODE"
                     .Type = GetType(String)
@@ -547,9 +547,9 @@ Public Class UserDefinedOppTaskViewList
                     .MaxLength = 50
                     
                 End With
-                oSchema.Add(pi110)
-        Dim pi420 As New Core.DateValuePropertyInfo
-                With pi420
+                oSchema.Add(piCallTypeCode)
+        Dim piFollowupDate As New Core.DateValuePropertyInfo
+                With piFollowupDate
                     .Name = "FollowupDate"
                     .ColumnName = "FOLLOWUP_DATE"
                     .Type = GetType(Date)
@@ -563,9 +563,9 @@ Public Class UserDefinedOppTaskViewList
                     .AccessModifier = CALNENIX.Enumerations.AccessModifiers.MustSetDuringCreate
                     
                 End With
-                oSchema.Add(pi420)
-        Dim pi12 As New Core.StringValuePropertyInfo
-                With pi12
+                oSchema.Add(piFollowupDate)
+        Dim piCallTopicCode As New Core.StringValuePropertyInfo
+                With piCallTopicCode
                     .Name = "CallTopicCode"
                     .ColumnName = "CALL_TOPIC_CODE"
                     .Type = GetType(String)
@@ -580,9 +580,9 @@ Public Class UserDefinedOppTaskViewList
                     .MaxLength = 24
                     
                 End With
-                oSchema.Add(pi12)
-        Dim pi13 As New Core.StringValuePropertyInfo
-                With pi13
+                oSchema.Add(piCallTopicCode)
+        Dim piCallTopicSubcode As New Core.StringValuePropertyInfo
+                With piCallTopicSubcode
                     .Name = "CallTopicSubcode"
                     .ColumnName = "CALL_TOPIC_SUBCODE"
                     .Type = GetType(String)
@@ -597,9 +597,9 @@ Public Class UserDefinedOppTaskViewList
                     .MaxLength = 50
                     
                 End With
-                oSchema.Add(pi13)
-        Dim pi4 As New Core.DateValuePropertyInfo
-                With pi4
+                oSchema.Add(piCallTopicSubcode)
+        Dim piActivityDate As New Core.DateValuePropertyInfo
+                With piActivityDate
                     .Name = "ActivityDate"
                     .ColumnName = "ACTIVITY_DATE"
                     .Type = GetType(Date)
@@ -613,9 +613,9 @@ Public Class UserDefinedOppTaskViewList
                     .AccessModifier = CALNENIX.Enumerations.AccessModifiers.MustSetDuringCreate
                     
                 End With
-                oSchema.Add(pi4)
-        Dim pi5 As New Core.StringValuePropertyInfo
-                With pi5
+                oSchema.Add(piActivityDate)
+        Dim piActivityText As New Core.StringValuePropertyInfo
+                With piActivityText
                     .Name = "ActivityText"
                     .ColumnName = "ACTIVITY_TEXT"
                     .Type = GetType(String)
@@ -631,9 +631,9 @@ Public Class UserDefinedOppTaskViewList
                     .AccessModifier = CALNENIX.Enumerations.AccessModifiers.MustSetDuringCreate
                     
                 End With
-                oSchema.Add(pi5)
-        Dim pi457 As New Core.BooleanValuePropertyInfo
-                With pi457
+                oSchema.Add(piActivityText)
+        Dim piResolvedFlag As New Core.BooleanValuePropertyInfo
+                With piResolvedFlag
                     .Name = "ResolvedFlag"
                     .ColumnName = "RESOLVED_FLAG"
                     .Type = GetType(Boolean)
@@ -649,7 +649,7 @@ Public Class UserDefinedOppTaskViewList
                     .DefaultValue = False
                     
                 End With
-                oSchema.Add(pi457)
+                oSchema.Add(piResolvedFlag)
     Me.Schemas.Add(oSchema)
 	End Sub
 
