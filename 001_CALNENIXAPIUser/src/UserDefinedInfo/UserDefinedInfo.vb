@@ -343,7 +343,7 @@ Public Class UserDefinedSklStaffSkill
             Return CType(Getter("UserId"), System.String)
         End Get
         Set(ByVal Value As String)
-            Setter("UserId", CType(Value, Object))
+            Setter("UserId", Value)
         End Set
     End Property
 
@@ -353,7 +353,7 @@ Public Class UserDefinedSklStaffSkill
             Return CType(Getter("TrackId"), System.Int64)
         End Get
         Set(ByVal Value As Long)
-            Setter("TrackId", CType(Value, Object))
+            Setter("TrackId", Value)
         End Set
     End Property
 
@@ -362,7 +362,7 @@ Public Class UserDefinedSklStaffSkill
             Return CType(Getter("SkillId"), System.Int64)
         End Get
         Set(ByVal Value As Long)
-            Setter("SkillId", CType(Value, Object))
+            Setter("SkillId", Value)
         End Set
     End Property
 
@@ -373,7 +373,7 @@ Public Class UserDefinedSklStaffSkill
             Return CType(Getter("DateCompleted"), System.DateTime)
         End Get
         Set(ByVal Value As Date)
-            Setter("DateCompleted", CType(Value, Object))
+            Setter("DateCompleted", Value)
         End Set
     End Property
 
@@ -382,7 +382,7 @@ Public Class UserDefinedSklStaffSkill
             Return CType(Getter("AddedBy"), System.String)
         End Get
         Set(ByVal Value As String)
-            Setter("AddedBy", CType(Value, Object))
+            Setter("AddedBy", Value)
         End Set
     End Property
 
@@ -391,7 +391,7 @@ Public Class UserDefinedSklStaffSkill
             Return CType(Getter("AddedOn"), System.DateTime)
         End Get
         Set(ByVal Value As Date)
-            Setter("AddedOn", CType(Value, Object))
+            Setter("AddedOn", Value)
         End Set
     End Property
 
@@ -400,7 +400,7 @@ Public Class UserDefinedSklStaffSkill
             Return CType(Getter("ChangedBy"), System.String)
         End Get
         Set(ByVal Value As String)
-            Setter("ChangedBy", CType(Value, Object))
+            Setter("ChangedBy", Value)
         End Set
     End Property
 
@@ -409,7 +409,7 @@ Public Class UserDefinedSklStaffSkill
             Return CType(Getter("ChangedOn"), System.DateTime)
         End Get
         Set(ByVal Value As Date)
-            Setter("ChangedOn", CType(Value, Object))
+            Setter("ChangedOn", Value)
         End Set
     End Property
 
@@ -418,7 +418,7 @@ Public Class UserDefinedSklStaffSkill
             Return CType(Getter("ConcurrencyId"), System.Int64)
         End Get
         Set(ByVal Value As Long)
-            Setter("ConcurrencyId", CType(Value, Object))
+            Setter("ConcurrencyId", Value)
         End Set
     End Property
 
