@@ -428,7 +428,7 @@ Namespace UserDefinedInfo
                 ' course, keyword id. All other columns use 0.
                 .KeyPosition = CType(1, Short)
                 .AccessModifier = CALNENIX.Enumerations.AccessModifiers.Public
-                .MaxLength = CType(8000, Long)
+                .MaxLength = 8000
             End With
             ps.Add(svpi)
 
@@ -446,7 +446,7 @@ Namespace UserDefinedInfo
                 .Unicode = False
                 .KeyPosition = CType(2, Short)
                 .AccessModifier = CALNENIX.Enumerations.AccessModifiers.Public
-                .MaxLength = CType(8000, Long)
+                .MaxLength = 8000
             End With
             ps.Add(svpi)
 
@@ -466,7 +466,7 @@ Namespace UserDefinedInfo
                 .AccessModifier = CALNENIX.Enumerations.AccessModifiers.Public
                 ' Course codes are limited to 24 characters, unlike the 8000 allowed for the other
                 ' text key columns.
-                .MaxLength = CType(24, Long)
+                .MaxLength = 24
             End With
             ps.Add(svpi)
 
@@ -508,7 +508,7 @@ Namespace UserDefinedInfo
                 ' hold the same keyword under different ids.
                 .KeyPosition = CType(0, Short)
                 .AccessModifier = CALNENIX.Enumerations.AccessModifiers.Public
-                .MaxLength = CType(8000, Long)
+                .MaxLength = 8000
             End With
             ps.Add(svpi)
 
@@ -528,7 +528,7 @@ Namespace UserDefinedInfo
                 .AccessModifier = CALNENIX.Enumerations.AccessModifiers.Public
                 ' AddedBy and ChangedBy are limited to 20 characters. AddedBy is required, while
                 ' ChangedBy may be empty on a row that was never changed.
-                .MaxLength = CType(20, Long)
+                .MaxLength = 20
             End With
             ps.Add(svpi)
 
@@ -566,7 +566,7 @@ Namespace UserDefinedInfo
                 .Unicode = False
                 .KeyPosition = CType(0, Short)
                 .AccessModifier = CALNENIX.Enumerations.AccessModifiers.Public
-                .MaxLength = CType(20, Long)
+                .MaxLength = 20
             End With
             ps.Add(svpi)
 
