@@ -357,7 +357,7 @@ Namespace UserDefinedInfo
 
             'StaffUserId (ValuePropertyInfo(Of String))
             propInfo = New StringValuePropertyInfo
-            With CType(propInfo, StringValuePropertyInfo)
+            With propInfo
                 .Name = "StaffUserId"
                 .ColumnName = "STAFF_USER_ID"
                 .Type = GetType(String)
@@ -376,7 +376,7 @@ Namespace UserDefinedInfo
 
             'StaffName (ValuePropertyInfo(Of String))
             propInfo = New StringValuePropertyInfo
-            With CType(propInfo, StringValuePropertyInfo)
+            With propInfo
                 .Name = "StaffName"
                 .ColumnName = "STAFF_NAME"
                 .Type = GetType(String)
