@@ -119,7 +119,7 @@ Namespace UserDefinedInfo
         End Sub
 
         Public Sub New(ByVal Container As IBusinessObjectCollection, ByVal Row As DataRow)
-            MyBase.New(Container, CType(Row, DataRow))
+            MyBase.New(Container, Row)
         End Sub
 
         Public Sub New(ByVal Schema As ISchema)
