@@ -196,8 +196,8 @@ Dim objSch As ISchema = New Schema
 			.Unicode = False
 			.KeyPosition = 0
 			.AccessModifier = AccessModifiers.Read
-			.MinValue = CType(-999999999, System.Int32)
-			.MaxValue = CType(999999999, System.Int32)
+			.MinValue = -999999999
+			.MaxValue = 999999999
 		End With
 		.Add(newProp4)
 
@@ -214,8 +214,8 @@ Dim objSch As ISchema = New Schema
 			.Unicode = False
 			.KeyPosition = 0
 			.AccessModifier = AccessModifiers.Read
-			.MinValue = CType(-999999999, System.Int32)
-			.MaxValue = CType(999999999, System.Int32)
+			.MinValue = -999999999
+			.MaxValue = 999999999
 		End With
 		.Add(newProp5)
 
@@ -232,8 +232,8 @@ Dim objSch As ISchema = New Schema
 			.Unicode = False
 			.KeyPosition = 0
 			.AccessModifier = AccessModifiers.Read
-			.MinValue = CType(-999999999, System.Int32)
-			.MaxValue = CType(999999999, System.Int32)
+			.MinValue = -999999999
+			.MaxValue = 999999999
 		End With
 		.Add(newProp6)
 
@@ -250,8 +250,8 @@ Dim objSch As ISchema = New Schema
 			.Unicode = False
 			.KeyPosition = 0
 			.AccessModifier = AccessModifiers.Read
-			.MinValue = CType(-999999999, System.Int32)
-			.MaxValue = CType(999999999, System.Int32)
+			.MinValue = -999999999
+			.MaxValue = 999999999
 		End With
 		.Add(newProp7)
 
@@ -268,8 +268,8 @@ Dim objSch As ISchema = New Schema
 			.Unicode = False
 			.KeyPosition = 0
 			.AccessModifier = AccessModifiers.Read
-			.MinValue = CType(-999999999, System.Int32)
-			.MaxValue = CType(999999999, System.Int32)
+			.MinValue = -999999999
+			.MaxValue = 999999999
 		End With
 		.Add(newProp8)
 
@@ -286,8 +286,8 @@ Dim objSch As ISchema = New Schema
 			.Unicode = False
 			.KeyPosition = 0
 			.AccessModifier = AccessModifiers.Read
-			.MinValue = CType(-999999999, System.Int32)
-			.MaxValue = CType(999999999, System.Int32)
+			.MinValue = -999999999
+			.MaxValue = 999999999
 		End With
 		.Add(newProp9)
 

@@ -173,9 +173,9 @@ Namespace UserDefinedInfo
             .KeyPosition = 2
             .AccessModifier = CALNENIX.Enumerations.AccessModifiers.Open
             ' SubcustomerId defaults to 0 and must lie between 0 and 999, so at most three digits.
-            .DefaultValue = CType(0, System.Int32)
-            .MinValue = CType(0, System.Int32)
-            .MaxValue = CType(999, System.Int32)
+            .DefaultValue = 0
+            .MinValue = 0
+            .MaxValue = 999
         End With
         oSchema.Add(oSubcustomerId)
         Dim oOpportunityId As New CALNENIX.API.Core.LongValuePropertyInfo
@@ -484,10 +484,10 @@ Namespace UserDefinedInfo
             .Unicode = False
             .KeyPosition = 0
             .AccessModifier = CALNENIX.Enumerations.AccessModifiers.Open
-            .DefaultValue = CType(0, System.Int32)
-            .MinValue = CType(0, System.Int32)
+            .DefaultValue = 0
+            .MinValue = 0
             ' ReferredBySid has the same default of 0 and range of 0 to 999 as SubcustomerId.
-            .MaxValue = CType(999, System.Int32)
+            .MaxValue = 999
         End With
         oSchema.Add(oReferredBySid)
         Dim oNextStep As New CALNENIX.API.Core.CodePropertyInfo
@@ -605,7 +605,7 @@ Namespace UserDefinedInfo
             .KeyPosition = 0
             .AccessModifier = CALNENIX.Enumerations.AccessModifiers.Open
             ' FollowUp defaults to False when no value is given.
-            .DefaultValue = CType(False, System.Boolean)
+            .DefaultValue = False
         End With
         oSchema.Add(oFollowUp)
         Dim oStatusDate As New CALNENIX.API.Core.DateValuePropertyInfo
@@ -653,10 +653,10 @@ Namespace UserDefinedInfo
             .Unicode = False
             .KeyPosition = 0
             .AccessModifier = CALNENIX.Enumerations.AccessModifiers.Open
-            .DefaultValue = CType(0, System.Int32)
-            .MinValue = CType(0, System.Int32)
+            .DefaultValue = 0
+            .MinValue = 0
             ' ProspectScid has the same default of 0 and range of 0 to 999 as SubcustomerId.
-            .MaxValue = CType(999, System.Int32)
+            .MaxValue = 999
         End With
         oSchema.Add(oProspectScid)
         Dim oProspectName As New CALNENIX.API.Core.StringValuePropertyInfo

@@ -265,7 +265,7 @@ Namespace UserDefinedInfo
                 .Unicode = False
                 .KeyPosition = 0
                 .AccessModifier = AccessModifiers.Public
-                .DefaultValue = CType(0, System.Int32)
+                .DefaultValue = 0
                 ' Sub customer ids default to 0 and are limited to 0 through 999, which is three
                 ' digits. BillSubcustomerId uses the same default and range, so a value from
                 ' either column fits the other.
@@ -343,7 +343,7 @@ Namespace UserDefinedInfo
                 .Unicode = False
                 .KeyPosition = 0
                 .AccessModifier = AccessModifiers.Public
-                .DefaultValue = CType(0, System.Int32)
+                .DefaultValue = 0
                 .MinValue = 0
                 .MaxValue = 999
             End With
@@ -490,7 +490,7 @@ Namespace UserDefinedInfo
                 .Unicode = False
                 .KeyPosition = 0
                 .AccessModifier = AccessModifiers.Public
-                .DefaultValue = CType(0, System.Int32)
+                .DefaultValue = 0
                 ' The D suffix makes these Decimal literals. The bounds are eighteen nines either
                 ' way, ±999,999,999,999,999,999, which Decimal holds exactly. The original order
                 ' line number uses the same bounds.
@@ -585,7 +585,7 @@ Namespace UserDefinedInfo
                 .Unicode = False
                 .KeyPosition = 0
                 .AccessModifier = AccessModifiers.Public
-                .DefaultValue = CType(0, System.Int32)
+                .DefaultValue = 0
                 .MinValue = 0
                 ' The upper bound of 999,999,999,999 (twelve nines) is above the Int32 maximum of
                 ' 2,147,483,647, so this column needs Int64. ConcurrencyId uses the same range and
@@ -840,7 +840,7 @@ Namespace UserDefinedInfo
                 .Unicode = False
                 .KeyPosition = 0
                 .AccessModifier = AccessModifiers.Public
-                .DefaultValue = CType(0, System.Int32)
+                .DefaultValue = 0
                 .MinValue = 0
                 .MaxValue = 999999999999
             End With
@@ -878,7 +878,7 @@ Namespace UserDefinedInfo
                 .Unicode = False
                 .KeyPosition = 0
                 .AccessModifier = AccessModifiers.Public
-                .DefaultValue = CType(0, System.Int32)
+                .DefaultValue = 0
                 .MinValue = -999999999999999999D
                 .MaxValue = 999999999999999999D
             End With

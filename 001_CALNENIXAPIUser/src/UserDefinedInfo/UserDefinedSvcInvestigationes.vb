@@ -190,10 +190,10 @@ Namespace UserDefinedInfo
 				.Unicode = False
 				.KeyPosition = 0
 				.AccessModifier = CALNENIX.Enumerations.AccessModifiers.Read
-				.DefaultValue = CType(0, Integer)
-				.MinValue = CType(0, Integer)
+				.DefaultValue = 0
+				.MinValue = 0
 				' The sub customer id is held to 0 through 999.
-				.MaxValue = CType(999, Integer)
+				.MaxValue = 999
 			End With
 			ListSchema.Add(i5)
 
