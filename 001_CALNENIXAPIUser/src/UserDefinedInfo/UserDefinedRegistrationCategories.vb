@@ -224,8 +224,7 @@ Namespace UserDefinedInfo
         .Unicode = False
         .KeyPosition = 0
         .AccessModifier = AccessModifiers.Protected
-        ' CBool(0) is False, so new rows start with the flag off.
-        .DefaultValue = CBool(0)
+        .DefaultValue = False
       End With
       Schema.Add(ManualFlagInfo)
 
