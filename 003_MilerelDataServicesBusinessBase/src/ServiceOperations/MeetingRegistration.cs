@@ -87,7 +87,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                 IWebShoppingCartItems oRetCartItems = ReturnCartObject(oInput);
 
                 AddModOperHelper.SetAddModOper(oRetCartItems, oInput);
-                //MR-68275 - Need to check only if something is right in the cart
+                //Need to check only if something is right in the cart
                 if (oRetCartItems.IsDirty)
                 {
                     _logger.Trace("In MeetingRegistration.DoProcess --> Before Checking if only a badge has been added");
@@ -159,7 +159,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
             return 0;
         }
 
-        // MR-68275 - Check cartitem save is necessary in registration process.
+        // Check cartitem save is necessary in registration process.
         // This is required because incrementing the badge count was dirtying the 
         // cart save.
         private static bool IsCartItemSaveRequired(IWebShoppingCartItems oCartItems, MeetingRegistrationOutput output, MeetingRegistrationInput input)
@@ -223,7 +223,6 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
 
         /// <summary>
         /// Helper method to clean up lingering entries from the Shpping Cart, in the event that the workflow autostart fails
-        /// Issue #10357-BGC W2.5-Messaging; Unable to add only the majors to the profile.
         /// </summary>
         /// <param name="cartItemId">The actual item which the workflow generated</param>
         /// <param name="MCID">The master customer id of the logged in user</param>
@@ -496,7 +495,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                 // Add Meeting Badge Information - Only for parent Product
                 foreach (var badgeinfo in lproduct.MeetingBadges)
                 {
-                    // BGC: MR-50569: Only for newly added Badges
+                    // Only for newly added Badges
                     if (badgeinfo.BadgeSequenceNumber.GetValueOrDefault(0) == 0)
                     {
                         oShoppingCartBadge = oShoppingCartItem.ShoppingCartBadges.AddNew();
@@ -534,7 +533,6 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                 foreach (var SubProductInfo in lproduct.SubProducts)
                 {
                     oShoppingCartItem = pShoppingCartItems.AddNew();
-                    // Mr-437
                     oShoppingCartItem.RelatedWebShoppingCartItemId = ShoppingCartItemId;
 
 
@@ -542,7 +540,6 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                     if (!string.IsNullOrEmpty(pinput.OrderNumber))
                     {
                         _logger.Trace("Adding meeting Badge info to existing order");
-                        //MR-72749
                         //Populate Order Number and OrderLine Number for Subproducts
                         oShoppingCartItem.OrderNumber = pinput.OrderNumber;
                         if (pinput.MeetingRegistrationOrderLineNumber != null)
@@ -601,7 +598,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
 
                     foreach (var badgeinfo in SubProductInfo.SessionBadges)
                     {
-                        // BGC: MR-50569: Only for newly added Badges
+                        // Only for newly added Badges
                         if (badgeinfo.BadgeSequenceNumber.GetValueOrDefault(0) == 0)
                         {
                             oShoppingCartBadge = oShoppingCartItem.ShoppingCartBadges.AddNew();
