@@ -457,8 +457,7 @@ namespace Milerel.DataServices.EF.Model.Base.DataModel
         {
             get
             {
-                var xx = ((global::System.Data.Objects.DataClasses.IEntityWithRelationships)this).RelationshipManager.GetRelatedReference<CreateOrderOutput>("Milerel.DataServices.EF.Model.Base.DataModel.CreateOrderOutputCreateOrderVIToValidationIssue", "CreateOrderOutput").Value;
-                return xx;
+                return ((global::System.Data.Objects.DataClasses.IEntityWithRelationships)this).RelationshipManager.GetRelatedReference<CreateOrderOutput>("Milerel.DataServices.EF.Model.Base.DataModel.CreateOrderOutputCreateOrderVIToValidationIssue", "CreateOrderOutput").Value;
             }
             set
             {
@@ -496,8 +495,7 @@ namespace Milerel.DataServices.EF.Model.Base.DataModel
         {
             get
             {
-                var xx = ((global::System.Data.Objects.DataClasses.IEntityWithRelationships)this).RelationshipManager.GetRelatedReference<CustomerCreditCardOutput>("Milerel.DataServices.EF.Model.Base.DataModel.CustomerCreditCardOutputAddCustomerCreditCardVIToValidationIssue", "CustomerCreditCardOutput").Value;
-                return xx;
+                return ((global::System.Data.Objects.DataClasses.IEntityWithRelationships)this).RelationshipManager.GetRelatedReference<CustomerCreditCardOutput>("Milerel.DataServices.EF.Model.Base.DataModel.CustomerCreditCardOutputAddCustomerCreditCardVIToValidationIssue", "CustomerCreditCardOutput").Value;
             }
             set
             {
