@@ -53,9 +53,9 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                     {
                         _logger.Trace("In MeetingRegistration.DoProcess --> Before Checking if only a badge has been added");
                         //If only a badge is added to a existing order, then there is no need to call WebShoppingCartItems.Save() but just oDetailBadges.Save()
-                        bool bSaveCartItemfalg = IsCartItemSaveRequired(oCartItems, output, input);
+                        bool bSaveCartItemFlag = IsCartItemSaveRequired(oCartItems, output, input);
 
-                        if (!bSaveCartItemfalg)
+                        if (!bSaveCartItemFlag)
                         {
                             output.Result = output.Result ?? false;
                         }
@@ -130,7 +130,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
         private static bool IsCartItemSaveRequired(IWebShoppingCartItems oCartItems, Milerel.DataServices.EF.Model.OBNORA.DataModel.MeetingRegistrationOutput output, MeetingRegistrationInput input)
         {
 
-            bool _bSaveCartItemfalg = false;
+            bool _bSaveCartItemFlag = false;
             IWebShoppingCartItem oShoppingCartItem = null;
 
             IOrderDetailBadges _oBadges = (IOrderDetailBadges)Global.GetCollection(ProductHelpers.OrgId, ProductHelpers.OrgUnitId, CALNENIX.Enumerations.NamespaceEnum.OrderInfo, "OrderDetailBadges");
@@ -164,17 +164,17 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                     }
 
                 }
-                else _bSaveCartItemfalg = true;
+                else _bSaveCartItemFlag = true;
 
             }
             if (_oBadges.Count > 0)
             {
 
-                bool _bOrderDetailBadategfalg = _oBadges.Save();
+                bool _bOrderDetailBadgeFlag = _oBadges.Save();
 
-                if (!_bOrderDetailBadategfalg || _oBadges.ValidationIssues.ErrorCount() > 0)
+                if (!_bOrderDetailBadgeFlag || _oBadges.ValidationIssues.ErrorCount() > 0)
                 {
-                    _bSaveCartItemfalg = false;
+                    _bSaveCartItemFlag = false;
 
                     StringBuilder _sbValOutput = new StringBuilder();
 
@@ -188,7 +188,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                     output.Result = true;
                 
             }
-            return _bSaveCartItemfalg;
+            return _bSaveCartItemFlag;
 
         }
 
