@@ -744,7 +744,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
             bool isCustomerSaved = true;
             bool hasDuplicates = false;
             bool hasSingleDuplicate = false;
-            bool doesdDplicateHasSSO = false;
+            bool duplicateHasSSO = false;
             bool alertDuplicateCustomerToContinue = false;
 
             string emailOfDuplicate = string.Empty;
@@ -821,7 +821,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
                                         // caller point the user at that existing login.
                                         if (ssoInformation.UserExists)
                                         {
-                                            doesdDplicateHasSSO = true;
+                                            duplicateHasSSO = true;
 
                                             oCustomers[0].MasterCustomerId = splitDuplicateCustomer[0];
                                             oCustomers[0].SubCustomerId = Convert.ToInt32(splitDuplicateCustomer[1]);
@@ -859,8 +859,8 @@ namespace Milerel.DataServices.Business.Base.Helpers
                 AlertDuplicateCustomerToContinue = alertDuplicateCustomerToContinue,
                 HasDuplicates = hasDuplicates ? (bool?)hasDuplicates : null,
                 HasSingleDuplicate = hasDuplicates && hasSingleDuplicate ? (bool?)hasSingleDuplicate : null,
-                DoesDuplicateHasSSO = hasDuplicates && hasSingleDuplicate && doesdDplicateHasSSO ? (bool?)doesdDplicateHasSSO : null,
-                EmailOfDuplicateCustomer = hasDuplicates && hasSingleDuplicate && doesdDplicateHasSSO && !string.IsNullOrEmpty(emailOfDuplicate)? emailOfDuplicate : null
+                DoesDuplicateHasSSO = hasDuplicates && hasSingleDuplicate && duplicateHasSSO ? (bool?)duplicateHasSSO : null,
+                EmailOfDuplicateCustomer = hasDuplicates && hasSingleDuplicate && duplicateHasSSO && !string.IsNullOrEmpty(emailOfDuplicate)? emailOfDuplicate : null
             };
         }
         #endregion
