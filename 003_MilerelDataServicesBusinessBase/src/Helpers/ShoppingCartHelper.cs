@@ -174,7 +174,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
         internal static void setDonorIncentive(IOrderMaster master, IOrderDetail detail, DonationOrderSummaryOutput output)
         {
             //set description when there are premiums
-            string strPonationPremiumProducts = "";
+            string strDonationPremiumProducts = "";
             string strTotalMarketFairValue = "";
             decimal curr = 0;
             if ((detail.Appeal != null) && detail.AppealInfo != null)
@@ -186,20 +186,20 @@ namespace Milerel.DataServices.Business.Base.Helpers
                         IFundRaisingAppealPremium pDetail = detail.AppealInfo.Premiums.Cast<IFundRaisingAppealPremium>().Where(premium => premium.ProductId == subdetail.ProductId).FirstOrDefault();
                         if (pDetail != null)
                         {
-                            if (strPonationPremiumProducts == "")
-                                strPonationPremiumProducts = pDetail.ProductShortName;
+                            if (strDonationPremiumProducts == "")
+                                strDonationPremiumProducts = pDetail.ProductShortName;
                             else
                             {
-                                strPonationPremiumProducts = strPonationPremiumProducts + ", " + pDetail.ProductShortName;
+                                strDonationPremiumProducts = strDonationPremiumProducts + ", " + pDetail.ProductShortName;
                             }
                             curr = curr + pDetail.FairMarketValue;
                         }
                     }
                 }
             }
-            if (strPonationPremiumProducts != "")
+            if (strDonationPremiumProducts != "")
             {
-                output.DonorPremiumProducts = strPonationPremiumProducts;
+                output.DonorPremiumProducts = strDonationPremiumProducts;
                 output.TotalMarketFairValue = curr;
             }
         }
