@@ -52,7 +52,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
             if (pAppImages.Count == 1)
             {
                 //Delete the imageId from the customer owner
-                pCustomer.SourceRow["IMAGE_ID"] = (object)System.DBNull.Value;
+                pCustomer.SourceRow["IMAGE_ID"] = System.DBNull.Value;
                 AddModOperHelper.SetAddModOper(pCustomers, entity);
                 // The results are combined with &=, so any failed save makes the output false.
                 // Later steps still run after a failure.

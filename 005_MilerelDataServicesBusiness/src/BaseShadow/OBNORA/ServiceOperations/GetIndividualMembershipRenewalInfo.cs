@@ -717,13 +717,13 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
             if (amountValue < 0)
             {
                 result = string.Format("({0}{1})",
-                      (object)prefix,
+                      prefix,
                        (amountValue * -1).ToString(string.Format("n{0}", precision)));
             }
             else
             {
                 result = string.Format("{0}{1}",
-                      (object)prefix,
+                      prefix,
                       (amountValue).ToString(string.Format("n{0}", precision)));
             }
             // The suffix goes after any closing parenthesis, separated by one space.

@@ -24,7 +24,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
         {
 
                 _logger.Trace("CommitMeetingRegistrationChangesToCart called");
-                MeetingRegistrationInput input = (MeetingRegistrationInput)(object)o;
+                MeetingRegistrationInput input = (MeetingRegistrationInput)o;
                 Milerel.DataServices.EF.Model.OBNORA.DataModel.MeetingRegistrationOutput output = new Milerel.DataServices.EF.Model.OBNORA.DataModel.MeetingRegistrationOutput();
                 output.Result = false;
                 output.Message = string.Empty;
@@ -36,7 +36,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                     {
                         GetRelatedProductDetails GetProdRelations = new GetRelatedProductDetails();
                         ProductRelationsInput inpobj = new ProductRelationsInput() { BaseCurrency = "USD", ProductId = input.MtgProductList.ElementAt(0).ProductId, RateStructures = input.MtgProductList.ElementAt(0).RateStructure };
-                        var productRelations = GetProdRelations.DoProcess(StateMgr, ((object)inpobj).ToSerializedXml().ToBusinessEntity<ProductRelationsInput>(SourceFormatEnum.XML)).As<ProductRelationsOutput>();
+                        var productRelations = GetProdRelations.DoProcess(StateMgr, inpobj.ToSerializedXml().ToBusinessEntity<ProductRelationsInput>(SourceFormatEnum.XML)).As<ProductRelationsOutput>();
                         sRelatedProductList = string.Join(",", productRelations.RelatedProducts.Select(t => t.RelatedProductId));
                     }
                     // For an existing order, this method cleans up the order of the existing item if the member remarket after ordering the items.  This handles a case where an upsell is on the registration

@@ -99,7 +99,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                  // Every failure is logged with the serialized input and then rethrown as a
                  // service exception that carries the full exception text.
                  _logger.ErrorException(string.Format("{0} Exception Occured in 'MobileGetMeetingSessionList' Service Operation{0}============================= The error description is :", Environment.NewLine), ex);
-                _logger.Error(string.Format("{0} Input Parameters for 'MobileGetMeetingSessionList' Service Operation are :{0}============================={0}{1}", Environment.NewLine, ((object)input).ToSerializedXml()));
+                _logger.Error(string.Format("{0} Input Parameters for 'MobileGetMeetingSessionList' Service Operation are :{0}============================={0}{1}", Environment.NewLine, input.ToSerializedXml()));
                 throw ValidationHelpers.CreateException(ex.ToString());
             }
             #endregion

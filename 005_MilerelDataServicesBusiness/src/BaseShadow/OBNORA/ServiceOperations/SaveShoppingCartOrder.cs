@@ -29,7 +29,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
         string _segmentQualifier2 = string.Empty;
         public BusinessEntity DoProcess(IBocStateProvider StateMgr, BusinessEntity o)
         {
-            SaveShoppingCartOrderInput input = (SaveShoppingCartOrderInput)(object)o;
+            SaveShoppingCartOrderInput input = (SaveShoppingCartOrderInput)o;
 
             CreateOrderOutput output = new CreateOrderOutput();
 
