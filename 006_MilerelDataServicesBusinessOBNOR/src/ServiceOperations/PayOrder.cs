@@ -322,7 +322,7 @@ namespace Milerel.DataServices.Business.OBNORA.ServiceOperations
                         payOrderInput.AddedOrModifiedBy = "CLICK_TO_PAY";
                     }
 
-                    receipts.SetAddModOper((BusinessEntity)payOrderInput);
+                    receipts.SetAddModOper(payOrderInput);
                     // set operator name and then authorize payment
                     saveToAuthIsSuccess = ShoppingCartHelper.authorizeReceipt(receipts, true, (payOrderInput.RememberCard.HasValue && payOrderInput.RememberCard.GetValueOrDefault() == true), null);
                 }

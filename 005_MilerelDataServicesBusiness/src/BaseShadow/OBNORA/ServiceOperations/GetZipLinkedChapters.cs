@@ -50,7 +50,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                 throw ValidationHelpers.CreateException("Error encountered while fetching Zip Linked Chapters." + e.ToString());
             }
 
-            return zipLinkedChaptersOutputLists as BusinessEntity;
+            return zipLinkedChaptersOutputLists;
         }
 
         private void PopulateZipLinkedChapters(GetZipLinkedChaptersInput input, GetZipLinkedChaptersOutputList output)

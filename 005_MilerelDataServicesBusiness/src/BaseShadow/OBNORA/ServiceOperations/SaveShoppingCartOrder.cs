@@ -67,7 +67,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                         _logger.Debug("setting validation issue responses");
                         ValidationHelpers.SetResponses(master.ValidationIssues, input.SaveShoppingCartOrderVIResponses);
 
-                        AddModOperHelper.SetAddModOper(masters, (BusinessEntity)input);
+                        AddModOperHelper.SetAddModOper(masters, input);
 
                         // Validate runs after the responses are applied, because a response may
                         // delete order lines. Later steps need to see the remaining lines.
@@ -174,7 +174,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                         {
                             saveOrderToSessionStateAndReturnValidationIssues(masters, input.OrderSessionStateKey, StateMgr, output);
 
-                            return (BusinessEntity)output;
+                            return output;
                         }
 
                         //if total balance is not null, then process the receipt and go for adjustments even if there are validation issues. 
