@@ -653,7 +653,7 @@ namespace Milerel.DataServices.EF.Model.Base.DataModel
         {
             get
             {
-                return ((EntityReference<WebCusSegments>)((IEntityWithRelationships)this).RelationshipManager.GetRelatedReference<WebCusSegments>("Milerel.DataServices.EF.Model.Base.DataModel.WebCusSegmentsSegmentsToWebCusSegment", "WebCusSegments")).Value;
+                return ((IEntityWithRelationships)this).RelationshipManager.GetRelatedReference<WebCusSegments>("Milerel.DataServices.EF.Model.Base.DataModel.WebCusSegmentsSegmentsToWebCusSegment", "WebCusSegments").Value;
             }
             set
             {
