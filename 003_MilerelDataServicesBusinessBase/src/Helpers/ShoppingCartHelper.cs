@@ -496,7 +496,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
                     foreach (ICustomerRelationship empls in master.ShipToCustomer.LiveRelationships.Cast<ICustomerRelationship>().Where(em => em.RelationshipTypeString == "Employment" && em.ReciprocalCode.Code == "Employer").ToList())
                     {
                         EmployerDetail empl = new EmployerDetail();
-                        empl.MasterCustomerId = (string)empls.RelatedMasterCustomerId;
+                        empl.MasterCustomerId = empls.RelatedMasterCustomerId;
                         empl.SubCustomerId = ModExtensions.GetNullAsZero(empls.RelatedSubCustomerId);
                         empl.EmployerName = empls.RelatedName;
                         empl.BeginDate = empls.BeginDate;
