@@ -13,6 +13,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
     using System.Data;
     using System.Data.Objects.DataClasses;
     using System.Linq;
+    using System.Net;
     using CALNENIX;
     using CALNENIX.API.ApplicationInfo;
     using CALNENIX.API.Base.OrderInfo;
@@ -695,7 +696,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
                     data = GetNewListingItem(webProductInfo.ProductId, webProductInfo.ProductTypeCodeString, requestedCurrencyCode, rateStructures);
 
                     // Init minimum
-                    data.OperationResult = 200;
+                    data.OperationResult = (int)HttpStatusCode.OK;
                     data.ProductCode = webProductInfo.ProductCode;
                     data.ParentProduct = webProductInfo.ParentProduct;
                     data.ProductName = webProductInfo.ShortName;
@@ -882,7 +883,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
 
                 data = new ProductListingDetailOutput
                 {
-                    OperationResult = !redirectId.HasValue ? 404 : 301,
+                    OperationResult = !redirectId.HasValue ? (int)HttpStatusCode.NotFound : (int)HttpStatusCode.MovedPermanently,
                     RedirectProductID = redirectId.HasValue ? (int?)redirectId : null
 
                 };

@@ -6,6 +6,7 @@ using Milerel.DataServices.EF.Model.Base.DataModel;
 using Milerel.Logging.Facade;
 using Milerel.Persistence;
 using CALNENIX.API.ProductInfo;
+using System.Net;
 
 namespace Milerel.DataServices.Business.Base.ServiceOperations
 {
@@ -46,7 +47,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                 input.ProductID.Value);
 
             //redirect
-            if (bo != null && bo.OperationResult == 301)
+            if (bo != null && bo.OperationResult == (int)HttpStatusCode.MovedPermanently)
             {
                 // Throws if the 301 result carries no redirect product id.
                 int productRedirect = bo.RedirectProductID.Value;
@@ -67,7 +68,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                     input.ProductID.Value);
 
                 //the redirect should be a session and existed
-                if (bo.OperationResult != 200)
+                if (bo.OperationResult != (int)HttpStatusCode.OK)
                 {
                     // Only one hop is followed: a redirect whose target does not answer 200
                     // (including another 301) is rejected.
@@ -76,7 +77,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
 
                 // The caller still sees 301 and the target id, so it can tell that the detail came
                 // from a redirect.
-                bo.OperationResult = 301;  
+                bo.OperationResult = (int)HttpStatusCode.MovedPermanently;  
                 bo.RedirectProductID = productRedirect;
             }
                

@@ -8,6 +8,7 @@ using CALNENIX.DataAccess;
 using CALNENIX.DbUtility;
 using CALNENIX.Interfaces;
 using CALNENIX.SqlObjects;
+using System.Net;
 namespace Milerel.DataServices.Business.Base.ServiceOperations
 {
     /// <summary>
@@ -28,16 +29,16 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
 
             oOutput = ProductHelpers.GenerateProductListingDetail(input.ProductId, rateStructure, currencyCode);
 
-            if (oOutput != null && oOutput.OperationResult == 301)
+            if (oOutput != null && oOutput.OperationResult == (int)HttpStatusCode.MovedPermanently)
             {
                 //Product has redirection URL
                 int productId = oOutput.RedirectProductID.Value;
                 oOutput = ProductHelpers.GenerateProductListingDetail(productId, rateStructure, currencyCode);
-                if (oOutput.OperationResult != 200)
+                if (oOutput.OperationResult != (int)HttpStatusCode.OK)
                 {
                     throw new BusinessException("Invalid redirect setup");
                 }
-                oOutput.OperationResult = 301;
+                oOutput.OperationResult = (int)HttpStatusCode.MovedPermanently;
                 oOutput.RedirectProductID = productId;
             }
             return oOutput;

@@ -16,6 +16,7 @@ using Milerel.DataServices.Business.Base.Helpers;
 using Milerel.DataServices.EF.Model.OBNORA.DataModel;
 using Milerel.DataServices.Common.Exceptions;
 using System.Data.Objects.DataClasses;
+using System.Net;
 using Milerel.Logging;
 using Milerel.DataServices.Caching;
 
@@ -722,7 +723,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
                     detailOutput = new GetMeetingDetailOutput();
                     // OperationResult uses HTTP-style codes: 200 found, 301 redirect, 404 not
                     // found.
-                    detailOutput.OperationResult = 200;
+                    detailOutput.OperationResult = (int)HttpStatusCode.OK;
                     detailOutput.ProductID = Convert.ToInt64(row["PRODUCT_ID"]);
                     detailOutput.ProductCode = row["PRODUCT_CODE"].GetNullAsEmptyString();
                     detailOutput.ProductName = row["PRODUCT_NAME"].GetNullAsEmptyString();
@@ -857,7 +858,7 @@ namespace Milerel.DataServices.Business.Base.Helpers
                     var productId301 = ProductHelpers.Get301RelatedProductId(productId);
                     detailOutput = new GetMeetingDetailOutput()
                     {
-                        OperationResult = productId301 == null ? 404 : 301,
+                        OperationResult = productId301 == null ? (int)HttpStatusCode.NotFound : (int)HttpStatusCode.MovedPermanently,
                         RedirectProductID = (int?)productId301,
                         ProductID = productId                            
                     };

@@ -1,6 +1,7 @@
 namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
 {
     using System.Data.Objects.DataClasses;
+    using System.Net;
     using Milerel.DataServices.Common.Exceptions;
     using Milerel.DataServices.Common;
     using Milerel.DataServices.Common.Interfaces;
@@ -39,7 +40,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
 
             // A result of 301 means the product redirects to another one; the lookup is repeated
             // once for the target product.
-            if (getMeetingDetailoutput != null && getMeetingDetailoutput.OperationResult == 301)
+            if (getMeetingDetailoutput != null && getMeetingDetailoutput.OperationResult == (int)HttpStatusCode.MovedPermanently)
             {
                 // The redirect target is cast to int here and widened back to long below, so an id
                 // above int range would overflow.
@@ -50,7 +51,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                 getMeetingDetailoutput = MeetingHelper.GetMeetingDetailInformation(new QueryRequest(spreq), getMeetingDetailInput.RateStructures, getMeetingDetailInput.CurrencyCode, (long)getMeetingDetailInput.ProductID);
                 // The redirect target must itself resolve with 200; a chained redirect or missing
                 // result is treated as bad setup rather than followed again.
-                if (getMeetingDetailoutput.OperationResult == null || getMeetingDetailoutput.OperationResult != 200)
+                if (getMeetingDetailoutput.OperationResult == null || getMeetingDetailoutput.OperationResult != (int)HttpStatusCode.OK)
                 {
                     throw new BusinessException("Invalid redirect setup");
                 }
@@ -58,7 +59,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                 {
                     // The successful target's data is returned but marked 301 with the target id,
                     // so the caller can still tell a redirect happened.
-                    getMeetingDetailoutput.OperationResult = 301;
+                    getMeetingDetailoutput.OperationResult = (int)HttpStatusCode.MovedPermanently;
                     getMeetingDetailoutput.RedirectProductID = redirectProductId;
                 }
             }

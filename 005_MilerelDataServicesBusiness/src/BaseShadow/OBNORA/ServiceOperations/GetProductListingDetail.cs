@@ -6,6 +6,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
     using Milerel.DataServices.EF.Model.OBNORA.DataModel;
     using ProductListingDetailOutput = Milerel.DataServices.EF.Model.Base.DataModel.ProductListingDetailOutput; // 003's helpers answer with the Base model's entity
     using Persistence;
+    using System.Net;
 
     internal class GetProductListingDetail : IServiceOperationManager
     {
@@ -45,20 +46,20 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
             if (result != null)
             {
                 //Check if redirect is available
-                if (result.OperationResult == 301)
+                if (result.OperationResult == (int)HttpStatusCode.MovedPermanently)
                 {
                     var redirectProductId = result.RedirectProductID.Value;
 
                     //Get redirected product information
                     result = ProductHelpers.GenerateProductListingDetail(redirectProductId, rateStructures, currencyCode);
 
-                    if (result.OperationResult != 200)
+                    if (result.OperationResult != (int)HttpStatusCode.OK)
                     {
                         throw new BusinessException("Invalid redirect setup");
                     }
 
                     //Update result message
-                    result.OperationResult = 301;
+                    result.OperationResult = (int)HttpStatusCode.MovedPermanently;
                     result.RedirectProductID = redirectProductId;
                 }
 
