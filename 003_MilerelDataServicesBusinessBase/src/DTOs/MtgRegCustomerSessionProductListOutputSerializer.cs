@@ -46,7 +46,7 @@ namespace Milerel.DataServices.Business.Base.DTOs
         }
 
 
-        private XElement ConvertPriteTimeToXElement(PriceItem item)
+        private XElement ConvertPriceItemToXElement(PriceItem item)
         {
 
             var el = new XElement("PriceItem",
@@ -69,7 +69,7 @@ namespace Milerel.DataServices.Business.Base.DTOs
         {
             foreach (var priceItem in sessionIdToPriceItems[productId])
             {
-                element.Add(ConvertPriteTimeToXElement(priceItem));
+                element.Add(ConvertPriceItemToXElement(priceItem));
             }
         }
 
