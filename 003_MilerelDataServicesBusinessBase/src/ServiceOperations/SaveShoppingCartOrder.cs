@@ -380,11 +380,11 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
 
                 // Transactions for bill-me lines are taken off the receipt so only the charged
                 // lines are paid; the loop runs backwards so RemoveAt does not skip entries.
-                foreach (IOrderDetail orderRERmv in master.Details.Cast<IOrderDetail>().Where(RemoveRERmv => RemoveRERmv.IsBillMe).ToList())
+                foreach (IOrderDetail detail in master.Details.Cast<IOrderDetail>().Where(detail => detail.IsBillMe).ToList())
                 {
                     for (int i = receipt.Transactions.Count - 1; (i >= 0); i--)
                     {
-                        if ((orderRERmv.OrderNumber == receipt.Transactions[i].OrderNumber) && (orderRERmv.OrderLineNumber == receipt.Transactions[i].OrderLineNumber))
+                        if ((detail.OrderNumber == receipt.Transactions[i].OrderNumber) && (detail.OrderLineNumber == receipt.Transactions[i].OrderLineNumber))
                         {
                             receipt.Transactions.RemoveAt(i);
                         }
