@@ -116,7 +116,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
             List<MobileICalendar1> lstMobileICal = new List<MobileICalendar1>();
             List<MobileIEvents1> lstIevents = new List<MobileIEvents1>();
             MobileIEvents1 iEvent = null;
-            MobileIEvents1 tskCheckifExists = null;
+            MobileIEvents1 existingEvent = null;
             MobileMeetingTopic1 iTopic = null;
             MobileMeetingLocationList1 iLocation = null;
             MobilePersonalAppointment1 iPersonalApt = null;
@@ -337,8 +337,8 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                 }
                 // Only the first event with a given product id is added to the list, and any later
                 // row with the same id is dropped.
-                tskCheckifExists = lstIevents.Where(c => c.ProductID == iEvent.ProductID).FirstOrDefault();
-                if (tskCheckifExists == null)
+                existingEvent = lstIevents.Where(c => c.ProductID == iEvent.ProductID).FirstOrDefault();
+                if (existingEvent == null)
                 {
                     lstIevents.Add(iEvent);
                 }
