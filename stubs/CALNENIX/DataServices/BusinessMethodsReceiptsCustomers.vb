@@ -109,7 +109,7 @@ Namespace CALNENIX.StandIn
         ''' <summary>A new receipt paying the first order of the collection: its bill-to customer, the amount,
         ''' receipt type, currency and card number given.</summary>
         Public Sub ARReceipts_CreateReceiptForUnsavedOrder(ByVal receipts As BusinessObjectCollection, ByVal orders As API.OrderInfo.IOrderMasters, ByVal receiptType As String, ByVal amount As Decimal,
-                                                          ByVal f1 As Boolean, ByVal f2 As Boolean, ByVal f3 As Boolean, ByVal profileId As Long, Optional ByVal currencyCode As String = Nothing, Optional ByVal cardNumber As String = Nothing)
+                                                          ByVal applyTransactions As Boolean, ByVal isManualReceipt As Boolean, ByVal useCreditCardOfRecord As Boolean, ByVal profileId As Long, Optional ByVal currencyCode As String = Nothing, Optional ByVal cardNumber As String = Nothing)
             Dim r As IBusinessObject = AddNew(receipts)
             If orders IsNot Nothing AndAlso orders.Count > 0 Then
                 Dim om As IBusinessObject = orders(0)
@@ -210,7 +210,7 @@ Namespace CALNENIX.StandIn
 
         ''' <summary>The line's card information takes the customer's card of record of this profile (the
         ''' customer of the information, else the bill-to customer of its order).</summary>
-        Public Sub OrderDetailCCInfo_RetrieveCreditCardOfRecord(ByVal info As Object, ByVal profileId As Long, ByVal receiptType As String, Optional ByVal other As Object = Nothing)
+        Public Sub OrderDetailCCInfo_RetrieveCreditCardOfRecord(ByVal info As Object, ByVal profileId As Long, ByVal receiptType As String, Optional ByVal batchId As Object = Nothing)
             Dim bo As BusinessObject = TryCast(info, BusinessObject)
             If bo Is Nothing Then Return
             Dim order As DataRow = FirstRow("OrderMasters", "OrderNumber", Value(Of String)(bo, "OrderNumber"))
