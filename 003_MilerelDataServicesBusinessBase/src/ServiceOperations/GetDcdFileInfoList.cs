@@ -29,7 +29,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
         public BusinessEntity DoProcess(IBocStateProvider provider, BusinessEntity entity)
         {
             var data = (GetDcdFileInfoListInput)entity;
-            var dcdOrderDetails = (IOrderDetailECDInfoList)CALNENIX.Global.GetCollection(ProductHelpers.OrgId, ProductHelpers.OrgUnitId, NamespaceEnum.OrderMaintenance, "OrderDetailECDInfoList");
+            var dcdOrderDetails = (IOrderDetailECDInfoList)CALNENIX.Global.GetCollection(ProductHelpers.OrgId, ProductHelpers.OrgUnitId, NamespaceEnum.OrderInfo, "OrderDetailECDInfoList");
 
             var searchObject = new SearchObject(ProductHelpers.OrgId, ProductHelpers.OrgUnitId)
             {
