@@ -43,7 +43,7 @@ namespace Milerel.DataServices.EF.Model.Base.DataModel
         /// <param name="PreferredCommunicationMethodCode">Initial value of the PreferredCommunicationMethodCode property.</param>
         /// <param name="ProductId">Initial value of the ProductId property.</param>
         /// <param name="SubCustomerId">Initial value of the SubCustomerId property.</param>
-        public static CusOptInOption CreateCusOptInOption(global::System.String EntityGUID, global::System.Int64 CustomerOptInId, global::System.String AddedBy, global::System.String ChangedBy, global::System.DateTime AddedOn, global::System.String AddressUseCode, global::System.DateTime ChangedOn, global::System.String Comments, global::System.String CommunicationChoiceCode, global::System.Int64 ConcurrencyId, global::System.String EmailFaxUseCode, global::System.String MasterCustomerId, global::System.DateTime OptedInDate, global::System.Boolean OptedInFlag, global::System.DateTime OptedOutDate, global::System.DateTime OptInExpirationDate, global::System.String OptionDescription, global::System.String OptionShortName, global::System.String OptionShortSubName, global::System.String OptionTypeCode, global::System.String OptOutReasonCode, global::System.String OrganizationId, global::System.String OrganizationUnitId, global::System.Int64 PreferredAddressId, global::System.String PreferredAddressTypeCode, global::System.Int64 PreferredCommunicatinSeq, global::System.String PreferredCommunicationMethodCode, global::System.Int64 ProductId, global::System.Int32 SubCustomerId) {
+        public static CusOptInOption CreateCusOptInOption(global::System.String EntityGUID, global::System.Int64 CustomerOptInId, global::System.String AddedBy, global::System.String ChangedBy, global::System.DateTime AddedOn, global::System.String AddressUseCode, global::System.DateTime ChangedOn, global::System.String Comments, global::System.String CommunicationChoiceCode, global::System.Int64 ConcurrencyId, global::System.String EmailFaxUseCode, global::System.String MasterCustomerId, global::System.DateTime OptedInDate, global::System.Boolean OptedInFlag, global::System.Nullable<global::System.DateTime> OptedOutDate, global::System.DateTime OptInExpirationDate, global::System.String OptionDescription, global::System.String OptionShortName, global::System.String OptionShortSubName, global::System.String OptionTypeCode, global::System.String OptOutReasonCode, global::System.String OrganizationId, global::System.String OrganizationUnitId, global::System.Int64 PreferredAddressId, global::System.String PreferredAddressTypeCode, global::System.Int64 PreferredCommunicatinSeq, global::System.String PreferredCommunicationMethodCode, global::System.Int64 ProductId, global::System.Int32 SubCustomerId) {
             // The factory goes through the public setters rather than the fields, so every value
             // it sets raises the same change notifications as a later edit would. Moving these
             // assignments onto the backing fields would skip those notifications for new objects.
@@ -74,9 +74,9 @@ namespace Milerel.DataServices.EF.Model.Base.DataModel
             // OptedInFlag is a plain bool in the factory and a nullable bool on the property.
             // After this call it is true or false, never null, until a setter clears it.
             cusOptInOption.OptedInFlag = OptedInFlag;
-            // OptedInDate, OptedOutDate and OptInExpirationDate are all required here, so a caller
-            // must supply every date even when only one side of the opt-in applies. The code does
-            // not check how the three dates relate to each other or to OptedInFlag.
+            // OptedInDate and OptInExpirationDate are required here; OptedOutDate may be null, as
+            // on an option never opted out. The code does not check how the three dates relate to
+            // each other or to OptedInFlag.
             cusOptInOption.OptedOutDate = OptedOutDate;
             cusOptInOption.OptInExpirationDate = OptInExpirationDate;
             cusOptInOption.OptionDescription = OptionDescription;

@@ -35,12 +35,12 @@ namespace Milerel.DataServices.EF.Model.OBNORA.DataModel
         /// <param name="ProformaExistsFlag">Initial value of the ProformaExistsFlag property.</param>
         /// <param name="ShortName">Initial value of the ShortName property.</param>
         /// <param name="Subsystem">Initial value of the Subsystem property.</param>
-        public static CusSubscriptionInfo CreateCusSubscriptionInfo(global::System.String OrderNumber, global::System.Decimal OrderLineNumber, global::System.String ShipMasterCustomerId, global::System.Int32 ShipSubCustomerId, global::System.Int64 SubProductId, global::System.Boolean AlternateProductExistsFlag, global::System.DateTime CycleBeginDate, global::System.DateTime CycleEndDate, global::System.String DigitalDeliveryEmail, global::System.Boolean DigitalEditionFlag, global::System.String FulfillStatusCodeString, global::System.String LineStatusCodeString, global::System.DateTime OptedOutDate, global::System.String OrganizationId, global::System.String OrganizationUnitId, global::System.Boolean PrintEditionFlag, global::System.Int64 ProductId, global::System.Boolean ProformaExistsFlag, global::System.String ShortName, global::System.String Subsystem)
+        public static CusSubscriptionInfo CreateCusSubscriptionInfo(global::System.String OrderNumber, global::System.Decimal OrderLineNumber, global::System.String ShipMasterCustomerId, global::System.Int32 ShipSubCustomerId, global::System.Int64 SubProductId, global::System.Boolean AlternateProductExistsFlag, global::System.DateTime CycleBeginDate, global::System.DateTime CycleEndDate, global::System.String DigitalDeliveryEmail, global::System.Boolean DigitalEditionFlag, global::System.String FulfillStatusCodeString, global::System.String LineStatusCodeString, global::System.Nullable<global::System.DateTime> OptedOutDate, global::System.String OrganizationId, global::System.String OrganizationUnitId, global::System.Boolean PrintEditionFlag, global::System.Int64 ProductId, global::System.Boolean ProformaExistsFlag, global::System.String ShortName, global::System.String Subsystem)
         {
-            // The factory takes non-nullable values for every property, so a caller cannot leave a
-            // nullable column such as OptedOutDate or ProductId unset here; each value passes
-            // through its property setter, so change reporting and null checks apply from the
-            // first assignment.
+            // The factory takes non-nullable values for every property but OptedOutDate, so a
+            // caller cannot leave a nullable column such as ProductId unset here, while a
+            // subscription never opted out passes null; each value passes through its property
+            // setter, so change reporting and null checks apply from the first assignment.
             CusSubscriptionInfo cusSubscriptionInfo = new CusSubscriptionInfo();
             // Assigning through the setters on a fresh object still raises the changing and
             // changed hooks for each value that differs from the field default.
