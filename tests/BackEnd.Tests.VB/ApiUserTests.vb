@@ -136,6 +136,12 @@ Public Class ApiUserTests
     End Sub
 
     <Fact>
+    Public Sub OpportunityPriority_OffersThePriorityCodes_NotThePhases()
+        Dim run = Host("IUserDefinedOpportunities", "add", "codes", "0", "Priority")
+        Assert.Equal({"codes: Priority (now ''), 2 valid", "  HIGH - High", "  LOW - Low"}, run.Where(Function(l) l.StartsWith("codes") OrElse l.StartsWith("  ")).ToArray())
+    End Sub
+
+    <Fact>
     Public Sub Item_OutOfRangeIndex_IsNothing_AndTheHostSaysSo()
         Dim ex = Assert.Throws(Of ArgumentException)(Sub() Host("IUserDefinedCourseSubCategories", "fill", "CourseCode=C100", "set", "9", "ChangedBy=T"))
         Assert.Equal("no row 9 (the list has 2)", ex.Message)

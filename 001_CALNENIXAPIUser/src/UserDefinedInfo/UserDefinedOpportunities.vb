@@ -761,7 +761,7 @@ Namespace UserDefinedInfo
             .KeyPosition = 0
             .AccessModifier = CALNENIX.Enumerations.AccessModifiers.Open
             .Parameters.Add(New CALNENIX.API.Core.CodeParameter("Subsystem", "USR"))
-            .Parameters.Add(New CALNENIX.API.Core.CodeParameter("Type", "OPP PHASES"))
+            .Parameters.Add(New CALNENIX.API.Core.CodeParameter("Type", "OPP PRIORITY"))
         End With
         oSchema.Add(oPriority)
         Dim oOrderNumber As New CALNENIX.API.Core.StringValuePropertyInfo
