@@ -133,16 +133,16 @@ namespace Milerel.DataServices.Business.Base.Helpers
                             {
                                 foreach (CALNENIX.API.Core.Validation.IssueResponse response in issue.Responses)
                                 {
-                                    // Only the first response with a non-empty value is compared;
-                                    // the loop stops there whether or not it matched the default.
+                                    // Each response with a non-empty value is compared in turn;
+                                    // the loop stops at the first one that matches the default.
                                     if (!String.IsNullOrEmpty(response.Value) && !string.IsNullOrEmpty(modelIssue.DefaultResponse))
                                     {
                                         if (response.Value.ToLower() == modelIssue.DefaultResponse.ToLower())
                                         {
                                             issue.Responses.SelectedResponse = response;
                                             respondedIssues = respondedIssues + 1;
+                                            break;
                                         }
-                                        break;
                                     }
                                 }
                             }
