@@ -201,6 +201,7 @@ namespace BackEnd.Tests
             input.ConfirmOrder = true;
             var ex = Assert.Throws<BusinessException>(() => Program.Run("MobileApplyPaymentAndSaveOrder", input));
             Assert.Contains("Credit Card Authorization Failed", ex.Message);
+            Assert.Equal("C", CALNENIX.StandIn.Database.Data.Tables["OrderMasters"].Select("", "OrderNumber DESC").First()["OrderStatusCode"]);
 
             CardProcessor.Approve = true;
             var paid = (MobileApplyPaymentAndSaveOrderOutput)Program.Run("MobileApplyPaymentAndSaveOrder", input);

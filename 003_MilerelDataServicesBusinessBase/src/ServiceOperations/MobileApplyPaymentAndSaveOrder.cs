@@ -368,6 +368,8 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                                 if (newReceiptCollection.ValidationIssues[0].Key.Contains("CreditCardAuthorizationFailedIssue"))
                                 {
                                     _logger.Debug($"Cannot process order. Credit Card Authorization Failed. ({ ValidationHelpers.GetValidationMessage(newReceiptCollection.ValidationIssues) })");
+                                    newOrderMasters[0].CancelOrder(0);
+                                    ((IBusinessObjectCollection)newOrderMasters).Save();
                                     throw new Milerel.DataServices.Common.Exceptions.BusinessException("Cannot process order. Credit Card Authorization Failed.");
                                 }
                             }
@@ -376,6 +378,8 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
                             if (newReceiptCollection.ValidationIssues.Count > 0)
                             {
                                 _logger.Debug($"Cannot process order at this time. ({ ValidationHelpers.GetValidationMessage(newReceiptCollection.ValidationIssues) })");
+                                newOrderMasters[0].CancelOrder(0);
+                                ((IBusinessObjectCollection)newOrderMasters).Save();
                                 throw new Milerel.DataServices.Common.Exceptions.BusinessException("Cannot process order at this time.");
                             }
 

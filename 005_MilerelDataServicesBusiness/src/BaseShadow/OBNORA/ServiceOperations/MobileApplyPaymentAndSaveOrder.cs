@@ -380,6 +380,8 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                                 if (receipts.ValidationIssues[0].Key.Contains("CreditCardAuthorizationFailedIssue"))
                                 {
                                     _logger.Debug(string.Format("Cannot process order. Credit Card Authorization Failed. ({0})", ValidationHelpers.GetValidationMessage(receipts.ValidationIssues)));
+                                    newOrderMasters[0].CancelOrder(0);
+                                    newOrderMasters.Save();
                                     throw new BusinessException("Cannot process order. Credit Card Authorization Failed.");
                                 }
                             }
@@ -392,6 +394,8 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                             if (receipts.ValidationIssues.Count > 0)
                             {
                                 _logger.Debug(string.Format("Cannot process order at this time. ({0})", ValidationHelpers.GetValidationMessage(receipts.ValidationIssues)));
+                                newOrderMasters[0].CancelOrder(0);
+                                newOrderMasters.Save();
                                 throw new BusinessException("Cannot process order at this time.");
                             }
 
