@@ -250,6 +250,19 @@ namespace BackEnd.Tests
         }
 
         [Fact]
+        public void GetIndividualMembershipRenewalInfo_offers_the_rates_when_the_renewal_cycle_began_before_today()
+        {
+            var lines = CALNENIX.StandIn.Database.Data.Tables["OrderDetails"];
+            foreach (DataRow line in lines.Select("OrderNumber = '1000006'"))
+                line["CycleBeginDate"] = new DateTime(2026, 11, 2);
+            lines.AcceptChanges();
+
+            var output = (RenewalOutput)Program.Run("GetIndividualMembershipRenewalInfo", new RenewalInput { OrderNumber = "1000006", CurrencyCode = "USD" });
+
+            Assert.Equal(new[] { "STD 150.0 True", "2YR 280.0 False" }, output.NationalMemberships.Single().MembershipRates.Select(r => r.RateCode + " " + r.Price + " " + r.IsDefault));
+        }
+
+        [Fact]
         public void UpdateRenewalOrder_changes_rate_auto_renewal_gifts_and_chapters_of_the_stored_renewal_order()
         {
             var input = new UpdateRenewalOrderInput { OrderNumber = "1000006", CurrencyCode = "USD", AutoRenew = false };

@@ -318,9 +318,9 @@ namespace Milerel.DataServices.Business.Base.Helpers.Helpers
                 pricingList = CALNENIX.API.CachedApplicationData.ApplicationDataCache.ProductPricingList(product.ProductId);
             }
             // Prices are judged on OrderPriceDate when it is set, and on today's server date
-            // otherwise. A product without an available date counts as available today.
+            // otherwise. A product without an available date counts as available on the price date.
             DateTime priceDate = OrderPriceDate == DateTime.MinValue ? App.ServerDateTime.Date : OrderPriceDate;
-            DateTime productAvailableDate = product.AvailableDate == DateTime.MinValue ? App.ServerDateTime.Date : product.AvailableDate;
+            DateTime productAvailableDate = product.AvailableDate == DateTime.MinValue ? priceDate : product.AvailableDate;
 
             foreach (IProductPricing productPricing in pricingList)
             {

@@ -247,10 +247,10 @@ namespace Milerel.DataServices.Business.Base.Helpers.Helpers
             }
 
 
-            // Either date left at DateTime.MinValue falls back to today's server date, so an unset
-            // AvailableDate never blocks a price.
+            // An unset OrderPriceDate falls back to today's server date, and an unset AvailableDate
+            // to the price date, so an unset AvailableDate never blocks a price.
             var orderPriceDate = OrderPriceDate == DateTime.MinValue ? Global.App.ServerDateTime.Date : OrderPriceDate;
-            var productPriceDate = product.AvailableDate == DateTime.MinValue ? Global.App.ServerDateTime.Date : product.AvailableDate;
+            var productPriceDate = product.AvailableDate == DateTime.MinValue ? orderPriceDate : product.AvailableDate;
 
             foreach (IProductPricing productPricing in productPricings)
             {
