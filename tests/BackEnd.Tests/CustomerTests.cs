@@ -242,6 +242,18 @@ namespace BackEnd.Tests
         }
 
         [Fact]
+        public void MobileAddUpdateProfile_saves_the_name_when_an_address_comes_without_its_can_edit_flag()
+        {
+            var profile = new MobileFullProfile { MasterCustomerId = Dana, SubCustomerId = "0", Type = "I", DisplayName = "Dana Whitfield" };
+            profile.Name.Add(new MobileProfileName { GivenName = "Dana", FamilyName = "Whitfield", MiddleName = "Rose" });
+            profile.Addresses.Add(new MobileProfileAddresses { Id = "505", StreetAddress = "210 Harbor Way", Country = "CAN", Locality = "Toronto", Region = "ON", PostalCode = "M5J 2N8" });
+            Assert.NotNull(Program.Run("MobileAddUpdateProfile", profile));
+
+            Assert.Equal("Rose", Rows("Customers", "MasterCustomerId = '" + Dana + "'").Single()["MiddleName"]);
+            Assert.NotEqual("210 Harbor Way", Rows("CustomerAddresses", "CustomerAddressId = 505").Single()["Address1"]);
+        }
+
+        [Fact]
         public void MobileAddUpdateProfile_answers_with_the_customers_current_name_addresses_and_communications()
         {
             var profile = new MobileFullProfile { MasterCustomerId = Dana, SubCustomerId = "0", Type = "I", DisplayName = "Dana Whitfield" };

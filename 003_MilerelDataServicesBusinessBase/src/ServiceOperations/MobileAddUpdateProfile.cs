@@ -280,7 +280,7 @@ namespace Milerel.DataServices.Business.Base.ServiceOperations
 					{
 						foreach (ICustomerAddress pDetail in pCustomers[0].Addresses)
 						{
-							if ((string.Compare(pDetail.CustomerAddressId.ToString(),profile.Addresses[i].Id) == 0) && (profile.Addresses[i].CanEdit.Value))
+							if ((string.Compare(pDetail.CustomerAddressId.ToString(),profile.Addresses[i].Id) == 0) && (profile.Addresses[i].CanEdit.GetValueOrDefault()))
 							{
 								if (pDetail.CountryCode.Code.CheckIfValueChanged(profile.Addresses[i].Country.GetNullAsEmptyString()))
 								{

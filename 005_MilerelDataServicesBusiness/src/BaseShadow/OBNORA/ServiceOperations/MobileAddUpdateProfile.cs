@@ -284,7 +284,7 @@ namespace Milerel.DataServices.Business.BaseShadow.OBNORA.ServiceOperations
                             // To update the profile's address with address detail if any
                             if (string.Compare(customerAddress.CustomerAddressId.ToString(), address.Id) == 0) {
                                 // To update edit-enabled address only
-                                if (address.CanEdit.Value) {
+                                if (address.CanEdit.GetValueOrDefault()) {
                                     if (customerAddress.CountryCode.Code.CheckIfValueChanged(address.Country.GetNullAsEmptyString())) {
                                         customerAddress.CountryCode.Code = address.Country.GetNullAsEmptyString();
                                     }
